@@ -1,0 +1,67 @@
+Partial Friend Class BL02
+	Inherits System.Windows.Forms.Form
+#Region "Windows Form Designer generated code "
+	Public WithEvents imgSEC_POTEAU As System.Windows.Forms.PictureBox
+	Public WithEvents imgSEC_POTEAU_Moins As System.Windows.Forms.PictureBox
+	Public WithEvents imgSEC_POTEAU_Plus As System.Windows.Forms.PictureBox
+	Public WithEvents lblPOTEAU_mat As System.Windows.Forms.Label
+	Public WithEvents cmbPOTEAU_mat As System.Windows.Forms.ComboBox
+	Public WithEvents cmdTAB_ATT As System.Windows.Forms.Button
+	Public WithEvents txtTitre_Attache As System.Windows.Forms.TextBox
+	Public WithEvents txtTitre_Structure As System.Windows.Forms.TextBox
+	Public WithEvents txtTitre_Etude As System.Windows.Forms.TextBox
+	Public WithEvents lblTitre_Attache As System.Windows.Forms.Label
+	Public WithEvents lblTitre_Structure As System.Windows.Forms.Label
+	Public WithEvents lblTitre_Etude As System.Windows.Forms.Label
+	Public WithEvents Frame3 As System.Windows.Forms.GroupBox
+	Public WithEvents _SSTab1_TabPage0 As System.Windows.Forms.TabPage
+	Public WithEvents lblAcierPlats As System.Windows.Forms.Label
+	Public WithEvents txtPlatine_TrouModeVal As System.Windows.Forms.TextBox
+	Public WithEvents cmbPlatine_TrouMode As System.Windows.Forms.ComboBox
+	Public WithEvents cmb_EpCalage As System.Windows.Forms.ComboBox
+	Public WithEvents cmbEPRE As System.Windows.Forms.ComboBox
+	Public WithEvents cmbEPLA As System.Windows.Forms.ComboBox
+	Public WithEvents txtHPLA As System.Windows.Forms.TextBox
+	Public WithEvents txtLPLA As System.Windows.Forms.TextBox
+	Public WithEvents chkHPLA As System.Windows.Forms.CheckBox
+	Public WithEvents chkLPLA As System.Windows.Forms.CheckBox
+	Public WithEvents chkEPLA As System.Windows.Forms.CheckBox
+	Public WithEvents _URTF_DIM_2 As System.Windows.Forms.Label
+	Public WithEvents Label10 As System.Windows.Forms.Label
+	Public WithEvents lbl_EpCalage As System.Windows.Forms.Label
+	Public WithEvents lblEPRE As System.Windows.Forms.Label
+	Public WithEvents _URTF_DIM_1 As System.Windows.Forms.Label
+	Public WithEvents lblEpPRE As System.Windows.Forms.Label
+	Public WithEvents frmPLATINE As System.Windows.Forms.GroupBox
+	Public WithEvents cmbAcierPlats As System.Windows.Forms.ComboBox
+	Public WithEvents chk_Verif_PLA_soudable As System.Windows.Forms.CheckBox
+	Public WithEvents _SSTab1_TabPage1 As System.Windows.Forms.TabPage
+	Public WithEvents lblTIG_ModeFlexion As System.Windows.Forms.Label
+	Public WithEvents _URTF_DIM_3 As System.Windows.Forms.Label
+	Public WithEvents lbl_Plaquettes As System.Windows.Forms.Label
+	Public WithEvents cmb_SensCrosses As System.Windows.Forms.ComboBox
+	Public WithEvents cmbTIG_CLS As System.Windows.Forms.ComboBox
+	Public WithEvents chkDIABOU As System.Windows.Forms.CheckBox
+	Public WithEvents cmbTIG_DIA As System.Windows.Forms.ComboBox
+	Public WithEvents cmbTIG_ADHERENCE As System.Windows.Forms.ComboBox
+	Public WithEvents cmbTIG_TYP As System.Windows.Forms.ComboBox
+	Public WithEvents chkLTIG As System.Windows.Forms.CheckBox
+	Public WithEvents txtLTIG As System.Windows.Forms.TextBox
+	Public WithEvents lbl_SensCrosses As System.Windows.Forms.Label
+	Public WithEvents Label11 As System.Windows.Forms.Label
+	Public WithEvents lblADHERENCE As System.Windows.Forms.Label
+	Public WithEvents lblTYPE As System.Windows.Forms.Label
+	Public WithEvents frmTIGE As System.Windows.Forms.GroupBox
+	Public WithEvents txtCOTT0 As System.Windows.Forms.TextBox
+	Public WithEvents chkCOTT0 As System.Windows.Forms.CheckBox
+	Public WithEvents frmFILE_ART As System.Windows.Forms.GroupBox
+	Public WithEvents cmbNBTIG As System.Windows.Forms.ComboBox
+	Public WithEvents _OptPOS_0 As System.Windows.Forms.RadioButton
+	Public WithEvents _OptPOS_1 As System.Windows.Forms.RadioButton
+	Public WithEvents chkCOTL As System.Windows.Forms.CheckBox
+	Public WithEvents txtCOTL As System.Windows.Forms.TextBox
+	Public WithEvents chkCOTT As System.Windows.Forms.CheckBox
+	Public WithEvents txtCOTT As System.Windows.Forms.TextBox
+	Public WithEvents chkCOTM As System.Windows.Forms.CheckBox
+#End Region
+End Class

@@ -1,0 +1,61 @@
+Partial Friend Class BL04_OptAff
+	Inherits System.Windows.Forms.Form
+#Region "Windows Form Designer generated code "
+	Public WithEvents cmbTXTGOU_BORD As System.Windows.Forms.ComboBox
+	Public WithEvents lblElevPWld_Txt As System.Windows.Forms.Label
+	Public WithEvents lblElev_PBOU As System.Windows.Forms.Label
+	Public WithEvents lblELEV_GousCoins As System.Windows.Forms.Label
+	Public WithEvents lblELEV_GousBords As System.Windows.Forms.Label
+	Public WithEvents Label6 As System.Windows.Forms.Label
+	Public WithEvents lblElevBou_Txt As System.Windows.Forms.Label
+	Public WithEvents frmELEV_Gousset As System.Windows.Forms.GroupBox
+	Public WithEvents cmbELEV_PBOU_cotY As System.Windows.Forms.ComboBox
+	Public WithEvents cmbELEV_PBOU_cotX As System.Windows.Forms.ComboBox
+	Public WithEvents cmbELEV_PGOU_CotY_Points As System.Windows.Forms.ComboBox
+	Public WithEvents cmbELEV_PGOU_CotX_Points As System.Windows.Forms.ComboBox
+	Public WithEvents cmbELEV_PGOU_CotY_Maxi As System.Windows.Forms.ComboBox
+	Public WithEvents cmbELEV_PGOU_CotX_Maxi As System.Windows.Forms.ComboBox
+	Public WithEvents cmbELEV_PGOU_CotAv As System.Windows.Forms.ComboBox
+	Public WithEvents cmbELEV_PGOU_CotAr As System.Windows.Forms.ComboBox
+	Public WithEvents chkELEV_Pcot_TextTjHoriz As System.Windows.Forms.CheckBox
+	Public WithEvents lblELEV_PBOU_cotY As System.Windows.Forms.Label
+	Public WithEvents lblELEV_PBOU_cotX As System.Windows.Forms.Label
+	Public WithEvents lblElev_PCotaBOU As System.Windows.Forms.Label
+	Public WithEvents lblELEV_PGOU_CotY_Points As System.Windows.Forms.Label
+	Public WithEvents lblELEV_PGOU_CotX_Points As System.Windows.Forms.Label
+	Public WithEvents lblELEV_PGOU_CotY_Maxi As System.Windows.Forms.Label
+	Public WithEvents lblELEV_PGOU_CotX_Maxi As System.Windows.Forms.Label
+	Public WithEvents lblELEV_PGOU_CotAv As System.Windows.Forms.Label
+	Public WithEvents lblELEV_PGOU_CotAr As System.Windows.Forms.Label
+	Public WithEvents lblElev_PCotaGOU As System.Windows.Forms.Label
+	Public WithEvents Frame1 As System.Windows.Forms.GroupBox
+	Public WithEvents _SSTab2_TabPage1 As System.Windows.Forms.TabPage
+	Public WithEvents lblElev_SBOU As System.Windows.Forms.Label
+	Public WithEvents lblElev_SCota As System.Windows.Forms.Label
+	Public WithEvents lbl_ElevS_Corn As System.Windows.Forms.Label
+	Public WithEvents chkElevSBou_Axes As System.Windows.Forms.CheckBox
+	Public WithEvents chkElevSBou_Trous As System.Windows.Forms.CheckBox
+	Public WithEvents chkELEV_SGOU_cotX As System.Windows.Forms.CheckBox
+	Public WithEvents chkELEV_SBOU_cotX As System.Windows.Forms.CheckBox
+	Public WithEvents chkELEV_SBOU_cotY As System.Windows.Forms.CheckBox
+	Public WithEvents chkELEV_SGOU_cotY As System.Windows.Forms.CheckBox
+	Public WithEvents chk_ElevS_axeNE As System.Windows.Forms.CheckBox
+	Public WithEvents chk_ElevS_axeTQ As System.Windows.Forms.CheckBox
+	Public WithEvents _SSTab2_TabPage2 As System.Windows.Forms.TabPage
+	Public WithEvents SSTab2 As System.Windows.Forms.TabControl
+	Public WithEvents _SSTab1_TabPage1 As System.Windows.Forms.TabPage
+	Public WithEvents SSTab1 As System.Windows.Forms.TabControl
+    Public WithEvents imgAUTOCALCUL_ON As System.Windows.Forms.PictureBox
+    Public WithEvents imgAUTOCALCUL_OFF As System.Windows.Forms.PictureBox
+    Public WithEvents imgTPL As System.Windows.Forms.PictureBox
+    Public WithEvents imgUNIT As System.Windows.Forms.PictureBox
+    Public WithEvents imgSAVE As System.Windows.Forms.PictureBox
+    Public WithEvents imgLOAD As System.Windows.Forms.PictureBox
+    Public WithEvents imgIMPR As System.Windows.Forms.PictureBox
+    Public WithEvents imgCOULEURS As System.Windows.Forms.PictureBox
+    Public WithEvents imgMINI As System.Windows.Forms.PictureBox
+    Public WithEvents imgMAXI As System.Windows.Forms.PictureBox
+    Public WithEvents imgAIDE As System.Windows.Forms.PictureBox
+    Public WithEvents imgAPPLIQUER As System.Windows.Forms.PictureBox
+#End Region 
+End Class

@@ -1,0 +1,59 @@
+Partial Class BL06_OptAff
+    Inherits System.Windows.Forms.Form
+#Region "Windows Form Designer generated code "
+    Public WithEvents chkBL06_VuePersp_DessinCongés As System.Windows.Forms.CheckBox
+    Public WithEvents _chk6_Msk_PouG_0 As System.Windows.Forms.CheckBox
+    Public WithEvents _chk6_Msk_PouD_0 As System.Windows.Forms.CheckBox
+    Public WithEvents _chk6_Msk_PLa_0 As System.Windows.Forms.CheckBox
+    Public WithEvents _chk6_Msk_PLe_0 As System.Windows.Forms.CheckBox
+    Public WithEvents _chk6_Msk_trouAME_0 As System.Windows.Forms.CheckBox
+    Public WithEvents _chk6_Msk_trouAIL_0 As System.Windows.Forms.CheckBox
+    Public WithEvents _frmMSK_0 As System.Windows.Forms.GroupBox
+    Public WithEvents _chkBL06_TraitCoupe_0 As System.Windows.Forms.CheckBox
+    Public WithEvents _SSTab4_TabPage4 As System.Windows.Forms.TabPage
+    Public WithEvents SSTab4 As System.Windows.Forms.TabControl
+    Public WithEvents imgAUTOCALCUL_ON As System.Windows.Forms.PictureBox
+    Public WithEvents imgAUTOCALCUL_OFF As System.Windows.Forms.PictureBox
+    Public WithEvents imgTPL As System.Windows.Forms.PictureBox
+    Public WithEvents imgUNIT As System.Windows.Forms.PictureBox
+    Public WithEvents imgSAVE As System.Windows.Forms.PictureBox
+    Public WithEvents imgLOAD As System.Windows.Forms.PictureBox
+    Public WithEvents imgIMPR As System.Windows.Forms.PictureBox
+    Public WithEvents imgCOULEURS As System.Windows.Forms.PictureBox
+    Public WithEvents imgMINI As System.Windows.Forms.PictureBox
+    Public WithEvents imgMAXI As System.Windows.Forms.PictureBox
+    Public WithEvents imgAIDE As System.Windows.Forms.PictureBox
+    Public WithEvents imgAPPLIQUER As System.Windows.Forms.PictureBox
+    Public WithEvents imgVALIDER As System.Windows.Forms.PictureBox
+    Public WithEvents imgQUIT As System.Windows.Forms.PictureBox
+    Public WithEvents Label17 As Microsoft.VisualBasic.Compatibility.VB6.LabelArray
+    Public WithEvents Label18 As Microsoft.VisualBasic.Compatibility.VB6.LabelArray
+    Public WithEvents Label19 As Microsoft.VisualBasic.Compatibility.VB6.LabelArray
+    Public WithEvents Label20 As Microsoft.VisualBasic.Compatibility.VB6.LabelArray
+    Public WithEvents Label21 As Microsoft.VisualBasic.Compatibility.VB6.LabelArray
+    Public WithEvents Label22 As Microsoft.VisualBasic.Compatibility.VB6.LabelArray
+    Public WithEvents Line3 As LineShapeArray
+    Public WithEvents Line4 As LineShapeArray
+    Public WithEvents URTF_DIs As Microsoft.VisualBasic.Compatibility.VB6.LabelArray
+    Public WithEvents chk6_CotX_BouAIL_PLe As Microsoft.VisualBasic.Compatibility.VB6.CheckBoxArray
+    Public WithEvents chk6_CotX_BouAIL_pou As Microsoft.VisualBasic.Compatibility.VB6.CheckBoxArray
+    Public WithEvents chk6_CotX_BouAME_PLa As Microsoft.VisualBasic.Compatibility.VB6.CheckBoxArray
+    Public WithEvents chk6_CotX_BouAME_pou As Microsoft.VisualBasic.Compatibility.VB6.CheckBoxArray
+    Public WithEvents chk6_CotY_BouAIL_PLe As Microsoft.VisualBasic.Compatibility.VB6.CheckBoxArray
+    Public WithEvents chk6_CotY_BouAIL_pou As Microsoft.VisualBasic.Compatibility.VB6.CheckBoxArray
+    Public WithEvents chk6_CotY_BouAME_PLa As Microsoft.VisualBasic.Compatibility.VB6.CheckBoxArray
+    Public WithEvents chk6_CotY_BouAME_pou As Microsoft.VisualBasic.Compatibility.VB6.CheckBoxArray
+    Public WithEvents chk6_Msk_PLa As Microsoft.VisualBasic.Compatibility.VB6.CheckBoxArray
+    Public WithEvents chk6_Msk_PLe As Microsoft.VisualBasic.Compatibility.VB6.CheckBoxArray
+    Public WithEvents chk6_Msk_PouD As Microsoft.VisualBasic.Compatibility.VB6.CheckBoxArray
+    Public WithEvents chk6_Msk_PouG As Microsoft.VisualBasic.Compatibility.VB6.CheckBoxArray
+    Public WithEvents chk6_Msk_trouAIL As Microsoft.VisualBasic.Compatibility.VB6.CheckBoxArray
+    Public WithEvents chk6_Msk_trouAME As Microsoft.VisualBasic.Compatibility.VB6.CheckBoxArray
+    Public WithEvents chkBL06_BouAIL_CDG As Microsoft.VisualBasic.Compatibility.VB6.CheckBoxArray
+    Public WithEvents chkBL06_BouAIL_Num As Microsoft.VisualBasic.Compatibility.VB6.CheckBoxArray
+    Public WithEvents chkBL06_BouAME_CDG As Microsoft.VisualBasic.Compatibility.VB6.CheckBoxArray
+    Public WithEvents chkBL06_BouAME_Num As Microsoft.VisualBasic.Compatibility.VB6.CheckBoxArray
+    Public WithEvents chkBL06_TraitCoupe As Microsoft.VisualBasic.Compatibility.VB6.CheckBoxArray
+    Public WithEvents cmbBL06_BouAIL_Axe As Microsoft.VisualBasic.Compatibility.VB6.ComboBoxArray
+#End Region
+End Class

@@ -1,0 +1,66 @@
+Partial Friend Class BL07
+	Inherits System.Windows.Forms.Form
+#Region "Windows Form Designer generated code "
+	Public WithEvents _txtRBE_h_1 As System.Windows.Forms.TextBox
+	Public WithEvents _cmbRBE_mat_3 As System.Windows.Forms.ComboBox
+	Public WithEvents _cmbRBE_mat_1 As System.Windows.Forms.ComboBox
+	Public WithEvents _txtRBE_lng_3 As System.Windows.Forms.TextBox
+	Public WithEvents _txtRBE_lng_1 As System.Windows.Forms.TextBox
+	Public WithEvents _frmRBE_1 As System.Windows.Forms.GroupBox
+	Public WithEvents txtRBE_chan As System.Windows.Forms.TextBox
+    Public WithEvents chk_Sym_RBE As System.Windows.Forms.CheckBox
+	Public WithEvents _SSTab_Renforts_TabPage1 As System.Windows.Forms.TabPage
+	Public WithEvents _SSTab_Renforts_TabPage2 As System.Windows.Forms.TabPage
+    Public WithEvents SSTab_Renforts As System.Windows.Forms.TabControl
+    Public WithEvents _SSTab1_TabPage7 As System.Windows.Forms.TabPage
+    Public WithEvents lblWLD_Ame As System.Windows.Forms.Label
+    Public WithEvents lblWLD_Ailes As System.Windows.Forms.Label
+    Public WithEvents Label12 As System.Windows.Forms.Label
+    Public WithEvents Label11 As System.Windows.Forms.Label
+    Public WithEvents frmWLD_lib As System.Windows.Forms.GroupBox
+	Public WithEvents _cmbWLDmat_0 As System.Windows.Forms.ComboBox
+	Public WithEvents _txtWLDw_a_0 As System.Windows.Forms.TextBox
+	Public WithEvents _txtWLDf_a_0 As System.Windows.Forms.TextBox
+	Public WithEvents _urtf_dim_38 As System.Windows.Forms.Label
+    Public WithEvents _frmWLD_0 As System.Windows.Forms.GroupBox
+    Public WithEvents _cmbWLDmat_1 As System.Windows.Forms.ComboBox
+    Public WithEvents _txtWLDw_a_1 As System.Windows.Forms.TextBox
+    Public WithEvents _txtWLDf_a_1 As System.Windows.Forms.TextBox
+    Public WithEvents _urtf_dim_39 As System.Windows.Forms.Label
+    Public WithEvents _frmWLD_1 As System.Windows.Forms.GroupBox
+    Public WithEvents chk_Calcul_Wld As System.Windows.Forms.CheckBox
+    Public WithEvents _SSTab1_TabPage8 As System.Windows.Forms.TabPage
+    Public WithEvents SSTab1 As System.Windows.Forms.TabControl
+    Public WithEvents imgSAVE As System.Windows.Forms.PictureBox
+    Public WithEvents imgAUTOCALCUL_OFF As System.Windows.Forms.PictureBox
+    Public WithEvents imgAUTOCALCUL_ON As System.Windows.Forms.PictureBox
+    Public WithEvents imgVISION As System.Windows.Forms.PictureBox
+    Public WithEvents imgEFFORTS As System.Windows.Forms.PictureBox
+    Public WithEvents imgQUIT As System.Windows.Forms.PictureBox
+    Public WithEvents imgVALIDER As System.Windows.Forms.PictureBox
+    Public WithEvents imgAPPLIQUER As System.Windows.Forms.PictureBox
+    Public WithEvents imgAIDE As System.Windows.Forms.PictureBox
+    Public WithEvents imgNOTE As System.Windows.Forms.PictureBox
+    Public WithEvents imgDISP As System.Windows.Forms.PictureBox
+    Public WithEvents imgTRACER As System.Windows.Forms.PictureBox
+    Public WithEvents SEC_JarINF As Microsoft.VisualBasic.Compatibility.VB6.LabelArray
+    Public WithEvents SEC_JarSup As Microsoft.VisualBasic.Compatibility.VB6.LabelArray
+    Public WithEvents URTF_DIS As Microsoft.VisualBasic.Compatibility.VB6.LabelArray
+    Public WithEvents cmbJarretInf_TYP As Microsoft.VisualBasic.Compatibility.VB6.ComboBoxArray
+    Public WithEvents cmbJarretSup_TYP As Microsoft.VisualBasic.Compatibility.VB6.ComboBoxArray
+    Public WithEvents cmbPA_PosH As Microsoft.VisualBasic.Compatibility.VB6.ComboBoxArray
+    Public WithEvents cmbPA_PosV As Microsoft.VisualBasic.Compatibility.VB6.ComboBoxArray
+    Public WithEvents cmbPA_num As Microsoft.VisualBasic.Compatibility.VB6.ComboBoxArray
+    Public WithEvents cmbPA_type As Microsoft.VisualBasic.Compatibility.VB6.ComboBoxArray
+    Public WithEvents cmbPLA_E As Microsoft.VisualBasic.Compatibility.VB6.ComboBoxArray
+    Public WithEvents cmbPOUmat As Microsoft.VisualBasic.Compatibility.VB6.ComboBoxArray
+    Public WithEvents cmbPOUrev As Microsoft.VisualBasic.Compatibility.VB6.ComboBoxArray
+    Public WithEvents cmbPlaMat As Microsoft.VisualBasic.Compatibility.VB6.ComboBoxArray
+    Public WithEvents cmbPouTyp As Microsoft.VisualBasic.Compatibility.VB6.ComboBoxArray
+    Public WithEvents cmbRBE_e As Microsoft.VisualBasic.Compatibility.VB6.ComboBoxArray
+    Public WithEvents cmbRBE_mat As Microsoft.VisualBasic.Compatibility.VB6.ComboBoxArray
+    Public WithEvents cmbRenAileInf As Microsoft.VisualBasic.Compatibility.VB6.ComboBoxArray
+    Public WithEvents cmbRenAileInf_E As Microsoft.VisualBasic.Compatibility.VB6.ComboBoxArray
+    Public WithEvents cmbRenAileSup As Microsoft.VisualBasic.Compatibility.VB6.ComboBoxArray
+#End Region 
+End Class

@@ -1,0 +1,62 @@
+Partial Class BL07
+	Inherits System.Windows.Forms.Form
+#Region "Windows Form Designer generated code "
+	Public WithEvents cmbRenAileSup_E As Microsoft.VisualBasic.Compatibility.VB6.ComboBoxArray
+	Public WithEvents cmbSecPos As Microsoft.VisualBasic.Compatibility.VB6.ComboBoxArray
+	Public WithEvents cmbWLDmat As Microsoft.VisualBasic.Compatibility.VB6.ComboBoxArray
+    Public WithEvents cmb_RenAileInf_mat As Microsoft.VisualBasic.Compatibility.VB6.ComboBoxArray
+	Public WithEvents cmb_RenAileSup_mat As Microsoft.VisualBasic.Compatibility.VB6.ComboBoxArray
+	Public WithEvents cmdPOUsec As Microsoft.VisualBasic.Compatibility.VB6.LabelArray
+	Public WithEvents frmFinMode0 As Microsoft.VisualBasic.Compatibility.VB6.GroupBoxArray
+	Public WithEvents frmFinMode1 As Microsoft.VisualBasic.Compatibility.VB6.GroupBoxArray
+	Public WithEvents frmFinMode2 As Microsoft.VisualBasic.Compatibility.VB6.GroupBoxArray
+	Public WithEvents frmJAR As Microsoft.VisualBasic.Compatibility.VB6.GroupBoxArray
+	Public WithEvents frmJARINF_DIM As Microsoft.VisualBasic.Compatibility.VB6.GroupBoxArray
+	Public WithEvents frmJARINF_SEC As Microsoft.VisualBasic.Compatibility.VB6.GroupBoxArray
+	Public WithEvents frmJARSUP_DIM As Microsoft.VisualBasic.Compatibility.VB6.GroupBoxArray
+	Public WithEvents frmJARSUP_SEC As Microsoft.VisualBasic.Compatibility.VB6.GroupBoxArray
+	Public WithEvents frmPOU As Microsoft.VisualBasic.Compatibility.VB6.GroupBoxArray
+	Public WithEvents frmPla As Microsoft.VisualBasic.Compatibility.VB6.GroupBoxArray
+	Public WithEvents frmRBE As Microsoft.VisualBasic.Compatibility.VB6.GroupBoxArray
+	Public WithEvents frmRenAile As Microsoft.VisualBasic.Compatibility.VB6.GroupBoxArray
+	Public WithEvents frmWLD As Microsoft.VisualBasic.Compatibility.VB6.GroupBoxArray
+	Public WithEvents imgJARINF_SEC_Moins As Microsoft.VisualBasic.Compatibility.VB6.PictureBoxArray
+	Public WithEvents imgJARINF_SEC_Plus As Microsoft.VisualBasic.Compatibility.VB6.PictureBoxArray
+	Public WithEvents imgJARSUP_SEC_Moins As Microsoft.VisualBasic.Compatibility.VB6.PictureBoxArray
+	Public WithEvents imgJARSUP_SEC_Plus As Microsoft.VisualBasic.Compatibility.VB6.PictureBoxArray
+	Public WithEvents imgPouSec_Moins As Microsoft.VisualBasic.Compatibility.VB6.PictureBoxArray
+	Public WithEvents imgPouSec_PLUS As Microsoft.VisualBasic.Compatibility.VB6.PictureBoxArray
+	Public WithEvents lblFinAng As Microsoft.VisualBasic.Compatibility.VB6.LabelArray
+	Public WithEvents lblFinDx As Microsoft.VisualBasic.Compatibility.VB6.LabelArray
+	Public WithEvents lblFinDy As Microsoft.VisualBasic.Compatibility.VB6.LabelArray
+	Public WithEvents lblFinLng As Microsoft.VisualBasic.Compatibility.VB6.LabelArray
+	Public WithEvents lblFinX As Microsoft.VisualBasic.Compatibility.VB6.LabelArray
+	Public WithEvents lblFinY As Microsoft.VisualBasic.Compatibility.VB6.LabelArray
+	Public WithEvents lblPOUVAR_HA As Microsoft.VisualBasic.Compatibility.VB6.LabelArray
+	Public WithEvents lblPouD_Extrémité As Microsoft.VisualBasic.Compatibility.VB6.LabelArray
+	Public WithEvents lblUnitAng As Microsoft.VisualBasic.Compatibility.VB6.LabelArray
+	Public WithEvents lblUnitPente As Microsoft.VisualBasic.Compatibility.VB6.LabelArray
+	Public WithEvents lbl_bou_PA As Microsoft.VisualBasic.Compatibility.VB6.LabelArray
+	Public WithEvents txtFinDx As Microsoft.VisualBasic.Compatibility.VB6.TextBoxArray
+	Public WithEvents txtFinDy As Microsoft.VisualBasic.Compatibility.VB6.TextBoxArray
+	Public WithEvents txtFinX As Microsoft.VisualBasic.Compatibility.VB6.TextBoxArray
+	Public WithEvents txtFinY As Microsoft.VisualBasic.Compatibility.VB6.TextBoxArray
+	Public WithEvents txtJARINF_hDEB As Microsoft.VisualBasic.Compatibility.VB6.TextBoxArray
+	Public WithEvents txtJARINF_hFIN As Microsoft.VisualBasic.Compatibility.VB6.TextBoxArray
+	Public WithEvents txtJARSUP_hDEB As Microsoft.VisualBasic.Compatibility.VB6.TextBoxArray
+	Public WithEvents txtJARSUP_hFIN As Microsoft.VisualBasic.Compatibility.VB6.TextBoxArray
+	Public WithEvents txtJarretInf_Lng As Microsoft.VisualBasic.Compatibility.VB6.TextBoxArray
+	Public WithEvents txtJarretSup_Lng As Microsoft.VisualBasic.Compatibility.VB6.TextBoxArray
+	Public WithEvents txtPLA_B As Microsoft.VisualBasic.Compatibility.VB6.TextBoxArray
+	Public WithEvents txtPLA_E As Microsoft.VisualBasic.Compatibility.VB6.TextBoxArray
+	Public WithEvents txtPOUVAR_HA As Microsoft.VisualBasic.Compatibility.VB6.TextBoxArray
+	Public WithEvents txtPla_P0dx As Microsoft.VisualBasic.Compatibility.VB6.TextBoxArray
+	Public WithEvents txtPla_P1dx As Microsoft.VisualBasic.Compatibility.VB6.TextBoxArray
+	Public WithEvents txtPouAng As Microsoft.VisualBasic.Compatibility.VB6.TextBoxArray
+	Public WithEvents txtPouLng As Microsoft.VisualBasic.Compatibility.VB6.TextBoxArray
+	Public WithEvents txtPouPente As Microsoft.VisualBasic.Compatibility.VB6.TextBoxArray
+	Public WithEvents txtRBE_e As Microsoft.VisualBasic.Compatibility.VB6.TextBoxArray
+	Public WithEvents txtRBE_h As Microsoft.VisualBasic.Compatibility.VB6.TextBoxArray
+	Public WithEvents txtRBE_lng As Microsoft.VisualBasic.Compatibility.VB6.TextBoxArray
+#End Region 
+End Class

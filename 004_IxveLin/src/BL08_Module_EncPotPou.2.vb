@@ -1,0 +1,4 @@
+Imports VB = Microsoft.VisualBasic
+
+Partial Module BL08_Module_EncPotPou
+End Module

@@ -1,0 +1,55 @@
+Partial Class BL16
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents imgLOAD As System.Windows.Forms.PictureBox
+    Public WithEvents imgAUTOCALCUL_ON As System.Windows.Forms.PictureBox
+    Public WithEvents imgAUTOCALCUL_OFF As System.Windows.Forms.PictureBox
+    Public WithEvents imgSAVE As System.Windows.Forms.PictureBox
+    Public WithEvents imgQUIT As System.Windows.Forms.PictureBox
+    Public WithEvents imgVISION As System.Windows.Forms.PictureBox
+    Public WithEvents imgTRACER As System.Windows.Forms.PictureBox
+    Public WithEvents imgDISP As System.Windows.Forms.PictureBox
+    Public WithEvents imgNOTE As System.Windows.Forms.PictureBox
+    Public WithEvents imgAIDE As System.Windows.Forms.PictureBox
+    Public WithEvents imgAPPLIQUER As System.Windows.Forms.PictureBox
+    Public WithEvents imgVALIDER As System.Windows.Forms.PictureBox
+    Public WithEvents imgEFFORTS As System.Windows.Forms.PictureBox
+    Public WithEvents _lblGrp_2 As System.Windows.Forms.Label
+    Public WithEvents lblGROUPES As System.Windows.Forms.Label
+    Public WithEvents _lblGrp_3 As System.Windows.Forms.Label
+    Public WithEvents lblEZ As System.Windows.Forms.Label
+    Public WithEvents lblNZ As System.Windows.Forms.Label
+    Public WithEvents lblDZ As System.Windows.Forms.Label
+    Public WithEvents lblEX As System.Windows.Forms.Label
+    Public WithEvents lblNx As System.Windows.Forms.Label
+    Public WithEvents lblDX As System.Windows.Forms.Label
+    Public WithEvents lblAlignZ As System.Windows.Forms.Label
+    Public WithEvents lblAlignX As System.Windows.Forms.Label
+    Public WithEvents lbl_Z As System.Windows.Forms.Label
+    Public WithEvents _lblGrp_1 As System.Windows.Forms.Label
+    Public WithEvents lbl_X As System.Windows.Forms.Label
+    Public WithEvents _URTF_MOM_2 As System.Windows.Forms.Label
+    Public WithEvents lblEFF_My As System.Windows.Forms.Label
+    Public WithEvents lblEFF_Tz As System.Windows.Forms.Label
+    Public WithEvents _URTF_EFP_0 As System.Windows.Forms.Label
+    Public WithEvents lblEff_Tx As System.Windows.Forms.Label
+    Public WithEvents lblEfforts As System.Windows.Forms.Label
+    Public WithEvents lblBOU_nbgrp As System.Windows.Forms.Label
+    Public WithEvents _URTF_DIM_2 As System.Windows.Forms.Label
+    Public WithEvents lblBOU_Dia As System.Windows.Forms.Label
+    Public WithEvents lblBOU As System.Windows.Forms.Label
+    Public WithEvents URTF_DIM As Microsoft.VisualBasic.Compatibility.VB6.LabelArray
+    Public WithEvents URTF_EFP As Microsoft.VisualBasic.Compatibility.VB6.LabelArray
+    Public WithEvents URTF_MOM As Microsoft.VisualBasic.Compatibility.VB6.LabelArray
+    Public WithEvents cmbAlignX As Microsoft.VisualBasic.Compatibility.VB6.ComboBoxArray
+    Public WithEvents cmbAlignZ As Microsoft.VisualBasic.Compatibility.VB6.ComboBoxArray
+    Public WithEvents lblGrp As Microsoft.VisualBasic.Compatibility.VB6.LabelArray
+    Public WithEvents txtDX As Microsoft.VisualBasic.Compatibility.VB6.TextBoxArray
+    Public WithEvents txtDZ As Microsoft.VisualBasic.Compatibility.VB6.TextBoxArray
+    Public WithEvents txtEX As Microsoft.VisualBasic.Compatibility.VB6.TextBoxArray
+    Public WithEvents txtEZ As Microsoft.VisualBasic.Compatibility.VB6.TextBoxArray
+    Public WithEvents txtNX As Microsoft.VisualBasic.Compatibility.VB6.TextBoxArray
+    Public WithEvents txtNZ As Microsoft.VisualBasic.Compatibility.VB6.TextBoxArray
+    Public WithEvents txt_X As Microsoft.VisualBasic.Compatibility.VB6.TextBoxArray
+    Public WithEvents txt_Z As Microsoft.VisualBasic.Compatibility.VB6.TextBoxArray
+End Class

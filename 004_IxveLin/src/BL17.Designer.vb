@@ -1,0 +1,61 @@
+Partial Friend Class BL17
+    Inherits System.Windows.Forms.Form
+#Region "Code généré par le Concepteur Windows Form "
+    Public WithEvents chk_Tj_CarEL As System.Windows.Forms.CheckBox
+    Public WithEvents chk_INIcol_A As System.Windows.Forms.CheckBox
+	Public WithEvents chk_INIcol_fy As System.Windows.Forms.CheckBox
+	Public WithEvents chk_INIcol_epsi As System.Windows.Forms.CheckBox
+	Public WithEvents chk_INIcol_c As System.Windows.Forms.CheckBox
+	Public WithEvents chk_INIcol_elan As System.Windows.Forms.CheckBox
+	Public WithEvents chk_INIcol_Beff As System.Windows.Forms.CheckBox
+	Public WithEvents chk_TAB_PAROI_INI As System.Windows.Forms.CheckBox
+	Public WithEvents chk_AffAN4 As System.Windows.Forms.CheckBox
+	Public WithEvents chk_AffSecEFF As System.Windows.Forms.CheckBox
+	Public WithEvents chk_AffSecINI As System.Windows.Forms.CheckBox
+	Public WithEvents chk_AffANP As System.Windows.Forms.CheckBox
+	Public WithEvents chk_AffANE As System.Windows.Forms.CheckBox
+	Public WithEvents chk_TAB_PAROI_EFF As System.Windows.Forms.CheckBox
+    Public WithEvents chk_EFFcol_A As System.Windows.Forms.CheckBox
+    Public WithEvents chk_EFFcol_fy As System.Windows.Forms.CheckBox
+    Public WithEvents chk_EFFcol_yCDG As System.Windows.Forms.CheckBox
+    Public WithEvents chk_EFFcol_yINF As System.Windows.Forms.CheckBox
+    Public WithEvents chk_EFFcol_ySUP As System.Windows.Forms.CheckBox
+    Public WithEvents chk_EFFcol_yMIN As System.Windows.Forms.CheckBox
+    Public WithEvents chk_EFFcol_yMAX As System.Windows.Forms.CheckBox
+    Public WithEvents chk_AffSIG4 As System.Windows.Forms.CheckBox
+	Public WithEvents chk_Cot4 As System.Windows.Forms.CheckBox
+	Public WithEvents chk_Cot_Axe As System.Windows.Forms.CheckBox
+	Public WithEvents _SSTab1_TabPage2 As System.Windows.Forms.TabPage
+	Public WithEvents SSTab1 As System.Windows.Forms.TabControl
+    Public WithEvents imgSAVE As System.Windows.Forms.PictureBox
+    Public WithEvents imgLOAD As System.Windows.Forms.PictureBox
+    Public WithEvents URTF_EFP As System.Windows.Forms.Label
+    Public WithEvents lbV_Ed As System.Windows.Forms.Label
+    Public WithEvents _URTF_DIM_6 As System.Windows.Forms.Label
+    Public WithEvents lblSOUD_b As System.Windows.Forms.Label
+    Public WithEvents lblSOUD As System.Windows.Forms.Label
+    Public WithEvents _URTF_DIM_5 As System.Windows.Forms.Label
+    Public WithEvents _URTF_DIM_4 As System.Windows.Forms.Label
+    Public WithEvents _URTF_DIM_3 As System.Windows.Forms.Label
+    Public WithEvents _URTF_DIM_2 As System.Windows.Forms.Label
+    Public WithEvents _URTF_DIM_1 As System.Windows.Forms.Label
+    Public WithEvents lblTFinf As System.Windows.Forms.Label
+    Public WithEvents lblBinf As System.Windows.Forms.Label
+    Public WithEvents lblTW As System.Windows.Forms.Label
+    Public WithEvents lblHW As System.Windows.Forms.Label
+    Public WithEvents _URTF_DIM_0 As System.Windows.Forms.Label
+    Public WithEvents lblINF As System.Windows.Forms.Label
+    Public WithEvents lblACIERinf As System.Windows.Forms.Label
+    Public WithEvents lblACIERame As System.Windows.Forms.Label
+    Public WithEvents lblAME As System.Windows.Forms.Label
+    Public WithEvents lblACIERsup As System.Windows.Forms.Label
+    Public WithEvents lblTFsup As System.Windows.Forms.Label
+    Public WithEvents lblAileSUP_b As System.Windows.Forms.Label
+    Public WithEvents lblACIER_DEFAUT As System.Windows.Forms.Label
+    Public WithEvents lblSUP As System.Windows.Forms.Label
+    Public WithEvents imgAIDE As System.Windows.Forms.PictureBox
+    Public WithEvents imgEDIT As System.Windows.Forms.PictureBox
+    Public WithEvents imgQUITTER As System.Windows.Forms.PictureBox
+	Public WithEvents URTF_DIM As Microsoft.VisualBasic.Compatibility.VB6.LabelArray
+#End Region
+End Class

@@ -1,0 +1,64 @@
+Partial Friend Class BL_UTI2
+    Inherits System.Windows.Forms.Form
+#Region "Windows Form Designer generated code "
+    Public WithEvents mnuConsultDerNDC As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuEdFicUTI As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuConsult As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents FicNul1 As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents mnuQuitter As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuFic As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuAtt_Table As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuAtt_S1_IsolerGRP As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuAtt_S1_IsolerTYP As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuAtt_S1_IsolerDIA As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuAtt_S1_IsolerCLS As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuAtt_S1_nul1 As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents mnuAtt_S1_Msk As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuAtt_S1_Msk_1grp As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuAtt_S1_msk_1typ As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuAtt_S1_MasquerDIA As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuAtt_S1_MasquerCLS As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuAtt_S1_nul2 As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents mnuAtt_S1_Vider_1att As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuAtt_S1_Vider_1grp As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuAtt_S1_Vider_1typ As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuAtt_S1_nul3 As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents mnuAtt_S1_Copier As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuAtt_S1_Copier_Grp As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuAtt_S1_Copier_Typ As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuAtt_S1 As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuFicDEF As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents menus_Att As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuAssEXE As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuAssOPN As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuAssINI As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuNUL3 As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents mnuAssSEL As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuNUL4 As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents mnuAssImp As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuAssTracer As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuAss As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuTab_Att As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuTAB_TJP As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuTAB_nul3 As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents mnuTAB_NOE As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuTAB_BAR As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuTAB_nul2 As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents mnuTab_Cha As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuTab_Cmb As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuTAB_CBA As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuTAB_nul1 As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents mnuTab_AffVal_ATP As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuTab_AffVal_ATP_annuler As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuTables As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuFicImpr As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuED_nul As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents _mnuEdOptAff_0 As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents menus_EdOptAff As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnu_Editer As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuFicTracer As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuTracer_Att As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents _mnuTracerPTQchq_0 As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents menusTracerPTQchq As System.Windows.Forms.ToolStripMenuItem
+#End Region
+End Class

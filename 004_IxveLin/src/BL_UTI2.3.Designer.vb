@@ -1,0 +1,66 @@
+Partial Class BL_UTI2
+    Inherits System.Windows.Forms.Form
+#Region "Windows Form Designer generated code "
+    Public WithEvents mnuTracer As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuOptAffUTI As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuOptAff_nul2 As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents mnuOptCouleurs As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuOptAff_nul3 As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents _mnuAfficher_0 As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuAff_nul2 As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents mnuAfficher_NoCal As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuAfficher_Cal_OK As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuAfficher_Cal_no_OK As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuAff_nul1 As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents mnuAfficher_tout As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuAfficher_AttAUTO As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuAfficher_AttPERSO As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuAff_nul3 As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents mnuAff_Tab_Att As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuAff_TabAtt_Annuler As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents menus_Afficher As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents _mnuIsoler_0 As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents menus_AffQUE As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents _mnuMasquer_0 As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuMsk_nul1 As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents mnuMasquer_NoCal As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuMasquer_Cal_OK As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuMasquer_Cal_no_OK As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuMsk_nul2 As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents mnuMasquer_tout As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuMasquer_AttAUTO As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuMasquer_AttPERSO As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents menus_Masquer As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuAff_Inverser As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuOptAff_nul4 As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents mnuAff_actualiser As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuOptAff As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuOptCalcul As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuValDef As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuENVIRON As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuOpt_FicDef As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuOpt As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents _mnuAIDE_0 As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents menus_AIDE As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents POP_caption As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents POP_modifier As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents POP_nul1 As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents POP_masquer As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents POP_masquerTYP As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents POP_masquerGRP As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents POP_masquerDIA As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents POP_masquerCLS As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents POP_nul2 As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents POP_isoler As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents POP_isolerTYP As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents POP_isolerGRP As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents POP_isolerDIA As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents POP_isolerCLS As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuPOP As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents MainMenu1 As System.Windows.Forms.MenuStrip
+    Public WithEvents _StatusBar_Panel1 As System.Windows.Forms.ToolStripStatusLabel
+    Public WithEvents StatusBar As System.Windows.Forms.StatusStrip
+    Public WithEvents imgZoom As System.Windows.Forms.PictureBox
+    Public WithEvents lbl_S1msg As System.Windows.Forms.Label
+#End Region
+End Class

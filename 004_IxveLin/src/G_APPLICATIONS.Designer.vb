@@ -1,0 +1,64 @@
+Partial Class G_APPLICATIONS
+    Inherits System.Windows.Forms.Form
+#Region "Windows Form Designer generated code "
+    Public WithEvents mnuInsNul As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuInsAide As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuInsOptAff As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuInsNot As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuInsOptTab As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuInsOptDoc As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuInsFtr As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuInsOptEXE As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuInsOptWWW As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuInsFicCmb As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuInsTpl As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuInsert As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuFicEdit As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuFicNul2 As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents mnuFicFermer As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuFic As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuSup As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuFicExec As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuModifICONE As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuModifComment As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuFicModif As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuEdit As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuElément As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuAffichage_Grandes_Icones As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuAffichage_Petites_Icones As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuAffichage_Liste As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuAffichage_details As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuRéOrg_A_Z As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuRéOrg_Z_A As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuRéOrg As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuAffichae_nul As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents mnuAffichage_Options As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuAffichage As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuHLPndx As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuHLPnul1 As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents mnuHLPabout As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuHLP As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents MainMenu1 As System.Windows.Forms.MenuStrip
+    Public WithEvents _ListView_2 As System.Windows.Forms.ListView
+    Public WithEvents _StatusBar1_Panel1 As System.Windows.Forms.ToolStripStatusLabel
+    Public WithEvents StatusBar1 As System.Windows.Forms.StatusStrip
+    Public WithEvents ImageList2 As System.Windows.Forms.ImageList
+    Public WithEvents ImageList1 As System.Windows.Forms.ImageList
+    Public WithEvents _ListView_1 As System.Windows.Forms.ListView
+    Public WithEvents imgNOTE_AJ As System.Windows.Forms.PictureBox
+    Public WithEvents imgMODIF As System.Windows.Forms.PictureBox
+    Public WithEvents imgVALIDER As System.Windows.Forms.PictureBox
+    Public WithEvents imgAIDE As System.Windows.Forms.PictureBox
+    Public WithEvents ImgQuitter As System.Windows.Forms.PictureBox
+    Public WithEvents imgEXCEL As System.Windows.Forms.PictureBox
+    Public WithEvents imgIMPR As System.Windows.Forms.PictureBox
+    Public WithEvents imgEDIT As System.Windows.Forms.PictureBox
+    Public WithEvents imgNOUVEAU As System.Windows.Forms.PictureBox
+    Public WithEvents imgOUVRIR As System.Windows.Forms.PictureBox
+    Public WithEvents imgSAUVER As System.Windows.Forms.PictureBox
+    Public WithEvents imgDELETE As System.Windows.Forms.PictureBox
+    Public WithEvents imaGROUPE As System.Windows.Forms.PictureBox
+    Public WithEvents imaFeuille As System.Windows.Forms.PictureBox
+    Public WithEvents ListView As Microsoft.VisualBasic.Compatibility.VB6.ListViewArray
+#End Region
+End Class

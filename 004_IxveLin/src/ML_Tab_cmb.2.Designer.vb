@@ -1,0 +1,60 @@
+Partial Class ML_Tab_cmb
+    Inherits System.Windows.Forms.Form
+#Region "Windows Form Designer generated code "
+    Public WithEvents mnuToutInverserAffichage As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuToutAff As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuTout_Sauver As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuTout_Nul As System.Windows.Forms.ToolStripSeparator
+	Public WithEvents mnuTout_BARcm_OUI As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuTout_BARcm_NON As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuTout_BAR_Nul1 As System.Windows.Forms.ToolStripSeparator
+	Public WithEvents mnuTout_BARba_OUI As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuTout_BARba_NON As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuTout_BAR_Nul2 As System.Windows.Forms.ToolStripSeparator
+	Public WithEvents mnuTout_BARcb_OUI As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuTout_BARcb_NON As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuTout_BAR_Nul3 As System.Windows.Forms.ToolStripSeparator
+	Public WithEvents mnuTout_BARtout_OUI As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuTout_BARtout_NON As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuTout_BAR As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuTout_DEPv_OUI As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuTout_DEPv_NON As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuTout_DEPv_Nul1 As System.Windows.Forms.ToolStripSeparator
+	Public WithEvents mnuTout_DEPt_OUI As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuTout_DEPt_NON As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuTout_DEP_nul2 As System.Windows.Forms.ToolStripSeparator
+	Public WithEvents mnuTout_DEPtout_OUI As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuTout_DEPtout_NON As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuTout_DEP_nul4 As System.Windows.Forms.ToolStripSeparator
+	Public WithEvents mnuTout_DEPs_OUI As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuTout_DEPs_NON As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuTout_DEP_nul3 As System.Windows.Forms.ToolStripSeparator
+	Public WithEvents mnuTout_DEPe_OUI As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuTout_DEPe_NON As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuTout_DEP As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuTout As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents MainMenu1 As System.Windows.Forms.MenuStrip
+	Public WithEvents cmdOPT_RTF As System.Windows.Forms.Button
+	Public WithEvents chk_RTF As System.Windows.Forms.CheckBox
+	Public WithEvents _StatusBar1_Panel1 As System.Windows.Forms.ToolStripStatusLabel
+	Public WithEvents StatusBar1 As System.Windows.Forms.StatusStrip
+	Public WithEvents ListView1 As System.Windows.Forms.ListView
+    Public WithEvents ICmbHeader As AxMSComctlLib.AxImageCombo
+	Public WithEvents imgOUVRIR_CMB As System.Windows.Forms.PictureBox
+	Public WithEvents imgTRACER As System.Windows.Forms.PictureBox
+	Public WithEvents imgOUVRIR_MLC As System.Windows.Forms.PictureBox
+	Public WithEvents imgAideGenTable As System.Windows.Forms.PictureBox
+	Public WithEvents imgPROP_TABLE As System.Windows.Forms.PictureBox
+	Public WithEvents imgNOTE_AJ As System.Windows.Forms.PictureBox
+	Public WithEvents imgIMPR As System.Windows.Forms.PictureBox
+	Public WithEvents imgEDIT As System.Windows.Forms.PictureBox
+	Public WithEvents imgSUPPRIMER As System.Windows.Forms.PictureBox
+	Public WithEvents imgINVERSE As System.Windows.Forms.PictureBox
+	Public WithEvents imgMINI As System.Windows.Forms.PictureBox
+	Public WithEvents imgMAXI As System.Windows.Forms.PictureBox
+	Public WithEvents ImgQuitter As System.Windows.Forms.PictureBox
+	Public WithEvents imgPROP As System.Windows.Forms.PictureBox
+    Public WithEvents imgVALIDER As System.Windows.Forms.PictureBox
+	Public WithEvents imgEXCEL As System.Windows.Forms.PictureBox
+#End Region 
+End Class

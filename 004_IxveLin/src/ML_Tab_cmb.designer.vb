@@ -1,0 +1,64 @@
+Partial Friend Class ML_Tab_cmb
+	Inherits System.Windows.Forms.Form
+#Region "Windows Form Designer generated code "
+	Public WithEvents mnuGCMB As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuLoadAssCmb As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuLoadFicCmb As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuCmbCharger As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuGen_Nul3 As System.Windows.Forms.ToolStripSeparator
+	Public WithEvents mnuLiaisonAuto_off As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuLiaisonAuto_on As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuLiaisonAuto As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuGenerer As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents _mnuFiltre_0 As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuFiltres As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuSupprimerSelec As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuTriCmb As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuSupprimerTout As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuSupprimer As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuSelec_Tracer As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuTout_tracer As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuImprDessin As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuEdit As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuSelTout As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuSELEC_Modifier As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuSelInvers As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuSELEC_NomNum As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuSelec_Sauver As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuSel_Suppr As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuSel_Nul As System.Windows.Forms.ToolStripSeparator
+	Public WithEvents mnuSel_BARcm_OUI As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuSel_BARcm_NON As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuSel_BAR_Nul1 As System.Windows.Forms.ToolStripSeparator
+	Public WithEvents mnuSel_BARba_OUI As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuSel_BARba_NON As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuSel_BAR_Nul2 As System.Windows.Forms.ToolStripSeparator
+	Public WithEvents mnuSel_BARcb_OUI As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuSel_BARcb_NON As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuSel_BAR_Nul3 As System.Windows.Forms.ToolStripSeparator
+	Public WithEvents mnuSel_BARtout_OUI As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuSel_BARtout_NON As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuSel_BAR As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuSel_DEPv_OUI As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuSel_DEPv_NON As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuSel_DEPv_Nul1 As System.Windows.Forms.ToolStripSeparator
+	Public WithEvents mnuSel_DEPt_OUI As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuSel_DEPt_NON As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuSel_DEP_nul2 As System.Windows.Forms.ToolStripSeparator
+	Public WithEvents mnuSel_DEPtout_OUI As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuSel_DEPtout_NON As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuSel_DEP_nul4 As System.Windows.Forms.ToolStripSeparator
+	Public WithEvents mnuSel_DEPs_OUI As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuSel_DEPs_NON As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuSel_DEP_nul3 As System.Windows.Forms.ToolStripSeparator
+	Public WithEvents mnuSel_DEPe_OUI As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuSel_DEPe_NON As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuSel_DEP As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuSELEC As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuToutSupprimer As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuToutModifier As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuTOUT_NomNum As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuToutAfficher As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuToutMasquer As System.Windows.Forms.ToolStripMenuItem
+#End Region 
+End Class

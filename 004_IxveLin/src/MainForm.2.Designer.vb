@@ -1,0 +1,73 @@
+Partial Class MainForm
+    Inherits System.Windows.Forms.Form
+#Region "Code généré par le Concepteur Windows Form "
+
+    Public WithEvents mnuNewTools_VerifTIG As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuNewTools_VerifBCH As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuOutils_RDM As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents _mnuEC3Tools_0 As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuOutilsEC3 As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuOutils_Sommaire As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuOutils As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuNUL8 As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents MnuImportPTQ As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuImporter_Nul As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents mnuImport_Prof_FL2ML As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuImporter As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuExportVision As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuExportXSTEEL As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuExportHPGL As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuExportDXF As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuExport_Options As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuExport As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents _mnuASS_0 As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents _mnuPARA_0 As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuParam As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuMACmaxi As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents _mnuAPPLIC_0 As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuApplications As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuNUL7 As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents mnuConsultFicBou As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuConsultTigesAncrage As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuNUL6 As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents _mnuConsult_0 As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuConsulter As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents _mnuSupTech_0 As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuHotLine As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuNUL2 As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents mnuQuitter As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuFic As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuDonGen As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuPoteauSection As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuPoteauDetails As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuPoteauRaid As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuPotDch As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuDonPot As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuDonAppui As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuTRGgeo As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuTRGcha As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents nul1 As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents mnuTRGannul As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuTRG As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuTRDgeo As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuTRDcha As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuTRDnul As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents mnuTRDannul As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuTRD As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuDon As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuDon3Bar As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuDon3eff As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuDon3Att As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuDon3 As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuDon4Gen As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuDon4Bar As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuDon4Eff_memb As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuDon4Eff_Diag As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuDon4Eff As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuDon4 As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuDon6Gen As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuDon6Pou As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuDon6Att As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuDon6Bou As System.Windows.Forms.ToolStripMenuItem
+#End Region
+End Class

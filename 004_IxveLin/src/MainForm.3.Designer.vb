@@ -1,0 +1,66 @@
+Partial Class MainForm
+    Inherits System.Windows.Forms.Form
+#Region "Windows Form Designer generated code "
+    Public WithEvents mnuDon6_Eff As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuDon6 As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents _mnuTable_0 As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuTables As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuCalG As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuCalD As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuCalPied As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuNul3 As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents mnuCalculQuitter As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuCALCUL As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuUNDO As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents mnuEditer_NoteRTF As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuEditer_NoteTXT As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuNUL5 As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents mnuEditer_Opt1 As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuEditer_Opt2 As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuEditer_OptionsRTF As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuEditer_OptionsTXT As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuEd_Unit As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuNUL4 As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents mnuImprDessin As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuEd As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuOptEd_opt1 As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuOptEd_opt2 As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuOptEd_opt1_all As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuOptEd_txt As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuOptEd_rtf As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnu_Opt_Ed As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuOptUnit As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuPreferencesModule As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuOptNul As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents mnuOptCalcul As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuValDef As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuFicDef_mnuFicNouveau As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuUTI_FICDEF As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuOpt As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents _mnuBarOUTIL_0 As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuBarreOutils As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents _mnuAide_0 As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuHLP As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents MainMenu1 As System.Windows.Forms.MenuStrip
+    Public WithEvents PicRef As System.Windows.Forms.PictureBox
+    Public WithEvents _StatusBar_Panel1 As System.Windows.Forms.ToolStripStatusLabel
+    Public WithEvents StatusBar As System.Windows.Forms.StatusStrip
+    Public WithEvents PicPlace As System.Windows.Forms.PictureBox
+    Public WithEvents graph As System.Windows.Forms.Panel
+    Public WithEvents imgEFF As System.Windows.Forms.PictureBox
+    Public WithEvents imgS1 As System.Windows.Forms.PictureBox
+    Public WithEvents imgVISION As System.Windows.Forms.PictureBox
+    Public WithEvents imgOptAff As System.Windows.Forms.PictureBox
+    Public WithEvents _imgMACRO_1 As System.Windows.Forms.PictureBox
+    Public WithEvents imgTRACER As System.Windows.Forms.PictureBox
+    Public WithEvents imgPROP As System.Windows.Forms.PictureBox
+    Public WithEvents Line1 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Public WithEvents imgCONSEIL As System.Windows.Forms.PictureBox
+    Public WithEvents imgUNDO As System.Windows.Forms.PictureBox
+    Public WithEvents imgNOTE As System.Windows.Forms.PictureBox
+    Public WithEvents imgUTI As System.Windows.Forms.PictureBox
+    Public WithEvents imgSAUVE As System.Windows.Forms.PictureBox
+    Public WithEvents imgOUVR As System.Windows.Forms.PictureBox
+    Public WithEvents imgRECADRE As System.Windows.Forms.PictureBox
+#End Region 
+End Class

@@ -1,0 +1,65 @@
+Partial Friend Class PROP_TYJ
+	Inherits System.Windows.Forms.Form
+#Region "Windows Form Designer generated code "
+	Public WithEvents cmbPers_RepereXYZ As System.Windows.Forms.ComboBox
+	Public WithEvents chg_Pers_RepereXYZ As System.Windows.Forms.CheckBox
+	Public WithEvents txt_Pers_Csize As System.Windows.Forms.TextBox
+	Public WithEvents chg_Pers_Csize As System.Windows.Forms.CheckBox
+	Public WithEvents cmbPers_PouAxe As System.Windows.Forms.ComboBox
+	Public WithEvents chg_Pers_PouAxe As System.Windows.Forms.CheckBox
+	Public WithEvents chg_PersRotV As System.Windows.Forms.CheckBox
+	Public WithEvents chg_PersRotH As System.Windows.Forms.CheckBox
+	Public WithEvents txtPersRotV As System.Windows.Forms.TextBox
+	Public WithEvents txtPersRotH As System.Windows.Forms.TextBox
+	Public WithEvents cmbTypePersp As System.Windows.Forms.ComboBox
+	Public WithEvents cmbPers_Lcach As System.Windows.Forms.ComboBox
+	Public WithEvents chg_Pers_Lcach As System.Windows.Forms.CheckBox
+	Public WithEvents lblPersRotV As System.Windows.Forms.Label
+	Public WithEvents lblPersRotH As System.Windows.Forms.Label
+	Public WithEvents _SSTab2_TabPage3 As System.Windows.Forms.TabPage
+	Public WithEvents cmbVPLA_plaCOTh As System.Windows.Forms.ComboBox
+	Public WithEvents cmbVPLA_plaCOTv As System.Windows.Forms.ComboBox
+	Public WithEvents cmbVPLA_bouCOTh As System.Windows.Forms.ComboBox
+	Public WithEvents cmbVPLA_bouCOTv As System.Windows.Forms.ComboBox
+	Public WithEvents chg_VPLA_bouCotV As System.Windows.Forms.CheckBox
+	Public WithEvents chg_VPLA_bouCotH As System.Windows.Forms.CheckBox
+	Public WithEvents chg_VPLA_plaCotV As System.Windows.Forms.CheckBox
+	Public WithEvents chg_VPLA_plaCotH As System.Windows.Forms.CheckBox
+	Public WithEvents lblVPLA_cotV As System.Windows.Forms.Label
+	Public WithEvents lblVPLA_cotH As System.Windows.Forms.Label
+	Public WithEvents lblVPLA_CotPLA As System.Windows.Forms.Label
+	Public WithEvents lblVPLA_CotBOU As System.Windows.Forms.Label
+	Public WithEvents lblPlaCot As System.Windows.Forms.Label
+	Public WithEvents _SSTab2_TabPage4 As System.Windows.Forms.TabPage
+    Public WithEvents SSTab2 As System.Windows.Forms.TabControl
+    Public WithEvents _SSTab1_TabPage0 As System.Windows.Forms.TabPage
+	Public WithEvents cmb_PRO_AutoVal As System.Windows.Forms.ComboBox
+	Public WithEvents cmb_AFF_AutoLoad As System.Windows.Forms.ComboBox
+	Public WithEvents cmb_AFF_AutoSave As System.Windows.Forms.ComboBox
+	Public WithEvents cmb_AFF_AutoVal As System.Windows.Forms.ComboBox
+	Public WithEvents chg_AFF_AutoLoad As System.Windows.Forms.CheckBox
+	Public WithEvents chg_AFF_AutoSave As System.Windows.Forms.CheckBox
+	Public WithEvents chg_PRO_AutoVal As System.Windows.Forms.CheckBox
+	Public WithEvents chg_AFF_AutoVal As System.Windows.Forms.CheckBox
+	Public WithEvents lbl_AFF As System.Windows.Forms.Label
+	Public WithEvents lblAutoValide As System.Windows.Forms.Label
+	Public WithEvents _SSTab1_TabPage2 As System.Windows.Forms.TabPage
+	Public WithEvents _SSTab1_TabPage3 As System.Windows.Forms.TabPage
+	Public WithEvents lblExport_DXF As System.Windows.Forms.Label
+	Public WithEvents lbl_DXF_Scale As System.Windows.Forms.Label
+	Public WithEvents lblDXF_csize As System.Windows.Forms.Label
+	Public WithEvents chg_DXF_Scale As System.Windows.Forms.CheckBox
+	Public WithEvents txt_DXF_Scale As System.Windows.Forms.TextBox
+	Public WithEvents chg_DXF_Csize As System.Windows.Forms.CheckBox
+	Public WithEvents txt_DXF_Csize As System.Windows.Forms.TextBox
+	Public WithEvents _SSTab1_TabPage4 As System.Windows.Forms.TabPage
+    Public WithEvents SSTab1 As System.Windows.Forms.TabControl
+    Public WithEvents imgRECADRE As System.Windows.Forms.PictureBox
+    Public WithEvents imgCOULEURS As System.Windows.Forms.PictureBox
+    Public WithEvents imgTPL As System.Windows.Forms.PictureBox
+    Public WithEvents imgOptAff2 As System.Windows.Forms.PictureBox
+    Public WithEvents lblLstTYJ_SELEC As System.Windows.Forms.Label
+    Public WithEvents lblLstTYJ As System.Windows.Forms.Label
+    Public WithEvents imgAUTOCALCUL_OFF As System.Windows.Forms.PictureBox
+#End Region 
+End Class

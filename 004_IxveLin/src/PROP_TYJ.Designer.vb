@@ -1,0 +1,65 @@
+Partial Class PROP_TYJ
+    Inherits System.Windows.Forms.Form
+#Region "Windows Form Designer generated code "
+    Public WithEvents chg_AffAxe As System.Windows.Forms.CheckBox
+	Public WithEvents chg_AffSoud As System.Windows.Forms.CheckBox
+	Public WithEvents _URTF_DIM_2 As System.Windows.Forms.Label
+	Public WithEvents Label1 As System.Windows.Forms.Label
+	Public WithEvents _SSTab2_TabPage0 As System.Windows.Forms.TabPage
+	Public WithEvents lblPlatine As System.Windows.Forms.Label
+	Public WithEvents lblMARGES As System.Windows.Forms.Label
+	Public WithEvents _URTF_DIM_0 As System.Windows.Forms.Label
+	Public WithEvents _URTF_DIM_1 As System.Windows.Forms.Label
+	Public WithEvents lblAmorces As System.Windows.Forms.Label
+	Public WithEvents chg_PosPla As System.Windows.Forms.CheckBox
+	Public WithEvents cmbPosPla As System.Windows.Forms.ComboBox
+	Public WithEvents chg_MargeG As System.Windows.Forms.CheckBox
+	Public WithEvents txtMargeG As System.Windows.Forms.TextBox
+	Public WithEvents chg_MargeD As System.Windows.Forms.CheckBox
+	Public WithEvents txtMargeD As System.Windows.Forms.TextBox
+	Public WithEvents chg_MargeS As System.Windows.Forms.CheckBox
+	Public WithEvents chg_MargeI As System.Windows.Forms.CheckBox
+	Public WithEvents txtMargeS As System.Windows.Forms.TextBox
+	Public WithEvents txtMargeI As System.Windows.Forms.TextBox
+	Public WithEvents chg_DisPla As System.Windows.Forms.CheckBox
+	Public WithEvents txtDisPla As System.Windows.Forms.TextBox
+	Public WithEvents chg_BarP_amorce As System.Windows.Forms.CheckBox
+	Public WithEvents chg_BarS_amorce As System.Windows.Forms.CheckBox
+	Public WithEvents txt_BarP_amorce As System.Windows.Forms.TextBox
+	Public WithEvents txt_BarS_amorce As System.Windows.Forms.TextBox
+	Public WithEvents _SSTab2_TabPage1 As System.Windows.Forms.TabPage
+	Public WithEvents lblELEV_BarP As System.Windows.Forms.Label
+	Public WithEvents lbl_ElevP_axe As System.Windows.Forms.Label
+	Public WithEvents lblElEV_barS As System.Windows.Forms.Label
+	Public WithEvents lblELEV_NomSec As System.Windows.Forms.Label
+	Public WithEvents lblELEV_Bar As System.Windows.Forms.Label
+	Public WithEvents lbl_ELEV_HidenLines As System.Windows.Forms.Label
+	Public WithEvents lblELEV_Barres As System.Windows.Forms.Label
+	Public WithEvents lbl_VueEclatée As System.Windows.Forms.Label
+	Public WithEvents lbl_VueEclatée_Dist As System.Windows.Forms.Label
+	Public WithEvents _URTF_DIM_3 As System.Windows.Forms.Label
+	Public WithEvents chg_ElevP_axe As System.Windows.Forms.CheckBox
+	Public WithEvents cmbElevP_axe As System.Windows.Forms.ComboBox
+	Public WithEvents chg_ElevP_Lcach As System.Windows.Forms.CheckBox
+	Public WithEvents cmbElevP_Lcach As System.Windows.Forms.ComboBox
+	Public WithEvents chg_ElevP_NomSec As System.Windows.Forms.CheckBox
+	Public WithEvents cmbElevP_NomSec As System.Windows.Forms.ComboBox
+	Public WithEvents chg_ElevS_axe As System.Windows.Forms.CheckBox
+	Public WithEvents cmbElevS_axe As System.Windows.Forms.ComboBox
+	Public WithEvents chg_ElevS_NomSec As System.Windows.Forms.CheckBox
+	Public WithEvents cmbElevS_NomSec As System.Windows.Forms.ComboBox
+	Public WithEvents cmbElevP_Bar As System.Windows.Forms.ComboBox
+	Public WithEvents chg_ElevP_Bar As System.Windows.Forms.CheckBox
+	Public WithEvents cmbElevS_Bar As System.Windows.Forms.ComboBox
+	Public WithEvents chg_ElevS_Bar As System.Windows.Forms.CheckBox
+	Public WithEvents chg_ElevS_Lcach As System.Windows.Forms.CheckBox
+	Public WithEvents cmbElevS_Lcach As System.Windows.Forms.ComboBox
+	Public WithEvents chg_VueEclatée As System.Windows.Forms.CheckBox
+	Public WithEvents cmb_VueEclatée As System.Windows.Forms.ComboBox
+	Public WithEvents chg_VueEclatée_distP As System.Windows.Forms.CheckBox
+	Public WithEvents txt_VueEclatée_distP As System.Windows.Forms.TextBox
+	Public WithEvents chg_VueEclatée_distS As System.Windows.Forms.CheckBox
+	Public WithEvents txt_VueEclatée_distS As System.Windows.Forms.TextBox
+	Public WithEvents _SSTab2_TabPage2 As System.Windows.Forms.TabPage
+#End Region 
+End Class

@@ -1,0 +1,4 @@
+Partial Class ICO
+    Inherits System.Windows.Forms.Form
+
+End Class
