@@ -51,7 +51,7 @@ namespace RTFENGINECOMLib
 	// 'struct tagGrRTFEngineDocumentProperties'
 
 	[System.Runtime.InteropServices.StructLayout(System.Runtime.InteropServices.LayoutKind.Sequential, Pack=8)]
-	public struct tagGrRTFEngineDocumentProperties
+	public struct GrRTFEngineDocumentProperties
 	{
 		  /// <summary>  
 		  ///  Implementation of Member : PaperInfo
@@ -139,7 +139,7 @@ namespace RTFENGINECOMLib
 	// 'struct tagGrRTFEnginePaperInfo'
 
 	[System.Runtime.InteropServices.StructLayout(System.Runtime.InteropServices.LayoutKind.Sequential, Pack=8)]
-	public struct tagGrRTFEnginePaperInfo
+	public struct GrRTFEnginePaperInfo
 	{
 		  /// <summary>  
 		  ///  Implementation of Member : PaperSize
@@ -164,7 +164,7 @@ namespace RTFENGINECOMLib
 	// 'struct tagGrRTFEngineMarginInfo'
 
 	[System.Runtime.InteropServices.StructLayout(System.Runtime.InteropServices.LayoutKind.Sequential, Pack=8)]
-	public struct tagGrRTFEngineMarginInfo
+	public struct GrRTFEngineMarginInfo
 	{
 		  /// <summary>  
 		  ///  Implementation of Member : LeftMargin
@@ -204,7 +204,7 @@ namespace RTFENGINECOMLib
 	// 'struct tagGrRTFEngineBorderInfo'
 
 	[System.Runtime.InteropServices.StructLayout(System.Runtime.InteropServices.LayoutKind.Sequential, Pack=4)]
-	public struct tagGrRTFEngineBorderInfo
+	public struct GrRTFEngineBorderInfo
 	{
 		  /// <summary>  
 		  ///  Implementation of Member : Index
@@ -245,7 +245,7 @@ namespace RTFENGINECOMLib
 	// 'struct tagGrRTFEngineImageDimensions'
 
 	[System.Runtime.InteropServices.StructLayout(System.Runtime.InteropServices.LayoutKind.Sequential, Pack=4)]
-	public struct tagGrRTFEngineImageDimensions
+	public struct GrRTFEngineImageDimensions
 	{
 		  /// <summary>  
 		  ///  Implementation of Member : PictureWidth
@@ -357,7 +357,7 @@ namespace RTFENGINECOMLib
 	// 'struct tagGrRTFEngineShapePosition'
 
 	[System.Runtime.InteropServices.StructLayout(System.Runtime.InteropServices.LayoutKind.Sequential, Pack=8)]
-	public struct tagGrRTFEngineShapePosition
+	public struct GrRTFEngineShapePosition
 	{
 		  /// <summary>  
 		  ///  Implementation of Member : ShapeLeft
@@ -403,7 +403,7 @@ namespace RTFENGINECOMLib
 	// 'struct tagGrRTFEngineShapeProperties'
 
 	[System.Runtime.InteropServices.StructLayout(System.Runtime.InteropServices.LayoutKind.Sequential, Pack=4)]
-	public struct tagGrRTFEngineShapeProperties
+	public struct GrRTFEngineShapeProperties
 	{
 		  /// <summary>  
 		  ///  Implementation of Member : PropertyName
@@ -424,7 +424,7 @@ namespace RTFENGINECOMLib
 	// 'struct tagGrRTFEngineCharacterProperties'
 
 	[System.Runtime.InteropServices.StructLayout(System.Runtime.InteropServices.LayoutKind.Sequential, Pack=4)]
-	public struct tagGrRTFEngineCharacterProperties
+	public struct GrRTFEngineCharacterProperties
 	{
 		  /// <summary>  
 		  ///  Implementation of Member : FontIndex
@@ -466,7 +466,7 @@ namespace RTFENGINECOMLib
 	// 'struct tagGrRTFEngineParagraphProperties'
 
 	[System.Runtime.InteropServices.StructLayout(System.Runtime.InteropServices.LayoutKind.Sequential, Pack=8)]
-	public struct tagGrRTFEngineParagraphProperties
+	public struct GrRTFEngineParagraphProperties
 	{
 		  /// <summary>  
 		  ///  Implementation of Member : LeftIndent
@@ -563,7 +563,7 @@ namespace RTFENGINECOMLib
 	// 'struct tagGrRTFEngineTabInfo'
 
 	[System.Runtime.InteropServices.StructLayout(System.Runtime.InteropServices.LayoutKind.Sequential, Pack=8)]
-	public struct tagGrRTFEngineTabInfo
+	public struct GrRTFEngineTabInfo
 	{
 		  /// <summary>  
 		  ///  Implementation of Member : Index
@@ -593,7 +593,7 @@ namespace RTFENGINECOMLib
 	// 'struct tagGrRTFEngineSectionProperties'
 
 	[System.Runtime.InteropServices.StructLayout(System.Runtime.InteropServices.LayoutKind.Sequential, Pack=8)]
-	public struct tagGrRTFEngineSectionProperties
+	public struct GrRTFEngineSectionProperties
 	{
 		  /// <summary>  
 		  ///  Implementation of Member : ColsNo
@@ -663,7 +663,7 @@ namespace RTFENGINECOMLib
 	// 'struct tagGrRTFEngineStyleSheet'
 
 	[System.Runtime.InteropServices.StructLayout(System.Runtime.InteropServices.LayoutKind.Sequential, Pack=8)]
-	public struct tagGrRTFEngineStyleSheet
+	public struct GrRTFEngineStyleSheet
 	{
 		  /// <summary>  
 		  ///  Implementation of Member : StyleName
@@ -734,7 +734,7 @@ namespace RTFENGINECOMLib
 	// 'struct tagGrRTFEngineListProperties'
 
 	[System.Runtime.InteropServices.StructLayout(System.Runtime.InteropServices.LayoutKind.Sequential, Pack=4)]
-	public struct tagGrRTFEngineListProperties
+	public struct GrRTFEngineListProperties
 	{
 		  /// <summary>  
 		  ///  Implementation of Member : ListID
@@ -849,7 +849,7 @@ namespace RTFENGINECOMLib
 	// 'struct tagGrRTFEngineTableColumnInfo'
 
 	[System.Runtime.InteropServices.StructLayout(System.Runtime.InteropServices.LayoutKind.Sequential, Pack=8)]
-	public struct tagGrRTFEngineTableColumnInfo
+	public struct GrRTFEngineTableColumnInfo
 	{
 		  /// <summary>  
 		  ///  Implementation of Member : Width

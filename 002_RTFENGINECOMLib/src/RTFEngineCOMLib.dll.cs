@@ -1122,6 +1122,8 @@ namespace RTFENGINECOMLib {
 		[DispId(250)]
 		[MethodImpl(MethodImplOptions.InternalCall)]
 		public virtual extern void WriteTableLineS_Ex([In][Out] ref Array Cells, [Out][In] ref Array BorderStyles, [In][Out] ref Array Borders, [In][Out] ref Array AlignStyle, [In][Out] ref Array FontAttributes, [Out][In] ref Array TextureInfo);
+	
+		public virtual extern event IGrRtfDocumentEngineEvent_RTFEngineErrorEventHandler RTFEngineError;
 	}
 
 }
