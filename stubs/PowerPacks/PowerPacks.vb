@@ -1,7 +1,6 @@
 ' Stand-in for Microsoft.VisualBasic.PowerPacks (the line and shape controls), which is not on
-' Linux: written from the designers that use them. A ShapeContainer is a control that draws its
-' shapes and takes up only the pixels they cover, so the controls and the form around them keep
-' their clicks; LineShapeArray is the VB6 line control array of the upgraded designers.
+' Linux: written from the designers that use them. A ShapeContainer draws its shapes on the form
+' (or frame) that holds it; LineShapeArray is the VB6 line control array of the upgraded designers.
 Imports System.ComponentModel
 Imports System.Drawing.Drawing2D
 
@@ -80,14 +79,6 @@ Namespace Microsoft.VisualBasic.PowerPacks
             End Using
         End Sub
 
-        ''' <summary>The pixels the shape covers: its outline drawn with a pen a little wider than the border.</summary>
-        Friend Function Area() As GraphicsPath
-            Dim path As GraphicsPath = Outline()
-            Using p As New Pen(Color.Black, m_BorderWidth + 2)
-                path.Widen(p)
-            End Using
-            Return path
-        End Function
     End Class
 
     Public Class LineShape
@@ -222,16 +213,20 @@ Namespace Microsoft.VisualBasic.PowerPacks
         End Function
     End Class
 
+    ''' <summary>
+    ''' Holds the shapes and draws them on its parent's surface, under the parent's other controls,
+    ''' as VB6 drew its lines and shapes. The container itself stays hidden, so the parent keeps
+    ''' every mouse event.
+    ''' </summary>
     Public Class ShapeContainer
         Inherits Control
 
         Private ReadOnly m_Shapes As ShapeCollection
+        Private m_Host As Control
 
         Public Sub New()
             m_Shapes = New ShapeCollection(Me)
-            SetStyle(ControlStyles.SupportsTransparentBackColor Or ControlStyles.AllPaintingInWmPaint Or ControlStyles.UserPaint Or ControlStyles.ResizeRedraw, True)
-            BackColor = Color.Transparent
-            UpdateRegion()
+            Visible = False
         End Sub
 
         Public ReadOnly Property Shapes() As ShapeCollection
@@ -241,29 +236,29 @@ Namespace Microsoft.VisualBasic.PowerPacks
         End Property
 
         Friend Sub ShapesChanged()
-            UpdateRegion()
-            Invalidate()
+            If m_Host IsNot Nothing Then m_Host.Invalidate()
         End Sub
 
-        ''' <summary>The control covers the visible shapes only.</summary>
-        Private Sub UpdateRegion()
-            Dim r As New Region(New GraphicsPath())
-            For Each s As Shape In m_Shapes
-                If s.Visible Then
-                    Using a As GraphicsPath = s.Area()
-                        r.Union(a)
-                    End Using
-                End If
-            Next
-            Region = r
+        Protected Overrides Sub OnParentChanged(ByVal e As EventArgs)
+            MyBase.OnParentChanged(e)
+            If m_Host IsNot Nothing Then RemoveHandler m_Host.Paint, AddressOf HostPaint
+            m_Host = Parent
+            If m_Host IsNot Nothing Then AddHandler m_Host.Paint, AddressOf HostPaint
+            ShapesChanged()
         End Sub
 
-        Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
-            MyBase.OnPaint(e)
-            e.Graphics.SmoothingMode = SmoothingMode.None
+        Protected Overrides Sub OnLocationChanged(ByVal e As EventArgs)
+            MyBase.OnLocationChanged(e)
+            ShapesChanged()
+        End Sub
+
+        Private Sub HostPaint(ByVal sender As Object, ByVal e As PaintEventArgs)
+            Dim state As Drawing2D.GraphicsState = e.Graphics.Save()
+            e.Graphics.TranslateTransform(Left, Top)
             For Each s As Shape In m_Shapes
                 If s.Visible Then s.Draw(e.Graphics)
             Next
+            e.Graphics.Restore(state)
         End Sub
     End Class
 

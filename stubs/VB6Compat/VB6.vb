@@ -90,6 +90,12 @@ Namespace Microsoft.VisualBasic.Compatibility.VB6
             If TypeOf Expression Is Date AndAlso Style <> "" Then
                 Return CDate(Expression).ToString(DateStyle(Style))
             End If
+            If Style.Contains("%") AndAlso TypeOf Expression Is IFormattable AndAlso IsNumeric(Expression) Then
+                ' VB6 writes % as it is, whatever the culture's percent sign.
+                Dim nfi As Globalization.NumberFormatInfo = CType(Globalization.CultureInfo.CurrentCulture.NumberFormat.Clone(), Globalization.NumberFormatInfo)
+                nfi.PercentSymbol = "%"
+                Return CType(Expression, IFormattable).ToString(Style, nfi)
+            End If
             Return Strings.Format(Expression, Style)
         End Function
 
