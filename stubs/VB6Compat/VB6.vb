@@ -76,9 +76,10 @@ Namespace Microsoft.VisualBasic.Compatibility.VB6
         ''' <summary>
         ''' VB6 Format. Numbers and strings go to Strings.Format; a date style is read as VB6 reads it:
         ''' m and mm are minutes after an hour or before a second, months elsewhere, n is a minute,
-        ''' and h/hh count 0-23 unless the style has AM/PM.
+        ''' and h/hh count 0-23 unless the style has AM/PM. DayOfWeek and WeekOfYear would count weeks
+        ''' (w, ww), which no caller's style has.
         ''' </summary>
-        Public Function Format(ByVal Expression As Object, Optional ByVal Style As String = "") As String
+        Public Function Format(ByVal Expression As Object, Optional ByVal Style As String = "", Optional ByVal DayOfWeek As FirstDayOfWeek = FirstDayOfWeek.Sunday, Optional ByVal WeekOfYear As FirstWeekOfYear = FirstWeekOfYear.Jan1) As String
             If Style Is Nothing Then Style = ""
             If TypeOf Expression Is String AndAlso Style <> "" Then
                 If IsNumeric(Expression) Then
