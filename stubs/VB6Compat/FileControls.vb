@@ -23,12 +23,19 @@ Namespace Microsoft.VisualBasic.Compatibility.VB6
                 Return CStr(Items(SelectedIndex))
             End Get
             Set(ByVal value As String)
+                ' The drive is the one whose name starts the value ("c:" of "c:\data", "/" of "/home").
+                Dim best As Integer = -1, bestLength As Integer = 0
                 For i As Integer = 0 To Items.Count - 1
-                    If CStr(Items(i)).StartsWith(value, StringComparison.OrdinalIgnoreCase) Then
-                        SelectedIndex = i
-                        Return
+                    Dim d As String = CStr(Items(i)).TrimEnd("\"c)
+                    If d.Length > bestLength AndAlso value.StartsWith(d, StringComparison.OrdinalIgnoreCase) Then
+                        best = i
+                        bestLength = d.Length
                     End If
                 Next
+                If best >= 0 Then
+                    SelectedIndex = best
+                    Return
+                End If
                 Throw New IOException("Device unavailable: " & value)
             End Set
         End Property
