@@ -78,7 +78,6 @@ Namespace Microsoft.VisualBasic.PowerPacks
                 g.DrawPath(p, path)
             End Using
         End Sub
-
     End Class
 
     Public Class LineShape

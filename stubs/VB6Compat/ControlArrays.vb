@@ -75,7 +75,8 @@ Namespace Microsoft.VisualBasic.Compatibility.VB6
         Public Sub Load(ByVal Index As Short)
             If m_Items.ContainsKey(Index) Then Throw New InvalidOperationException("Control array element " & Index & " is already loaded.")
             If m_Items.Count = 0 Then Throw New InvalidOperationException("The control array has no element to copy.")
-            Dim template As Control = CType(m_Items.Values(0), Control)
+            Dim template As Control = TryCast(m_Items.Values(0), Control)
+            If template Is Nothing Then Throw New NotSupportedException("Only arrays of controls load new elements.")
             Dim ctl As Control = CType(Activator.CreateInstance(template.GetType()), Control)
             For Each pd As PropertyDescriptor In TypeDescriptor.GetProperties(template)
                 If pd.IsReadOnly OrElse pd.SerializationVisibility <> DesignerSerializationVisibility.Visible Then Continue For
@@ -486,7 +487,7 @@ Namespace Microsoft.VisualBasic.Compatibility.VB6
         End Sub
     End Class
 
-    ''' <summary>Menu items are not controls: this array is never loaded into (no caller does).</summary>
+    ''' <summary>Menu items are not controls: Load is not for this array (no caller loads one).</summary>
     Public Class ToolStripMenuItemArray
         Inherits BaseControlArray
         Public Event Click As EventHandler
