@@ -163,10 +163,9 @@ int32_t GetPrivateProfileStringA(const char *lpAppName, const char *lpKeyName, c
     sec = ini_section(&ini, lpAppName);
     if (sec < 0 || ini_key(&ini, sec, lpKeyName, value, sizeof value) < 0) {
         /* Not there: the default, less its trailing blanks. */
-        const char *d = lpDefault ? lpDefault : "";
-        size_t n = strlen(d);
-        while (n && d[n - 1] == ' ') n--;
-        snprintf(value, sizeof value, "%.*s", (int)n, d);
+        size_t n = strlen(lpDefault);
+        while (n && lpDefault[n - 1] == ' ') n--;
+        snprintf(value, sizeof value, "%.*s", (int)n, lpDefault);
     }
     ini_free(&ini);
     return copy_out(value, lpReturnedString, nSize);
@@ -350,7 +349,6 @@ int32_t CreateProcessA(int32_t lpApplicationName, const char *lpCommandLine, int
     pid_t pid;
     FILE *f;
 
-    if (!p) return 0;
     while (*p == ' ' || *p == '\t') p++;
     if (*p == '"') {
         end = strchr(p + 1, '"');
