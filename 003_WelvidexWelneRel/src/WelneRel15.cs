@@ -78,7 +78,11 @@ namespace Welvidex.WelneRel
         kCustom2,
         kCustom3,
         kCustom4,
-        kCustom5
+        kCustom5,
+
+        // Content shown without an entry in the category list (PanelCtrl.AddCategory); added last
+        // so the values above stay as the host sends them.
+        kMain
     };
 
     //**************************************************************************
