@@ -25,7 +25,14 @@ namespace RTFENGINECOMLib
 		greatcAlignType_Left = 1, 
 		greatcAlignType_Right = 2, 
 		greatcAlignType_Center = 3, 
-		greatcAlignType_Justify = 4
+		greatcAlignType_Justify = 4,
+		// Names the VB code uses for the same alignments; "J" (justifié) maps to rtfAlignDecimal.
+		rtfAlignLeft = 1, 
+		rtfAlignRight = 2, 
+		rtfAlignCentered = 3, 
+		rtfAlignDecimal = 4, 
+		grAlignLeft = 1, 
+		grAlignRight = 2
 	}
 	
 	/// <summary>
@@ -269,7 +276,11 @@ namespace RTFENGINECOMLib
 		grefacFontAttributes_Outline = 512, 
 		grefacFontAttributes_Strike = 1024, 
 		grefacFontAttributes_Strikedbl = 2048, 
-		grefacFontAttributes_Shadow = 4096
+		grefacFontAttributes_Shadow = 4096,
+		// Names the VB code uses for the plain, bold and italic flags.
+		GrRtfEnginePlainAttrib = 0, 
+		GrRtfEngineBoldAttrib = 1, 
+		GrRtfEngineItalicAttrib = 2
 	}
 	
 	[Guid("B969ABBC-D904-47C8-9885-A238DAA0F3B3")]
@@ -278,7 +289,9 @@ namespace RTFENGINECOMLib
 		greflcFooter_AllPages = 1, 
 		greflcFooter_LeftPages = 2, 
 		greflcFooter_RightPages = 3, 
-		greflcFooter_FirstPages = 4
+		greflcFooter_FirstPages = 4,
+		// The name the VB code uses: a footer on every page, in the bottom margin.
+		GrRtfEngineFooterFixedToFirstPageMargin = 1
 	}
 	
 	[Guid("0B360EEA-342D-49D2-A3E0-DFECFF50120C")]
@@ -287,7 +300,9 @@ namespace RTFENGINECOMLib
 		grehlcHeader_AllPages = 1, 
 		grehlcHeader_LeftPages = 2, 
 		grehlcHeader_RightPages = 3, 
-		grehlcHeader_FirstPages = 4
+		grehlcHeader_FirstPages = 4,
+		// The name the VB code uses: a header on every page, in the top margin.
+		GrRtfEngineHeaderFixedToFirstPageMargin = 1
 	}
 	
 	/// <summary>
@@ -319,7 +334,9 @@ namespace RTFENGINECOMLib
 		greimfcImageFormat_GIF = 5, 
 		greimfcImageFormat_PCX = 6, 
 		greimfcImageFormat_TGA = 7, 
-		greimfcImageFormat_TIF = 8
+		greimfcImageFormat_TIF = 8,
+		// The name the VB code uses.
+		gtf_EIF_JPG = 3
 	}
 	
 	[Guid("F2BBB1E5-9A37-4103-845E-7F45EA7C9C1F")]
@@ -327,7 +344,9 @@ namespace RTFENGINECOMLib
 	{
 		greimsImageSize_cm = 1, 
 		greimsImageSize_Twips = 2, 
-		greimsImageSize_Scale = 3
+		greimsImageSize_Scale = 3,
+		// The name the VB code uses: a fixed size in cm.
+		gtf_EIS_FIXED = 1
 	}
 	
 	[Guid("A19562BE-D351-4B55-8F50-235BC92B1549")]
@@ -390,7 +409,10 @@ namespace RTFENGINECOMLib
 		grenpcNotePosition_Bottom = 2, 
 		grenpcNotePosition_BeneathText = 3, 
 		grenpcNotePosition_EndSection = 4, 
-		grenpcNotePosition_EndDocument = 5
+		grenpcNotePosition_EndDocument = 5,
+		// Names the VB code uses for footnotes and endnotes at the bottom of the page.
+		GrRtfEngineFootnoteBottomPage = 2, 
+		GrRtfEngineFooterBottomPage = 2
 	}
 	
 	[Guid("DE27B215-0A14-4AB3-A6C4-4FCE30E3BA49")]
@@ -436,7 +458,13 @@ namespace RTFENGINECOMLib
 		grepscPaperSize_EnvelopeB5 = 24, 
 		grepscPaperSize_EnvelopeB5H = 25, 
 		grepscPaperSize_Envelope7 = 26, 
-		grepscPaperSize_Envelope7H = 27
+		grepscPaperSize_Envelope7H = 27,
+		// Names the VB code uses: Env4 is C4 (the next free value), Env5 C5, Env6 DL; gtf_EOSLANDSCAPE_A4 is A4 landscape.
+		GrRtfEnginePaperSizeEnv4 = 28, 
+		GrRtfEnginePaperSizeEnv5 = 22, 
+		GrRtfEnginePaperSizeEnv6 = 20, 
+		GrRtfEnginePaperSizeExecutive = 14, 
+		gtf_EOSLANDSCAPE_A4 = 5
 	}
 	
 	[Guid("D875E09E-EFA4-4854-8130-6FD1EB401BCC")]
@@ -444,7 +472,9 @@ namespace RTFENGINECOMLib
 	{
 		grepfcFooter_UserDefined = 0, 
 		grepfcFooter_Border = 1, 
-		grepfcFooter_Table = 2
+		grepfcFooter_Table = 2,
+		// The name the VB code uses: the given texts as they are, with no rule or table.
+		GrRtfEnginePredefinedFooterHelp = 3
 	}
 	
 	[Guid("A23D48F3-614A-4287-8D0D-410BB92165D1")]
@@ -452,7 +482,9 @@ namespace RTFENGINECOMLib
 	{
 		grephcHeader_UserDefined = 0, 
 		grephcHeader_Border = 1, 
-		grephcHeader_Product = 2
+		grephcHeader_Product = 2,
+		// The name the VB code uses: the given texts as they are, with no rule or table.
+		GrRtfEnginePredefinedHeaderHelp = 3
 	}
 	
 	[Guid("E8A7EB06-5812-495C-A27D-497BC9734CE1")]
@@ -642,6 +674,13 @@ namespace RTFENGINECOMLib
 	{
 		grewcWidth_CM = 1, 
 		grewcWidth_Proportion = 2
+	}
+	
+	/// <summary>
+	/// Imported by the VB code (RTF_module.10.vb), which uses none of its members.
+	/// </summary>
+	public enum GrRtfEngineFontStyleConstants
+	{
 	}
 	
 }

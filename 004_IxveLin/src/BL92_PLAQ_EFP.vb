@@ -289,7 +289,7 @@ Partial Friend Class BL92_PLAQ_EFP
 		'Impression
         Dim es As String = ""
 		'---------
-        Dim g As RTFENGINECOMLib.GrRtfDocumentEngine = New RTFENGINECOMLib.GrRtfDocumentEngineClass
+        Dim g As RTFENGINECOMLib.GrRtfDocumentEngine = New RTFENGINECOMLib.GrRtfDocumentEngine
         ' Mode 0 only updates the form. Mode 1 builds the report and opens it for editing, and
         ' mode 2 prints it.
         If periph > 0 Then

@@ -212,7 +212,7 @@ Friend Class BL96_VerifBCH
 
         If iniLoadForm Then Exit Sub
 
-        RTFENGINE = New RTFENGINECOMLib.GrRtfDocumentEngineClass
+        RTFENGINE = New RTFENGINECOMLib.GrRtfDocumentEngine
 
         Dim bk_uRTF As Short
         Dim bk_auto As Short

@@ -66,7 +66,7 @@ Partial Friend Class BL_UTI2
             '------------------------------------------------------------
         End If
         ' The engine is created for every command, but only the NOTE branches use it.
-        u = New RTFENGINECOMLib.GrRtfDocumentEngineClass
+        u = New RTFENGINECOMLib.GrRtfDocumentEngine
         Select Case c
             Case "PTQ.COPY"
                 My.Computer.Clipboard.Clear()

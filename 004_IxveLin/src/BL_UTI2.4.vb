@@ -15,7 +15,7 @@ Partial Friend Class BL_UTI2
         ' The landscape flag is global. It is saved above and restored at the end so that later
         ' RTF output keeps its own orientation.
         RTF_module.RTF_Landscape = (COMMUN.SeqDraw_Orientation = COMMUN.e_SeqDraw_Orientation.Landscape)
-        Dim rtf As RTFENGINECOMLib.GrRtfDocumentEngine = New RTFENGINECOMLib.GrRtfDocumentEngineClass
+        Dim rtf As RTFENGINECOMLib.GrRtfDocumentEngine = New RTFENGINECOMLib.GrRtfDocumentEngine
         Dim mytitle As String = ""
         Dim SeqDraw_device As COMMUN.e_SeqDraw_device = ModeRTF
         Dim PageMilieu, skipFirst, GOONperiph As Boolean

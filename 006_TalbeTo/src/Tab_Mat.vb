@@ -153,7 +153,7 @@ Friend Class Tab_Mat
             Case "ALL_MASK_NO" : all_mask(False)
 
             Case "EDIT_TOUT", "EDIT_SELEC"
-                ed_rtf = New RTFENGINECOMLib.GrRtfDocumentEngineClass()
+                ed_rtf = New RTFENGINECOMLib.GrRtfDocumentEngine()
                 Dim type_periph As RTF_module.e_periphRTF = e_periphRTF.editor
                 Init_EdRTF(ed_rtf, disc & "MELODY - Catalogue des matériaux.RTF")
                 RTF_Edit_ListView(ed_rtf, ListView1, StrRight(cmd, "TOUT"))

@@ -139,7 +139,7 @@ Friend Class Tab_Prf_Ref
                 Loop
 
             Case "EDIT_TOUT", "EDIT_SELEC"
-                CRtfDoc = New RTFENGINECOMLib.GrRtfDocumentEngineClass
+                CRtfDoc = New RTFENGINECOMLib.GrRtfDocumentEngine
                 periph = e_periphRTF.editor
                 Init_EdRTF(CRtfDoc, disc & "MELODY - Liste profilés de la gamme" & Trim(gam(nugam).nom) & ".RTF")
                 RTF_Edit_ListView(CRtfDoc, Me.ListView1, StrRight(cmd, "TOUT"))

@@ -250,7 +250,7 @@ GDoc_Next:
     End Sub
 
     Public Sub GDoc_Edit(Optional ByVal periph As e_Periph_graph = e_Periph_graph.ecran, Optional ByRef ajndc As Boolean = False)
-        Dim rtf_objet As RTFENGINECOMLib.GrRtfDocumentEngine = New RTFENGINECOMLib.GrRtfDocumentEngineClass
+        Dim rtf_objet As RTFENGINECOMLib.GrRtfDocumentEngine = New RTFENGINECOMLib.GrRtfDocumentEngine
         Dim periphRTF As e_periphRTF
         Dim rc As Short, ajndcRTF As Boolean
         Dim useRTF_sav As Boolean = uRTF
