@@ -493,11 +493,19 @@ namespace RTFEngine
 			if (n <= 0) return;
 			BeginRow(RepeatOnNewPage && !titleRowsDone);
 			var cells = new StringBuilder();
-			int last = cellRight.Length - 1;
-			for (int i = 0; i < n; i++)
+			int last = cellRight.Length - 1, done = -1;
+			for (int i = 0; i < n && done < last; i++)
 			{
-				int end = Math.Min(Math.Max(IntItem(EndColumn, i), IntItem(StartColumn, i)), last);
-				body.Append(CellBorders(1, -1)).Append("\\clvertalc\\cellx").Append(cellRight[Math.Max(end, 0)]);
+				int start = Math.Max(IntItem(StartColumn, i), done + 1);
+				int end = Math.Min(Math.Max(IntItem(EndColumn, i), start), last);
+				if (start > done + 1 && start <= last)
+				{
+					// columns no title covers get an empty cell
+					body.Append("\\cellx").Append(cellRight[start - 1]);
+					cells.Append("\\pard\\plain\\intbl\\cell");
+				}
+				done = end;
+				body.Append(CellBorders(1, -1)).Append("\\clvertalc\\cellx").Append(cellRight[end]);
 				cells.Append("\\pard\\plain\\intbl\\s1\\qc{").Append(CharFormat(true, italic, underline, fontSize)).Append(Convert(StrItem(Titles, i))).Append("}\\cell");
 			}
 			body.Append(cells);
