@@ -12,52 +12,31 @@ Partial Module COMMUN
 
     '----------------------------------------------------------------------------------------------
 
-    Public vSECBA As Boolean
 
-    Public CERCON As Tcercle
 
-    Public RepPage As String
-    Public RepPag2 As String ' String mis a la suite du numero de page
-    Public PageMargeSup As Short
-    Public ficlia As String
-    Public assUTI As String
 
     'ordres de prise en compte de l'entete
 
-    Public entete As Short
     ''' <summary>
     ''' Each header part is printed only when its flag equals 1.
     ''' </summary>
-    Public EntDATe As Short
-    Public EntTIMe As Short
-    Public EntNFic As Short
-    Public EntNuPag As Short ' ordre prise en compte n de page
     '----------------------------------------------------------------------------------------------
 
-    Public NomDer() As String
-    Public MnuDer_DirDon As Short
     ''' <summary>
     ''' Count of filled NomDer entries, counted from index 1; at most nine.
     ''' </summary>
-    Public Nder As Short 'nb de derniers fichiers
 
-    Public ficref As String
-    Public plntrv_type As e_plntrv
 
     '/garde les parametres de l'image a  l'ecran durant l'execution du programme
 
     '----------------------------------------------------------------------------------------------
-    Public xminZoom, xmaxZoom, yminZoom, ymaxZoom As Single
-    Public NoZoomAuto As Boolean
     '------------------ variables en relation avec la formattage du numero de page
 
     '----------------------  variables de gestion de l'autoSave
 
-    Public NumAutoSav, MaxAutoSav As Short ' numéro et nombre max de sauvegarde automatique des données
 
     'avec redo-undo
 
-    Public TitreDerAutoSav As String ' titre de la derniere sauvegarde automatique
 
     '--------------------------------------
     '     concernant les vecteurs
@@ -67,8 +46,6 @@ Partial Module COMMUN
     '                             declaraciones
     '----------------------------------------------------------------------------------------------
 
-    Declare Function GetModuleFileName Lib "kernel32" Alias "GetModuleFileNameA" (ByVal hModule As Integer, ByVal lpFileName As String, ByVal nSize As Integer) As Integer
-    Declare Function GetClassLong Lib "user32" Alias "GetClassLongA" (ByVal hWnd As Integer, ByVal nIndex As Integer) As Integer
 
     '------------------------------------------------------------------------------------------
 

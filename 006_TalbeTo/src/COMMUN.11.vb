@@ -7,22 +7,10 @@ Imports System
 Imports System.Windows.Forms
 
 Partial Module COMMUN
-    Public v2014 As Boolean
-
-    Public titre_gamme_prog As String
-    Public Declare Function WritePrivateProfileString Lib "kernel32" Alias "WritePrivateProfileStringA" (ByVal lpApplicationName As String, ByVal lpKeyName As String, ByVal lpString As String, ByVal lpFileName As String) As Int32
 
 
-    Public ncoln As Short
-    Public ncola As Short
-    Public nulin As Short
-    Public dwin As String
-    Public VersionWelvidex As String
 
-    Public MyVisionPath As String
-    Public auteur As String
-    Public nuficUTI As Short
-    Public typunitpente As e_TypeUnitPente
+
 
     Public Sub iniGammeMELODY()
         Dim n As Short

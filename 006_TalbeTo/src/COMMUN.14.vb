@@ -5,19 +5,9 @@ Imports VB6 = Microsoft.VisualBasic.Compatibility.VB6
 
 
 Partial Module COMMUN
-    Public Const epsSIG As Single = 0.01 'precision sur sig
-    Public numat_S355 As Short
-    Public numat_S235 As Short
-    Public numat_S275 As Short
-    Public numat_ACIER As Short
-    Public nuMatFondation As Short
 
 
-    Public S235 As Tmat, matstd As Tmat
-    Public uLong_Renamed As Single, uForce As Single
 
-    Public Materiau() As Tmat
-    Public NomMateriauExport() As String
 
 
     Function setToolStripItemsText(ByRef item As ToolStripMenuItem) As Boolean

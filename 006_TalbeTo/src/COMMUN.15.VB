@@ -11,11 +11,6 @@ Imports System.Drawing.Printing
 Partial Module COMMUN
 
 
-    Public OuvreOnglet As Short
-    Public No_Msg_Definition_Minimale As Short
-    Public UseDefaultPrinter As Boolean    ' Indique si on utilise l'imprimante par defaut
-    Public S1lib As String
-    Public FullPathNavigator As String
     Public Sub CmbLoadList(ByRef cmb As ComboBox, ByRef numsg As Short, Optional ByVal indexdefaut As Short = -2)
 
         ' Constante -2 à la place de Error (car impossible à declarer en VB.NET)

@@ -17,32 +17,6 @@ Imports System.ComponentModel
 Partial Module COMMUN
 
 #Region "Déclaration de variables"
-    Public Graph_AffValTab_Nom As Boolean
-    Public Graph_AffValTab_unit As Boolean
-    Public TableOption_AffUnités As Byte
-    Public TableOption_HotTracking As Boolean
-    Public TableOption_GridLines As Boolean
-    Public DocOption_GridLines As Boolean
-    Public TableOption_HoverSelection As Boolean
-    Public MnuDer_FicDoc As Boolean
-    Public MnuDer_FicTab As Boolean
-    Public GDoc_DetailFiltre As Boolean
-    Public Ftr_OnMnuOpen_Edit As Boolean
-    Public MnuDer_FicFtr As Boolean
-    Public Ftr_GridLines As Boolean
-    Public MnuDer_FicAFF As Boolean
-    Public TAB_icoSUPPRIMER As Boolean
-    Public TAB_icoMODIFIER As Boolean
-    Public TAB_icoMINI As Boolean
-    Public TAB_icoINVERSER As Boolean
-    Public TAB_icoMAXI As Boolean
-    Public TAB_icoMODIF_TABLE As Boolean
-    Public TAB_icoNOTE_AJ As Boolean
-    Public TAB_icoEDIT As Boolean
-    Public TAB_icoIMPR As Boolean
-    Public TAB_icoFTR_MODIF As Boolean
-    Public TAB_icoEXCEL As Boolean
-    Public TAB_icoFTR_ACTIF As Boolean
 
     Dim disc_Ini_ok As Boolean
 

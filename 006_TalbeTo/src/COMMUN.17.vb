@@ -7,10 +7,7 @@ Imports System.Drawing
 Imports System.Math
 Partial Module COMMUN
 
-    Public Const Locked_color As Integer = &H8000000F 'Couleur de fond d'un champ grise LOCKED
-    Public Const UnLocked_color As Integer = &H80000005 'Couleur de fond d'un champ blanc UNLOCKED
 
-    Public Export_CAD_Path As String
 
     'ex SL_module
 

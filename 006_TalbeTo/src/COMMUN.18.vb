@@ -5,15 +5,10 @@ Imports TalbeTo.XX_Module
 Imports VB6 = Microsoft.VisualBasic.Compatibility.VB6
 Partial Module COMMUN
 
-	Public LineDecode As String
-	Public LineDecode_Cmd As String
 	
 	
     '10/02/2010
-	Public rac3 As String 'ML ou LM ouLV ou LT ou AC ou AS ou gSP ou STR ou VC ou CT ou AD ou AE
-	Public Selec() As Short
 
-	Public xac0() As String
 
     Public Sub DonSng(ByRef ss As Single, ByVal l As String, Optional ByRef mini As Single = -2147484, Optional ByRef Nom_Undo As String = "")
         Dim s As Single

@@ -7,11 +7,7 @@ Imports MATHS
 Imports System.Drawing
 Imports System.Drawing.Printing
 Partial Module COMMUN
-    Public NbLstPente As Short
 
-    Public DerButtonMouse As CONSTANT.e_MouseButton
-    Public vbBlack As Integer
-    Public LstPente() As Single
 
     ''' <summary>
     ''' Bubble sort of v(1..n), ascending. ind is moved in step so each entry keeps its original

@@ -9,7 +9,6 @@ Partial Module COMMUN
     ''' Nothing until initializeStandardIconsTooltips runs. Keys are image names and values are
     ''' tooltip texts.
     ''' </summary>
-    Public StandardIconsTooltips As Hashtable
 
 
     ''' <summary>
@@ -116,26 +115,20 @@ Partial Module COMMUN
     '                   GLOBAL VARIABLES USED BY THE "GLOBAL" FUNCTIONS BELOW
 
     '#####################################################################################
-    Public hashOpenedFiles As Hashtable
     ''' <summary>
     ''' Per file name: True while the user is still to be asked, False once the user answered Yes.
     ''' </summary>
-    Public hashReadOnlyOpenedFiles As Hashtable
     ''' <summary>
     ''' Maps file name to StreamWriter for Output files opened on the stream writer path.
     ''' </summary>
-    Public hashWriteOpenedFiles As Hashtable
     ''' <summary>
     ''' Per file name: True when the next Write or Print starts a fresh line, False after a Write or
     ''' Print left the line open.
     ''' </summary>
-    Public boolNextWriteIsOnNewLine As Hashtable
     ''' <summary>
     ''' When True, Output mode files are written through a StreamWriter instead of the VB runtime.
     ''' FileOpen and LOF check it.
     ''' </summary>
-    Public UseStreamWriterForFileSaves As Boolean
-    Public vers As String
 
 
     '#####################################################################################

@@ -4,25 +4,8 @@ Imports AxMSComctlLib
 Partial Module COMMUN
 
 
-    Public NbLstEntraxPTQ As Short, LstEntraxPTQ() As Single
-    Public NbLstEntraxPOU As Short, LstEntraxPOU() As Single
 
     '=== Continuous tracing management =========================================
-    Public Enum e_SeqDraw_device
-        ScreenWithPause
-        ScreenWithTempo
-        Printer
-        RTF
-        PDF
-    End Enum
-    Public Enum e_SeqDraw_Page
-        Full
-        Half
-    End Enum
-    Public SeqDraw_Page As e_SeqDraw_Page
-    Public Simul_Stop As Boolean
-    Public SeqDraw_Rtf_Count As Short
-    Public cancel_continue As Short
 
     'copie des fiches fic_prop (tmp san id de charge)
 

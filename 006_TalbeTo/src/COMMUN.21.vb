@@ -7,7 +7,6 @@ Imports System.Windows.Forms
 Partial Module COMMUN
 	
 	
-	Private Const HH_HELP_CONTEXT As Integer = 15
 
 
 	'************************* Indiçage de matrices de chaînes *************************
@@ -221,11 +220,7 @@ Partial Module COMMUN
 
 	'************************* Statistiques *************************
 
-	Const Stats_FicIni As String = "MELODY_STATS.INI"
 
-	Public Stats_StartDate As Date
-	Public Stats_NbStart As Short
-	Public Stats_UseTime As Single
 
 	Private Sub Stats_Init()
 		Dim f As String
@@ -353,7 +348,6 @@ Partial Module COMMUN
 		End With
 	End Sub
 
-	Public Wind_NamePrefix As String
 
 	Public Function CaseName2LoadDir(ByVal nomcas As String) As e_Direction
 

@@ -13,7 +13,6 @@ Imports System.Drawing.Imaging
 
 Partial Module COMMUN
 
-    Private indexMenuFlashInfo As Byte
 
     Public Function transformFromPixelsX( ByRef img As Image, ByVal x1 As Single, Optional ByVal bIgnoreOffset As Boolean = False ) As Single
         With CType( img.Tag, Picture_VB6Data )

@@ -6,11 +6,7 @@ Imports System.Windows.Forms
 
 Partial Module COMMUN
 
-  Public SnowCode, SnowRegion As String
 
-  Public SeqDraw_Orientation As e_SeqDraw_Orientation
-  Public SeqDraw_device As e_SeqDraw_device
-  Public indexMnuDrawEachToDevice As Byte
 
   Public Sub Ini_MnuSupTech()
     Dim i As Short

@@ -12,53 +12,10 @@ Partial Module COMMUN
 
 
 
-    Public nPEN As Short
     'jeux de styles de traits pour GARBERO
-    Public penPAR As Short
-    Public penWORKPLANE As Short
-    Public penLTB As Short
-    Public penMOMENT As Short
-    Public penTYCURVE As Short
-    Public penNXCURVE As Short
-    Public penDCURVE As Short
-    Public penEFP As Short
-    Public penEFL As Short
-    Public penEFS As Short
-    Public penAXE As Short
-    Public penCM1 As Short
-    Public penCM2 As Short
-    Public penGRD As Short
-    Public penCOT As Short
-    Public penWLD As Short
-    Public penCIRCLE As Short  'trace de cercles, notamment pour dessin DC frames
 
 
-    Public nFNT As Short
 
-    Public fntBAR As Short
-    Public fntNOE As Short
-    Public fntLSTrea As Short
-    Public fntLSTdep As Short
-    Public fntLSTefn As Short
-    Public fntREAnum As Short
-    Public fntPOU As Short
-    Public fntWLD As Short
-    Public fntBOU As Short
-    Public fntCOT As Short
-    Public fntGRD As Short
-    Public fntEFP As Short
-    Public fntEFL As Short
-    Public fntEFS As Short
-    Public fntATT As Short
-    Public fntPAR As Short
-    Public fntGLOBALAXIS As Short
-    Public fntNOTA As Short
-    Public fntMCURVE As Short
-    Public fntTCURVE As Short
-    Public fntNCURVE As Short
-    Public fntRELAX As Short
-    Public PEN_tab() As t_PEN
-    Public FNT_tab() As t_FNT
     '---------------------------
     Public Sub OPTGRA_savePENTAB(ByVal nufic As Short)
         Dim iT As Short

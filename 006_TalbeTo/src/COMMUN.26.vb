@@ -9,12 +9,8 @@ Imports mCommon
 Imports XX_Module
 Partial Module COMMUN
 	
-    Public SnowAltitude As Short
 
 
-    Private Const HH_HELP_CONTEXT As Integer = &HF
-    Public xaX As Short
-    Public cha_tab() As t_tab_cha
 
 
     Function Placement_Type2Title(ByVal PlacementType As e_WindPlacementType, Optional ByVal iNorme As e_EC1_NA = e_EC1_NA.FRANCE) As String

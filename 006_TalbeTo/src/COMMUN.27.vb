@@ -8,9 +8,6 @@ Imports Microsoft.Win32
 Imports System.Drawing.Printing
 
 Partial Module COMMUN
-    Public nulog As Integer
-    Public QR_nlin As Short
-    Public QR_lin() As String
 
     Sub v2lstBLN(ByVal v() As Single, Optional ByRef v1 As Boolean = False, Optional ByRef v2 As Boolean = False, Optional ByRef v3 As Boolean = False, Optional ByRef v4 As Boolean = False, Optional ByRef v5 As Boolean = False, Optional ByRef v6 As Boolean = False, Optional ByRef v7 As Boolean = False, Optional ByRef v8 As Boolean = False, Optional ByRef v9 As Boolean = False)
         ' Reads v(1) to v(9), so v needs an upper bound of at least 9. v(0) is ignored. Any
@@ -630,7 +627,6 @@ Partial Module COMMUN
         End Sub
     End Structure
 
-    Public WindRegion As e_WindRegion
 
     Partial Class ObvaLin
         Private m_Printer As Printer

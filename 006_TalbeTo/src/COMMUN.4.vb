@@ -11,33 +11,10 @@ Imports System.Runtime.InteropServices
 
 
 Partial Module COMMUN
-    Public Printer As COMMUN.ObvaLin 'on tente d'utiliser la classe  22/06/04
-    Public fic As String
-    Public xi As Short
     ''' <summary>
     ''' Just below the largest Single; DecompLineInput uses it as the limit for converting to
     ''' Single.
     ''' </summary>
-    Public Const MAXSNG As Double = 3.402823E+38
-    Public cr As String
-    Public t As String
-    Public prin As String
-    Public TitleFontName As String
-    Public TitleFontSize As Single
-    Public TitleUnderline, TitleBold, TitleItalic, TitleStrikeThru As Short '0/1        
-    Public TitleColor As Integer
-    Public titlecasse As Short
-    Public TexteFontName As String
-    Public TexteFontSize As Single
-    Public TexteBold, TexteItalic As Short '0/1        
-    Public TexteColor As Integer
-    Public NomFicEdit, FullPathExcel As String
-    Public xai() As Short
-    Public xac() As String
-    Public xas() As Single
-    Public xad() As Double
-    Public sys() As Short
-    Public s() As String
     'appel      :copyfile(0,fcmd) pour une copie de fichier
     'prin     : nom du fichier à créer 
     'fic      : nom du fichier à copier

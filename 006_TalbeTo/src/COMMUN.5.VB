@@ -2,14 +2,6 @@ Option Strict Off
 Option Explicit On
 Imports Microsoft.VisualBasic.Compatibility
 Partial Module COMMUN
-    Public defaut As String
-    Public Const NoCr As Boolean = False
-    Public Declare Function GetPrivateProfileString Lib "kernel32" Alias "GetPrivateProfileStringA" (ByVal lpApplicationName As String, ByVal lpKeyName As String, ByVal lpDefault As String, ByVal lpReturnedString As String, ByVal nSize As Integer, ByVal lpFileName As String) As Integer
-    Public DecimalSeparatorIsComma As Boolean
-    Public nuHIS As Short
-    Public iniLoadForm As Boolean
-    Public FicWinIni As String
-    Public v() As Single
 
     Public Sub MakeDir(ByVal NomDir As String)
         Dim St As String = ""

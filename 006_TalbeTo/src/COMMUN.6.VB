@@ -6,32 +6,6 @@ Imports System.Drawing
 Imports Microsoft.Win32
 Imports VB = Microsoft.VisualBasic
 Partial Module COMMUN
-Public nBasicColors As Short
-Public EC8_NA As e_EC8_NA
-Public EC1_NA As e_EC1_NA
-Public ClimaticCode As e_GARBEROClimaticCode
-Public SteelCode As e_GARBEROSteelCode
-Public ConcreteCode As e_GARBEROConcreteCode
-Public FicHisPrg As String
-Public FicHisBak As String
-Public GARBERO_Release As String
-Public NotesPrinterId As Short
-Public rac As String ' Racine du nom des fichiers PGP
-Public dtrv As String ' Dossier de travail
-Public TitleAlign As Short ' Alignement par dfaut des titres
-Public TitleRetraitG As Short ' Retrait  gauche par dfaut des titres (points)
-Public TitleNum As Short ' titres numrots automatiquement
-Public TexteRetraitG As Short ' Position gauche du texte (points)
-Public PageMargeG As Short ' Marge gauche de la page
-Public PageMargeD As Short ' Marge droite de la page
-Public pageMargeInf As Short
-Public nuTxtCmn As Short ' Fichier .. texte Commun
-Public nuTxtPrg As Short ' Fichier .. texte Programme
-Public ajoutNDC As Short ' ajout de "..." de sauvegarde automatique des notes de calcul
-Public NbTitImp As Short
-Public NbPagImp As Short
-    Public BasicColors() As System.Drawing.Color
-    Public SeismCode As e_SeismCode
 
     Public Sub HISTORIC_init()
         If nuHIS > 0 Then FileClose(nuHIS)

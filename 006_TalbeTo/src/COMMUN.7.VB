@@ -2,78 +2,31 @@ Imports VB6 = Microsoft.VisualBasic.Compatibility.VB6
 
 Partial Module COMMUN
 
-   Public WizardCodes As Short
 
-   '==> Choix du code de béton armé effectué dans l'assistant
-   '    0: BAEL 91
-   '    1: EC2
-   Public Enum e_GARBEROSteelCode
-      BAEL
-      EC
-   End Enum
 
-   Public SeqDraw_RTF_NbLine_Landscape As Short '==> Nombre de lignes par page en mode paysage  (RTF)
-   Public SeqDraw_RTF_NbLine_Portrait1 As Short '==> Nombre de lignes par page en mode portrait sans titre (RTF)
-   Public SeqDraw_RTF_NbLine_Portrait2 As Short '==> Nombre de lignes par page en mode portrait avec titre (RTF)
 
-   Public SeqDrawPhases_OptionBase As Short '==> 0 ou 1 : premier mode en 0 ou 1
 
-   Public RTF_Editor As String
 
-   Public RTF_FileName As String '==> sert à archiver le nom du fichier utilisé pour l'édition
 
    '==> sert lors de la suppression des .RAZ (menu Fenêtre)
-   Public MnuDer_DerSav As Short
 
    '==> Vrai si Format(1.1) donne 1,1
 
    '==> Vrai si Format(1.1) donne 1.1 quand séparateur point est défini
-   Public DecimalSeparatorPointOnly As Boolean
 
    '==> Advance Design
-   Public AD_Folder As String '==> Dossier AD Pcompagnant le Pcommun (Software\\Welvidex\\Advance Design ADRelease)
-   Public AD_FullName As String '==> fullname de AD.exe
 
    '==> Melody
-   Public Enum e_Country '==> Country codes
-      UK = 32
-      France = 33
-   End Enum
-   Public GARBERO_Country As e_Country
-   Public GARBERO_ExeFolder As String
-   Public GARBERO_DefaultStudy As String '==> Default study for newly created Melody Models
-
-   Public AD_PublicRelease As String
-   Public AD_WelvidexRelease As String
-   Public AD_dSTANDARD As String '==> Standards folder from AD_WelvidexRelease release
-   Public Const FRANCAIS As String = "FRA"
-
-   Public Module_uses_EC1 As Boolean
-   Public Module_uses_EC2 As Boolean
-   Public Module_uses_EC3 As Boolean
-   Public Module_uses_EC8 As Boolean
 
 
 
-   Public disc As String
-   Public ddxf As String
-   Public dRESOURCE As String
-   Public Prog As String ' c'est le nom du programme ("Joints","Cs1",..)ie sans le dd9_ au début Prog="AAAC_"+Rac
-   Public dprg As String
-   Public dHELP As String
-   Public dSTANDARD As String
-   Public DimZoomMini As Single
 
-   Public miseaupoint As Boolean
 
-   Public NomFicPrinter As String
 
-   Public CmbDetail_CondensEX As Boolean
 
-   Public SimulTempo_Time As Single
 
-   Public Langue_Edition As VB6.FixedLengthString
-   Public Langue_Interface As VB6.FixedLengthString
+
+
 
    Sub init()
       Dim DriveLetter As String

@@ -2,19 +2,8 @@ Imports Microsoft.VisualBasic.Compatibility
 
 Partial Module COMMUN
 
-    Public nuMatAcier As Short
 
-    Public NomMateriau() As String
-    Public NBMATER As Short
-    Public CommonMessages() As message
-    Public ProgramMessages() As message
-    Public titre_prog As String
-    Public Hasp_NomClient As String
-    Public Revi As String
-    Public ServicePackNum As Short
 
-    Public serie As Short
-    Public Nued As Short
     Public Sub maincaption_disc()
         Dim l As String
         Dim s, d, p As String
@@ -325,8 +314,6 @@ A:
         newFileAutoNum = AutoFileName(disc, pat, a)
     End Function
 
-    Public fenZoom As Rectangle
-    Public iniZoomX, iniZoomY As Integer
     Public Sub newzoom(ByRef x As Single, ByRef y As Single)
 
         ' The anchor and the current point are ordered so that left is not greater than right and
@@ -354,7 +341,6 @@ A:
         NoBlanc = Trim(t)
     End Function
 
-    Public ficMATERIO As String
     Public Function RTrimX(ByRef l As String) As String
         Dim car As String
         Dim p As Short
@@ -419,7 +405,6 @@ A:
         Print(Nued, usin(nu))
         If cr Then PrintLine(Nued, "")
     End Sub
-    Public tittit As String
     Public Sub PsouTitre(ByRef l As String, Optional ByRef line_before As Boolean = True, Optional ByRef line_after As Boolean = True)
         If line_before Then stl()
         PrintLine(Nued, l & tittit)

@@ -12,14 +12,9 @@ Partial Module COMMUN
     'TAB PENS
     'table de configuration des penstyles
 
-    Public penGROUND As Short
-    Public penHIDENLINES As Short
-    Public penCM3 As Short
-    Public penBOU As Short
 
 
     'table de configuration des fontes CM (fonttyle)
-    Public FNT_PrintRatio As Single
 
     Public Sub FNT_TabInit()
 

@@ -8,14 +8,7 @@ Partial Module RTF_module
 
         'RUBRICs
         'COLs width
-        Public colGRP_NameWidth, _
-              colGRP_LstbarWidth, _
-              colCAS_NameWidth, _
-              colCAS_TitleWidth, _
-              colSTR_NameWidth, _
-              colSTR_TitleWidth, _
-              colSEC_NameWidth, _
-              colMAT_NameWidth As Single
+        Public colGRP_NameWidth As Single
 
         ''' <summary>
         ''' Reads one style line already split into numbers v and strings s. NEVER_RUBRICNAMES and

@@ -8,61 +8,13 @@ Partial Module RTF_module
     ' Etablit la liaison entre les APP et RTFENGINECOMLib
     ' Interdit l'acces direct à RTFENGINECOMLib pour ne pas rejeter les proprietes dans les APP
     ' ---
-    Public RTF_LeftHeader_LogoTyp As Short
-    Public RTF_LeftHeader_UserLogoFile As String
     ''' <summary>
     ''' Each unit keeps its coefficient, label, format, and RTF and text widths, as saved by
     ''' SaveMisePage.
     ''' </summary>
-    Public RTF_cvDIS As t_tabunit
-    Public RTF_cvDIM As t_tabunit
-    Public RTF_cvDIMba As t_tabunit
-    Public RTF_cvDIM3 As t_tabunit
-    Public RTF_cvDIM4 As t_tabunit
-    Public RTF_cvDEP As t_tabunit
-    Public RTF_cvSEC As t_tabunit
-    Public RTF_cvVOL As t_tabunit
-    Public RTF_cvPNT As t_tabunit
-    Public RTF_cvROT As t_tabunit
-    Public RTF_cvEFS As t_tabunit
-    Public RTF_cvEFP As t_tabunit
-    Public RTF_cvEFL As t_tabunit
-    Public RTF_cvMOM As t_tabunit
-    Public RTF_cvPRS As t_tabunit
-    Public RTF_cvPRSba As t_tabunit
-    Public RTF_cvSRF As t_tabunit
-    Public RTF_cvPDS As t_tabunit
-    Public RTF_cvPRX As t_tabunit
-    Public RTF_cvPRU As t_tabunit
-    Public RTF_cvVIT As t_tabunit
-    Public RTF_cvVLV As t_tabunit
-    Public RTF_cvDBI As t_tabunit
-    Public RTF_cvDEN As t_tabunit
-    Public Ed_Unit As Short
-    Public Ed_STP_auto As Boolean
-    Public uRTF As Boolean
-    Public RTF_TopMargin As Single
-    Public RTF_LeftMargin As Single
-    Public RTF_RightMargin As Single
-    Public RTF_BottomMargin As Single
-    Public RTF_Landscape As Boolean
-    Public RTF_PaperSize As RTFENGINECOMLib.GrRtfEnginePaperSizeConstants
-    Public CentralHeader As String
-    Public CentralFooter As String
-    Public LeftFooter As String
-    Public RightFooter As String
-    Public RTFtab_nLIN As Short
-    Public RTF_Notations As Short
     ''' <summary>
     ''' The per-column arrays are indexed by column number from 1.
     ''' </summary>
-    Public RTFtab_text() As String
-    Public RTFtab_coef() As Single
-    Public RTFtab_format() As String
-    Public RTFtab_vMAX() As Single
-    Public RTFtab_vSOM() As Single
-    Public RTFtab_vMIN() As Single
-    Public RTFtab_vABS() As Single
 
     ''' <summary>
     ''' Reads indices 1 to 5 only. Both arrays need at least six elements: numbers come from v(1),

@@ -125,16 +125,6 @@ Partial Module cmn_ml_jv
 
 #Region "CTE: Nommation du produit"
     Public NomApplic As String
-    ''' <summary>
-    ''' borders, posetLuNum and posetAff2 use separate bits, so they can be combined with Or; tags3d
-    ''' = 0 is the value with none of them set.
-    ''' </summary>
-    Friend Enum OpenWindowStyles
-        tags3d = 0
-        borders = 1
-        posetLuNum = 2
-        posetAff2 = 4
-    End Enum
     Public OpenWindowStyle As OpenWindowStyles
 #End Region
 

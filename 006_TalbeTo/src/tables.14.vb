@@ -85,7 +85,6 @@ Module tables
 		Dim Aff_condition As e_comparatif
 		Dim Aff_comparateur As String
 	End Structure
-    Public TabTab() As t_Column_table
 
 	Public Structure t_filtre
 		Dim nuniv As Byte
