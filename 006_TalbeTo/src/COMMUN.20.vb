@@ -190,8 +190,8 @@ Partial Module COMMUN
 
         Select Case device
             Case e_SeqDraw_device.ScreenWithTempo
-                Tstart = Timer
-                Do While Timer - Tstart < SimulTempo_Time
+                Tstart = DateAndTime.Timer
+                Do While DateAndTime.Timer - Tstart < SimulTempo_Time
                     System.Windows.Forms.Application.DoEvents()
                     If Simul_Stop Then TestSimul = 1 : Exit Function
                 Loop
@@ -222,7 +222,7 @@ Partial Module COMMUN
                     Case e_SeqDraw_Page.Full
                         SeqDraw_Rtf_Count += 1
                         Call rtfSTL(rtf, SeqDraw_RTF_NbLine_Landscape)
-                        Call Batch_PRNSCR(rtf, PrnScrFormat.Landscape)
+                        Call Batch_PRNSCR(rtf, PrnScrFormat.Landscape, "")
                     Case e_SeqDraw_Page.Half
                         SeqDraw_Rtf_Count += 1
                         ' Two half-page drawings share one page. Odd counts use the Portrait1 line
@@ -234,7 +234,7 @@ Partial Module COMMUN
                         Else
                             Call rtfSTL(rtf, SeqDraw_RTF_NbLine_Portrait2)
                         End If
-                        Call Batch_PRNSCR(rtf, PrnScrFormat.Portrait)
+                        Call Batch_PRNSCR(rtf, PrnScrFormat.Portrait, "")
                         If (SeqDraw_Rtf_Count Mod 2) = 0 Then rtf.WritePageJump()
                 End Select
         End Select

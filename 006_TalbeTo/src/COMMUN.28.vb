@@ -78,7 +78,7 @@ Partial Module COMMUN
     ''' <summary>
     ''' Field order left, top, right, bottom matches the Win32 RECT layout.
     ''' </summary>
-    Public Structure Rectangle
+    Public Structure RECT
         Dim left As Integer
         Dim top As Integer
         Dim right As Integer

@@ -544,7 +544,7 @@ Public GOAffCha As e_AffEff_Cha, GONomCas As String
 	Public tittit As String
 	Public NomFicEdit As String
 	
-	Public fenZoom As Rectangle
+	Public fenZoom As RECT
 	Public iniZoomX As Integer
 	Public iniZoomY As Integer
 	Public NoZoomAuto As Boolean

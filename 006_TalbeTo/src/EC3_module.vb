@@ -1660,7 +1660,7 @@ pr_suivant:
     End Sub
 
     Sub EC3_BlocCis_Editer(ByRef bloc As tEC3_VerifBloc, _
-                            Optional ByRef rtf As GrRtfDocumentEngine = Nothing, _
+                            Optional ByRef rtf As RTFENGINECOMLib.GrRtfDocumentEngine = Nothing, _
                             Optional ByRef e As Single = 0)
         With bloc
             ' Nothing is written when the ratio is 0 or negative, which includes the case Veff <=

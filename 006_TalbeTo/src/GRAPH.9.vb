@@ -98,6 +98,14 @@ Partial Module GRAPH
         <VBFixedArray(7)> Dim Polygones() As t_polygone
         Dim Nsegments As Short
         <VBFixedArray(20)> Dim Lignes() As Math2d.t_line2d
+        Sub New(ByVal dummy As Integer)
+            Dim i As Short
+            ReDim Polygones(7)
+            ReDim Lignes(20)
+            For i = 0 To 7
+                Polygones(i) = New t_polygone(0)
+            Next i
+        End Sub
         Sub setFrom(ByVal val As t_contour)
             Dim i As Short
             With val

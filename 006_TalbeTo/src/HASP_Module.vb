@@ -141,7 +141,7 @@ Module HASP_Module
         If FLEX_Module.checkEnvironment Then
             ' This records the time of the last successful check, which ReTestHasp measures
             ' against.
-            LastTime_testHASP = Timer
+            LastTime_testHASP = DateAndTime.Timer
         Else
             ' If the check fails, the main form is locked while About is shown, and then End stops
             ' the application.
@@ -162,7 +162,7 @@ Module HASP_Module
 
         If miseaupoint = False Then
             ' Timer counts seconds, so 600 means a new check at most every ten minutes.
-            If Timer - LastTime_testHASP > 600 Then testHASP(True)
+            If DateAndTime.Timer - LastTime_testHASP > 600 Then testHASP(True)
         End If
     End Sub
 End Module

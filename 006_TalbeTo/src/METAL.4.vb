@@ -222,7 +222,7 @@ Partial Module METAL
             End If
             i += 1
         Loop Until deb = 0 Or i = 50
-        remplace(res, Chr(0))
+        remplace(res, Chr(0), "")
         NomOTUAprof = res
     End Function
 

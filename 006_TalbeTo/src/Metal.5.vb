@@ -112,9 +112,9 @@ Partial Module METAL
                 Case e_SectionForm.L
                     ' Equal width and thickness use the flat-bar template.
                     If s.pro.b = s.pro.tw Then
-                        LibelléSection = NomOTUAprof("R%HT%x%EA%", s.pro)
+                        LibelléSection = NomOTUAprof("R%HT%x%EA%", s.pro, s.nuprf)
                     Else
-                        LibelléSection = NomOTUAprof("L%HT%x%B%x%EA%", s.pro)
+                        LibelléSection = NomOTUAprof("L%HT%x%B%x%EA%", s.pro, s.nuprf)
                     End If
                 Case e_SectionForm.U, e_SectionForm.C, e_SectionForm.UT
                     LibelléSection = "U " & CStr(h_mm) & "*" & CStr(tw_mm) & "+" _

@@ -109,12 +109,12 @@ Friend Class OPT_EXPORT_SML
         'frame BAEL
         lbl_ConcreteCode.Text = COMMUN.GARBEROConcreteCode_Name
         cmb_StyleFR.Items.Clear()
-        CMB_AddItemData(cmb_StyleFR)
+        CMB_AddItemData(cmb_StyleFR, "", 0)
         COMMUN.Cmb_Ini_FileNames(cmb_StyleFR, COMMUN.GARBERO_DefaultStudy & "\*.f3", cmn_ml_jv.SML_StyleFR)
         'frame Euro-Code
         ' init fichiers *.f3e
         cmb_StyleEC.Items.Clear()
-        CMB_AddItemData(cmb_StyleEC)
+        CMB_AddItemData(cmb_StyleEC, "", 0)
         COMMUN.Cmb_Ini_FileNames(cmb_StyleEC, COMMUN.GARBERO_DefaultStudy & "\*.f3e", cmn_ml_jv.SML_StyleEC)
         lbl_StyleFolder.Text = COMMUN.GARBERO_DefaultStudy
         lbl_GARBERO_ExeFolder.Text = GARBERO_ExeFolder

@@ -57,7 +57,7 @@ Partial Module RTF_module
                         ' IndexOutOfRangeException.
                         Dim ancien As String = X(2)
                         Dim neuf As String = X(3)
-                        TitleUser = Replace(neuf, ancien)
+                        TitleUser = Replace(neuf, ancien, " ")
 
                     Case "PAGEJUMP" : v2lst(v, 0, PageJump)
                     Case "PAGEJUMP2" : v2lst(v, 0, PageJump2)
@@ -127,7 +127,7 @@ Partial Module RTF_module
                     Case "SORTING_INV" : v2lst(v, 0, LINSortingInversed)
 
                         '  ------------------
-                    Case "PRNSCR.FILE" : PRNSCR_File = Replace(X(2), "*")
+                    Case "PRNSCR.FILE" : PRNSCR_File = Replace(X(2), "*", " ")
 
                 End Select
 

@@ -60,8 +60,8 @@ Module System_Renamed
 
 	'----------------------
 	Public Declare Function MoveWindow Lib "user32.dll" (ByVal hWnd As Integer, ByVal X As Integer, ByVal Y As Integer, ByVal nWidth As Integer, ByVal nHeight As Integer, ByVal bRepaint As Boolean) As Boolean
-	Public Declare Function GetWindowRect Lib "user32.dll" (ByVal hWnd As Integer, ByRef rc As COMMUN.Rectangle) As Boolean
-	Public Declare Function GetClientRect Lib "user32.dll" (ByVal hWnd As Integer, ByRef rc As COMMUN.Rectangle) As Boolean
+	Public Declare Function GetWindowRect Lib "user32.dll" (ByVal hWnd As Integer, ByRef rc As COMMUN.RECT) As Boolean
+	Public Declare Function GetClientRect Lib "user32.dll" (ByVal hWnd As Integer, ByRef rc As COMMUN.RECT) As Boolean
 
 	Public Structure SHFILEOPSTRUCT
 		Dim hWnd As Integer

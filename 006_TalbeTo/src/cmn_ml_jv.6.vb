@@ -227,9 +227,9 @@ Partial Module cmn_ml_jv
     Public Sub init_imgPROP()
         Dim res As Boolean
         Dim s As Short
-        Dim pic As Rectangle
-        Dim gph As Rectangle
-        Dim ptP As Rectangle
+        Dim pic As RECT
+        Dim gph As RECT
+        Dim ptP As RECT
         Dim dx, dy As Short
         ' hors-bord / client 
         Dim dcly, dclx As Integer
