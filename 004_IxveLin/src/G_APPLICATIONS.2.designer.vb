@@ -14,8 +14,8 @@ Partial Friend Class G_APPLICATIONS
 		Me.mnuEnregSous = New System.Windows.Forms.ToolStripMenuItem
 		Me.mnuFicNul1 = New System.Windows.Forms.ToolStripSeparator
 		Me.mnuAj = New System.Windows.Forms.ToolStripMenuItem
-		Me.mnuAjAssAldenor = New System.Windows.Forms.ToolStripMenuItem
-		Me.mnuAjAppAldenor = New System.Windows.Forms.ToolStripMenuItem
+		Me.mnuAjAssGtc = New System.Windows.Forms.ToolStripMenuItem
+		Me.mnuAjAppGtc = New System.Windows.Forms.ToolStripMenuItem
 		Me.mnuAjAssUser = New System.Windows.Forms.ToolStripMenuItem
 		Me.mnuAjAppUser = New System.Windows.Forms.ToolStripMenuItem
 		Me.mnuAjNul = New System.Windows.Forms.ToolStripMenuItem
@@ -166,22 +166,22 @@ Partial Friend Class G_APPLICATIONS
         '
         'mnuAj
         '
-        Me.mnuAj.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuAjAssAldenor, Me.mnuAjAppAldenor, Me.mnuAjAssUser, Me.mnuAjAppUser, Me.mnuAjNul, Me.mnuAjAide, Me.mnuAjOptAff, Me.mnuAjNot, Me.mnuAjOptTab, Me.mnuAjOptDoc, Me.mnuAjFtr, Me.mnuAjOptExe, Me.mnuAjOptWWW, Me.mnuAjFicCmb, Me.mnuAjTpl})
+        Me.mnuAj.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuAjAssGtc, Me.mnuAjAppGtc, Me.mnuAjAssUser, Me.mnuAjAppUser, Me.mnuAjNul, Me.mnuAjAide, Me.mnuAjOptAff, Me.mnuAjNot, Me.mnuAjOptTab, Me.mnuAjOptDoc, Me.mnuAjFtr, Me.mnuAjOptExe, Me.mnuAjOptWWW, Me.mnuAjFicCmb, Me.mnuAjTpl})
         Me.mnuAj.Name = "mnuAj"
         Me.mnuAj.Size = New System.Drawing.Size(238, 22)
         Me.mnuAj.Text = "Ajouter"
         '
-        'mnuAjAssAldenor
+        'mnuAjAssGtc
         '
-        Me.mnuAjAssAldenor.Name = "mnuAjAssAldenor"
-        Me.mnuAjAssAldenor.Size = New System.Drawing.Size(202, 22)
-        Me.mnuAjAssAldenor.Text = "un A&ssistant Welvidex"
+        Me.mnuAjAssGtc.Name = "mnuAjAssGtc"
+        Me.mnuAjAssGtc.Size = New System.Drawing.Size(202, 22)
+        Me.mnuAjAssGtc.Text = "un A&ssistant Welvidex"
         '
-        'mnuAjAppAldenor
+        'mnuAjAppGtc
         '
-        Me.mnuAjAppAldenor.Name = "mnuAjAppAldenor"
-        Me.mnuAjAppAldenor.Size = New System.Drawing.Size(202, 22)
-        Me.mnuAjAppAldenor.Text = "une A&pplication Welvidex"
+        Me.mnuAjAppGtc.Name = "mnuAjAppGtc"
+        Me.mnuAjAppGtc.Size = New System.Drawing.Size(202, 22)
+        Me.mnuAjAppGtc.Text = "une A&pplication Welvidex"
         '
         'mnuAjAssUser
         '
