@@ -1,0 +1,83 @@
+Option Strict Off
+Option Explicit On
+''' <summary>
+''' The main display options (PROP_TYJ) and main note options (BL_Ed_Opt1) of one joint type or
+''' of all types, opened from the icons, the keys, a double click on the drawing and the tables.
+''' Both forms act on the types marked in Selec, as the tables mark them before opening them.
+''' </summary>
+Partial Module BOLERO1
+
+    ''' <summary>
+    ''' typ is a joint type (1 to 29); any other value (9999, e_JType.CM) means the current joint,
+    ''' ATT_typ, which the callers set just before.
+    ''' </summary>
+    Public Sub Disp_Opt1(ByVal typ As COMMUN.e_JType)
+        If Not (0 < typ And typ < 30) Then typ = ATT_typ
+        If Not (0 < typ And typ < 30) Then Exit Sub
+        If Not OptAffAtt(typ).exist Then Exit Sub
+        Mat_raz(Selec, 0)
+        Selec(typ) = True
+        OuvreOnglet = 0
+        PROP_TYJ.ShowDialog()
+    End Sub
+
+    ''' <summary>Display options of every joint type the program has.</summary>
+    Public Sub Disp_Opt1_999()
+        Selec_TousTypes()
+        OuvreOnglet = 0
+        PROP_TYJ.ShowDialog()
+    End Sub
+
+    ''' <summary>Note options of the current joint type.</summary>
+    Public Sub Note_Opt1()
+        If Not (0 < ATT_typ And ATT_typ < 30) Then Exit Sub
+        If Not OptAffAtt(ATT_typ).exist Then Exit Sub
+        Mat_raz(Selec, 0)
+        Selec(ATT_typ) = True
+        BL_Ed_Opt1.ShowDialog()
+    End Sub
+
+    ''' <summary>Note options of every joint type the program has.</summary>
+    Public Sub Note_Opt1_999()
+        Selec_TousTypes()
+        BL_Ed_Opt1.ShowDialog()
+    End Sub
+
+    Private Sub Selec_TousTypes()
+        Dim t As Short
+        Mat_raz(Selec, 0)
+        For t = COMMUN.e_JType.enc To 29
+            Selec(t) = OptAffAtt(t).exist
+        Next
+    End Sub
+End Module
+
+Partial Module COMMUN
+    ''' <summary>
+    ''' Changes the study folder: disc takes the chosen folder, which heads the recent list (an
+    ''' entry ending in "\" reopens the folder, see ficder_Click) and is stored by savDisc.
+    ''' </summary>
+    Public Sub ChgDISC()
+        Dim r As String = SelectFolder(MsgNum("#-693#", False), disc)
+        If r = "" Then Exit Sub
+        If Right(r, 1) <> "\" Then r = r & "\"
+        disc = r
+        saveder(disc)
+        savDisc("")
+    End Sub
+End Module
+
+Module ML_Options
+    ''' <summary>
+    ''' The name of a mouse button in a tooltip such as "G=Sauver M=... D=...", as message codes
+    ''' that the caller runs through MsgNum: the labels of the Options\Environnement window.
+    ''' </summary>
+    Public Function wButon(ByVal buton As CONSTANT.e_MouseButton) As String
+        Select Case buton
+            Case CONSTANT.e_MouseButton.LEFT : Return "#-801#"
+            Case CONSTANT.e_MouseButton.MIDDLE : Return "#-815#"
+            Case CONSTANT.e_MouseButton.RIGHT : Return "#-802#"
+            Case Else : Return ""
+        End Select
+    End Function
+End Module
