@@ -289,6 +289,13 @@ Partial Module Assistants
         i = i + 1
     End Sub
 
+    Private Sub Aj_MnuPara(ByRef i As Short, ByRef caption As String, Optional ByRef COMMANDE As String = "")
+        With MainForm
+            createMenuItems(.mnuParam, i, caption, COMMANDE, 0)
+        End With
+        i = i + 1
+    End Sub
+
     Private Sub Aj_MnuASS(ByRef i As Short, ByRef caption As String, Optional ByRef COMMANDE As String = "")
         With MainForm
             createMenuItems(.mnuMACmaxi, i, caption, COMMANDE, 0)

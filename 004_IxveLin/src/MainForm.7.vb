@@ -144,6 +144,7 @@ Next_i:
         'Menu AC3TOOLs
         Ini_mnuEC3tools()
         Ini_MnuASS()
+        Ini_MnuPara()
         Ini_MnuAPPLIC()
 
         Ini_MnuSupTech()
