@@ -81,3 +81,32 @@ Module ML_Options
         End Select
     End Function
 End Module
+
+''' <summary>
+''' Kind of an accidental load case: it decides the case name that XX_AJ_XCAS gives (NA, VA or
+''' ACC) and is kept with the case (cha_tab().AccType). 0 is the default of LAST.ATYPE.
+''' </summary>
+Public Enum e_AccType
+    other = 0
+    snow = 1
+    wind = 2
+End Enum
+
+Partial Module COMMUN
+    Public Function AccType2Name(ByVal AccType As e_AccType) As String
+        Select Case AccType
+            Case e_AccType.snow : Return "Neige accidentelle"
+            Case e_AccType.wind : Return "Vent accidentel"
+            Case Else : Return "Accidentelle"
+        End Select
+    End Function
+
+    ''' <summary>The accidental kinds, each with its value as item data, as Qtype_ini_cmb does.</summary>
+    Public Sub AType_ini_cmb(ByVal cmb As System.Windows.Forms.ComboBox)
+        Dim t As e_AccType
+        cmb.Items.Clear()
+        For t = e_AccType.other To e_AccType.wind
+            CMB_AddItemData(cmb, AccType2Name(t), CShort(t))
+        Next
+    End Sub
+End Module
