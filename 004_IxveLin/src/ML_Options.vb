@@ -80,6 +80,16 @@ Module ML_Options
             Case Else : Return ""
         End Select
     End Function
+
+    ''' <summary>
+    ''' The state of an option in a sentence of a note ("l'option ... est activée"); forme 1, for a
+    ''' field of the note's templates, starts it with a capital.
+    ''' </summary>
+    Public Function wOptionStatus(ByVal actif As Boolean, Optional ByVal forme As Short = 0) As String
+        Dim s As String = IIf(actif, "activée", "désactivée")
+        If forme = 1 Then s = UCase(Left(s, 1)) & Mid(s, 2)
+        Return s
+    End Function
 End Module
 
 ''' <summary>
