@@ -22,6 +22,13 @@ Module BL_Table
     Public LstJFiles(1000) As String
 
     ''' <summary>
+    ''' A cell with no value: the ValProp functions give it for a property that does not apply or
+    ''' is zero, and NoUse_XstDef turns it into 0 (the same -2147484 as ValPropCmbAuto).
+    ''' </summary>
+    Public Const valdef As Single = -2147484
+    Public Const NOVAL As Single = valdef
+
+    ''' <summary>
     ''' Refills the window of the current table_obj. Other codes do nothing.
     ''' </summary>
     Public Sub Aff_TabXXX()
