@@ -425,6 +425,10 @@ Namespace Microsoft.VisualBasic.Compatibility.VB6
 
     Public Class ListViewArray
         Inherits BaseControlArray
+        Public Event Click As EventHandler
+        Public Event DoubleClick As EventHandler
+        Public Event MouseDown As MouseEventHandler
+        Public Event MouseMove As MouseEventHandler
         Public Event ColumnClick As ColumnClickEventHandler
 
         Public Sub New()
@@ -447,7 +451,28 @@ Namespace Microsoft.VisualBasic.Compatibility.VB6
         End Property
 
         Protected Overrides Sub HookUpControlEvents(ByVal o As Object)
-            AddHandler CType(o, ListView).ColumnClick, AddressOf OnColumnClick
+            Dim c As ListView = CType(o, ListView)
+            AddHandler c.Click, AddressOf OnClick
+            AddHandler c.DoubleClick, AddressOf OnDoubleClick
+            AddHandler c.MouseDown, AddressOf OnMouseDown
+            AddHandler c.MouseMove, AddressOf OnMouseMove
+            AddHandler c.ColumnClick, AddressOf OnColumnClick
+        End Sub
+
+        Private Sub OnClick(ByVal sender As Object, ByVal e As EventArgs)
+            RaiseEvent Click(sender, e)
+        End Sub
+
+        Private Sub OnDoubleClick(ByVal sender As Object, ByVal e As EventArgs)
+            RaiseEvent DoubleClick(sender, e)
+        End Sub
+
+        Private Sub OnMouseDown(ByVal sender As Object, ByVal e As MouseEventArgs)
+            RaiseEvent MouseDown(sender, e)
+        End Sub
+
+        Private Sub OnMouseMove(ByVal sender As Object, ByVal e As MouseEventArgs)
+            RaiseEvent MouseMove(sender, e)
         End Sub
 
         Private Sub OnColumnClick(ByVal sender As Object, ByVal e As ColumnClickEventArgs)
