@@ -1,4 +1,4 @@
-Option Strict Off
+﻿Option Strict Off
 Option Explicit On
 
 Imports VB = Microsoft.VisualBasic
@@ -10,9 +10,6 @@ Partial Friend Class BL13
     Dim IsInitializing As Boolean
     Public WithEvents cmbFicBLS As System.Windows.Forms.ComboBox
     Public WithEvents cmdPOTsec As System.Windows.Forms.Label
-    Public WithEvents cmbEPRE As System.Windows.Forms.ComboBox
-    Public WithEvents cmbECAL As System.Windows.Forms.ComboBox
-    Public WithEvents lblECAL As System.Windows.Forms.Label
 #End Region
 #Region "Appel de la gestion des erreurs"
     Private Sub imgQUIT_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles imgQUIT.MouseDown

@@ -7,47 +7,6 @@ Imports Microsoft.VisualBasic.Compatibility
 Partial Friend Class BL16
 	Inherits System.Windows.Forms.Form
 
-	''' <summary>
-	''' Also serves as the section name for settings written with wcfgInt.
-	''' </summary>
-	Const nprg As String = "ML_ATT16"
-	Dim IsInitializing As Boolean
-
-#Region "Code généré par le Concepteur Windows Form "
-	Public WithEvents _upd_txtNZ_3 As System.Windows.Forms.NumericUpDown
-	Public WithEvents _upd_txtNX_3 As System.Windows.Forms.NumericUpDown
-	Public WithEvents _upd_txtNZ_2 As System.Windows.Forms.NumericUpDown
-	Public WithEvents _upd_txtNX_2 As System.Windows.Forms.NumericUpDown
-	Public WithEvents _upd_txtNZ_1 As System.Windows.Forms.NumericUpDown
-	Public WithEvents _upd_txtNX_1 As System.Windows.Forms.NumericUpDown
-	Public WithEvents chk_symZ As System.Windows.Forms.CheckBox
-	Public WithEvents chk_SymX As System.Windows.Forms.CheckBox
-	Public WithEvents _txtNX_2 As System.Windows.Forms.TextBox
-	Public WithEvents _txtNZ_2 As System.Windows.Forms.TextBox
-	Public WithEvents _txtNZ_1 As System.Windows.Forms.TextBox
-	Public WithEvents _txtNX_3 As System.Windows.Forms.TextBox
-	Public WithEvents _txtNZ_3 As System.Windows.Forms.TextBox
-	Public WithEvents _txtNX_1 As System.Windows.Forms.TextBox
-	Public WithEvents cmbBOU_nbgrp As System.Windows.Forms.ComboBox
-	Public WithEvents txtEFF_My As System.Windows.Forms.TextBox
-	Public WithEvents txtEFF_Tz As System.Windows.Forms.TextBox
-	Public WithEvents txtEff_Tx As System.Windows.Forms.TextBox
-	Public WithEvents txtBOU_DIA As System.Windows.Forms.TextBox
-	Public WithEvents imgAUTOCALCUL_ON As System.Windows.Forms.PictureBox
-	Public WithEvents imgAUTOCALCUL_OFF As System.Windows.Forms.PictureBox
-	Public WithEvents imgAPPLIQUER As System.Windows.Forms.PictureBox
-	Public WithEvents imgVALIDER As System.Windows.Forms.PictureBox
-	Public WithEvents cmbAlignX As Microsoft.VisualBasic.Compatibility.VB6.ComboBoxArray
-	Public WithEvents cmbAlignZ As Microsoft.VisualBasic.Compatibility.VB6.ComboBoxArray
-	Public WithEvents txtDX As Microsoft.VisualBasic.Compatibility.VB6.TextBoxArray
-	Public WithEvents txtDZ As Microsoft.VisualBasic.Compatibility.VB6.TextBoxArray
-	Public WithEvents txtEX As Microsoft.VisualBasic.Compatibility.VB6.TextBoxArray
-	Public WithEvents txtEZ As Microsoft.VisualBasic.Compatibility.VB6.TextBoxArray
-	Public WithEvents txtNX As Microsoft.VisualBasic.Compatibility.VB6.TextBoxArray
-	Public WithEvents txtNZ As Microsoft.VisualBasic.Compatibility.VB6.TextBoxArray
-	Public WithEvents txt_X As Microsoft.VisualBasic.Compatibility.VB6.TextBoxArray
-	Public WithEvents txt_Z As Microsoft.VisualBasic.Compatibility.VB6.TextBoxArray
-#End Region 
 
 	Private Function LireValeurs() As Boolean
 		
