@@ -1,4 +1,4 @@
-Option Strict Off
+﻿Option Strict Off
 Option Explicit On
 Imports VB = Microsoft.VisualBasic
 Imports ML_Commun.COMMUN
@@ -280,7 +280,7 @@ Partial Module BL11_Module_AttTUBE_Soudés
                 val = Math.Abs(EtfM)
                 ' For tubes, or when no plastic modulus is known, the moment is ignored. Zeroing
                 ' val sends the case to the axial-only branch and avoids dividing by a zero MP.
-                If (Att11.memb.TypeProfil = METAL.e_SectionFerme.Tube Or Wpl = 0) Then
+                If (Att11.memb.TypeProfil = e_SectionForm.O Or Wpl = 0) Then
                     txt_Ms = 0
                     val = 0
                 Else
@@ -351,6 +351,18 @@ Partial Module BL11_Module_AttTUBE_Soudés
     ''' <summary>
     ''' Errors accumulate in Att11.nberr and Att11.lsterr.
     ''' </summary>
+    ''' <summary>
+    ''' Error texts of the compatibility checks of BL11_calcul, added to the list by BL11_AjErr.
+    ''' </summary>
+    Friend NotInheritable Class Err_No
+        Public Const section_non_compatible_avec_sect_crculair As String = "section non compatible avec une membrure circulaire"
+    End Class
+
+    Public Sub BL11_Graph_LstErr()
+        ' Draws the first error messages of the joint, as many as its display options allow.
+        BL_GRAPH.BL_Graph_LstErr(Att11.nberr, Att11.lsterr, CMN_PTQ_ATT.OptAffAtt(11).Aff_NbErr)
+    End Sub
+
     Private Sub BL11_AjErr(ByRef lieu As String, ByVal msgerr As String, Optional ByRef ArtNorme As String = "")
         'DESCRIPTION : Ajoute l'erreur dans la pile d'erreur du module ATT11
         '

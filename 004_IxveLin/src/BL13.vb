@@ -50,7 +50,7 @@ Partial Friend Class BL13
         xcmd("EXPORT_VISION")
     End Sub
 
-    Private Sub lblOptEd_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub lblOptEd_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles lblOptEd.Click
 
         ' OuvreOnglet has to be set before the modal ShowDialog call.
         OuvreOnglet = 2
@@ -61,7 +61,7 @@ Partial Friend Class BL13
 
     End Sub
 
-    Private Sub lblPOTSEC_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub lblPOTSEC_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles lblPOTSEC.Click
         ' The label shares the command's click behaviour.
         cmdPOTsec_Click(cmdPOTsec, New System.EventArgs())
     End Sub
@@ -92,7 +92,7 @@ Partial Friend Class BL13
     End Sub
 
 
-    Private Sub txtPLA_E_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub txtPLA_E_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbPLA_E.TextChanged
         If IsInitializing Then Exit Sub
         Call VerifAuto()
 
@@ -104,12 +104,12 @@ Partial Friend Class BL13
 
     End Sub
 
-    Private Sub txtRepChapitr2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub txtRepChapitr2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtRepChapitr2.TextChanged
         If IsInitializing Then Exit Sub
         Call VerifAuto()
     End Sub
 
-    Private Sub txtRepChapitre_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub txtRepChapitre_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtRepChapitre.TextChanged
         If IsInitializing Then Exit Sub
         Call VerifAuto()
     End Sub
@@ -130,19 +130,19 @@ Partial Friend Class BL13
         VerifAuto()
     End Sub
 
-    Private Sub txtTitre_Etude_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub txtTitre_Etude_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtTitre_Etude.TextChanged
         If IsInitializing Then Exit Sub
         Call VerifAuto()
 
     End Sub
 
-    Private Sub txtTitre_Structure_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub txtTitre_Structure_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtTitre_Structure.TextChanged
         If IsInitializing Then Exit Sub
         Call VerifAuto()
 
     End Sub
 
-    Private Sub cmbFicBLS_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub cmbFicBLS_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbFicBLS.SelectedIndexChanged
 
         Dim OldLoadForm As Boolean
         Dim fic_util As String

@@ -35,13 +35,13 @@ Partial Module mdl_pieds
                 ' share one cell, split by an RTF \par.
                 If Aperçu = True Then
                     RTFTab_LineSEC(rtf, "- section cisaillée (Av1)", BCH.Av1, BCH.Av1F1)
-                    RTFTab_Line(rtf, , , , BCH.Av1F2)
+                    RTFTab_Line(rtf, "", , , BCH.Av1F2)
                 Else
                     RTFTab_LineSEC(rtf, "- section cisaillée (Av1)", BCH.Av1, BCH.Av1F1 & "\par " & BCH.Av1F2)
                 End If
                 If Aperçu = True Then
                     RTFTab_LineEFP(rtf, "- effort résistant (V1p)", BCH.V1pA, BCH.V1pA1)
-                    RTFTab_Line(rtf, , , , BCH.V1pA2)
+                    RTFTab_Line(rtf, "", , , BCH.V1pA2)
                 Else
                     RTFTab_LineEFP(rtf, "- effort résistant (V1p)", BCH.V1pA, BCH.V1pA1 & "\par " & BCH.V1pA2)
                 End If
@@ -57,13 +57,13 @@ Partial Module mdl_pieds
             If EdRes2 Then
                 If Aperçu = True Then
                     RTFTab_LineSEC(rtf, "- section cisaillée (Av2)", BCH.av2, BCH.Av2F1)
-                    RTFTab_Line(rtf, , , , BCH.Av2F2)
+                    RTFTab_Line(rtf, "", , , BCH.Av2F2)
                 Else
                     RTFTab_LineSEC(rtf, "- section cisaillée (Av2)", BCH.av2, BCH.Av2F1 & "\par " & BCH.Av2F2)
                 End If
                 If Aperçu = True Then
                     RTFTab_LineEFP(rtf, "- effort résistant (V2p)", BCH.V2pA, BCH.V2pA1)
-                    RTFTab_Line(rtf, , , , BCH.V2pA2)
+                    RTFTab_Line(rtf, "", , , BCH.V2pA2)
                 Else
                     RTFTab_LineEFP(rtf, "- effort résistant (V2p)", BCH.V2pA, BCH.V2pA1 & "\par " & BCH.V2pA2)
                 End If
@@ -83,7 +83,7 @@ Partial Module mdl_pieds
             If EdRes2 Then
                 If Aperçu = True Then
                     RTFTab_LineEFP(rtf, "- effort résistant (V1p)", BCH.V1pB, BCH.V1pB1)
-                    RTFTab_Line(rtf, , , , BCH.V1pB2)
+                    RTFTab_Line(rtf, "", , , BCH.V1pB2)
                 Else
                     RTFTab_LineEFP(rtf, "- effort résistant (V1p)", BCH.V1pB, BCH.V1pB1 & "\par " & BCH.V1pB2)
                 End If
@@ -96,7 +96,7 @@ Partial Module mdl_pieds
             If EdRes2 Then
                 If Aperçu = True Then
                     RTFTab_LineEFP(rtf, "- effort résistant (V2p)", BCH.V2pB, BCH.V2pB1)
-                    RTFTab_Line(rtf, , , , BCH.V2pB2)
+                    RTFTab_Line(rtf, "", , , BCH.V2pB2)
                 Else
                     ' This full report prints the web check steps (q, Me, Pmax, Fmax) leading to
                     ' V2p, which the preview leaves out.

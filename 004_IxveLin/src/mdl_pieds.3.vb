@@ -175,7 +175,7 @@ Partial Module mdl_pieds
             Case "TX" : rtfc = valTX(BCH.tx)
             Case "LNG" : rtfc = valDIM(BCH.lng, False, False)
             ' Only the size of the rotation is printed. Its sign is dropped.
-            Case "TOURN" : rtfc = Math.Abs(BCH.tourne)
+            Case "TOURN" : rtfc = Math.Abs(CShort(BCH.tourne))
             ' Weight is 7.85 times the section area times the length. For example, area 2 and
             ' length 3 give 47.1.
             Case "PDS" : rtfc = valPDS(7.85# * BCH.sec.car.a * BCH.lng)
@@ -221,7 +221,7 @@ Partial Module mdl_pieds
             rtfc = TplCode_Mat(c, POT.numat)
         Else
             Select Case c
-                Case "TOURN" : rtfc = Math.Abs(POT.tourne)
+                Case "TOURN" : rtfc = Math.Abs(CShort(POT.tourne))
                 Case "SEC" : rtfc = LibelléSection(POT.sec, False, 1, 1000, False, -1)
                 Case "TX" : rtfc = valTX(POT.tx)
                 Case "MAT" : rtfc = NomMateriau(POT.numat)

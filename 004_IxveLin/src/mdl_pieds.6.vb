@@ -1,4 +1,4 @@
-Imports VB = Microsoft.VisualBasic
+﻿Imports VB = Microsoft.VisualBasic
 Imports VB6 = Microsoft.VisualBasic.Compatibility.VB6
 Imports RTFENGINECOMLib
 Imports IxveLin.mdlDefTypesPublics
@@ -43,6 +43,17 @@ Partial Module mdl_pieds
         ''' </summary>
         plaque
     End Enum '2 plus courants (D et L) & 3D pour les cas complexes
+
+    ''' <summary>
+    ''' Where the rod bends (TIG.FlexionMode), in the order of the cmbTIG_ModeFlexion items of
+    ''' TIG_FormLoad: no bending, at the top of the grout ("épaisseur calage"), at the top of the
+    ''' plate ("épaisseur calage+platine").
+    ''' </summary>
+    Public Enum e_PiedFlexionMode As Short
+        Non = 0
+        DessusBéton = 1
+        DessusPlaque = 2
+    End Enum
 
 
     Public Structure t_PiedTige

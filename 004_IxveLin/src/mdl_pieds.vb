@@ -1,4 +1,4 @@
-Option Strict Off
+﻿Option Strict Off
 Option Explicit On
 
 Imports VB = Microsoft.VisualBasic
@@ -155,6 +155,75 @@ End Sub
 
     Public Sub BET_affi_val(ByRef f As Object, ByRef BET As mdl_pieds.t_PiedBeton)
         COMMUN.CmbMat_InitTyp(f.cmbSML_mat, BET.numat, COMMUN.e_MaterialType.concrete)
+    End Sub
+
+    Public Sub BET_lire_val(ByRef f As Object, ByRef BET As mdl_pieds.t_PiedBeton, ByVal attTYP As e_JType)
+        BET.numat = COMMUN.CmbMat_numat(f.cmbSML_mat)
+    End Sub
+
+    ''' <summary>
+    ''' Shows the rod in the controls TIG_FormLoad filled: the class and diameter items follow the
+    ''' TIGCLAS and tigbou tables, one item each. A tool form (outil) has no crosses or plaquette
+    ''' controls.
+    ''' </summary>
+    Public Sub TIG_affi_val(ByRef f As Object, ByRef TIG As t_PiedTige, Optional ByVal outil As Boolean = False)
+        Dim n As Short
+        f.cmbTIG_CLS.SelectedIndex = -1
+        For n = 1 To nTigClas
+            If TIGCLAS(n).ClasBou = TIG.cls Then f.cmbTIG_CLS.SelectedIndex = n - 1 : Exit For
+        Next n
+        f.cmbTIG_DIA.SelectedIndex = -1
+        For n = 1 To ntigdia
+            If tigbou(n).diabou = CInt(TIG.dia * 1000) Then f.cmbTIG_DIA.SelectedIndex = n - 1 : Exit For
+        Next n
+        f.cmbTIG_TYP.SelectedIndex = TIG.typ - 1
+        f.cmbTIG_ADHERENCE.SelectedIndex = IIf(TIG.coefadh = 1.5!, 1, 0)
+        f.txtTIG_H.Text = RTF_module.valDIM(TIG.h, False, False)
+        f.cmbTIG_ModeFlexion.SelectedIndex = Math.Abs(TIG.FlexionMode)
+        If outil = False Then
+            COMMUN.Cmb_ListIndex_ItemData(f.cmb_SensCrosses, TIG.SensCrosses, -2)
+            METAL.IniLstEp(f.cmb_EpPlaquette, RTF_module.valDIM(TIG.Plaquette_e, False, False), 0, 0, False, True)
+            f.txtPLAQUETTE_b.Text = RTF_module.valDIM(TIG.Plaquette_b_ini, False, False)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Reads back what TIG_affi_val shows. A list with no selection keeps the value it had.
+    ''' </summary>
+    Public Sub TIG_lire_val(ByRef f As Object, ByRef TIG As t_PiedTige, ByVal attTYP As e_JType, Optional ByVal outil As Boolean = False)
+        Dim n As Short
+        n = f.cmbTIG_CLS.SelectedIndex
+        If n >= 0 And n < nTigClas Then TIG.cls = TIGCLAS(n + 1).ClasBou
+        n = f.cmbTIG_DIA.SelectedIndex
+        If n >= 0 And n < ntigdia Then TIG.dia = tigbou(n + 1).diabou / 1000.0#
+        If f.cmbTIG_TYP.SelectedIndex >= 0 Then TIG.typ = f.cmbTIG_TYP.SelectedIndex + 1
+        TIG.coefadh = IIf(f.cmbTIG_ADHERENCE.SelectedIndex = 1, 1.5!, 1.0!)
+        TIG.h = RTF_module.Get_DIM(CStr(f.txtTIG_H.Text), False, False)
+        If f.cmbTIG_ModeFlexion.SelectedIndex >= 0 Then TIG.FlexionMode = f.cmbTIG_ModeFlexion.SelectedIndex
+        If outil = False Then
+            TIG.SensCrosses = COMMUN.CMB_ItemData(f.cmb_SensCrosses)
+            TIG.Plaquette_e = Math2d.maxi(RTF_module.Get_DIM(CStr(f.cmb_EpPlaquette.Text), False, False), 0)
+            TIG.Plaquette_b_ini = RTF_module.Get_DIM(CStr(f.txtPLAQUETTE_b.Text), False, False)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Shows the shear key; its section goes through BCH_sec_tmp, which the section commands of
+    ''' BCH_xcmd step through.
+    ''' </summary>
+    Public Sub BCH_affi_val(ByRef f As Object, ByRef BCH As t_PiedBeche)
+        BCH_sec_tmp = BCH.sec
+        BCH_affi_sec(f)
+        f.txtBCH_lng.Text = RTF_module.valDIM(BCH.lng, False, False)
+        COMMUN.CmbMat_InitTyp(f.cmbBCH_MAT, BCH.numat, COMMUN.e_MaterialType.steel)
+        f.chk_BCH_tourner.CheckState = IIf(BCH.tourne, System.Windows.Forms.CheckState.Checked, System.Windows.Forms.CheckState.Unchecked)
+    End Sub
+
+    Public Sub BCH_lire_val(ByRef f As Object, ByRef BCH As t_PiedBeche, ByVal attTYP As e_JType)
+        BCH.sec = BCH_sec_tmp
+        BCH.lng = RTF_module.Get_DIM(CStr(f.txtBCH_lng.Text), False, False)
+        BCH.numat = COMMUN.CmbMat_numat(f.cmbBCH_MAT)
+        BCH.tourne = (f.chk_BCH_tourner.CheckState = System.Windows.Forms.CheckState.Checked)
     End Sub
     Public Sub BET_save(ByRef nusav As Short, ByRef BET As t_PiedBeton)
         COMMUN.PrintLine(nusav, "  BET.MAT " & COMMUN.NomMateriau(BET.numat))

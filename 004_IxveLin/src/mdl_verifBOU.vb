@@ -335,31 +335,31 @@ Fin:
         RTFTab_LineStart(rtf)
         If Aperçu Then
             t = "" : If bou.tx_f1 > "" Then t = "=" & bou.tx_f1
-            RTFTab_LineTX(rtf, , bou.tx, t, 2)
-            If bou.tx_f2 > "" Then RTFTab_Line(rtf, , , , "=" & bou.tx_f2)
-            If bou.tx_f3 > "" Then RTFTab_Line(rtf, , , , "=" & bou.tx_f3)
+            RTFTab_LineTX(rtf, "", bou.tx, t, 2)
+            If bou.tx_f2 > "" Then RTFTab_Line(rtf, "", , , "=" & bou.tx_f2)
+            If bou.tx_f3 > "" Then RTFTab_Line(rtf, "", , , "=" & bou.tx_f3)
         Else
             t = "" : If bou.tx_f1 > "" Then t = "=" & bou.tx_f1
             If t > "" And bou.tx_f2 > "" Then t &= "\par "
             If bou.tx_f2 > "" Then t &= "=" & bou.tx_f2
             If t > "" And bou.tx_f3 > "" Then t &= "\par "
             If bou.tx_f3 > "" Then t &= "=" & bou.tx_f3
-            RTFTab_LineTX(rtf, , bou.tx, t)
+            RTFTab_LineTX(rtf, "", bou.tx, t)
         End If
         ' The second ratio is printed only when one was kept during the calculation.
         If bou.tx2 > 0 Then
             If Aperçu Then
                 t = "" : If bou.tx2_f1 > "" Then t = "=" & bou.tx2_f1
-                RTFTab_LineTX(rtf, , bou.tx2, t, 2)
-                If bou.tx2_f2 > "" Then RTFTab_Line(rtf, , , , "=" & bou.tx2_f2)
-                If bou.tx2_f3 > "" Then RTFTab_Line(rtf, , , , "=" & bou.tx2_f3)
+                RTFTab_LineTX(rtf, "", bou.tx2, t, 2)
+                If bou.tx2_f2 > "" Then RTFTab_Line(rtf, "", , , "=" & bou.tx2_f2)
+                If bou.tx2_f3 > "" Then RTFTab_Line(rtf, "", , , "=" & bou.tx2_f3)
             Else
                 t = "" : If bou.tx2_f1 > "" Then t = "=" & bou.tx2_f1
                 If t > "" And bou.tx2_f2 > "" Then t &= "\par "
                 If bou.tx2_f2 > "" Then t &= "=" & bou.tx2_f2
                 If t > "" And bou.tx2_f3 > "" Then t &= "\par "
                 If bou.tx2_f3 > "" Then t &= "=" & bou.tx2_f3
-                RTFTab_LineTX(rtf, , bou.tx2, t)
+                RTFTab_LineTX(rtf, "", bou.tx2, t)
             End If
         End If
         RTFtab_end(rtf)

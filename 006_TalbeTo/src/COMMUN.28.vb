@@ -424,6 +424,8 @@ Partial Module COMMUN
         Tool_GrpBou_Cis = 16 '07/03/2024
 
         Tool_CarSec_PRS = 17 '07/03/2024
+        ''' <summary>The shear-key check tool (BL96), whose settings section is ML_ATT96.</summary>
+        T_ML_ATT96 = 96
 
         Base_Cut = 18   '06/2017
         Clip_Plate = 19
