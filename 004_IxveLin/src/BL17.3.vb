@@ -1,4 +1,4 @@
-Imports RTFENGINECOMLib
+﻿Imports RTFENGINECOMLib
 Imports System.Math
 Imports IxveLin.COMMUN
 Imports IxveLin.CONSTANT
@@ -238,7 +238,7 @@ Partial Friend Class BL17
                     .c = (.b - b_adj) / 2 - T17.Bsoud
 
                     .ctf = .c / .h
-                    EC3_ParoiConsole(.c, .h, .fy, , , , , .Classe, e_ParoiStatut.Tendue, EFFinf_COMP)
+                    EC3_ParoiConsole(.c, .h, .fy, e_ParoiStatut.Comprimée, , , , .Classe, e_ParoiStatut.Tendue, EFFinf_COMP)
 
                     .b_eff = 0
                     If .Classe = 4 Then
