@@ -1,4 +1,4 @@
-Option Strict Off
+﻿Option Strict Off
 Option Explicit On
 
 Imports System.Windows.Forms
@@ -231,6 +231,19 @@ Module BL13_PiedCirc_PLA
 
     Sub BL13_Data_Def()
         With PiedCirc_PLA
+            ' The lists (errors, extreme forces, one plate result and bolt group per extreme) and
+            ' the rod records get their storage here, before anything writes to them.
+            ReDim .lsterr(20)
+            ReDim .MaxNfo(20)
+            ReDim .MaxEff(20, 6)
+            ReDim .PlatR(20)
+            ReDim .GrpBouCis(20)
+            For i As Short = 0 To 20
+                .GrpBouCis(i) = New BL16_GrpBou_Cis.t_GrpBou_Cis_Results(0)
+            Next
+            .PlatD = New BL15_PlaqBou_NyMxMz.t_PiedPlat_Datas(0)
+            .TIG = New mdl_pieds.t_PiedTige(0)
+            .TIGmax = New mdl_pieds.t_PiedTige(0)
             ' The config default -1 means the check is on.
             .Verif_PLA_soudable = (GCfgInt(nprg, "VERIF.PLA_SOUDABLE", -1) <> 0)
             mdl_pieds.POT_Data_Def(.POT, e_JType.Pied_TubeCirc_PLA)
@@ -1005,6 +1018,9 @@ p_ERR:
                         Case "" ' pas d'instruction: on passe a la ligne suivante
                         Case "FIN"
                             Exit Sub ' fin du chargement
+                        Case Else
+                            ' BCH_save writes TOURN without the BCH. prefix.
+                            BCH_Load(PiedCirc_PLA.BCH)
                     End Select
                 End If
             End If
@@ -1060,6 +1076,9 @@ p_ERR:
                         Case "" ' pas d'instruction: on passe a la ligne suivante
                         Case "FIN"
                             Exit Sub ' fin du chargement
+                        Case Else
+                            ' POT_Save writes MAT, SEC, REV and TOURN without the POT. prefix.
+                            POT_Load(PiedCirc_PLA.POT)
                     End Select
                 End If
             End If
