@@ -1,7 +1,7 @@
 Partial Friend Class BL12
     Inherits System.Windows.Forms.Form
     Dim IsInitializing As Boolean
-    Private Sub cmbPLA_E_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub cmbPLA_E_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbPLA_E.SelectedIndexChanged
         ' While the form is being filled, changes made by code do not trigger VerifAuto.
         If IsInitializing Then Exit Sub
         VerifAuto()
@@ -34,11 +34,11 @@ Partial Friend Class BL12
             Case e_MouseButton.Left : xcmd("SECTION_BECHE_SUIV")
         End Select
     End Sub
-    Private Sub cmbEPRE_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub cmbEPRE_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbEPRE.TextChanged
         If IsInitializing Then Exit Sub
         VerifAuto()
     End Sub
-    Private Sub cmbEPRE_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub cmbEPRE_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbEPRE.SelectedIndexChanged
         If IsInitializing Then Exit Sub
         VerifAuto()
     End Sub
