@@ -9,6 +9,16 @@ Partial Module BL_GRAPH
 #End Region
 
 #Region "Type"
+    ''' <summary>
+    ''' What frames a joint drawing (Aff_Tpl, BL_Tpl): nothing but the title, the program's
+    ''' title block (MLcartouche), or a template file drawn by TPL_draw.
+    ''' </summary>
+    Public Enum e_tpl_type As Short
+        Auc = 0
+        ML_Norm = 1
+        BA_Norm = 2
+    End Enum
+
     Public Structure TPlatContour
         Dim n As Short
         Dim e As Single

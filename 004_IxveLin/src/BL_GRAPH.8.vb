@@ -442,7 +442,7 @@ Partial Module BL_GRAPH
             Dim cot_textHoriz As Short
             ' Abs maps both -1 and 1 to 1. The save routine writes this option through CShort,
             ' where True becomes -1.
-            cot_textHoriz = System.Math.Abs(optaff.cotTxtTjHoriz)
+            cot_textHoriz = System.Math.Abs(CShort(optaff.cotTxtTjHoriz))
             pos_mini_av = 1
             pos_maxi_ar = 1
             pos_mini_h = 1
@@ -470,7 +470,7 @@ Partial Module BL_GRAPH
             '   trx_L(3) = trait perpendiculaire passant par le pt mini des X
             '   trx_L(4) = trait perpendiculaire passant par le pt maxi des X
             '--------------------------------------------------
-            trait = Math2d.Parall_Line2d_2pt2d(p0, p1)
+            trait = Math2d.Parall_Line2d_2pt2d(p0, p1, 0)
             trx_L(1) = Math2d.LineL_Parall_LineL_1P(trait, p(pos_mini_h))
             sens_L(1) = -1
             trx_L(2) = Math2d.LineL_Parall_LineL_1P(trait, p(pos_maxi_b))

@@ -160,9 +160,9 @@ Module BL_Liaison_UTI
         Call Ginit(qqtyp, fic)
         '_________________________________________________________________
         Select Case Aff_Tpl(nutpl)
-            Case e_Template_choice.e_tpl_detail : Call TPL_draw(e_Periph_graph.impr)
-            Case e_Template_choice.e_tpl_cartouche : Call MLcartouche(e_Periph_graph.impr)
-            Case e_Template_choice.e_tpl_none : Call Aff_Titre_Graphique(e_Periph_graph.impr)
+            Case e_tpl_type.BA_Norm : Call TPL_draw(e_Periph_graph.impr)
+            Case e_tpl_type.ML_Norm : Call MLcartouche(e_Periph_graph.impr)
+            Case e_tpl_type.Auc : Call Aff_Titre_Graphique(e_Periph_graph.impr)
         End Select
         ' Adds one unit of margin on each side of the frame extents.
         Call Gshow(UTI2_Xmin - 1, UTI2_Xmax + 1, UTI2_Ymin - 1, UTI2_Ymax + 1)

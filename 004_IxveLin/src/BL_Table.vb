@@ -1498,7 +1498,7 @@ Module BL_Table
                                 ' The last decimal digit of the support code picks the support
                                 ' label, and 0 means no support. A code of 13 shows support(3).
                                 nbl = CShort(.noe_sup) Mod 10
-                                lbl = IIf(nbl = 0, "", support(nbl))
+                                lbl = IIf(nbl = 0, "", support(nbl, ""))
                         End Select
 
                     ElseIf wStrLeft(k, "BAR1_") Or wStrLeft(k, "BAR_") Then
@@ -1729,7 +1729,7 @@ Module BL_Table
                 ' and 0 leaves the cell empty.
                 nbappuis = CShort(Sup(nu)) Mod 10
                 If nbappuis <> 0 Then
-                    lbl = support(nbappuis)
+                    lbl = support(nbappuis, "")
                 End If
 
             Case Else

@@ -118,8 +118,10 @@ Partial Friend Class BL_UTI2
 
     Private Enum e_S1mode
         ''' <summary>
-        ''' Codes are grouped by tens: 30x isolate, 31x hide, 32x empty, 33x copy.
+        ''' Codes are grouped by tens: 30x isolate, 31x hide, 32x empty, 33x copy. snormal (0) is no
+        ''' pending mode, the state S1_Annuler returns to.
         ''' </summary>
+        snormal = 0
         S1_ATT_IsolerGRP = 301
         S1_ATT_IsolerTYP = 302
         S1_ATT_IsolerDIA = 303
