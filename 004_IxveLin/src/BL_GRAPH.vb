@@ -59,6 +59,16 @@ Partial Module BL_GRAPH
 
     End Sub
 
+    ''' <summary>
+    ''' Title of the block for a gusset joint (BL04): " Noeud n" for the node the joint sits on,
+    ''' as BL5_TitreHaut_cartouche does for the tube joints; empty when no node is given.
+    ''' </summary>
+    Public Function BL4_TitreHaut_cartouche() As String
+        Dim titre As String = ""
+        If ATT_info(1).noe_num > 0 Then titre = " Noeud " & CStr(ATT_info(1).noe_num)
+        Return titre
+    End Function
+
     'dessin d'un groupe de boulons alignés dans un plan
     '---------------------------------------------------
     Public Sub MLgraph(ByRef qtyp As GRAPH.e_Periph_graph, Optional ByRef qfic As String = "")

@@ -430,4 +430,18 @@ Friend Class BL_Tab_AtP
 	Private Sub Cmb_StandardsList_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cmb_StandardsList.SelectedIndexChanged
 		TABLE_Cmb_StandardsList_Click(Me, Cmb_StandardsList)
 	End Sub
+
+    Public Sub mnuToutAfficher_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuToutAfficher.Click
+        xcmd("SELECTION_MAXI")
+    End Sub
+
+    Public Sub mnuToutMasquer_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuToutMasquer.Click
+        xcmd("SELECTION_MINI")
+    End Sub
+
+    Private Sub imgPROP_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles imgPROP.Click
+        ' Opens the joint of the last row clicked, as a double click does.
+        If DerATT > 0 Then xcmd("MODIFIER." & CStr(DerATT))
+    End Sub
+
 End Class

@@ -297,4 +297,18 @@ Partial Friend Class BL_Tab_Bar
     End Sub
 
 
+
+    Public Sub mnuToutAfficher_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuToutAfficher.Click
+        xcmd("SELECTION_MAXI")
+    End Sub
+
+    Public Sub mnuToutMasquer_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuToutMasquer.Click
+        xcmd("SELECTION_MINI")
+    End Sub
+
+    Private Sub imgPROP_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles imgPROP.Click
+        ' The bar of the last row clicked, as a double click does.
+        Call xcmd("MODIFIER." & Derbar)
+    End Sub
+
 End Class

@@ -285,4 +285,18 @@ Partial Friend Class BL_Tab_Noe
         tables.TABLE_Cmb_StandardsList_Click(Me, Cmb_StandardsList)
     End Sub
 
+
+    Public Sub mnuToutAfficher_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuToutAfficher.Click
+        xcmd("SELECTION_MAXI")
+    End Sub
+
+    Public Sub mnuToutMasquer_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuToutMasquer.Click
+        xcmd("SELECTION_MINI")
+    End Sub
+
+    Private Sub imgPROP_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles imgPROP.Click
+        ' The node of the last row clicked, as a double click does.
+        If DerNoe > 0 Then xcmd("MODIFIER." & DerNoe)
+    End Sub
+
 End Class

@@ -530,4 +530,13 @@ Friend Class BL_Tab_TJP
     Private Sub Cmb_StandardsList_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cmb_StandardsList.SelectedIndexChanged
         TABLE_Cmb_StandardsList_Click(Me, Me.Cmb_StandardsList)
     End Sub
+
+    Public Sub mnuToutAfficher_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuToutAfficher.Click
+        xcmd("SELECTION_MAXI")
+    End Sub
+
+    Public Sub mnuToutMasquer_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuToutMasquer.Click
+        xcmd("SELECTION_MINI")
+    End Sub
+
 End Class

@@ -663,4 +663,17 @@ continu:
     Private Sub Cmb_StandardsList_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cmb_StandardsList.SelectedIndexChanged
         TABLE_Cmb_StandardsList_Click(Me, Cmb_StandardsList)
     End Sub
+
+    Public Sub mnuToutAfficher_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuToutAfficher.Click
+        xcmd("SELECTION_MAXI")
+    End Sub
+
+    Public Sub mnuToutMasquer_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuToutMasquer.Click
+        xcmd("SELECTION_MINI")
+    End Sub
+
+    Public Sub mnuToutInverserAffichage_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuToutInverserAffichage.Click
+        xcmd("INVERSER")
+    End Sub
+
 End Class

@@ -191,6 +191,9 @@ Partial Friend Class BL_UTI2
     Public Sub mnuAssTracer_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuAssTracer.Click
         PopupMnuCMD = "ASS.IMPR.GRAPH"
     End Sub
+    Public Sub mnuAssSEL_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuAssSEL.Click
+        PopupMnuCMD = "SELEC"
+    End Sub
     Public Sub mnuAtt_S1_IsolerGRP_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuAtt_S1_IsolerGRP.Click
         ' Each attachment command is sent as "S1_MODE." followed by its code, for example
         ' "S1_MODE.301". Codes 301-304 isolate, 310-314 hide, 320-322 clear and 330-332 copy.

@@ -8,6 +8,14 @@ Option Explicit On
 ''' </summary>
 Partial Module BOLERO1
 
+    ''' <summary>
+    ''' The steel bar's identifier in the external structure model, set per bar of a joint on the
+    ''' joint place screen (BL_LIEU).
+    ''' </summary>
+    Partial Public Structure t_ATT_InfoBAR
+        Dim idALDENOR As Short
+    End Structure
+
 #Region "Options d'affichage"
 
     ''' <summary>
