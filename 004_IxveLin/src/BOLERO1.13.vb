@@ -69,8 +69,6 @@ Partial Module BOLERO1
                 If Not NoLoadAll Then CMN_CM.NeigeCoefExtrem = xad(2)
             Case "CHA"
                 If Not NoLoadAll Then Lire__gen_cha()
-            Case "EFF"
-                If Not NoLoadAll Then Lire__eff(effd)
             Case "XY"
                 If Not NoLoadAll Then Lire__gen_xy()
             Case "AUTO_VERIF"
