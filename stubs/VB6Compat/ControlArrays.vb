@@ -75,7 +75,8 @@ Namespace Microsoft.VisualBasic.Compatibility.VB6
         Public Sub Load(ByVal Index As Short)
             If m_Items.ContainsKey(Index) Then Throw New InvalidOperationException("Control array element " & Index & " is already loaded.")
             If m_Items.Count = 0 Then Throw New InvalidOperationException("The control array has no element to copy.")
-            Dim template As Control = CType(m_Items.Values(0), Control)
+            Dim template As Control = TryCast(m_Items.Values(0), Control)
+            If template Is Nothing Then Throw New NotSupportedException("Only arrays of controls load new elements.")
             Dim ctl As Control = CType(Activator.CreateInstance(template.GetType()), Control)
             For Each pd As PropertyDescriptor In TypeDescriptor.GetProperties(template)
                 If pd.IsReadOnly OrElse pd.SerializationVisibility <> DesignerSerializationVisibility.Visible Then Continue For
@@ -424,6 +425,10 @@ Namespace Microsoft.VisualBasic.Compatibility.VB6
 
     Public Class ListViewArray
         Inherits BaseControlArray
+        Public Event Click As EventHandler
+        Public Event DoubleClick As EventHandler
+        Public Event MouseDown As MouseEventHandler
+        Public Event MouseMove As MouseEventHandler
         Public Event ColumnClick As ColumnClickEventHandler
 
         Public Sub New()
@@ -446,7 +451,28 @@ Namespace Microsoft.VisualBasic.Compatibility.VB6
         End Property
 
         Protected Overrides Sub HookUpControlEvents(ByVal o As Object)
-            AddHandler CType(o, ListView).ColumnClick, AddressOf OnColumnClick
+            Dim c As ListView = CType(o, ListView)
+            AddHandler c.Click, AddressOf OnClick
+            AddHandler c.DoubleClick, AddressOf OnDoubleClick
+            AddHandler c.MouseDown, AddressOf OnMouseDown
+            AddHandler c.MouseMove, AddressOf OnMouseMove
+            AddHandler c.ColumnClick, AddressOf OnColumnClick
+        End Sub
+
+        Private Sub OnClick(ByVal sender As Object, ByVal e As EventArgs)
+            RaiseEvent Click(sender, e)
+        End Sub
+
+        Private Sub OnDoubleClick(ByVal sender As Object, ByVal e As EventArgs)
+            RaiseEvent DoubleClick(sender, e)
+        End Sub
+
+        Private Sub OnMouseDown(ByVal sender As Object, ByVal e As MouseEventArgs)
+            RaiseEvent MouseDown(sender, e)
+        End Sub
+
+        Private Sub OnMouseMove(ByVal sender As Object, ByVal e As MouseEventArgs)
+            RaiseEvent MouseMove(sender, e)
         End Sub
 
         Private Sub OnColumnClick(ByVal sender As Object, ByVal e As ColumnClickEventArgs)
@@ -486,7 +512,7 @@ Namespace Microsoft.VisualBasic.Compatibility.VB6
         End Sub
     End Class
 
-    ''' <summary>Menu items are not controls: this array is never loaded into (no caller does).</summary>
+    ''' <summary>Menu items are not controls: Load is not for this array (no caller loads one).</summary>
     Public Class ToolStripMenuItemArray
         Inherits BaseControlArray
         Public Event Click As EventHandler
