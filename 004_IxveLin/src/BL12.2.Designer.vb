@@ -7,6 +7,7 @@
     Public WithEvents _SSTab1_TabPage1 As System.Windows.Forms.TabPage
     Public WithEvents txtTitre_Etude As System.Windows.Forms.TextBox
     Public WithEvents txtTitre_Structure As System.Windows.Forms.TextBox
+    Public WithEvents txtTitre_Attache As System.Windows.Forms.TextBox
     Public WithEvents txtRepChapitre As System.Windows.Forms.TextBox
     Public WithEvents txtRepChapitr2 As System.Windows.Forms.TextBox
     Public WithEvents lblOptEd As System.Windows.Forms.Label
@@ -38,6 +39,7 @@
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
         Dim lblTitre_Etude As New System.Windows.Forms.Label
         Dim lblTitre_Structure As New System.Windows.Forms.Label
+        Dim lblTitre_Attache As New System.Windows.Forms.Label
         Dim lblRepChapitre As New System.Windows.Forms.Label
         Dim lblPOTmat As New System.Windows.Forms.Label
         Me.components = New System.ComponentModel.Container
@@ -62,6 +64,7 @@
         Me._SSTab1_TabPage5 = New System.Windows.Forms.TabPage
         Me.txtTitre_Etude = New System.Windows.Forms.TextBox
         Me.txtTitre_Structure = New System.Windows.Forms.TextBox
+        Me.txtTitre_Attache = New System.Windows.Forms.TextBox
         Me.txtRepChapitre = New System.Windows.Forms.TextBox
         Me.txtRepChapitr2 = New System.Windows.Forms.TextBox
         Me.lblOptEd = New System.Windows.Forms.Label
@@ -255,23 +258,33 @@
         Me.txtTitre_Structure.Size = New System.Drawing.Size(250, 21)
         Me.txtTitre_Structure.Text = ""
         Me._SSTab1_TabPage0.Controls.Add(Me.txtTitre_Structure)
+        lblTitre_Attache.Name = "lblTitre_Attache"
+        lblTitre_Attache.Location = New System.Drawing.Point(8, 65)
+        lblTitre_Attache.Size = New System.Drawing.Size(138, 17)
+        lblTitre_Attache.Text = "Attache"
+        Me._SSTab1_TabPage0.Controls.Add(lblTitre_Attache)
+        Me.txtTitre_Attache.Name = "txtTitre_Attache"
+        Me.txtTitre_Attache.Location = New System.Drawing.Point(150, 62)
+        Me.txtTitre_Attache.Size = New System.Drawing.Size(250, 21)
+        Me.txtTitre_Attache.Text = ""
+        Me._SSTab1_TabPage0.Controls.Add(Me.txtTitre_Attache)
         lblRepChapitre.Name = "lblRepChapitre"
-        lblRepChapitre.Location = New System.Drawing.Point(8, 65)
+        lblRepChapitre.Location = New System.Drawing.Point(8, 91)
         lblRepChapitre.Size = New System.Drawing.Size(138, 17)
         lblRepChapitre.Text = "Chapitre"
         Me._SSTab1_TabPage0.Controls.Add(lblRepChapitre)
         Me.txtRepChapitre.Name = "txtRepChapitre"
-        Me.txtRepChapitre.Location = New System.Drawing.Point(150, 62)
+        Me.txtRepChapitre.Location = New System.Drawing.Point(150, 88)
         Me.txtRepChapitre.Size = New System.Drawing.Size(80, 21)
         Me.txtRepChapitre.Text = ""
         Me._SSTab1_TabPage0.Controls.Add(Me.txtRepChapitre)
         Me.txtRepChapitr2.Name = "txtRepChapitr2"
-        Me.txtRepChapitr2.Location = New System.Drawing.Point(234, 62)
+        Me.txtRepChapitr2.Location = New System.Drawing.Point(234, 88)
         Me.txtRepChapitr2.Size = New System.Drawing.Size(80, 21)
         Me.txtRepChapitr2.Text = ""
         Me._SSTab1_TabPage0.Controls.Add(Me.txtRepChapitr2)
         Me.lblOptEd.Name = "lblOptEd"
-        Me.lblOptEd.Location = New System.Drawing.Point(150, 90)
+        Me.lblOptEd.Location = New System.Drawing.Point(150, 116)
         Me.lblOptEd.Size = New System.Drawing.Size(120, 17)
         Me.lblOptEd.Text = "Page"
         Me._SSTab1_TabPage0.Controls.Add(Me.lblOptEd)

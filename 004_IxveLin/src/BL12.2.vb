@@ -32,7 +32,7 @@ Partial Friend Class BL12
         imgPETITMOINS(imgPSEC_Moins)
         imgPREDIM_EPLA.Image = ICO.imgPREDIM.Image
 
-        ini_icoPROP(Me, e_JType.Base_RectTube, True, False)
+        ini_icoPROP(Me, e_JType.Base_RectTube, False, False)
 
         ' While the lists are filled and the values shown, each change handler's VerifAuto
         ' returns at once; chkAutoVerif_Click then runs the first computation.
@@ -40,10 +40,6 @@ Partial Friend Class BL12
 
         mdl_pieds.TIG_FormLoad(Me)
         mdl_pieds.BCH_FormLoad(Me)
-
-        txtTitre_Etude.Text = Etude
-        txtTitre_Structure.Text = TitreStructure
-        Ini_lblOptEd(Me, True)
 
         affi_val()
         iniLoadForm = False
@@ -99,6 +95,7 @@ Partial Friend Class BL12
     Function LireValeurs() As Boolean
         Etude = txtTitre_Etude.Text
         TitreStructure = txtTitre_Structure.Text
+        TitreAttache = txtTitre_Attache.Text
         Recup_RepPage(Me)
 
         With PiedR
@@ -347,7 +344,7 @@ Partial Friend Class BL12
             cmbTIG_CLS.SelectedIndexChanged, cmbTIG_DIA.SelectedIndexChanged, cmbTIG_ModeFlexion.SelectedIndexChanged, _
             cmbTIG_TYP.SelectedIndexChanged, cmbTIG_ADHERENCE.SelectedIndexChanged, txtTIG_H.TextChanged, _
             cmb_SensCrosses.SelectedIndexChanged, txtPLAQUETTE_b.TextChanged, cmbSML_mat.SelectedIndexChanged, _
-            txtTitre_Etude.TextChanged, txtTitre_Structure.TextChanged, txtRepChapitre.TextChanged, txtRepChapitr2.TextChanged
+            txtTitre_Etude.TextChanged, txtTitre_Structure.TextChanged, txtTitre_Attache.TextChanged, txtRepChapitre.TextChanged, txtRepChapitr2.TextChanged
         If IsInitializing Then Exit Sub
         VerifAuto()
     End Sub

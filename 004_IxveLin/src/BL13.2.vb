@@ -47,11 +47,6 @@ Partial Friend Class BL13
             .Add("vers extérieur")
             .Add("vers intérieur")
         End With
-        ini_cmbFicBLS(cmbFicBLS, e_JType.Pied_TubeCirc_PLA)
-
-        txtTitre_Etude.Text = Etude
-        txtTitre_Structure.Text = TitreStructure
-        Ini_lblOptEd(Me, True)
 
         affi_val()
         iniLoadForm = False
@@ -118,6 +113,7 @@ Partial Friend Class BL13
     Function LireValeurs() As Boolean
         Etude = txtTitre_Etude.Text
         TitreStructure = txtTitre_Structure.Text
+        TitreAttache = txtTitre_Attache.Text
         Recup_RepPage(Me)
 
         With PiedCirc_PLA
@@ -208,8 +204,7 @@ Partial Friend Class BL13
                                 BL_SaveATTas(dSTANDARD, False)
                             Case "ENREG_STD_BLS"
                                 BL_SaveATTas(dSTANDARD, True)
-                                ini_cmbFicBLS(cmbFicBLS, e_JType.Pied_TubeCirc_PLA)
-                            Case "ENREG_XST"
+                                                    Case "ENREG_XST"
                                 ATT_SaveXST()
                             Case "ENREG_SENDTO"
                                 PRG_SendAnEmail()
@@ -323,7 +318,7 @@ Partial Friend Class BL13
             cmbPLArev.SelectedIndexChanged, cmbQsoud.SelectedIndexChanged, cmbPOTmat.SelectedIndexChanged, _
             cmbTIG_CLS.SelectedIndexChanged, cmbTIG_DIA.SelectedIndexChanged, cmbTIG_ModeFlexion.SelectedIndexChanged, _
             cmbTIG_Pos.SelectedIndexChanged, cmbTIG_TYP.SelectedIndexChanged, cmbTIG_ADHERENCE.SelectedIndexChanged, _
-            cmb_SensCrosses.SelectedIndexChanged
+            cmb_SensCrosses.SelectedIndexChanged, txtTitre_Attache.TextChanged
         If IsInitializing Then Exit Sub
         VerifAuto()
     End Sub
