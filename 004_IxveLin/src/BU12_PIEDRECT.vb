@@ -156,9 +156,8 @@ Module BL12_PiedRect
     ''' <summary>
     ''' The checks of the circular tube base (BL13) on a rectangular tube h x b and a rectangular
     ''' plate PLA_h x PLA_b, with four rods, one in each corner of the plate. The entered plate
-    ''' sizes are kept in the *_ini fields: 0 is an overhang of 50 mm, a negative value an overhang
-    ''' on each side of the tube; a zero thickness is 10 mm and a negative one a multiple of the
-    ''' tube wall. Plate, rods, shear key and tube wall each give a ratio; txtrv is the largest.
+    ''' sizes are kept in the *_ini fields: a negative value is an overhang on each side of the
+    ''' tube; a zero thickness is 10 mm and a negative one a multiple of the tube wall. Plate, rods, shear key and tube wall each give a ratio; txtrv is the largest.
     ''' </summary>
     Public Sub BL12_calcul()
         Dim hpot, bpot, tw, dtr, hp, bp, xt, zt, gx, gz, g, c As Single
@@ -181,20 +180,22 @@ Module BL12_PiedRect
             If .PLA_numat = 0 Then .PLA_numat = .POT.numat
             .PLA_fy = Materiau(.PLA_numat).fy
 
+            BET_ini_nfo(.BET, .TIG.coefadh)
+            TIG_ini_nfo(.TIG, .BET)
+            dtr = .TIG.dia_nfo.DiaTrou
+
+            ' A zero size is an overhang of four hole diameters, so that the corner rods clear the
+            ' tube's corner.
             .PLA_h = .PLA_h_ini
-            If .PLA_h = 0 Then .PLA_h = -0.05
+            If .PLA_h = 0 Then .PLA_h = -4 * dtr
             If .PLA_h < 0 Then .PLA_h = hpot - 2 * .PLA_h
             .PLA_b = .PLA_b_ini
-            If .PLA_b = 0 Then .PLA_b = -0.05
+            If .PLA_b = 0 Then .PLA_b = -4 * dtr
             If .PLA_b < 0 Then .PLA_b = bpot - 2 * .PLA_b
             .PLA_e = .PLA_e_ini
             If .PLA_e = 0 Then .PLA_e = 0.01
             If .PLA_e < 0 Then .PLA_e = -.PLA_e * tw
             hp = .PLA_h : bp = .PLA_b
-
-            BET_ini_nfo(.BET, .TIG.coefadh)
-            TIG_ini_nfo(.TIG, .BET)
-            dtr = .TIG.dia_nfo.DiaTrou
 
             ' The rods stand 1.5 hole diameters from both edges of the plate.
             .Tig_s1 = 1.5 * dtr
