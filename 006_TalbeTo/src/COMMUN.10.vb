@@ -17,14 +17,8 @@ Partial Module COMMUN
 
     'ordres de prise en compte de l'entete
 
-    ''' <summary>
-    ''' Each header part is printed only when its flag equals 1.
-    ''' </summary>
     '----------------------------------------------------------------------------------------------
 
-    ''' <summary>
-    ''' Count of filled NomDer entries, counted from index 1; at most nine.
-    ''' </summary>
 
 
     '/garde les parametres de l'image a  l'ecran durant l'execution du programme

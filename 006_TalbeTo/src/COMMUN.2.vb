@@ -5,10 +5,6 @@ Imports System
 Imports VB = Microsoft.VisualBasic
 
 Partial Module COMMUN
-    ''' <summary>
-    ''' Nothing until initializeStandardIconsTooltips runs. Keys are image names and values are
-    ''' tooltip texts.
-    ''' </summary>
 
 
     ''' <summary>
@@ -115,20 +111,6 @@ Partial Module COMMUN
     '                   GLOBAL VARIABLES USED BY THE "GLOBAL" FUNCTIONS BELOW
 
     '#####################################################################################
-    ''' <summary>
-    ''' Per file name: True while the user is still to be asked, False once the user answered Yes.
-    ''' </summary>
-    ''' <summary>
-    ''' Maps file name to StreamWriter for Output files opened on the stream writer path.
-    ''' </summary>
-    ''' <summary>
-    ''' Per file name: True when the next Write or Print starts a fresh line, False after a Write or
-    ''' Print left the line open.
-    ''' </summary>
-    ''' <summary>
-    ''' When True, Output mode files are written through a StreamWriter instead of the VB runtime.
-    ''' FileOpen and LOF check it.
-    ''' </summary>
 
 
     '#####################################################################################

@@ -11,10 +11,6 @@ Imports System.Runtime.InteropServices
 
 
 Partial Module COMMUN
-    ''' <summary>
-    ''' Just below the largest Single; DecompLineInput uses it as the limit for converting to
-    ''' Single.
-    ''' </summary>
     'appel      :copyfile(0,fcmd) pour une copie de fichier
     'prin     : nom du fichier à créer 
     'fic      : nom du fichier à copier

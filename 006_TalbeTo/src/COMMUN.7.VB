@@ -8,11 +8,9 @@ Partial Module COMMUN
 
 
 
-   '==> sert lors de la suppression des .RAZ (menu Fenêtre)
 
    '==> Vrai si Format(1.1) donne 1,1
 
-   '==> Vrai si Format(1.1) donne 1.1 quand séparateur point est défini
 
    '==> Advance Design
 

@@ -136,7 +136,7 @@ Public GOAffCha As e_AffEff_Cha, GONomCas As String
 	Public penCOT As Short
 	Public penWLD As Short
 	Public penBOU As Short
-	Public penCIRCLE As Short
+	Public penCIRCLE As Short 'trace de cercles, notamment pour dessin DC frames
 	
 	
 	'----------------------------------LEG_MODL.lDESSIN_CM_F
@@ -185,16 +185,34 @@ Public GOAffCha As e_AffEff_Cha, GONomCas As String
 	Public Const SteelRescue_FY As Double = 24000
 	Public Const SteelRescue_dil As Double = 0.000011
 	
+	''' <summary>
+	''' Nothing until initializeStandardIconsTooltips runs. Keys are image names and values are
+	''' tooltip texts.
+	''' </summary>
 	Public StandardIconsTooltips As Hashtable
 	
 	
 	'------------------------------------------ObvaLin
-	Public Printer As ObvaLin
+	Public Printer As ObvaLin 'on tente d'utiliser la classe  22/06/04
 	
 	Public hashOpenedFiles As Hashtable
+	''' <summary>
+	''' Per file name: True while the user is still to be asked, False once the user answered Yes.
+	''' </summary>
 	Public hashReadOnlyOpenedFiles As Hashtable
+	''' <summary>
+	''' Maps file name to StreamWriter for Output files opened on the stream writer path.
+	''' </summary>
 	Public hashWriteOpenedFiles As Hashtable
+	''' <summary>
+	''' Per file name: True when the next Write or Print starts a fresh line, False after a Write or
+	''' Print left the line open.
+	''' </summary>
 	Public boolNextWriteIsOnNewLine As Hashtable
+    ''' <summary>
+    ''' When True, Output mode files are written through a StreamWriter instead of the VB runtime.
+    ''' FileOpen and LOF check it.
+    ''' </summary>
     Public UseStreamWriterForFileSaves As Boolean
 	Public vSECBA As Boolean
     Public v2014 As Boolean '07072016
@@ -210,7 +228,7 @@ Public GOAffCha As e_AffEff_Cha, GONomCas As String
 	Public Const epsSEC As Double = 0.000005
 	Public Const epsMOM As Double = 0.001
 	Public Const epsRATIO As Single = 0.0001F
-	Public Const epsSIG As Single = 0.01F
+	Public Const epsSIG As Single = 0.01F 'precision sur sig
 	
 	''' <summary>
 	''' HtmlHelp command codes. The topic command takes a String dwData and the context command an
@@ -273,14 +291,14 @@ Public GOAffCha As e_AffEff_Cha, GONomCas As String
 	''' </summary>
 	Public Selec(10000) As Short
 	Public SeqDraw_Rtf_Count As Short
-	Public SeqDraw_RTF_NbLine_Landscape As Short
-	Public SeqDraw_RTF_NbLine_Portrait1 As Short
-	Public SeqDraw_RTF_NbLine_Portrait2 As Short
-	Public SeqDrawPhases_OptionBase As Short
+	Public SeqDraw_RTF_NbLine_Landscape As Short '==> Nombre de lignes par page en mode paysage  (RTF)
+	Public SeqDraw_RTF_NbLine_Portrait1 As Short '==> Nombre de lignes par page en mode portrait sans titre (RTF)
+	Public SeqDraw_RTF_NbLine_Portrait2 As Short '==> Nombre de lignes par page en mode portrait avec titre (RTF)
+	Public SeqDrawPhases_OptionBase As Short '==> 0 ou 1 : premier mode en 0 ou 1
 	Public SeqDraw_device As e_SeqDraw_device
 	Public indexMnuDrawEachToDevice As Byte
 	Public RTF_Editor As String
-	Public RTF_FileName As String
+	Public RTF_FileName As String '==> sert à archiver le nom du fichier utilisé pour l'édition
 	Public cancel_continue As Short
 	Public Unload_on_save As Boolean
 	Public JV_IsFCD As Short
@@ -299,15 +317,16 @@ Public GOAffCha As e_AffEff_Cha, GONomCas As String
 	''' Both colours are negative, so a check that a colour lies between 0 and MAXCOLOR rejects
 	''' them.
 	''' </summary>
-	Public Const Locked_color As Integer = -2147483633
-	Public Const UnLocked_color As Integer = -2147483643
+	Public Const Locked_color As Integer = -2147483633 'Couleur de fond d'un champ grise LOCKED
+	Public Const UnLocked_color As Integer = -2147483643 'Couleur de fond d'un champ blanc UNLOCKED
 	
 	Public OptAff_FileName As String
 	Public ExitMLW_MLCAD As Short
 	Public extensionSDNF As String
 	Public Export_CAD_Path As String
 	Public RepPage As String
-	Public RepPag2 As String
+	Public RepPag2 As String ' String mis a la suite du numero de page
+	'==> sert lors de la suppression des .RAZ (menu Fenêtre)
 	Public MnuDer_DerSav As Short
 	Public MnuDer_DerCal_Verif As Boolean
 	Public MnuDer_FicDon_Verif As Boolean
@@ -343,6 +362,7 @@ Public GOAffCha As e_AffEff_Cha, GONomCas As String
 	
 	Public Const NoCr As Boolean = False
 	Public DecimalSeparatorIsComma As Boolean
+	'==> Vrai si Format(1.1) donne 1.1 quand séparateur point est défini
 	Public DecimalSeparatorPointOnly As Boolean
 	Private Const cmb_MrqCmd As String = "}"
 	
@@ -351,23 +371,23 @@ Public GOAffCha As e_AffEff_Cha, GONomCas As String
 	Public FicHisPrg As String
 	Public FicHisBak As String
 	Public plntrv_type As e_plntrv
-	Public AD_Folder As String
-	Public AD_FullName As String
+	Public AD_Folder As String '==> Dossier AD Pcompagnant le Pcommun (Software\\Welvidex\\Advance Design ADRelease)
+	Public AD_FullName As String '==> fullname de AD.exe
 	Public No_Msg_Definition_Minimale As Short
 	Public GARBERO_Release As String
 	Public GARBERO_Country As e_Country
 	Public GARBERO_ExeFolder As String
-	Public GARBERO_DefaultStudy As String
+	Public GARBERO_DefaultStudy As String '==> Default study for newly created Melody Models
 	Public Msg_ConfirmExportAttache As Short
 	Public ExportUTI_AncienAttch As e_ExportUTI_AncienAttch
 	Public SurSavMLF_AutoSavUTI As Short
 	Public AncienGRP_acro As Short
 	Public AD_PublicRelease As String
 	Public AD_WelvidexRelease As String
-	Public AD_dSTANDARD As String
+	Public AD_dSTANDARD As String '==> Standards folder from AD_WelvidexRelease release
 	Public ML_retour As Short
 	Public tmp_NoMsg As Boolean
-	Public UseDefaultPrinter As Boolean
+	Public UseDefaultPrinter As Boolean ' Indique si on utilise l'imprimante par defaut
 	Public GraphPrinterId As Short
 	Public NotesPrinterId As Short
 	Public PrinterPDF As String
@@ -470,14 +490,14 @@ Public GOAffCha As e_AffEff_Cha, GONomCas As String
 	
 	Public cr As String
 	Public t As String
-	Public rac As String
-	Public rac3 As String
+	Public rac As String ' Racine du nom des fichiers PGP
+	Public rac3 As String 'ML ou LM ouLV ou LT ou AC ou AS ou gSP ou STR ou VC ou CT ou AD ou AE
 	Public ProgID As e_ProgID
 	Public client As String
 	Public Hasp_NomClient As String
 	Public dhgl As String
 	Public disc As String
-	Public dtrv As String
+	Public dtrv As String ' Dossier de travail
 	Public dwin As String
 	Public ddxf As String
 	Public DebFicDxf As String
@@ -489,7 +509,7 @@ Public GOAffCha As e_AffEff_Cha, GONomCas As String
 	Public VersionWelvidex As String
 	Public dRESOURCE As String
 	Public Revi As String
-	Public Prog As String
+	Public Prog As String ' c'est le nom du programme ("Joints","Cs1",..)ie sans le dd9_ au début Prog="AAAC_"+Rac
 	Public vers As String
 	Public dprg As String
 	Public dHELP As String
@@ -505,37 +525,43 @@ Public GOAffCha As e_AffEff_Cha, GONomCas As String
 	''' Ten names, indices 0 to MAXDER.
 	''' </summary>
 	Public Const MAXDER As Short = 9
-	Public Nder As Short
+	''' <summary>
+	''' Count of filled NomDer entries, counted from index 1; at most nine.
+	''' </summary>
+	Public Nder As Short 'nb de derniers fichiers
 	Public NomDer(MAXDER) As String
 	Public s(20) As String
 	Public v(25) As Single
 	
 	Public TitleFontName As String
 	Public TitleFontSize As Single
-	Public TitleUnderline As Short
-	Public TitleBold As Short
-	Public TitleItalic As Short
-	Public TitleStrikeThru As Short
-	Public TitleAlign As Short
-	Public TitleRetraitG As Short
+	Public TitleUnderline As Short '0/1
+	Public TitleBold As Short '0/1
+	Public TitleItalic As Short '0/1
+	Public TitleStrikeThru As Short '0/1
+	Public TitleAlign As Short ' Alignement par dfaut des titres
+	Public TitleRetraitG As Short ' Retrait  gauche par dfaut des titres (points)
 	Public TitleColor As Integer
-	Public TitleNum As Short
+	Public TitleNum As Short ' titres numrots automatiquement
 	Public titlecasse As Short
 	Public TexteFontName As String
 	Public TexteFontSize As Single
-	Public TexteBold As Short
-	Public TexteItalic As Short
-	Public TexteRetraitG As Short
+	Public TexteBold As Short '0/1
+	Public TexteItalic As Short '0/1
+	Public TexteRetraitG As Short ' Position gauche du texte (points)
 	Public TexteColor As Integer
-	Public PageMargeG As Short
-	Public PageMargeD As Short
+	Public PageMargeG As Short ' Marge gauche de la page
+	Public PageMargeD As Short ' Marge droite de la page
 	Public PageMargeSup As Short
 	Public pageMargeInf As Short
 	Public entete As Short
+	''' <summary>
+	''' Each header part is printed only when its flag equals 1.
+	''' </summary>
 	Public EntDATe As Short
 	Public EntTIMe As Short
 	Public EntNFic As Short
-	Public EntNuPag As Short
+	Public EntNuPag As Short ' ordre prise en compte n de page
 	Public Nued As Short
 	Public auteur As String
 	Public ESC As String
@@ -567,11 +593,11 @@ Public GOAffCha As e_AffEff_Cha, GONomCas As String
 	Public DoubleSymboleStb As Short
 	Public AffConVal As Byte
 	Public NuFicPara As Short
-	Public nuTxtCmn As Short
-	Public nuTxtPrg As Short
+	Public nuTxtCmn As Short ' Fichier .. texte Commun
+	Public nuTxtPrg As Short ' Fichier .. texte Programme
 	Public nuficUTI As Short
 	Public iniLoadForm As Boolean
-	Public ajoutNDC As Short
+	Public ajoutNDC As Short ' ajout de "..." de sauvegarde automatique des notes de calcul
 	Public NbTitImp As Short
 	Public NbPagImp As Short
 	Public miseaupoint As Boolean
@@ -579,11 +605,11 @@ Public GOAffCha As e_AffEff_Cha, GONomCas As String
 	Public ficMATERIO As String
 	Public nuficautosav As Short
 	Public fAutoSav As Short
-	Public NumAutoSav As Short
-	Public MaxAutoSav As Short
+	Public NumAutoSav As Short ' numéro et nombre max de sauvegarde automatique des données
+	Public MaxAutoSav As Short ' numéro et nombre max de sauvegarde automatique des données
 	Public NuMaxAutoSav As Short
 	Public AutoSavNiv As Short
-	Public TitreDerAutoSav As String
+	Public TitreDerAutoSav As String ' titre de la derniere sauvegarde automatique
 	Public Const LENFICAUTOSAV As Short = 60
 	Public typunitpente As e_TypeUnitPente
 	Public FullPathExcel As String

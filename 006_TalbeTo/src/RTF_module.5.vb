@@ -8,13 +8,6 @@ Partial Module RTF_module
     ' Etablit la liaison entre les APP et RTFENGINECOMLib
     ' Interdit l'acces direct à RTFENGINECOMLib pour ne pas rejeter les proprietes dans les APP
     ' ---
-    ''' <summary>
-    ''' Each unit keeps its coefficient, label, format, and RTF and text widths, as saved by
-    ''' SaveMisePage.
-    ''' </summary>
-    ''' <summary>
-    ''' The per-column arrays are indexed by column number from 1.
-    ''' </summary>
 
     ''' <summary>
     ''' Reads indices 1 to 5 only. Both arrays need at least six elements: numbers come from v(1),

@@ -80,6 +80,9 @@ Partial Module RTF_module
     Public RTFtab_Titre_StartColumn(MAX_RTFTABCOLUMNS) As Short
     Public RTFtab_Titre_EndColumn(MAX_RTFTABCOLUMNS) As Short
     Public RTFtab_Unit(MAX_RTFTABCOLUMNS) As String
+    ''' <summary>
+    ''' The per-column arrays are indexed by column number from 1.
+    ''' </summary>
     Public RTFtab_coef(MAX_RTFTABCOLUMNS) As Single
 
     Public RTFtab_format(MAX_RTFTABCOLUMNS) As String
@@ -119,6 +122,10 @@ Partial Module RTF_module
     Public Const RTF_fc28 = "f\sub c28 \nosupersub "
     Public Const RTF_sigBC = "\symbol s\sub bc \nosupersub "
     Public InputUnit As Boolean
+    ''' <summary>
+    ''' Each unit keeps its coefficient, label, format, and RTF and text widths, as saved by
+    ''' SaveMisePage.
+    ''' </summary>
     Public RTF_cvDIS, RTF_cvDIM, RTF_cvDIMba, RTF_cvDIM3, RTF_cvDIM4, RTF_cvDEP, RTF_cvSEC, RTF_cvVOL, RTF_cvPNT, RTF_cvROT, RTF_cvEFS, RTF_cvEFP, RTF_cvEFL, RTF_cvMOM, RTF_cvPRS, RTF_cvPRSba, RTF_cvSRF, RTF_cvPDS, RTF_cvPRX, RTF_cvPRU, RTF_cvTX, RTF_strCMB, RTF_strSEC, RTF_cvVIT, RTF_cvVLV, RTF_cvDBI, RTF_cvDEN As t_tabunit
     Public RTFdef_cvDIS, RTFdef_cvDIM, RTFdef_cvDIMBA, RTFdef_cvDIM3, RTFdef_cvDIM4, RTFdef_cvDIM6, RTFdef_cvSEC, RTFdef_cvVOL, RTFdef_cvPNT, RTFdef_cvROT, RTFdef_cvEFL, RTFdef_cvEFP, RTFdef_cvDEP, RTFdef_cvEFS, RTFdef_cvMOM, RTFdef_cvSRF, RTFdef_cvPRS, RTFdef_cvPRSba, RTFdef_cvTX, RTFdef_strCMB, RTFdef_strSEC, RTFdef_cvPDS, RTFdef_cvPRX, RTFdef_cvPRU, RTFdef_cvVIT, RTFdef_cvVLV, RTFdef_cvDBI, RTFdef_cvDEN As t_tabunit
     Public EdSavMisePage As Boolean   ' MISE EN PAGE SAUVEGARDEE AU PREMIER PASSAGE EN EDITION
