@@ -22,6 +22,13 @@ Module BL_Table
     Public LstJFiles(1000) As String
 
     ''' <summary>
+    ''' A cell with no value: the ValProp functions give it for a property that does not apply or
+    ''' is zero, and NoUse_XstDef turns it into 0 (the same -2147484 as ValPropCmbAuto).
+    ''' </summary>
+    Public Const valdef As Single = -2147484
+    Public Const NOVAL As Single = valdef
+
+    ''' <summary>
     ''' Refills the window of the current table_obj. Other codes do nothing.
     ''' </summary>
     Public Sub Aff_TabXXX()
@@ -1491,7 +1498,7 @@ Module BL_Table
                                 ' The last decimal digit of the support code picks the support
                                 ' label, and 0 means no support. A code of 13 shows support(3).
                                 nbl = CShort(.noe_sup) Mod 10
-                                lbl = IIf(nbl = 0, "", support(nbl))
+                                lbl = IIf(nbl = 0, "", support(nbl, ""))
                         End Select
 
                     ElseIf wStrLeft(k, "BAR1_") Or wStrLeft(k, "BAR_") Then
@@ -1722,7 +1729,7 @@ Module BL_Table
                 ' and 0 leaves the cell empty.
                 nbappuis = CShort(Sup(nu)) Mod 10
                 If nbappuis <> 0 Then
-                    lbl = support(nbappuis)
+                    lbl = support(nbappuis, "")
                 End If
 
             Case Else
