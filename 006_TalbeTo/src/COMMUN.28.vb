@@ -370,6 +370,7 @@ Partial Module COMMUN
         Printer = 2
         RTF = 3
         PDF = 4
+        HPGL = 5
     End Enum
 
     Enum e_TempType

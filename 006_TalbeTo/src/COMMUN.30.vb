@@ -54,24 +54,6 @@ Partial Module COMMUN
     End Sub
 #End Region
 
-    ''' <summary>
-    ''' Gives the program-wide structures whose arrays a plain Dim leaves as Nothing their
-    ''' allocated form, before anything reads them. Both programs call it first in Main_Load.
-    ''' </summary>
-    Public Sub initGlobalVariables()
-        Dim i, j As Short
-        For i = 0 To UBound(gam)
-            gam(i) = New tGAM(0)
-        Next
-        For i = 0 To UBound(TPL_text, 1)
-            For j = 0 To UBound(TPL_text, 2)
-                TPL_text(i, j) = New t_TPL_text(0)
-            Next
-        Next
-        section_tmp = New t_section(0)
-        DétailContour = New t_DétailContour(0)
-    End Sub
-
 #Region "Menus construits par programme"
     ''' <summary>
     ''' With i = 0 the item already at InsertingPos (the one the designer placed) is relabelled;

@@ -21,6 +21,17 @@ Partial Module GRAPH
         fic_dxf = 9
         tableur = 10
         PDF = 11
+        exceldde = 12
+        ' Devices that only some drawings test for, to leave parts out.
+        calque = 4
+        e_minigr = 7
+        mfich = 8
+        microfiche = mfich
+        ' Edition targets of the document list (GDoc_Edit): the devices above.
+        e_EDT_DISK = ecran
+        e_EDT_PRINT = impr
+        e_EDT_EXCEL = tableur
+        e_EDT_PDF = PDF
     End Enum
     Structure t_NewCotation
         Dim p0 As Math2d.point2D

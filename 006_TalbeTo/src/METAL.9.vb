@@ -53,6 +53,14 @@ Partial Module METAL
         L  '= 7
         U  '= 8
         C  '= 9     'COMPOSE
+        ' Shapes beyond the letters of the range records (QI.KORTLUC).
+        C_renforcé = 10
+        L_simple = 11
+        Omega = 12
+        R_d = 13
+        S = 14
+        Z_simple = 15
+        UT = 16
     End Enum
 
     ''' <summary>
