@@ -171,4 +171,31 @@ Partial Module COMMUN
     Public Const vbKeyUp As Short = Keys.Up
     Public Const vbKeyDown As Short = Keys.Down
 
+    ' Marks a value that was not given, for optional Single arguments and list entries (a value
+    ' no moment or thickness takes).
+    Public Const EPS As Single = 1.0E-30F
+
+    ''' <summary>
+    ''' The common error messages of the input forms (numbers in the message files).
+    ''' </summary>
+    Public Enum ML_erreur As Short
+        ERR_controleINCONNU = -37
+        ERR_txtVIDE = -48
+        ERR_txtNOMsyntaxe = -158
+        ERR_txtPREMletLAID = -159
+        ERR_txtNOMelt = -160
+        txt_aide_nom_gam = -1105
+    End Enum
+
+    Partial Class ObvaLin
+        ' VB6 printer constants.
+        Public Enum OrientationConstants As Short
+            vbPRORPortrait = 1
+        End Enum
+        Public Enum ScaleModeConstants As Short
+            vbTwips = 1
+            vbMillimeters = 6
+        End Enum
+    End Class
+
 End Module
