@@ -499,8 +499,8 @@ Friend Module BoutonPerso
                     ' the screen otherwise. The engine is set up, filled with the note and closed
                     ' to that device, in that order.
                     pRTF = CInt(IIf(DirPrint, _
-                                             e_periphRTF.rtfPRI, _
-                                             e_periphRTF.rtfECR))
+                                             e_periphRTF.print, _
+                                             e_periphRTF.editor))
 
                     Init_EdRTF(vRTF, "", "")
 

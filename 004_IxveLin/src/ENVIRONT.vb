@@ -189,7 +189,7 @@ Partial Friend Class ENVIRONT
             lblNotaFont.Text = Trim(.Name) & " " & .size
             If Trim(.Name) > "" And .size > 0 Then
                 lblNotaFont.Font = New System.Drawing.Font(Trim(.Name), CSng(.size), _
-                    IIf(.bold, System.Drawing.FontStyle.Bold, 0) Or IIf(.italic, System.Drawing.FontStyle.Italic, 0) Or IIf(.Underline, System.Drawing.FontStyle.Underline, 0))
+                    CType(IIf(.bold, System.Drawing.FontStyle.Bold, 0) Or IIf(.italic, System.Drawing.FontStyle.Italic, 0) Or IIf(.Underline, System.Drawing.FontStyle.Underline, 0), System.Drawing.FontStyle))
             End If
         End With
     End Sub

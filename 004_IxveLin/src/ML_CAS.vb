@@ -135,25 +135,25 @@ Friend Class ML_CAS
             End If
 
             '== seismic direction
-            GetItemData(cmbDIR, .dir, NoTitreErr <> 0)
+            GetItemData(cmbDIR, .dir, NoTitreErr)
 
             '== wind load multiplier selection
-            GetItemData(cmb_WindType, .WType, NoTitreErr <> 0)
+            GetItemData(cmb_WindType, .WType, NoTitreErr)
 
             '== climatic code
-            GetItemData(cmb_ClimaticCode, .ClimaticCode, NoTitreErr <> 0)
+            GetItemData(cmb_ClimaticCode, .ClimaticCode, NoTitreErr)
 
             '== climatic appendix used for combinations (french national appendix ...)
-            GetItemData(cmb_ClimaticAppendix, .EC1_NA, NoTitreErr <> 0)
+            GetItemData(cmb_ClimaticAppendix, .EC1_NA, NoTitreErr)
 
             '== temperature type (initial , variable )
-            GetItemData(cmb_TType, .TempType, NoTitreErr <> 0)
+            GetItemData(cmb_TType, .TempType, NoTitreErr)
 
             '== permanent type (main, auxiliary )
-            GetItemData(cmb_PermType, .PermType, NoTitreErr <> 0)
+            GetItemData(cmb_PermType, .PermType, NoTitreErr)
 
             '== accident type 
-            GetItemData(cmb_AccType, .AccType, NoTitreErr <> 0)
+            GetItemData(cmb_AccType, .AccType, NoTitreErr)
 
             '== mode de determination de Phi pour EC8
 
@@ -871,5 +871,18 @@ Friend Class ML_CAS
 
     Private Sub cmb_AccType_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmb_AccType.SelectedIndexChanged
         hisCMB(cmb_AccType)
+    End Sub
+    ''' <summary>
+    ''' Takes the item data of the chosen entry of cmb into v when it differs, and then marks the
+    ''' case as changed (modif = -1, as Lire marks every other change) and the data as modified.
+    ''' </summary>
+    Private Sub GetItemData(ByVal cmb As System.Windows.Forms.ComboBox, ByRef v As Integer, ByRef modif As Short)
+        If cmb.SelectedIndex < 0 Then Exit Sub
+        Dim d As Integer = CMB_ItemData(cmb)
+        If d <> v Then
+            v = d
+            modif = -1
+            DonModif(-1)
+        End If
     End Sub
 End Class

@@ -400,7 +400,7 @@ Testcmnd_End:
                 ' sys(20) is reset for every type, not just the two handled above.
                 sys(20) = 0
             Case "TRACER" 'Tracer
-                MLgraph(GRAPH.e_Periph_graph.impr, "")
+                MLgraph(Global.IxveLin.GRAPH.e_Periph_graph.impr, "")
             Case "OUVRE.EDITION.DER" 'ouvre le fichier temporaire du prochain chargement
                 NomFicEdit = NomFicPrinter
                 ' Dir returns an empty string when the last printer file does not exist.
@@ -412,7 +412,7 @@ Testcmnd_End:
 			Case "EXPORT.DXF" 
 				e_fich = Main_ShowSaveDXF("")
 				If e_fich > "" Then
-                    MLgraph(GRAPH.e_Periph_graph.fic_dxf, e_fich)
+                    MLgraph(Global.IxveLin.GRAPH.e_Periph_graph.fic_dxf, e_fich)
                 End If
             Case "EXPORT.HGL" 'Export .hgl
                 e_fich = ""
@@ -431,7 +431,7 @@ Testcmnd_End:
                 End With
 
                 If e_fich > "" Then
-                    MLgraph(GRAPH.e_Periph_graph.fic_hpgl, e_fich)
+                    MLgraph(Global.IxveLin.GRAPH.e_Periph_graph.fic_hpgl, e_fich)
                 End If
 			Case "QUITTER" 'Quitter
 				' End stops the process at once, without the usual form closing events, so logout

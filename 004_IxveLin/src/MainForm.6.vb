@@ -66,7 +66,7 @@ Partial Friend Class MainForm
         ElseIf Shift = 4 Then
             Select Case KeyCode
                 Case Asc("A")
-                    Call GRAPH.cmdZoom(0, False)
+                    Call Global.IxveLin.GRAPH.cmdZoom(0, False)
                     KeyCode = 0
                     Shift = 0
                 ' Alt+1 and Alt+4 do the same as Ctrl+P.
@@ -155,18 +155,18 @@ Partial Friend Class MainForm
                     Call ouvre_prop()
                     KeyCode = 0
                 Case vbKeyHome
-                    Call GRAPH.cmdZoom(0, False)
+                    Call Global.IxveLin.GRAPH.cmdZoom(0, False)
                 Case vbKeyPageUp
                     ' The zoom is centred on the stored mouse position. CInt rounds the Single
                     ' coordinates to the nearest integer.
-                    Call GRAPH.Zoom_PageUp(CInt(Me.xmouse), CInt(Me.ymouse))
+                    Call Global.IxveLin.GRAPH.Zoom_PageUp(CInt(Me.xmouse), CInt(Me.ymouse))
                 ' vbKeyAdd and vbKeySubtract are the numeric keypad keys.
                 Case vbKeyAdd
-                    Call GRAPH.Zoom_Plus(CInt(Me.xmouse), CInt(Me.ymouse))
+                    Call Global.IxveLin.GRAPH.Zoom_Plus(CInt(Me.xmouse), CInt(Me.ymouse))
                 Case vbKeyPageDown
-                    Call GRAPH.Zoom_PageDown(CInt(Me.xmouse), CInt(Me.ymouse))
+                    Call Global.IxveLin.GRAPH.Zoom_PageDown(CInt(Me.xmouse), CInt(Me.ymouse))
                 Case vbKeySubtract
-                    Call GRAPH.Zoom_Minus(CInt(Me.xmouse), CInt(Me.ymouse))
+                    Call Global.IxveLin.GRAPH.Zoom_Minus(CInt(Me.xmouse), CInt(Me.ymouse))
             End Select
         End If
     End Sub
@@ -232,7 +232,7 @@ Partial Friend Class MainForm
                                 ' The exploded view exists only in elevation. GRAPH.recadre refits
                                 ' the view to the changed extent.
                                 CMN_PTQ_ATT.OptAffAtt(i).Elev_Eclatée = Not (CMN_PTQ_ATT.OptAffAtt(i).Elev_Eclatée)
-                                Call GRAPH.recadre()
+                                Call Global.IxveLin.GRAPH.recadre()
                             End If
                             KeyAscii = 0
                     End Select

@@ -7,6 +7,18 @@ Imports VB6 = Microsoft.VisualBasic.Compatibility.VB6
 Partial Friend Class MainForm
 	Inherits System.Windows.Forms.Form
 
+	''' <summary>
+	''' What the study (.UTI) screen asks for when it closes, in BOLERO1.retourUTI: nothing, the
+	''' calculation of the left beam, that of the joint, or that of the base; 3 reopens the
+	''' screen (Main_Activated).
+	''' </summary>
+	Enum e_DocType
+		ATTENTE = 0
+		CALCUL = 1
+		APP = 2
+		REVU_APP = 4
+	End Enum
+
 	Sub mnuNew42_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuNew42.Click
 		cmd("CREA_NOE_L_CVT")
 	End Sub

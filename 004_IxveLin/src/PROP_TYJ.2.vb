@@ -222,28 +222,28 @@ Partial Friend Class PROP_TYJ
                     ' the one currently drawn (ATT_typ). Other selected types are saved but do not
                     ' force a zoom. Setting an equal value leaves change1 False, so only a redraw
                     ' follows.
-                    If Typ = COMMUN.ATT_typ Then change1 = True
+                    If Typ = ATT_typ Then change1 = True
                 End If
                 If chk_DisPla And OptAffAtt(Typ).VPLA_Dis_ini <> VPLA_Dis_ini Then
                     OptAffAtt(Typ).VPLA_Dis_ini = VPLA_Dis_ini
-                    If Typ = COMMUN.ATT_typ Then change1 = True
+                    If Typ = ATT_typ Then change1 = True
                 End If
                 If chk_MargeG And OptAffAtt(Typ).MargeG_ini <> MargeG_ini Then
                     OptAffAtt(Typ).MargeG_ini = MargeG_ini
-                    If Typ = COMMUN.ATT_typ Then change1 = True
+                    If Typ = ATT_typ Then change1 = True
                 End If
                 If chk_MargeD And OptAffAtt(Typ).MargeD_ini <> MargeD_ini Then
                     OptAffAtt(Typ).MargeD_ini = MargeD_ini
-                    If Typ = COMMUN.ATT_typ Then change1 = True
+                    If Typ = ATT_typ Then change1 = True
                 End If
 
                 If chk_MargeS And OptAffAtt(Typ).MargeS_ini <> MargeS_ini Then
                     OptAffAtt(Typ).MargeS_ini = MargeS_ini
-                    If Typ = COMMUN.ATT_typ Then change1 = True
+                    If Typ = ATT_typ Then change1 = True
                 End If
                 If chk_MargeI And OptAffAtt(Typ).MargeI_ini <> MargeI_ini Then
                     OptAffAtt(Typ).MargeI_ini = MargeI_ini
-                    If Typ = COMMUN.ATT_typ Then change1 = True
+                    If Typ = ATT_typ Then change1 = True
                 End If
 
                 If chk_NbErr Then OptAffAtt(Typ).Aff_NbErr = Aff_NbErr
@@ -255,12 +255,12 @@ Partial Friend Class PROP_TYJ
                 If chk_BarP_amorce And OptAffAtt(Typ).BarP_amorceINI <> BarP_amorceINI Then
                     OptAffAtt(Typ).BarP_amorceINI = BarP_amorceINI
 
-                    If Typ = COMMUN.ATT_typ Then change1 = True
+                    If Typ = ATT_typ Then change1 = True
                 End If
                 If chk_BarS_amorce And OptAffAtt(Typ).BarS_amorceINI <> BarS_amorceINI Then
                     OptAffAtt(Typ).BarS_amorceINI = BarS_amorceINI
 
-                    If Typ = COMMUN.ATT_typ Then change1 = True
+                    If Typ = ATT_typ Then change1 = True
                 End If
                 If chk_DXF_Scale Then OptAffAtt(Typ).DXF_Scale = DXF_Scale
                 If chk_DXF_Csize Then OptAffAtt(Typ).DXF_CSize = DXF_Csize
@@ -287,16 +287,16 @@ Partial Friend Class PROP_TYJ
 
                 If chk_PersRotV And OptAffAtt(Typ).Pers_RotV <> PersRotV Then
                     OptAffAtt(Typ).Pers_RotV = PersRotV
-                    If Typ = COMMUN.ATT_typ Then change1 = True
+                    If Typ = ATT_typ Then change1 = True
                 End If
                 If chk_PersRotH And OptAffAtt(Typ).Pers_RotH <> PersRotH Then
                     OptAffAtt(Typ).Pers_RotH = PersRotH
-                    If Typ = COMMUN.ATT_typ Then change1 = True
+                    If Typ = ATT_typ Then change1 = True
                 End If
 
                 ' The global rotation is reloaded from the stored values of the current type even
                 ' when no rotation was changed, so it always matches that type after Apply.
-                If Typ = COMMUN.ATT_typ Then
+                If Typ = ATT_typ Then
                     G3D_rot_v = OptAffAtt(Typ).Pers_RotV
                     G3D_rot_h = OptAffAtt(Typ).Pers_RotH
                 End If

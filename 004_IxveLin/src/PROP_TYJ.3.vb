@@ -421,7 +421,7 @@ Partial Friend Class PROP_TYJ
 			' With several types selected, the label lists them instead of showing a single name.
 			Case Is > 1
 				' The list is built from the Selec flags of types up to 30, separated by spaces.
-				lblLstTYJ_SELEC.Text = cvLstInt(30, Selec, , " ", "A")
+				lblLstTYJ_SELEC.Text = cvLstInt(30, Selec, -1, " ", "A")
 		End Select
 
 		imgRECADRE.Visible = (CMN_PTQ_ATT.ATT_typ > 0)

@@ -291,7 +291,7 @@ Partial Module PrfCmb_Module
 
         Else
             If nutitre1 Then
-                msg = MsgOutX(nutitre1)
+                msg = MsgOutX(nutitre1, NuRang)
             Else
                 ' The label is built from the decomposed code. Example: 5103 gives the label of
                 ' form 1, "+", the label of form 5, then "_3".

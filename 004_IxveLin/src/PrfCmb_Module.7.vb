@@ -5,6 +5,9 @@ Imports METAL
 
 Partial Module PrfCmb_Module
 
+    Private Const rad90 As Single = System.Math.PI / 2
+    Private Const rad180 As Single = System.Math.PI
+
     ''' <summary>
     ''' Characteristics of an arrangement described by an operation list (PrfCmb_Op_Lst): the
     ''' outlines of profile 1 (contour 1) and profile 2 (contour 2) are placed by the operations as
@@ -52,8 +55,8 @@ Partial Module PrfCmb_Module
             PolyCar(con(k).Polygones(1), Ap, Cx, Cy, Ixx, Iyy)
             ' cos² of the turn: 1 leaves iy about the horizontal axis, 0 swaps iy and Iz.
             i = IIf(con(k).nuprf = 2, 2, 1)
-            If Abs(Ixx0(i) - Iyy0(i)) > 0.000001 * (Ixx0(i) + Iyy0(i)) Then
-                cos2 = Min(1, Max(0, (Ixx - Iyy0(i)) / (Ixx0(i) - Iyy0(i))))
+            If System.Math.Abs(Ixx0(i) - Iyy0(i)) > 0.000001 * (Ixx0(i) + Iyy0(i)) Then
+                cos2 = System.Math.Min(1, System.Math.Max(0, (Ixx - Iyy0(i)) / (Ixx0(i) - Iyy0(i))))
             Else
                 cos2 = 1
             End If
@@ -70,8 +73,8 @@ Partial Module PrfCmb_Module
                         If Not ini Then
                             xmin = .x(i) : xmax = .x(i) : ymin = .y(i) : ymax = .y(i) : ini = True
                         Else
-                            xmin = Min(xmin, .x(i)) : xmax = Max(xmax, .x(i))
-                            ymin = Min(ymin, .y(i)) : ymax = Max(ymax, .y(i))
+                            xmin = System.Math.Min(xmin, .x(i)) : xmax = System.Math.Max(xmax, .x(i))
+                            ymin = System.Math.Min(ymin, .y(i)) : ymax = System.Math.Max(ymax, .y(i))
                         End If
                     Next
                 End With
@@ -92,7 +95,7 @@ Partial Module PrfCmb_Module
         C.Iz = Iyy
         If ymax > yg Then C.WelYs = Ixx / (ymax - yg)
         If yg > ymin Then C.WelYi = Ixx / (yg - ymin)
-        If Max(xmax - xg, xg - xmin) > 0 Then C.WelZ = Iyy / Max(xmax - xg, xg - xmin)
+        If System.Math.Max(xmax - xg, xg - xmin) > 0 Then C.WelZ = Iyy / System.Math.Max(xmax - xg, xg - xmin)
         C.Wply = 0
         C.Wplz = 0
         yyy = ymax - ymin
@@ -121,8 +124,8 @@ Partial Module PrfCmb_Module
         Cx = sx / (6 * A)
         Cy = sy / (6 * A)
         ' A clockwise outline gives negative sums: the signs cancel in Cx and Cy, Abs restores the others.
-        Ixx = Abs(syy / 12) - Abs(A) * Cy ^ 2
-        Iyy = Abs(sxx / 12) - Abs(A) * Cx ^ 2
-        A = Abs(A)
+        Ixx = System.Math.Abs(syy / 12) - System.Math.Abs(A) * Cy ^ 2
+        Iyy = System.Math.Abs(sxx / 12) - System.Math.Abs(A) * Cx ^ 2
+        A = System.Math.Abs(A)
     End Sub
 End Module

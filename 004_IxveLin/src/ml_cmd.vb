@@ -3,6 +3,17 @@ Option Explicit On
 Imports Microsoft.VisualBasic.PowerPacks
 Imports Microsoft.VisualBasic.Compatibility
 Module ML_CMD
+    ''' <summary>
+    ''' Where the notes and drawings of an assistant go, in sys(9): the screen, the printer, a file
+    ''' (prin, -2 to add to it) or the clipboard, as EditFicBou reads it.
+    ''' </summary>
+    Public Enum e_macro_destination
+        EcranScreen = 0
+        IMPR = 1
+        Fichier = 2
+        PPAP_Papier = 3
+        FichierAppend = -2
+    End Enum
     Public ligne, cmd As String
     Public nucmd As Short 'rech des actions correspondant aux processeus de saisie ssi macro consultés
 
