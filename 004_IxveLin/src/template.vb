@@ -585,7 +585,7 @@ step1:
                                     End If
                                     i = i + 1
                                     ol1(i) = ligng3
-                                    If ligng2 Then GBlockText_color(i) = vbRed
+                                    If ligng2 Then GBlockText_color(i) = RGB(255, 0, 0)
                                 End If
                             Next
 

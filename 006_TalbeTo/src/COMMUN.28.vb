@@ -432,6 +432,11 @@ Partial Module COMMUN
         VirtualHinge = 22   '04/2020
         Splice2 = 23
 
+        ''' <summary>The current joint (ATT_typ), for the display options opened from the drawing.</summary>
+        CM = 9999
+        ''' <summary>No type given: OptAff_Show then takes the current joint, as for Aucun.</summary>
+        Undefined = 0
+
     End Enum
 
     Enum e_WType As Short
