@@ -461,6 +461,8 @@ Partial Module COMMUN
         EQ
         ELU
         TEMP
+        ''' <summary>Accidental case (NA, VA or ACC, after its e_AccType).</summary>
+        ACC
 
     End Enum
 
