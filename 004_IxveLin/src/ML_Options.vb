@@ -120,11 +120,3 @@ Partial Module COMMUN
         Next
     End Sub
 End Module
-
-Partial Module BL01_module
-    ''' <summary>
-    ''' The bolt file of the fixed joints, "FIC.BOU" (beside BL1_ClsBou_Defaut): set at start and
-    ''' by the default values window, read when a new fixed joint is made.
-    ''' </summary>
-    Public BL1_FicBou_Defaut As String
-End Module
