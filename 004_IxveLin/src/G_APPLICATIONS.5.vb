@@ -108,7 +108,7 @@ Partial Friend Class G_APPLICATIONS
 	End Sub
 
 	''' <summary>The item's place in AppItm is in its Num column (Col_Ordre), whatever the sort.</summary>
-	Private Sub ListView_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles _ListView_1.Click, _ListView_2.Click
+	Private Sub ListView_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ListView.Click
 		Dim Index As Short = ListView.GetIndex(eventSender)
 		Dim itm As System.Windows.Forms.ListViewItem = ListView.Item(Index).FocusedItem
 		If itm Is Nothing Then Exit Sub
@@ -118,12 +118,12 @@ Partial Friend Class G_APPLICATIONS
 		End If
 	End Sub
 
-	Private Sub ListView_DoubleClick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles _ListView_1.DoubleClick, _ListView_2.DoubleClick
+	Private Sub ListView_DoubleClick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ListView.DoubleClick
 		ListView_Click(eventSender, eventArgs)
 		If NumMacro > 0 Then xcmd("EXEC")
 	End Sub
 
-	Private Sub ListView_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles _ListView_1.MouseDown, _ListView_2.MouseDown
+	Private Sub ListView_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles ListView.MouseDown
 		Dim Button As Short = eventArgs.Button \ &H100000
 		Dim Cmd_rtn As System.Windows.Forms.ContextMenuStrip
 		xmouse = VB6.PixelsToTwipsX(eventArgs.X)
@@ -142,7 +142,7 @@ Partial Friend Class G_APPLICATIONS
 		End If
 	End Sub
 
-	Private Sub ListView_MouseMove(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles _ListView_1.MouseMove, _ListView_2.MouseMove
+	Private Sub ListView_MouseMove(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles ListView.MouseMove
 		xmouse = VB6.PixelsToTwipsX(eventArgs.X)
 		ymouse = VB6.PixelsToTwipsY(eventArgs.Y)
 	End Sub
