@@ -82,6 +82,37 @@ Module ML_Options
     End Function
 
     ''' <summary>
+    ''' The pens of the joint drawings that the common pen table (PEN_TabInit) does not make for
+    ''' this program: the point forces (penEFP: centres of bolt groups, loads of the tools).
+    ''' </summary>
+    Public Sub PEN_TabInit_Prog()
+        ' PEN_TabInit numbers the pens again on each call, so this one is added each time too.
+        nPEN = nPEN + 1
+        penEFP = nPEN
+        With PEN_tab(penEFP)
+            .Color = System.Drawing.ColorTranslator.ToOle(System.Drawing.Color.Red)
+            .Name = "PONCTUALFORCES"
+            .Title = msgout(-514)
+            .Width = 1
+        End With
+    End Sub
+
+    ''' <summary>
+    ''' Sends the current joint file (fic) by mail with the common attachments, as the joint files
+    ''' table sends its selection (MJ_tab_fic.JFiles_SendTo).
+    ''' </summary>
+    Public Sub PRG_SendAnEmail()
+        Dim Nb As Short = 0
+        Dim FileList(12) As String
+        If fic > "" AndAlso FichierExiste(fic, False) Then
+            Nb = Nb + 1
+            FileList(Nb) = fic
+        End If
+        Add_CommonAttachedFiles(Nb, FileList)
+        SendAnEmail("Attache " & NameFile(fic), "", "", "support@vendor.example", Nb, FileList, True)
+    End Sub
+
+    ''' <summary>
     ''' The state of an option in a sentence of a note ("l'option ... est activée"); forme 1, for a
     ''' field of the note's templates, starts it with a capital.
     ''' </summary>
