@@ -80,7 +80,7 @@ Partial Friend Class MainForm
 
         Else
             Select Case KeyCode
-                Case vbKeyF1
+                Case System.Windows.Forms.Keys.F1
                     Call COMMUN.CHM_PrgSommaire()
                 Case Else
             End Select
@@ -154,18 +154,18 @@ Partial Friend Class MainForm
                 Case Asc("s")
                     Call ouvre_prop()
                     KeyCode = 0
-                Case vbKeyHome
+                Case System.Windows.Forms.Keys.Home
                     Call Global.IxveLin.GRAPH.cmdZoom(0, False)
-                Case vbKeyPageUp
+                Case System.Windows.Forms.Keys.PageUp
                     ' The zoom is centred on the stored mouse position. CInt rounds the Single
                     ' coordinates to the nearest integer.
                     Call Global.IxveLin.GRAPH.Zoom_PageUp(CInt(Me.xmouse), CInt(Me.ymouse))
-                ' vbKeyAdd and vbKeySubtract are the numeric keypad keys.
-                Case vbKeyAdd
+                ' Keys.Add and Keys.Subtract are the numeric keypad keys.
+                Case System.Windows.Forms.Keys.Add
                     Call Global.IxveLin.GRAPH.Zoom_Plus(CInt(Me.xmouse), CInt(Me.ymouse))
-                Case vbKeyPageDown
+                Case System.Windows.Forms.Keys.PageDown
                     Call Global.IxveLin.GRAPH.Zoom_PageDown(CInt(Me.xmouse), CInt(Me.ymouse))
-                Case vbKeySubtract
+                Case System.Windows.Forms.Keys.Subtract
                     Call Global.IxveLin.GRAPH.Zoom_Minus(CInt(Me.xmouse), CInt(Me.ymouse))
             End Select
         End If
