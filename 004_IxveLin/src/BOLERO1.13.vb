@@ -8,6 +8,14 @@ Option Explicit On
 ''' </summary>
 Partial Module BOLERO1
 
+    ''' <summary>
+    ''' The steel bar's identifier in the external structure model, set per bar of a joint on the
+    ''' joint place screen (BL_LIEU).
+    ''' </summary>
+    Partial Public Structure t_ATT_InfoBAR
+        Dim idALDENOR As Short
+    End Structure
+
 #Region "Options d'affichage"
 
     ''' <summary>
@@ -61,8 +69,6 @@ Partial Module BOLERO1
                 If Not NoLoadAll Then CMN_CM.NeigeCoefExtrem = xad(2)
             Case "CHA"
                 If Not NoLoadAll Then Lire__gen_cha()
-            Case "EFF"
-                If Not NoLoadAll Then Lire__eff(effd)
             Case "XY"
                 If Not NoLoadAll Then Lire__gen_xy()
             Case "AUTO_VERIF"
