@@ -66,12 +66,6 @@ Partial Friend Class BL03
 	
 	Const nprg As String = "ML_ATT03"
 	
-    ''' <summary>
-    ''' The trailing ! makes this a Single. 0.05 has no exact binary form and is stored as about
-    ''' 0.0500000007. Repeated additions therefore drift, so 20 steps from 0 need not compare equal
-    ''' to exactly 1.0.
-    ''' </summary>
-    Const Incrément As Single = 0.05!
     Dim iniSS As Boolean
 
     Dim S_sec As METAL.t_section

@@ -5,34 +5,6 @@ Imports IxveLin.CONST_Metal
 
 Partial Module BL04_module_AttCORN_Gousset
 
-    ''' <summary>
-    ''' Holds the numeric results plus two formula text lines per quantity, which are printed on
-    ''' consecutive rows.
-    ''' </summary>
-    Structure t_GussetFailureLine 'Ligne de ruine   d'une gousset droit
-
-        Dim Lng As Single  '   ''' Distance a partir de l'axe diagonale [m]
-        Dim Ang As Single  '   ''' Distance a partir de l'axe diagonale [rd]
-        Dim d As Single    '   ''' diatance de la ligne / diagonale
-        Dim F As Single    '   ''' Differtence entre effort primaire et effort reporté sur cette ligne: Fddiag2d - EffortPoutre  [kg]
-
-        Dim Anet As Single  '  ''' section nette de la ligne de ruine [m2]
-        Dim Sxx As Single   '   ''' Contrainte Normale [kg/m2]
-        Dim Sxy As Single   '   ''' contrainte Cisaillemnt [kg/m2]
-
-        Dim d_f1$
-        Dim d_f2$
-        Dim F_f1$
-        Dim F_f2$
-
-        Dim An_f1$
-        Dim An_f2$
-        Dim Sxx_f1$
-        Dim Sxx_f2$
-        Dim Sxy_f1$
-        Dim Sxy_f2$
-
-    End Structure
 
     Sub Gusset_FailureLine_Ed(ByVal nulin As Short, ByVal Line As t_GussetFailureLine, Optional ByRef rtf As GrRtfDocumentEngine = Nothing)
 

@@ -38,7 +38,6 @@ Partial Module BL05_module
         End Sub
     End Structure
 
-    Private excMAX(,) As Double
     'affichage du nom de la section sur les membrures
 
     Partial Public Structure t_don5

@@ -4,7 +4,6 @@ Option Explicit On
 Imports Microsoft.VisualBasic.Compatibility
 Partial Module BL05_module
 
-    Private tw As Single
 
 
     Sub BL05_SaveUTI()

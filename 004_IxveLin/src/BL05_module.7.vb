@@ -3,13 +3,6 @@ Option Explicit On
 
 Partial Module BL05_module
 
-    Dim r0 As Single
-    Dim b0 As Single
-    Dim t0 As Single
-    Dim h0 As Single
-    Dim fe0 As Single
-    Dim e0 As Single
-    Dim hw As Single
 
     Dim de As Single
 

@@ -303,11 +303,5 @@ Partial Module BOLERO1
     Public Sub DFOPOT_Create_from_SelectedComb()
     End Sub
 
-    Public Structure t_pha
-        Dim i As Short
-
-        Public Sub New(ByVal dummy As Integer)
-        End Sub
-    End Structure
 
 End Module

@@ -23,22 +23,10 @@ Partial Module BOLERO1
     End Structure
 
     '0041,      0017
-    Public Structure t_Métré_Bou
-        Dim enCours As Boolean
-        Dim n() As Single
-    End Structure
     Public Métré_Bou(maxpha) As t_Métré_Bou
     Public Métré_nBou As Short
-    Public Structure t_Métré_Sec
-        Dim enCours As Boolean
-        Dim n() As Single
-    End Structure
     Public Métré_Sec(maxpha) As t_Métré_Sec
     Public Métré_nSec As Short
-    Public Structure t_Métré_Gou
-        Dim enCours As Boolean
-        Dim n() As Single
-    End Structure
     Public Métré_Gou(maxpha) As t_Métré_Gou
     Public Métré_nGou As Short
 
@@ -53,21 +41,12 @@ Partial Module BOLERO1
     Public MnuDer_FicUTI As Boolean
 
     '0041,      0022
-    Public Structure t_AttOptED
-        Dim cp As Single
-        Dim d As Single
-        Dim s As Single
-        Dim et As Single
-    End Structure
     Public AttOptED(30) As t_AttOptED
 
     '0041,      0023
 
     ' Configuration
     Public Const JVMAXNOE As Short = 300
-    Public Structure t_ATT_InfoEff
-        Dim eff(,,) As Single
-    End Structure
     Public ATT_info(40) As t_ATT_InfoEff
 
     ' ECRAN
@@ -313,10 +292,6 @@ Partial Module BOLERO1
     Public autreposg(40) As TautrePos
 
 
-    Public Structure TautrePos
-        Dim intitule As String
-        Dim eff(,) As Double
-    End Structure
 
     Public DLG_v(40) As Single
 

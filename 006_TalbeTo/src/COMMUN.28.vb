@@ -432,6 +432,15 @@ Partial Module COMMUN
         VirtualHinge = 22   '04/2020
         Splice2 = 23
 
+        ' Names the dialogs use beside the joint types: Platine is the end-plate joint (tab 1 of the
+        ' display options), TubeCirc the tube joint (tab 5), TXT the text note, Dimensions the
+        ' drawing dimensions, all "no type given" (the value the upgraded callers pass).
+        Platine = 1
+        TubeCirc = 5
+        TXT = 24
+        Dimensions = 25
+        all = -2147484
+
     End Enum
 
     Enum e_WType As Short

@@ -1,0 +1,3 @@
+Friend Class BL_ASS
+    Inherits System.Windows.Forms.Form
+End Class
