@@ -465,6 +465,7 @@ Partial Module COMMUN
         EQ
         ELU
         TEMP
+        ACC         ' accidental
 
     End Enum
 
