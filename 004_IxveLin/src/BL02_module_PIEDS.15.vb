@@ -3,6 +3,14 @@ Imports System.Math
 
 Partial Module BL02_module_PIEDS
 
+    ' View a plate contour is drawn in (TPlatContour.plan, as DessinPlatCote reads it): elevation,
+    ' side view, plan.
+    Public Enum e_plan_AnEl
+        Elev = 0
+        An = 1
+        Plan = 2
+    End Enum
+
     ''' <summary>
     ''' Groups, materials, sections and attributes are pushed and their lists written first.
     ''' Elements are then declared by id, and geometry is written against the same ids. Each

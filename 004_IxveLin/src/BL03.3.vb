@@ -9,6 +9,9 @@ Partial Friend Class BL03
 	''' </summary>
 	Private Const Incrément As Single = 0.05
 
+	' The joint type whose icon sets this form's icon bar uses.
+	Private Const Bloc_3 As COMMUN.e_JType = COMMUN.e_JType.Clip_AngleSimple
+
     ''' <summary>
     ''' Runs one window command given as a string. Exact names are matched first, and prefixed
     ''' families (ENREG, EDITER_, BOLTS=, NBOU=, PINCES=, TRUSQ=, DIST_H=, QUITTER, AFFICHER_) are

@@ -24,6 +24,7 @@ Partial Module BL05_module
         BridCirc=1
         Bridrect=2
         PlatRect=3
+        PlatCirc=4
     End Enum
 
     ''' <summary>

@@ -2,6 +2,17 @@ Option Strict Off
 Option Explicit On
 Imports VB6 = Microsoft.VisualBasic.Compatibility.VB6
 Partial Module BL05_module
+
+	' Results of the rectangular plate with bolts, kept between the calculation and the note.
+	Private cl, EpMin, eu, T1s, MApl, Mpl1Max As Single
+	Private DistUtile, EntraxeFiles As Single
+	Private BrasSup, BrasInf, PressSup, PressInf, SigNTsup, SigNTinf As Single
+	Private NbouSup, NbouInf, N1totSup, N1totInf, N1admSup, N1admInf As Single
+	Private N1platSup, N1platInf, N1platSup2, N1platInf2 As Single
+	Private N1potSup, N1potInf, N1potSup2, N1potInf2 As Single
+	Private N1restePlatSup, N1restePlatInf, N1restePlatSup2, N1restePlatInf2 As Single
+	Private N1restePotSup, N1restePotInf, N1restePotSup2, N1restePotInf2 As Single
+	Private Mpl1Sup, Mpl1Inf, Mpl2Sup, Mpl2Inf As Single
 	
 	''' <summary>
 	''' With fedition True, this only prints values left in module state by an earlier call without

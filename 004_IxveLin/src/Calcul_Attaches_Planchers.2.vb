@@ -91,7 +91,7 @@ Partial Module Calcul_Attaches_Planchers
                 yg = .Y
             End With
             Gtrait(h_bar1)
-            glorg(sup_milieu)
+            glorg(e_lorg.sup_milieu)
             gmove(Xnota, yg) : gldir(0)
 
             Rforme(P_SEC, True) 'True:PAS de cadre
@@ -111,7 +111,7 @@ Partial Module Calcul_Attaches_Planchers
                 Gcsize(5 * VueAtt_Prof_csize, 0.6) 'hauteur=0.15=3 lignes si interl=0.6
                 TraitTx(res.txtrv_P, PouTxt_draw, att.P_pb_colli)
 
-                gmove(Xnota - att.P_SEC.pro.b / 2, yg) : glorg(inf_droite)
+                gmove(Xnota - att.P_SEC.pro.b / 2, yg) : glorg(e_lorg.inf_droite)
 
                 gldir(90)
                 glabel(LibelléSection(att.P_SEC, False, 1, 1000, False, -1)) : gldir(0)
@@ -299,7 +299,7 @@ Partial Module Calcul_Attaches_Planchers
         If OptAffAtt(3).Elev_NomSec_S Then
             Gcsize(5 * VueAtt_Prof_csize, 0.6) 'hauteur voulue pour avoir 3 lignes
             TraitTx(res.txtrv_S, PouTxt_draw, False)
-            gmove(xcot(1), Sy) : glorg(sup_milieu)
+            gmove(xcot(1), Sy) : glorg(e_lorg.sup_milieu)
 
             gldir(90)
             glabel(LibelléSection(att.S_sec, False, 1, 1000, False, -1)) : gldir(0)
@@ -438,7 +438,7 @@ Partial Module Calcul_Attaches_Planchers
                 End If
             End If
 
-            glorg(sup_gauche) : GCsizeTXT(3) 'bloc à l'interligne
+            glorg(e_lorg.sup_gauche) : GCsizeTXT(3) 'bloc à l'interligne
             Gtrait(AttTxt_draw)
 
             g_bloc_textes(Nbtxt, b_txt, 1, False)
@@ -456,7 +456,7 @@ Partial Module Calcul_Attaches_Planchers
             ' A bottom-notch dimension is drawn only when that notch has a size and its length
             ' differs from the top notch; equal lengths are dimensioned once, at the top.
             With att
-                GRAPH.glorg(sup_milieu)
+                GRAPH.glorg(e_lorg.sup_milieu)
                 ycot_h = yv - (S_pro.h / 2 + S_pro.tf * 2)
                 xcot(1) = xv + dtw1
                 xcot(2) = xcot(1) + .jeu : xcot(3) = xcot(2) + .grug_inf.l
@@ -473,10 +473,10 @@ Partial Module Calcul_Attaches_Planchers
         With att
             If .grug_sup.h > 0 And .grug_sup.l > 0 Then
                 ncot = 3
-                GRAPH.glorg(inf_milieu)
+                GRAPH.glorg(e_lorg.inf_milieu)
                 xcot(3) = xcot(2) + .grug_sup.l
             Else
-                GRAPH.glorg(inf_gauche)
+                GRAPH.glorg(e_lorg.inf_gauche)
                 ncot = 2
             End If
             AffAtt_Cot_h(ncot, xcot, ycot_h)
@@ -491,12 +491,12 @@ Partial Module Calcul_Attaches_Planchers
                 ncot = 3
                 xcot(3) = xcot(2) + .S_bou.Dist_H_cal
             End If
-            glorg(inf_milieu)
+            glorg(e_lorg.inf_milieu)
             ycot_h = ycot_h + 0.05
             AffAtt_Cot_h(ncot, xcot, ycot_h)
 
             'cotes verticales en gauche du profil
-            glorg(mil_gauche)
+            glorg(e_lorg.mil_gauche)
             xcot_v = xv + .jeu + C_pro.h * 1.5
             ncot = 1 : ycot(1) = .dz
             ' Same single-row rule as the drawing. The caller's y_bou_inf and y_bou_sup are

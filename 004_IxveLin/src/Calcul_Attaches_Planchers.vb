@@ -10,6 +10,25 @@ Partial Module Calcul_Attaches_Planchers
     Public Const MAX_EFFMAX As Short = 20
     Private Const hstd As Short = 5
     Public VueAtt_Prof_csize As Single
+
+    ' Height of the angles on the supported beam (C_PosZ, the order of cmb_C_PosZ): top notch,
+    ' top of the joist, its axis, its underside, bottom notch, centred on the axis.
+    Public Enum Pos_Dz
+        cote_haut = 2
+        axe = 1
+        cote_bas = 0
+        soffite = -1
+        auto = -2
+        lng_garde = 20
+    End Enum
+
+    ' Display options of the floor-beam connections (OptAffAtt index).
+    Public Enum e_typatt
+        Sol_Attache = 3
+    End Enum
+
+    ' Line break inside a cell of the RTF note.
+    Public Const RTF_CRLF As String = "\line "
     Public VueAtt_Nota_Interligne As Single
     Public BL03_LngSol_Coupe As Single
     Public RC_Xmax As Single

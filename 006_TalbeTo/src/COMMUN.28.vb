@@ -440,6 +440,7 @@ Partial Module COMMUN
         TXT = 24
         Dimensions = 25
         all = -2147484
+        Paterne_Att = 4     ' angles on a gusset (truss node), the BL04 forms
 
     End Enum
 

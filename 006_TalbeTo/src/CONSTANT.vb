@@ -156,6 +156,9 @@ Module CONSTANT
         inf_droite
         mil_droite
         sup_droite
+        ' a label along a bar from its lower left corner, or turned end for end from its lower right
+        STR_BGDt = inf_gauche
+        STR_DTBg = inf_droite
     End Enum
 
     '----------------arrangement
