@@ -271,7 +271,7 @@ Partial Friend Class BL04
 		
 		' The bolt diameter comes from the combo text. The hole diameter comes from bou(), indexed
 		' as combo index + 1.
-		Att04.memb1_bou_ini.diabou = Val(VB6.GetItemString(cmbPDIA, cmbPDIA.SelectedIndex))
+		Att04.memb1_bou_ini.diabou = Val(Microsoft.VisualBasic.Compatibility.VB6.GetItemString(cmbPDIA, cmbPDIA.SelectedIndex))
 		Att04.memb1_bou_ini.DiaTrou = bou(cmbPDIA.SelectedIndex + 1).DiaTrou
 		Att04.memb1_bou_ini.pince1 = Get_DIM(txtP1PINCE1.Text, True, False)
 		Att04.memb1_bou_ini.nbre = caltxt(txtP1NOMBRE.Text, True, False)
@@ -316,7 +316,7 @@ Partial Friend Class BL04
 			Att04.diag(j).section = diag_sec(j)
 			Att04.diag(j).angle = diag_angle(j)
 			
-			Att04.diag(j).bou_ini.diabou = Val(VB6.GetItemString(cmbDIA(i), cmbDIA(i).SelectedIndex))
+			Att04.diag(j).bou_ini.diabou = Val(Microsoft.VisualBasic.Compatibility.VB6.GetItemString(cmbDIA(i), cmbDIA(i).SelectedIndex))
 			Att04.diag(j).bou_ini.DiaTrou = bou(cmbDIA(i).SelectedIndex + 1).DiaTrou
 			Att04.diag(j).bou_ini.pince1 = Get_DIM(txtPINCE1(i).Text, True, False)
 			' The bolt counts are separate controls, not a control array, hence one test per

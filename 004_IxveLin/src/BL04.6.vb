@@ -233,16 +233,16 @@ Partial Friend Class BL04
             End If
         End If
         'POSITIONNEMENT DU COMBO TRUSQ
-        D_map = GetItemData(cmbPTRUSQ, 3)
-        d_max = GetItemData(cmbPTRUSQ, 4)
+        D_map = Microsoft.VisualBasic.Compatibility.VB6.GetItemData(cmbPTRUSQ, 3)
+        d_max = Microsoft.VisualBasic.Compatibility.VB6.GetItemData(cmbPTRUSQ, 4)
 
         ' g holds the table maximum and d the minimum here; the names are swapped relative to
         ' OnChgDSec, but in both places "mini" ends up with trsq_mini.
         cmbPTRUSQ.Items.Item(3) = "mini" & d
         cmbPTRUSQ.Items.Item(4) = "maxi" & g
 
-        SetItemData(cmbPTRUSQ, 3, D_map)
-        SetItemData(cmbPTRUSQ, 4, d_max)
+        Microsoft.VisualBasic.Compatibility.VB6.SetItemData(cmbPTRUSQ, 3, D_map)
+        Microsoft.VisualBasic.Compatibility.VB6.SetItemData(cmbPTRUSQ, 4, d_max)
 
         VerifAuto()
     End Sub
@@ -275,14 +275,14 @@ Partial Friend Class BL04
             End If
         End If
         'POSITIONNEMENT DU COMBO TRUSQ
-        D_map = GetItemData(cmbTRUSQ(nudiag - 1), 3)
-        d_max = GetItemData(cmbTRUSQ(nudiag - 1), 4)
+        D_map = Microsoft.VisualBasic.Compatibility.VB6.GetItemData(cmbTRUSQ(nudiag - 1), 3)
+        d_max = Microsoft.VisualBasic.Compatibility.VB6.GetItemData(cmbTRUSQ(nudiag - 1), 4)
 
         cmbTRUSQ(nudiag - 1).Items.Item(3) = "mini" & g
         cmbTRUSQ(nudiag - 1).Items.Item(4) = "maxi" & d
 
-        SetItemData(cmbTRUSQ(nudiag - 1), 3, D_map)
-        SetItemData(cmbTRUSQ(nudiag - 1), 4, d_max)
+        Microsoft.VisualBasic.Compatibility.VB6.SetItemData(cmbTRUSQ(nudiag - 1), 3, D_map)
+        Microsoft.VisualBasic.Compatibility.VB6.SetItemData(cmbTRUSQ(nudiag - 1), 4, d_max)
 
         VerifAuto()
     End Sub

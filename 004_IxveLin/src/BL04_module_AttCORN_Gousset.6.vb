@@ -130,7 +130,7 @@ Partial Module BL04_module_AttCORN_Gousset
                 Call RTF_module.RTFtab_inicol_tx(5, "Lnet", 2, 5)
                 Call RTF_module.RTFtab_inicol_tx(6, "Max", 2, 5)
 
-                Call RTF_module.RTFtab_Xtitre(1, "")
+                Call RTF_module.RTFtab_Xtitre(1, "", 1)
                 Call RTF_module.RTFtab_Xtitre(2, "Taux", 2, 6)
                 Call RTF_module.RTFtab_Start(rtf, "", False, True, Ed_Unit, 3)
             Else
