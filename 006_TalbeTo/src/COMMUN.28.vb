@@ -439,6 +439,15 @@ Partial Module COMMUN
         CM = 9999
         ''' <summary>No type given: OptAff_Show then takes the current joint, as for Aucun.</summary>
         Undefined = 0
+        ' Names the dialogs use beside the joint types: Platine is the end-plate joint (tab 1 of the
+        ' display options), TubeCirc the tube joint (tab 5), TXT the text note, Dimensions the
+        ' drawing dimensions, all "no type given" (the value the upgraded callers pass).
+        Platine = 1
+        TubeCirc = 5
+        TXT = 24
+        Dimensions = 25
+        all = -2147484
+        Paterne_Att = 4     ' angles on a gusset (truss node), the BL04 forms
 
     End Enum
 
