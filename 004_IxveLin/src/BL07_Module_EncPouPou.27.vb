@@ -5,9 +5,9 @@ Partial Module BL07_Module_EncPouPou
  Partial Public Structure t07_Poutre
 
   ''' <summary>
-  ''' Upper bound 100 gives 101 entries in each of the three bolt arrays.
+  ''' Upper bound 100 gives 101 entries, like BOUinf and BouAxe.
   ''' </summary>
-  <VBFixedArray(100)> Dim BOUsup(), BOUinf(), BouAxe() As t07_bouCAL
+  <VBFixedArray(100)> Dim BOUsup() As t07_bouCAL
   ''' <summary>
   ''' Copies field by field instead of plain assignment, because assigning the structure would leave
   ''' both copies sharing the same Aile, Ame, AileCAL and bolt arrays. Every array of val must be
@@ -245,6 +245,10 @@ Partial Module BL07_Module_EncPouPou
     Dim Collision As Boolean
   End Structure
 
+  ''' <summary>
+  ''' In the order of cmbFinMode's items ("Angle", "Dx+Dy", "X+Y", "Pente"): the form stores the
+  ''' item index and the FIN_MODE line of a saved file holds that number.
+  ''' </summary>
   Public Enum e07_FinPouMode
     FinPouMode_AngLng
     FinPouMode_DxDy

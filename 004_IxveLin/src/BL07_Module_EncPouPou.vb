@@ -78,30 +78,13 @@ Partial Module BL07_Module_EncPouPou
     Public A07_AffPointAccroch As Short
     Public A07_NoErrPouG As Boolean
 
-    Public BL07_NotasBOU_D_MzSup As Boolean
-    Public BL07_NotasBOU_D_nx As Boolean
-    Public BL07_NotasBOU_G_MzSup As Boolean
-    Public BL07_NotasBOU_G_nx As Boolean
 
 
 #Region "Load Pou01"
 
-    ''' <summary>
-    ''' These values are written as plain numbers in the FIN_MODE line, so renumbering them changes
-    ''' how saved files read.
-    ''' </summary>
-    Public Enum e07_FinPouMode
-        FinPouMode_Undef = 0
-        FinPouMode_XY = 1
-        FinPouMode_PenteLng
-        FinPouMode_DxDy
-        FinPouMode_AngLng
-    End Enum
 
     Public Const A07_VueElev As Short = 0, A07_VuePlat As Short = 1, A07_VuePers As Short = 2
     Public A07_AffPA() As t07_AffPA
-    Public A07_ElevBou_axes As Short
-    Public A07_ElevBou_Cotations As Short
     Public A07_XVuePlat As Single
     Public A07_YVuePlat As Single
     Public A07_Pla_Debordsup_Cot As Short

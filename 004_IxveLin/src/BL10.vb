@@ -14,21 +14,6 @@ Partial Friend Class BL10
 	''' reach it, and its events can only be wired with AddHandler, never with a Handles clause.
 	''' </summary>
 	Public ToolTip1 As System.Windows.Forms.ToolTip
-	Friend WithEvents ___SSDiag_0_TabPage0 As System.Windows.Forms.TabPage
-	Friend WithEvents ___SSDiag_0_TabPage1 As System.Windows.Forms.TabPage
-	Friend WithEvents ___SSDiag_0_TabPage2 As System.Windows.Forms.TabPage
-	Friend WithEvents ___SSDiag_0_TabPage3 As System.Windows.Forms.TabPage
-	Friend WithEvents ___SSDiag_0_TabPage4 As System.Windows.Forms.TabPage
-	Friend WithEvents ___SSDiag_1_TabPage0 As System.Windows.Forms.TabPage
-	Friend WithEvents ___SSDiag_1_TabPage1 As System.Windows.Forms.TabPage
-	Friend WithEvents ___SSDiag_1_TabPage2 As System.Windows.Forms.TabPage
-	Friend WithEvents ___SSDiag_1_TabPage3 As System.Windows.Forms.TabPage
-	Friend WithEvents ___SSDiag_1_TabPage4 As System.Windows.Forms.TabPage
-	Friend WithEvents ___SSDiag_2_TabPage0 As System.Windows.Forms.TabPage
-	Friend WithEvents ___SSDiag_2_TabPage1 As System.Windows.Forms.TabPage
-	Friend WithEvents ___SSDiag_2_TabPage2 As System.Windows.Forms.TabPage
-	Friend WithEvents ___SSDiag_2_TabPage3 As System.Windows.Forms.TabPage
-	Friend WithEvents ___SSDiag_2_TabPage4 As System.Windows.Forms.TabPage
 	''' <summary>
 	''' cmbP_MAT is a separate control from cmbMAT declared earlier; the two names differ only by
 	''' the P_ prefix.
