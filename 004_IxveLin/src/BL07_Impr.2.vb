@@ -455,4 +455,234 @@ Partial Friend Class BL07_Impr
         Call cmd("QUITTER")
     End Sub
 
+    ''' <summary>
+    ''' Open detail panel (0 when none), kept by aff_frmDétails; ko is the detail state
+    ''' Ed_Aff_FrmDétail hands back for the clicked detail button.
+    ''' </summary>
+    Private km As Short
+    Private ko As Short
+
+    ''' <summary>
+    ''' Ticks (va = 1) or clears (va = 0) bolt table 1 and all its columns.
+    ''' </summary>
+    Private Sub xchg_TabBou1(ByVal va As Short)
+        chg_TabBou1.CheckState = va
+        chk_TabBou1_Notas.CheckState = va
+        chk_tabbou1_colXL.CheckState = va
+        chk_TabBou1_ColPB.CheckState = va
+        chk_TabBou1_colGRP.CheckState = va
+        chk_tabbou1_nuPA.CheckState = va
+        chk_tabbou1_colXPlaSUP.CheckState = va
+        chk_tabbou1_colXPlaINF.CheckState = va
+        chk_tabbou1_colXPivSUP.CheckState = va
+        chk_tabbou1_colXPivINF.CheckState = va
+    End Sub
+
+    ''' <summary>
+    ''' Ticks or clears bolt table 2 (lower pivot) and all its columns.
+    ''' </summary>
+    Private Sub xchg_TabBou2(ByVal va As Short)
+        chg_TabBou2.CheckState = va
+        chk_TabBou2_Notas.CheckState = va
+        chk_TabBou2_colNUM.CheckState = va
+        chk_TabBou2_colGRP.CheckState = va
+        chk_tabbou2_col_XPiv.CheckState = va
+        chk_tabbou2_col_TYPE.CheckState = va
+        chk_tabbou2_col_n1.CheckState = va
+        chk_tabbou2_col_reduc.CheckState = va
+        chk_tabbou2_col_n1reduit.CheckState = va
+        chk_tabbou2_col_MZcal.CheckState = va
+        chk_tabbou2_col_n1f0.CheckState = va
+        chk_tabbou2_col_n1f1.CheckState = va
+        chk_tabbou2_col_n1f2.CheckState = va
+    End Sub
+
+    ''' <summary>
+    ''' Ticks or clears bolt table 3 (upper pivot) and all its columns.
+    ''' </summary>
+    Private Sub xchg_TabBou3(ByVal va As Short)
+        chg_TabBou3.CheckState = va
+        chk_TabBou3_Notas.CheckState = va
+        chk_TabBou3_colNUM.CheckState = va
+        chk_TabBou3_colGRP.CheckState = va
+        chk_tabbou3_col_XPiv.CheckState = va
+        chk_tabbou3_col_TYPE.CheckState = va
+        chk_tabbou3_col_n1.CheckState = va
+        chk_tabbou3_col_reduc.CheckState = va
+        chk_tabbou3_col_n1reduit.CheckState = va
+        chk_tabbou3_col_MZcal.CheckState = va
+        chk_tabbou3_col_n1f0.CheckState = va
+        chk_tabbou3_col_n1f1.CheckState = va
+        chk_tabbou3_col_n1f2.CheckState = va
+    End Sub
+
+    ''' <summary>
+    ''' The reverse of BL07_Affi: the boxes go back into the ED07_* note options, which are
+    ''' written under the keys BL07_Load_Cfg reads.
+    ''' </summary>
+    Private Sub valide()
+        ED07_grpbou = CShort(chg_GrpBou.CheckState = CheckState.Checked)
+
+        ED07_tabbou1 = chg_TabBou1.CheckState = CheckState.Checked
+        ED07_TabBou1_Notas = chk_TabBou1_Notas.CheckState = CheckState.Checked
+        ED07_tabbou1_XL = chk_tabbou1_colXL.CheckState = CheckState.Checked
+        ED07_tabbou1_pb = chk_TabBou1_ColPB.CheckState = CheckState.Checked
+        ED07_tabbou1_grp = chk_TabBou1_colGRP.CheckState = CheckState.Checked
+        ED07_tabbou1_nuPA = chk_tabbou1_nuPA.CheckState = CheckState.Checked
+        ED07_tabbou1_XPlaSUP = chk_tabbou1_colXPlaSUP.CheckState = CheckState.Checked
+        ED07_tabbou1_XPlaINF = chk_tabbou1_colXPlaINF.CheckState = CheckState.Checked
+        ED07_tabbou1_XPivSUP = chk_tabbou1_colXPivSUP.CheckState = CheckState.Checked
+        ED07_tabbou1_XPivINF = chk_tabbou1_colXPivINF.CheckState = CheckState.Checked
+
+        ED07_tabbou2 = chg_TabBou2.CheckState = CheckState.Checked
+        ED07_TabBou2_Notas = chk_TabBou2_Notas.CheckState = CheckState.Checked
+        ED07_tabbou2_DINF_nubou = chk_TabBou2_colNUM.CheckState = CheckState.Checked
+        ED07_tabbou2_DINF_nugrp = chk_TabBou2_colGRP.CheckState = CheckState.Checked
+        ED07_tabbou2_DINF_XPiv = chk_tabbou2_col_XPiv.CheckState = CheckState.Checked
+        ED07_tabbou2_DINF_type = chk_tabbou2_col_TYPE.CheckState = CheckState.Checked
+        ED07_tabbou2_DINF_N1ini = chk_tabbou2_col_n1.CheckState = CheckState.Checked
+        ED07_tabbou2_DINF_reduc = chk_tabbou2_col_reduc.CheckState = CheckState.Checked
+        ED07_tabbou2_DINF_N1cal = chk_tabbou2_col_n1reduit.CheckState = CheckState.Checked
+        ED07_tabbou2_DINF_MZcal = chk_tabbou2_col_MZcal.CheckState = CheckState.Checked
+        ED07_tabbou2_DINF_N1F0 = chk_tabbou2_col_n1f0.CheckState = CheckState.Checked
+        ED07_tabbou2_DINF_N1F1 = chk_tabbou2_col_n1f1.CheckState = CheckState.Checked
+        ED07_tabbou2_DINF_N1F2 = chk_tabbou2_col_n1f2.CheckState = CheckState.Checked
+
+        ED07_tabbou3 = chg_TabBou3.CheckState = CheckState.Checked
+        ED07_TabBou3_Notas = chk_TabBou3_Notas.CheckState = CheckState.Checked
+        ED07_tabbou3_DSUP_nubou = chk_TabBou3_colNUM.CheckState = CheckState.Checked
+        ED07_tabbou3_DSUP_nugrp = chk_TabBou3_colGRP.CheckState = CheckState.Checked
+        ED07_tabbou3_DSUP_xPiv = chk_tabbou3_col_XPiv.CheckState = CheckState.Checked
+        ED07_tabbou3_DSUP_type = chk_tabbou3_col_TYPE.CheckState = CheckState.Checked
+        ED07_tabbou3_DSUP_N1ini = chk_tabbou3_col_n1.CheckState = CheckState.Checked
+        ED07_tabbou3_DSUP_reduc = chk_tabbou3_col_reduc.CheckState = CheckState.Checked
+        ED07_tabbou3_DSUP_N1cal = chk_tabbou3_col_n1reduit.CheckState = CheckState.Checked
+        ED07_tabbou3_DSUP_MZcal = chk_tabbou3_col_MZcal.CheckState = CheckState.Checked
+        ED07_tabbou3_DSUP_N1F0 = chk_tabbou3_col_n1f0.CheckState = CheckState.Checked
+        ED07_tabbou3_DSUP_N1F1 = chk_tabbou3_col_n1f1.CheckState = CheckState.Checked
+        ED07_tabbou3_DSUP_N1F2 = chk_tabbou3_col_n1f2.CheckState = CheckState.Checked
+
+        ED07_tabPA = CShort(chg_TabPA.CheckState = CheckState.Checked)
+        Call BL07_Recu_PA(Me, 1, A07_edPA, "Edit")
+        ED07_PA_colXpivINF = chk_PA_xl_PIVinf.CheckState = CheckState.Checked
+        ED07_PA_colXpivSUP = chk_PA_xl_PIVsup.CheckState = CheckState.Checked
+
+        ED07_SecPlaD = CShort(chg_SecPlaD.CheckState = CheckState.Checked)
+        ED07_SecPlag = CShort(chg_SecPlaG.CheckState = CheckState.Checked)
+        ED07_DistMinMax = chg_DistMinMax.CheckState = CheckState.Checked
+        ED07_WLD = chg_WLD.CheckState = CheckState.Checked
+        ED07_Pivots = chg_Pivots.CheckState = CheckState.Checked
+        ED07_ResRecap = chg_RECAP.CheckState = CheckState.Checked
+        ED07_vbou = chg_VBOU.CheckState = CheckState.Checked
+
+        WCfgStr(nprg, "ED_TAB.GRPBOU", CStr(ED07_grpbou))
+        WCfgStr(nprg, "ED_WLD", CStr(CInt(ED07_WLD)))
+        WCfgStr(nprg, "ED_PIV", CStr(CInt(ED07_Pivots)))
+        WCfgStr(nprg, "ED_RES.RECAP", CStr(CInt(ED07_ResRecap)))
+        WCfgStr(nprg, "ED_VBOU", CStr(CInt(ED07_vbou)))
+        WCfgStr(nprg, "ED_TABBOU1", CStr(CInt(ED07_tabbou1)))
+        WCfgStr(nprg, "ED_TABBOU1.NOTA", CStr(CInt(ED07_TabBou1_Notas)))
+        WCfgStr(nprg, "ED_TABBOU2", CStr(CInt(ED07_tabbou2)))
+        WCfgStr(nprg, "ED_TABBOU2.NOTA", CStr(CInt(ED07_TabBou2_Notas)))
+        WCfgStr(nprg, "ED_TABBOU3", CStr(CInt(ED07_tabbou3)))
+        WCfgStr(nprg, "ED_TABBOU3.NOTA", CStr(CInt(ED07_TabBou3_Notas)))
+        WCfgLstBln(nprg, "ED_TABBOU1.COL", ED07_tabbou1_XL, ED07_tabbou1_pb, ED07_tabbou1_grp, ED07_tabbou1_nuPA,
+                   ED07_tabbou1_XPlaSUP, ED07_tabbou1_XPlaINF, ED07_tabbou1_XPivSUP, ED07_tabbou1_XPivINF, False, False, False)
+        WCfgLstBln(nprg, "ED_TABBOU2.COL0", ED07_tabbou2_DINF_nubou, ED07_tabbou2_DINF_nugrp, False, False, False, False, False, False, False, False, False)
+        WCfgLstBln(nprg, "ED_TABBOU2.COL", ED07_tabbou2_DINF_type, ED07_tabbou2_DINF_XPiv, ED07_tabbou2_DINF_N1ini,
+                   ED07_tabbou2_DINF_N1F0, ED07_tabbou2_DINF_N1F1, ED07_tabbou2_DINF_N1F2, ED07_tabbou2_DINF_reduc,
+                   ED07_tabbou2_DINF_N1cal, ED07_tabbou2_DINF_MZcal, False, False)
+        WCfgLstBln(nprg, "ED_TABBOU3.COL0", ED07_tabbou3_DSUP_nubou, ED07_tabbou3_DSUP_nugrp, False, False, False, False, False, False, False, False, False)
+        WCfgLstBln(nprg, "ED_TABBOU3.COL", ED07_tabbou3_DSUP_type, ED07_tabbou3_DSUP_xPiv, ED07_tabbou3_DSUP_N1ini,
+                   ED07_tabbou3_DSUP_N1F0, ED07_tabbou3_DSUP_N1F1, ED07_tabbou3_DSUP_N1F2, ED07_tabbou3_DSUP_reduc,
+                   ED07_tabbou3_DSUP_N1cal, ED07_tabbou3_DSUP_MZcal, False, False)
+        WCfgStr(nprg, "ED_TAB.PA", CStr(ED07_tabPA))
+        WCfgLstBln(nprg, "ED_PA_XPIV", ED07_PA_colXpivINF, ED07_PA_colXpivSUP, False, False, False, False, False, False, False, False, False)
+        WCfgStr(nprg, "ED_SECPLA", ED07_SecPlaD & " " & ED07_SecPlag)
+        WCfgStr(nprg, "ED_D.MINMAX", CStr(CInt(ED07_DistMinMax)))
+    End Sub
+
+    Private Sub imgVALIDE_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles imgVALIDE.Click
+        Call cmd("VALIDER")
+    End Sub
+
+    Private Sub imgTABBOU1_maxi_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles imgTABBOU1_maxi.Click
+        xchg_TabBou1(1)
+    End Sub
+
+    Private Sub imgTABBOU1_mini_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles imgTABBOU1_mini.Click
+        xchg_TabBou1(0)
+    End Sub
+
+    Private Sub imgTABBOU2_maxi_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles imgTABBOU2_maxi.Click
+        xchg_TabBou2(1)
+    End Sub
+
+    Private Sub imgTABBOU2_mini_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles imgTABBOU2_mini.Click
+        xchg_TabBou2(0)
+    End Sub
+
+    Private Sub imgTABBOU3_maxi_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles imgTABBOU3_maxi.Click
+        xchg_TabBou3(1)
+    End Sub
+
+    Private Sub imgTABBOU3_mini_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles imgTABBOU3_mini.Click
+        xchg_TabBou3(0)
+    End Sub
+
+    Private Sub lblPA_Lignes_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles lblPA_Lignes.Click
+        ' As in BL07_OptAff: all seven boxes ticked clears the row, otherwise it ticks them all.
+        Dim Index As Short = lblPA_Lignes.GetIndex(eventSender)
+        Dim i As Short
+        i = 1 - chk_PA_Aile(Index).CheckState * chk_PA_AxeAile(Index).CheckState * chk_PA_AxePou(Index).CheckState * chk_PA_Pla(Index).CheckState * chk_PA_Bou(Index).CheckState * chk_PA_Epure(Index).CheckState * chk_PA_Pou(Index).CheckState
+        chk_PA_Epure(Index).CheckState = i
+        chk_PA_Bou(Index).CheckState = i
+        chk_PA_Pla(Index).CheckState = i
+        chk_PA_Aile(Index).CheckState = i
+        chk_PA_AxeAile(Index).CheckState = i
+        chk_PA_AxePou(Index).CheckState = i
+        chk_PA_Pou(Index).CheckState = i
+    End Sub
+
+    Private Sub lblPA_Plans_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles lblPA_Plans.Click
+        Dim Index As Short = lblPA_Plans.GetIndex(eventSender)
+        Dim i As Short
+        i = 1 - chk_PA_PlanJ(Index).CheckState * chk_PA_PlanD(Index).CheckState * chk_PA_PlanG(Index).CheckState
+        chk_PA_PlanJ(Index).CheckState = i
+        chk_PA_PlanD(Index).CheckState = i
+        chk_PA_PlanG(Index).CheckState = i
+    End Sub
+
+    Private Sub lblPA_Textes_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles lblPA_Textes.Click
+        Dim Index As Short = lblPA_Textes.GetIndex(eventSender)
+        Dim i As Short
+        i = 1 - chk_PA_nu(Index).CheckState * chk_PA_xg(Index).CheckState * chk_PA_yg(Index).CheckState * chk_PA_xl(Index).CheckState * chk_PA_nuAILE(Index).CheckState * chk_PA_dimAILE(Index).CheckState
+        chk_PA_nu(Index).CheckState = i
+        chk_PA_xg(Index).CheckState = i
+        chk_PA_yg(Index).CheckState = i
+        chk_PA_xl(Index).CheckState = i
+        chk_PA_nuAILE(Index).CheckState = i
+        chk_PA_dimAILE(Index).CheckState = i
+    End Sub
+
+    Private Sub lbl_Resultats_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles lbl_Resultats.Click
+        ' The result boxes outside the bolt tables: all ticked clears them, otherwise ticks them all.
+        Dim X As Short = 1 - chg_SecPlaD.CheckState * chg_SecPlaG.CheckState * chg_RECAP.CheckState * chg_DistMinMax.CheckState * chg_TabPA.CheckState * chg_WLD.CheckState * chg_VBOU.CheckState * chg_Pivots.CheckState
+        chg_SecPlaD.CheckState = X
+        chg_SecPlaG.CheckState = X
+        chg_RECAP.CheckState = X
+        chg_DistMinMax.CheckState = X
+        chg_TabPA.CheckState = X
+        chg_WLD.CheckState = X
+        chg_VBOU.CheckState = X
+        chg_Pivots.CheckState = X
+    End Sub
+
+    Private Sub lbl_tabBOU_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles lbl_tabBOU.Click
+        Dim X As Short = 1 - chg_TabBou1.CheckState * chg_TabBou2.CheckState * chg_TabBou3.CheckState
+        chg_TabBou1.CheckState = X
+        chg_TabBou2.CheckState = X
+        chg_TabBou3.CheckState = X
+    End Sub
+
 End Class

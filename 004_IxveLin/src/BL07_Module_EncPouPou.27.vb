@@ -9,6 +9,16 @@ Partial Module BL07_Module_EncPouPou
   ''' </summary>
   <VBFixedArray(100)> Dim BOUsup() As t07_bouCAL
   ''' <summary>
+  ''' A structure cannot declare a parameterless Sub New: this one gives the arrays their declared
+  ''' sizes and the bolt stiffeners their points, so a new beam can be filled and copied at once.
+  ''' </summary>
+  Public Sub New(ByVal dummy As Integer)
+    ReDim Aile(6) : ReDim Ame(7) : ReDim AileCAL(6)
+    ReDim BOUsup(100) : ReDim BOUinf(100) : ReDim BouAxe(100)
+    RenBouExtSup = New t07_RenBouExt(0)
+    RenBouExtInf = New t07_RenBouExt(0)
+  End Sub
+  ''' <summary>
   ''' Copies field by field instead of plain assignment, because assigning the structure would leave
   ''' both copies sharing the same Aile, Ame, AileCAL and bolt arrays. Every array of val must be
   ''' allocated, since UBound on an unallocated array raises an exception.
@@ -255,6 +265,39 @@ Partial Module BL07_Module_EncPouPou
     FinPouMode_XY
     FinPouMode_PenteLng
   End Enum
+
+  ''' <summary>
+  ''' Left-beam mode of a07_BAR.ModePouG, as the SYMV, COLIN and NO_SYMV keywords of a saved file
+  ''' set it, and as cmbPouG lists it (2 = a left beam of its own).
+  ''' </summary>
+  Public Enum ModePou
+    Symetrique = 0
+    Colineaire = 1
+    NonSymetrique = 2
+  End Enum
+
+  ''' <summary>
+  ''' Limit on the lever arm of the bolts far from the pivot (a07_VAL.LimGdHaut), in the order of
+  ''' cmbLIM_GdHaut: none, NF P22-460, CTICM 97.
+  ''' </summary>
+  Public Enum e07_LimGdHaut
+    e07_sans_limitation = 0
+    e07_CM66 = 1
+    e07_Eurocode = 2
+  End Enum
+
+  ''' <summary>
+  ''' Value of a field that holds nothing yet: a node coordinate not placed, a clearance not given
+  ''' (the TOL line is then left out of the file).
+  ''' </summary>
+  Public Const CST_RIEN As Single = -2147484
+
+  ''' <summary>
+  ''' A number as a connection file holds it: decimal point whatever the locale, as ChgComma writes.
+  ''' </summary>
+  Private Function SDec(ByVal v As Single) As String
+    SDec = ChgComma(CStr(v))
+  End Function
 
   Public Enum e07_TypJarret
     ''' <summary>

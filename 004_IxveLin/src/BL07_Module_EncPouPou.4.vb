@@ -240,8 +240,8 @@ Partial Module BL07_Module_EncPouPou
         ED07_tabbou1_nuPA = xai(4) <> 0
         ED07_tabbou1_XPlaSUP = xai(5) <> 0
         ED07_tabbou1_XPlaINF = xai(6) <> 0
-        ED07_tabbou1_XPivSUP = xai(6) <> 0
-        ED07_tabbou1_XPivINF = xai(7) <> 0
+        ED07_tabbou1_XPivSUP = xai(7) <> 0
+        ED07_tabbou1_XPivINF = xai(8) <> 0
 
         DecompCfgStr("ED_TABBOU2.COL0", "-1 -1", False, nprg)
         ED07_tabbou2_DINF_nubou = xai(1) <> 0

@@ -4,6 +4,22 @@ Imports VB6 = Microsoft.VisualBasic.Compatibility.VB6
 Partial Class BL07
     Inherits System.Windows.Forms.Form
 
+    ''' <summary>
+    ''' Index of an anchor point in the cmbPA_* control arrays: 0 to 3 are the plate ends (Get_Val_PLA),
+    ''' BOU and BOU + 1 the two ends of the selected bolt group.
+    ''' </summary>
+    Private Enum e_PA
+        BOU = 4
+    End Enum
+
+    ''' <summary>
+    ''' Slot of OptAffAtt that holds this form's options: 7, the bolted beam-to-beam joint, as in
+    ''' VerifAuto.
+    ''' </summary>
+    Private Enum e_OptAff_Att
+        BOU = 7
+    End Enum
+
     'chargement boulons: affectations cotes de la ligne nuGRPBOUselec
     Sub Aff_BouSelec()
         Dim tmp_iniLoadForm As Boolean
