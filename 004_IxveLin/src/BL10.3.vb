@@ -340,7 +340,7 @@ Partial Friend Class BL10
 			Call ini_plus_moins(imgDSEC_Plus.Item(I - 1), imgDSEC_Moins.Item(I - 1))
 		Next I
 		
-		Call ini_icoPROP(Me, e_JType.BL10__, True, False)
+		Call ini_icoPROP(Me, e_JType.TubeGusset, True, False)
 		
 		' Raised while controls are filled so handlers that test it do not react to the loaded
 		' values.

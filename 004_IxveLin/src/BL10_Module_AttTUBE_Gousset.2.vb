@@ -11,6 +11,10 @@ Partial Module BL10_Module_AttTUBE_Gousset
         Static Sou_GT(3) As Single 'soudure gousset/tube
         Static Sou_T(3) As Single 'cisaillement tube
         Static epgou(3) As Single 'epaisseur mini du gousset
+        Static Sect_Nette As Single 'section nette du gousset secondaire
+        Static fy_Soudure As Single 'limite elastique des soudures
+        Static Sou_GC As Single 'soudure gousset/chape
+        Static Sou_CT As Single 'soudure chape/tube
 
         Dim i As Short, j As Short, k As Short
         Dim d0 As Single 'angle du tube diagonal en rad

@@ -242,6 +242,74 @@ Partial Module BL10_Module_AttTUBE_Gousset
 
     End Sub
 
+    ''' <summary>
+    ''' Working plane of the joint: origin at the work point (pEpure), x along the primary member at
+    ''' prim_angle. Gives each diagonal its angle to the primary (radians, for the plate clearances)
+    ''' and its global angle (radians), and the fold line LP_mat of the main plate, on the face of
+    ''' the primary at yl_mat(1) from its axis LP_axe (half the depth, or half the width across
+    ''' which a turned section lies), as BL10_Cal_Diag measures z.
+    ''' </summary>
+    Private Sub BL10_ini_Plntrv_diags()
+        Dim diag As Short
+        Dim z As Single
+
+        COMMUN.plntrv_type = COMMUN.e_plntrv.xy
+        Math2d.PlnTrv_2pt(Math2d.xy2p(0, 0), Math2d.xy2p(Math.Cos(D2R(att10.prim_angle)), Math.Sin(D2R(att10.prim_angle))))
+        pEpure = Math2d.plntrv_p
+        p_ang_rad = D2R(att10.prim_angle)
+
+        ReDim ang_diag_prim(A10_MAXDIAG)
+        ReDim ang_diag_global(A10_MAXDIAG)
+        For diag = 1 To att10.nbre_diag
+            ang_diag_global(diag) = D2R(att10.diag(diag).angle)
+            ang_diag_prim(diag) = D2R(att10.diag(diag).angle - att10.prim_angle)
+        Next
+
+        z = att10.sec.pro.h / 2
+        Select Case att10.sec.pro.typ
+            Case METAL.e_SectionForm.I
+                If att10.prim_tourne Then z = att10.sec.pro.tw / 2
+            Case METAL.e_SectionForm.K
+                If att10.prim_tourne Then z = att10.sec.pro.b / 2
+        End Select
+        ReDim yl_mat(1)
+        yl_mat(1) = z
+        LP_axe.Deb = Math2d.pt_trv2xyg(Math2d.xy2p(-1, 0), True, True)
+        LP_axe.fin = Math2d.pt_trv2xyg(Math2d.xy2p(1, 0), True, True)
+        LP_mat.Deb = Math2d.pt_trv2xyg(Math2d.xy2p(-1, z), True, True)
+        LP_mat.fin = Math2d.pt_trv2xyg(Math2d.xy2p(1, z), True, True)
+    End Sub
+
+    ''' <summary>
+    ''' Drawn lengths, as BL04 gives them: each diagonal runs from the work point past its gusset
+    ''' (clearance, plate length and clevis) by its stub OA.BarS_amorce (lng_bar); the primary is
+    ''' drawn along the main plate with a stub OA.BarP_amorce at each end (l_axe), lp its length.
+    ''' </summary>
+    Private Sub BL10_cal_lng_bar(ByRef lp As Single)
+        Dim diag As Short
+        Dim np As Short
+        Dim p As Math2d.point2D
+        Dim xmn, xmx As Single
+
+        ReDim lng_bar(A10_MAXDIAG)
+        xmn = 0 : xmx = 0
+        For diag = 1 To att10.nbre_diag
+            With att10.diag(diag).gchp
+                lng_bar(diag) = .dx_local + .GOU_B + .Chp_E + OA.BarS_amorce
+            End With
+        Next
+        For np = 1 To att10.PGOU_np
+            p = Math2d.pt_xyg2trv(att10.PGOU(np), True, True)
+            xmn = Math2d.mini(xmn, p.x)
+            xmx = Math2d.maxi(xmx, p.x)
+        Next
+        xmn = xmn - OA.BarP_amorce
+        xmx = xmx + OA.BarP_amorce
+        l_axe.Deb = Math2d.pt_trv2xyg(Math2d.xy2p(xmn, 0), True, True)
+        l_axe.fin = Math2d.pt_trv2xyg(Math2d.xy2p(xmx, 0), True, True)
+        lp = xmx - xmn
+    End Sub
+
     Public Sub BL10_graph(ByRef qtyp As e_Periph_graph, Optional ByRef qfic As String = "")
         Dim diag As Short
         Dim lpl As Short

@@ -42,6 +42,17 @@ Partial Module BL10_Module_AttTUBE_Gousset
         Dim lincep As Integer
         Dim l_linreel As Integer
         Dim lin As Integer
+        Dim Bardg As Single
+        Dim chkruine As Boolean
+        Dim GchpDiag As t10_GChp
+        Dim libel As String
+        Dim cmmprf_b, cmmprf_h As Single
+        Dim GouSec_ptsrp, GouSec_ptspe, GouSec_ptssp, GouSec_ptsru, GouSec_ptsq, GouSec_demiEp As Single
+        Dim GouBou_ptspds, GouBou_Diam_trou As Single
+        Dim d_haut, depl1, depl3, Decalg As Single
+        Dim Diago, DiagoPa As t_line2d
+        Dim linreel As Integer
+        Dim cNX As Short
 
         '-Dimension de la police des textes'
         Call GCsizeTXT(0)
@@ -73,12 +84,12 @@ Partial Module BL10_Module_AttTUBE_Gousset
 
             '-Libelle
             libel = ""
-            If Elev_nudiag Then
+            If OA.Elev_nudiag Then
                 libel = "diag" & CStr(ndiag)
             End If
-            If Elev_NomSec_S Then libel = libel _
+            If OA.Elev_NomSec_S Then libel = libel _
                 & " " & LibelléSection(.diag(ndiag).sec_ini, False, 1, 1000, False, -1)
-            If Not Elev_MskTX_S And Bardg > 0 Then libel = libel & " tx=" & Bardg & "%"
+            If Not OA.Elev_MskTX_S And Bardg > 0 Then libel = libel & " tx=" & Bardg & "%"
 
             '-Calcul geometrique/profil
             Select Case .diag(ndiag).sec.pro.typ
@@ -120,12 +131,12 @@ Partial Module BL10_Module_AttTUBE_Gousset
             d_haut = 2 * cmmprf_h
             '----------------------------------
             'Décalage par rapport à l'axe radial
-            depl2IIf = IIf(Elev_Eclatée, Elev_Eclatée_DistS, 0)
+            depl2IIf = IIf(OA.Elev_Eclatée, OA.Elev_Eclatée_DistS, 0)
             'Décalage par rapport à l'axe du poteau
             depl1 = .diag(ndiag).gchp.dx_local
 
             '-Position du gousset/Semelle poteau
-            If Not Elev_mskPLA_S Then
+            If Not OA.Elev_mskPLA_S Then
                 '-Gousset
                 Gtrait(PlaTrait)
                 ' The ruin colour is applied after Gtrait, so it overrides the line style just
@@ -164,7 +175,7 @@ Partial Module BL10_Module_AttTUBE_Gousset
                 '''-------------------------
                 '''-Contour Critere de tri'
                 '-------------------------
-                If Elev_WldS And .diag(ndiag).gchp.Chp_E > 0 Then
+                If OA.Elev_WldS And .diag(ndiag).gchp.Chp_E > 0 Then
                     ' In ruin state the weld pen is not set, so the ruin colour stays active for
                     ' the weld outline.
                     If Not chkruine Then PEN_set(penWLD, False, False)
@@ -213,7 +224,7 @@ Partial Module BL10_Module_AttTUBE_Gousset
             Diago.Deb.x = lng_bar(ndiag) * Math.Cos(GconSec_angle)
             Diago.Deb.y = lng_bar(ndiag) * Math.Sin(GconSec_angle)
             '-Dessin de l'ame du gousset dans la diagonale (critère de tri)
-            If Elev_WldS And Not Elev_mskPLA_S Then
+            If OA.Elev_WldS And Not OA.Elev_mskPLA_S Then
                 If Not chkruine Then PEN_set(penWLD, False, False)
                 If .diag(ndiag).gchp.Chp_E > 0 And Not .diag(ndiag).gchp.Gou_Pen Then
                     GouSec_ptssp = .diag(ndiag).gchp.Chp_Asoud / 0.7
@@ -261,7 +272,7 @@ Partial Module BL10_Module_AttTUBE_Gousset
             '----------------------------------------------------
             '-Contour des Profils: de la bar et du reforme
             '----------------------------------------------------
-            If Not Elev_mskBAR_S Then
+            If Not OA.Elev_mskBAR_S Then
                 ' chkruine is recomputed for the bar. It is true only for a sloped gusset whose
                 ' tube check exceeds 1.
                 chkruine = .diag(ndiag).gchp.Gou_Pen And .diag(ndiag).gchp.Pen_Tub_txtrv > 1
@@ -278,7 +289,7 @@ Partial Module BL10_Module_AttTUBE_Gousset
                 End If
                 ' This returns the offsets of the visible profile lines (CNsec, CNsecMax) and the
                 ' hidden ones (CNsecCach, CNsecMin) for the elevation.
-                SecCst_Elev(PenInt.pro.typ, PenInt.pro, CNsecMax, CNsec, ElevS_LigneCaché, CNsecMin, CNsecCach, False)
+                SecCst_Elev(PenInt.pro.typ, PenInt.pro, CNsecMax, CNsec, OA.ElevS_LigneCaché, CNsecMin, CNsecCach, False)
 
                 Gtrait(BarTrait)
                 If chkruine Then GColRuin()
@@ -308,7 +319,7 @@ Partial Module BL10_Module_AttTUBE_Gousset
                 Next
                 GmoveP(point_1_Frivet)
                 GdrawP(point_2_Frivet)
-                If ElevS_LigneCaché Then
+                If OA.ElevS_LigneCaché Then
                     GDrawWidth1()
                     GDrawStyle(e_drawstyle.Tiret)
                     For ad = 1 To CNsecMin
@@ -346,7 +357,7 @@ Partial Module BL10_Module_AttTUBE_Gousset
             ''----------------------------------------------------
             ''-Contour de l'axe de la diagonale
             ''----------------------------------------------------
-            If Axe And Elev_Axe_S Then
+            If OA.Axe And OA.Elev_Axe_S Then
 
                 PEN_set(penAxe, chkruine, False)
                 gmove(0, 0)
@@ -374,7 +385,7 @@ Partial Module BL10_Module_AttTUBE_Gousset
             Call GCsizeTXT(0)
             '----------------------------------------------------
             '-Contour Des trous Semelle Poteau
-            If Not Elev_mskPLA_S Then
+            If Not OA.Elev_mskPLA_S Then
                 ''-Point d'ancrage de la premiere file de trous percés
                 DiagoN = Parall_Line2d_Line2d(Diago, .diag(ndiag).gchp.GOU_H / 2 + 0.03)
                 cot_A = xy2p(0, 0)
@@ -413,7 +424,7 @@ Partial Module BL10_Module_AttTUBE_Gousset
                             If A10_Elev_SBOU_trou Then _
                             Gcercle(depl4, depl5, GouSec_ptsq)
                             '  - l'axe du trou si l'axe de l'attache est dessiné
-                            If A10_Elev_SBOU_axe And Axe Then
+                            If A10_Elev_SBOU_axe And OA.Axe Then
                                 PEN_set(penAxe, False, False)
                                 ' One arm of the hole cross lies along the diagonal. The arm at
                                 ' 369 uses (−yk, xk), so it is perpendicular. Each arm reaches 1.5
@@ -432,13 +443,13 @@ Partial Module BL10_Module_AttTUBE_Gousset
                     GouBou_ptspds = GouBou_ptspds + .diag(ndiag).gchp.Bou_dx
                 Next
                 '''-definition de la taille de la police'
-                csize0 = 4 * Cota_Csize
+                csize0 = 4 * OA.Cota_Csize
 
                 '-----------------------------------------------
                 '-Gousset d'attache: dessin des cotes des trous
                 '-----------------------------------------------
                 Gcsize(csize0, 0.6)
-                If AffCota Then
+                If OA.AffCota Then
 
                     If A10_Elev_SBOU_cotX Then
                         '=cotation sur l'axe x
@@ -531,7 +542,7 @@ Partial Module BL10_Module_AttTUBE_Gousset
             '-contour le gousset d'attache sur le poteau
             '---------------------------------------------------
 
-            If Elev_AffSec_S Then
+            If OA.Elev_AffSec_S Then
                 chkruine = .diag(ndiag).gchp.Gou_Pen And .diag(ndiag).gchp.Pen_Tub_txtrv > 1
 
                 Gtrait(BarTrait)
@@ -575,7 +586,7 @@ Partial Module BL10_Module_AttTUBE_Gousset
                 '-Position des soudures du gousset
                 '---------------------------
                 chkruine = False
-                If Elev_WldS Then
+                If OA.Elev_WldS Then
                     '''-Gousset a pentes
                     If .diag(ndiag).gchp.Gou_Pen Then
                         PEN_set(penWLD, False, False)
@@ -683,7 +694,7 @@ Partial Module BL10_Module_AttTUBE_Gousset
                     End If
                 End If
                 '-Dessin de l'axe de l'attache
-                If Axe Then
+                If OA.Axe Then
                     PEN_set(penAxe, chkruine, False)
 
                     Contour_Reset(GconSec_c)
@@ -736,7 +747,7 @@ Partial Module BL10_Module_AttTUBE_Gousset
                     '-Dessin des soudures du gousset / chape
                     'si elle n'existe pas
                     '-----------------------------------------
-                    If Elev_WldS Then
+                    If OA.Elev_WldS Then
                         If Not .diag(ndiag).gchp.Gou_Pen Then
                             '-soudure entre le corps du gousset et le pattin chapeau
                             'et si elle existe.
@@ -827,5 +838,16 @@ Partial Module BL10_Module_AttTUBE_Gousset
 
     End Sub
 
+
+    ''' <summary>
+    ''' Draws a b x h rectangle centred at (X, Y) in the member's frame: shifted by GconSec_xl along
+    ''' the member, then turned by GconSec_angle, as BL05 draws its gusset sections.
+    ''' </summary>
+    Private Sub GconSec_formR(ByVal b As Double, ByVal h As Double, Optional ByVal X As Single = 0.0#, Optional ByVal Y As Single = 0.0#)
+        Dim d As GRAPH.t_contour = GRAPH.formR2Contour(b, h, X, Y)
+        GRAPH.Contour_ChangeRepere(d, GconSec_xl, 0, 0)
+        GRAPH.Contour_ChangeRepere(d, 0, 0, GconSec_angle)
+        GRAPH.Gcontour(d)
+    End Sub
 
 End Module

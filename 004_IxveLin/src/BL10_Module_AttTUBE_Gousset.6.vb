@@ -62,6 +62,134 @@ Partial Module BL10_Module_AttTUBE_Gousset
 
 
     '====================================================================================
+    ''' <summary>
+    ''' Writes the joint to fx in the blocks BL10_Load reads: GEN (LectGEN_gosub keys after the
+    ''' common ones), PRIM (LecPrim_sub), one DIAG_n per diagonal (savDIAG, then the forces of
+    ''' each load case as EFF lines), then the combinations. Results and quantities are left out
+    ''' of a file saved in the standards folder, as in the other joint types.
+    ''' </summary>
+    Public Sub BL10_Save(ByRef fx As String)
+        Dim blf As Boolean
+        Dim inSTD As Boolean
+        Dim nf As Short
+        Dim nudiag As Short
+        Dim nocas As Short
+
+        BOLERO1.ATT_Save_Deb(fx, e_JType.TubeGusset, blf, nf, inSTD, False)
+        PrintLine(nf, "  OPT_CAL " & CShort(att10.DeformationGenante) & " " & CShort(att10.SBAR_NoVerif) & " " & CShort(att10.PGOU_NoVerifPince) & " " & CShort(att10.FiletageNoCis) & " " & CShort(att10.NoVerif_EpChp))
+        PrintLine(nf, "  BOU.CLS " & ChgComma(CStr(att10.BouClasse.ClasBou)))
+        PrintLine(nf, "  NBR_DIAG " & att10.nbre_diag)
+        If att10.WLD_numat > 0 Then PrintLine(nf, "  Q_SOUD " & NomMateriau(att10.WLD_numat))
+        If Not inSTD Then
+            PrintLine(nf, "")
+            BL_Save_taux(nf, att10.txtrv, "")
+            PrintLine(nf, "   'NBERR " & att10.nberr)
+            If blf And att10.nberr > 0 Then BL_SavBlkERR(nf, att10.nberr, att10.lsterr)
+        End If
+        PrintLine(nf, "FIN")
+
+        PrintLine(nf)
+        PrintLine(nf, "PRIM")
+        If blf Then
+            PrintLine(nf, "  MAT    " & NomMateriau(att10.P_numat))
+            PrintLine(nf, "  ANGLE  " & ChgComma(CStr(att10.prim_angle)))
+            SaveSec(nf, "SECTION", att10.sec_ini, False)
+            PrintLine(nf, "  TOURNE " & CShort(att10.prim_tourne))
+        End If
+        PrintLine(nf, "  GOU.E   " & ChgComma(CStr(att10.GOU_e)))
+        PrintLine(nf, "  GOU.MAT " & att10.PGOU_numat_ini)
+        PrintLine(nf, "  GOUSSET_AV " & ChgComma(CStr(att10.PGOU_dx_avant)))
+        PrintLine(nf, "  GOUSSET_AR " & ChgComma(CStr(att10.PGOU_dx_arriere)))
+        PrintLine(nf, "  GOUSSET_FORME " & att10.PGOU_PostTrait & " " & att10.PGOU_PostTrait_LstBord)
+        WELD_Save(nf, "GOU.W", att10.PWLD)
+        PrintLine(nf, "FIN")
+
+        For nudiag = 1 To att10.nbre_diag
+            PrintLine(nf)
+            PrintLine(nf, "DIAG_" & CStr(nudiag))
+            savDIAG(nudiag, blf, nf)
+            If blf Then
+                ' LecDiag_sub reads the forces into the first joint; a case left out reads as zero.
+                For nocas = 1 To nbcas
+                    If ATT_info(1).eff(nudiag, nocas, 1) <> 0 Then
+                        PrintLine(nf, "  EFF " & CStr(nocas) & " " & ChgComma(CStr(ATT_info(1).eff(nudiag, nocas, 1))))
+                    End If
+                Next
+            End If
+            PrintLine(nf, "FIN")
+        Next
+
+        If blf Then
+            CBU_PrintFile(nf, True)
+            CmbAuto_PrintFile(nf)
+        End If
+
+        If Not inSTD Then
+            A10_Métré_LstBou()
+            ATT_Métré_LstBou_SaveBLF(nf)
+            A10_Métré_LstSec()
+            ATT_Métré_LstSec_SaveBLF(nf)
+        End If
+        FileClose(nf)
+        affmsg(-17, fx, "", "", "")
+        If blf Then OnSaveBLF(fx)
+    End Sub
+
+    ''' <summary>
+    ''' Writes the joint's block of the link file (ficlia) for each joint of the list, as
+    ''' BL09_SaveUTI does: main plate, each diagonal's plate and bolts, bolt grade, weld, result and
+    ''' quantities, then the display options when they are saved with the link.
+    ''' </summary>
+    Public Sub BL10_SaveUTI()
+        Dim iatt As Short
+        Dim iell As Short
+        Dim diag As Short
+
+        If FichierExiste(ficlia, False) = False Then Exit Sub
+
+        BL10_calcul(Nothing)
+        A10_Métré_LstBou()
+        A10_Métré_LstSec()
+
+        For iatt = 1 To BOLERO1.nbAtt
+            delBlocUTI(ficlia, "???_ATT", BOLERO1.ATT_info(iatt).att_num)
+        Next iatt
+
+        savUTI_nufic = CShort(FreeFile())
+        FileOpen(savUTI_nufic, ficlia, OpenMode.Append)
+        savUTI_NbColN = 10
+
+        For iell = 1 To BOLERO1.nbAtt
+            iatt = BOLERO1.ATT_info(iell).att_num
+
+            DecBlocUTI(savUTI_nufic, "DON_ATT", 3 + att10.nbre_diag, savUTI_NbColN, 2, iatt)
+            savUTI_nulin = 0
+
+            BL_Liaison_UTI.savUTI_WLin("GOU", "", att10.GOU_e, att10.GOU_B, att10.GOU_H, att10.PGOU_numat_ini, att10.PGOU_numat, att10.PGOU_txtrv)
+            For diag = 1 To att10.nbre_diag
+                With att10.diag(diag).gchp
+                    BL_Liaison_UTI.savUTI_WLin("DIAG" & diag, "", att10.diag(diag).angle, .GOU_e, .GOU_B, .GOU_H, .Bou_NX, .Bou_NY, .BouDia.diabou, .Chp_E, .Pen_L, att10.diag(diag).txtrv)
+                End With
+            Next
+            BL_Liaison_UTI.savUTI_WLin("BOU", att10.BouFic, att10.BouClasse.ClasBou, att10.BouClasse.sig, att10.Bou_MaxTXTRV)
+            BL_Liaison_UTI.savUTI_WLin("SOUD", "", att10.PWLD.a_ini, att10.PWLD.a_cal, att10.WLD_numat_ini, att10.WLD_numat)
+
+            BL_Liaison_UTI.savUTIRES(e_JType.TubeGusset, iatt, att10.txtrv, att10.nberr = 0, att10.nberr)
+            ATT_Métré_LstBou_SaveUTI(iatt)
+            ATT_Métré_LstSec_SaveUTI(iatt)
+
+            If OptAffAtt(10).AutoSave Then
+                ' OptAffAtt_SaveUTI writes 23 lines.
+                DecBlocUTI(savUTI_nufic, "AFF_ATT", 23, 10, 2, iatt)
+                savUTI_nulin = 0
+                BL_Liaison_UTI.OptAffAtt_SaveUTI()
+            End If
+        Next
+
+        FileClose(savUTI_nufic)
+    End Sub
+
+    '====================================================================================
     Public Sub BL10_Load(ByRef f As String, Optional ByRef SaveName_LastNames As Boolean = True, _
          Optional ByRef NoLoad_All As Boolean = False, Optional ByRef Merge As Boolean = False)
 

@@ -44,6 +44,7 @@ Partial Module BL10_Module_AttTUBE_Gousset
     ' * Les CONSTANTES LOCALISEES A CE (cette) MODULE D'ATTACHE
     ' * Les TYPES       LOCALISES A CE (cette) MODULE D'ATTACHE
     Dim GconSec_xl As Single
+    Dim GconSec_b As Single
     Dim GconSec_angle As Single
     Dim GconSec_c As GRAPH.t_contour
 
@@ -369,6 +370,10 @@ Partial Module BL10_Module_AttTUBE_Gousset
 
     '#################################################################################################################################
     '- Liste des erreurs
+    Private Sub BL10_AjErr(ByRef lieu As String, ByVal msgerr As String)
+        BL_AjErr(lieu, msgerr, att10.nberr, att10.lsterr)
+    End Sub
+
     Public Sub BL10_Graph_LstErr()
         ' The count, error list and display option for attachment type 10 are all handed to the
         ' shared error display.
