@@ -10,18 +10,18 @@ Partial Module BL06_module_Eclissage
         ' be shortened by the prefix tests below.
         BL06_TplCodes = "" : Dim b As String = ""
 
-        Dim blnIprofil As Boolean = POU_sec.pro.typ = e_SectionForm.I
+        Dim blnIprofil As Boolean = Eclisse.POU_sec.pro.typ = e_SectionForm.I
         ' A value of 2 applies when PLa_pos is 0. It multiplies every web plate total (PLA.T*,
         ' PL_POIDS, PL_PRIX).
-        Dim nbSections As Short = IIf(PLa_pos = 0, 2, 1)
-        Dim nbPLi As Short = IIf(PLi And blnIprofil, 4, 0)
-        Dim nbPLe As Short = IIf(PLe And blnIprofil, 2, 0)
+        Dim nbSections As Short = IIf(Eclisse.PLa_pos = 0, 2, 1)
+        Dim nbPLi As Short = IIf(Eclisse.PLi And blnIprofil, 4, 0)
+        Dim nbPLe As Short = IIf(Eclisse.PLe And blnIprofil, 2, 0)
 
         Dim symBouAil As Boolean  ' indique si le boulonnage d'aile est symétrique
 
         ' Flange bolting is merged with web bolting when both diameters match and the computed
         ' thicknesses differ by under 0.002. DIA1 and DIA2 depend on this test.
-        symBouAil = blnIprofil And BouAil_Dia = BouAme_Dia And Math.Abs(BouAil_cal.ep - BouAme_Cal.ep) < 0.002
+        symBouAil = blnIprofil And Eclisse.BouAil_Dia = Eclisse.BouAme_Dia And Math.Abs(Eclisse.BouAil_cal.ep - Eclisse.BouAme_Cal.ep) < 0.002
 
         Dim nbDia1, nbDia2 As Short
 
@@ -41,22 +41,22 @@ Partial Module BL06_module_Eclissage
         ' Order matters: a longer code must be tested before a shorter prefix it begins with.
         ' SEC1_NOM and SEC1_NB come before SEC1_, and POU.SEC_NOM before POU.SEC_.
         If wStrLeft(c, "BOU.AME_") Then
-            b = BL06_TplCodes_Bou(c, BouAme_NbGrp, BouAme_Dia, BouAme_Jeu, BouAME, BouAme_Nb * 2, BouAme_Cal, RESBOU_BouAme)
+            b = BL06_TplCodes_Bou(c, Eclisse.BouAme_NbGrp, Eclisse.BouAme_Dia, Eclisse.BouAme_Jeu, Eclisse.BouAME, Eclisse.BouAme_Nb * 2, Eclisse.BouAme_Cal, Eclisse.RESBOU_BouAme)
         ElseIf wStrLeft(c, "BOU.AIL_") Then
-            If blnIprofil Then b = BL06_TplCodes_Bou(c, BouAil_NbGrp, BouAil_Dia, BouAil_Jeu, BouAIL, BouAil_Nb * 4, BouAil_cal, RESBOU_BouAil)
+            If blnIprofil Then b = BL06_TplCodes_Bou(c, Eclisse.BouAil_NbGrp, Eclisse.BouAil_Dia, Eclisse.BouAil_Jeu, Eclisse.BouAIL, Eclisse.BouAil_Nb * 4, Eclisse.BouAil_cal, Eclisse.RESBOU_BouAil)
         ElseIf wStrLeft(c, "DIA1_") Then
-            nbDia1 = BouAme_Nb * 2
+            nbDia1 = Eclisse.BouAme_Nb * 2
             ' With merged bolting, the first diameter also counts all flange bolts. For
             ' example, 6 web and 2 flange bolts give 6*2 + 2*4 = 20.
-            If symBouAil Then nbDia1 = nbDia1 + BouAil_Nb * 4
+            If symBouAil Then nbDia1 = nbDia1 + Eclisse.BouAil_Nb * 4
 
-            b = BL06_TplCodes_Bou(c, BouAme_NbGrp, BouAme_Dia, BouAme_Jeu, BouAME, nbDia1, BouAme_Cal, _
-            RESBOU_BouAme)
+            b = BL06_TplCodes_Bou(c, Eclisse.BouAme_NbGrp, Eclisse.BouAme_Dia, Eclisse.BouAme_Jeu, Eclisse.BouAME, nbDia1, Eclisse.BouAme_Cal, _
+            Eclisse.RESBOU_BouAme)
         ElseIf wStrLeft(c, "DIA2_") Then
             If symBouAil Then
-                nbDia2 = BouAil_Nb * 4
-                b = BL06_TplCodes_Bou(c, BouAil_NbGrp, BouAil_Dia, BouAil_Jeu, BouAIL, nbDia2, BouAil_cal, _
-                 RESBOU_BouAil)
+                nbDia2 = Eclisse.BouAil_Nb * 4
+                b = BL06_TplCodes_Bou(c, Eclisse.BouAil_NbGrp, Eclisse.BouAil_Dia, Eclisse.BouAil_Jeu, Eclisse.BouAIL, nbDia2, Eclisse.BouAil_cal, _
+                 Eclisse.RESBOU_BouAil)
             End If
         ElseIf wStrLeft(c, "SEC1_NOM") Then
             ' The section stack is rebuilt for each code. typ receives the number of distinct
@@ -128,22 +128,22 @@ Partial Module BL06_module_Eclissage
         ElseIf wStrLeft(c, "MAX.AFF_") Then
             ' An option number outside 1..MaxNb gives an empty value instead of indexing
             ' MaxNfo.
-            If BL06_OptAff_Max_nu >= 1 And BL06_OptAff_Max_nu <= MaxNb Then
+            If BL06_OptAff_Max_nu >= 1 And BL06_OptAff_Max_nu <= Eclisse.MaxNb Then
                 Dim NuCmb As t_NewNuCmb, n As Short
                 n = BL06_OptAff_Max_nu
-                NuCmb = MaxNfo(n).nucmb
+                NuCmb = Eclisse.MaxNfo(n).nucmb
                 Select Case c
                     Case "NU" : s = n
                     Case "CMB.NU" : s = NuCmb.Base
                     Case "CMB.TITRE" : s = CasMax_Libellé(NuCmb)
                     Case "AME_TY0"
-                        s = valEFP(MaxEff(n, 2), False)
+                        s = valEFP(Eclisse.MaxEff(n, 2), False)
                     Case "AME_FX0"
                         ' Only the web share of the axial force is shown. For example, 100
                         ' with QuotePartNx_Ame = 0.4 prints 40.
-                        s = valEFP(MaxEff(n, 1) * QuotePartNx_Ame, False)
+                        s = valEFP(Eclisse.MaxEff(n, 1) * Eclisse.QuotePartNx_Ame, False)
                     Case "AME_MZ0"
-                        s = valMOM(MaxEff(n, 3) * QuotePartMz_Ame, False)
+                        s = valMOM(Eclisse.MaxEff(n, 3) * Eclisse.QuotePartMz_Ame, False)
                     Case Else : s = ""
                 End Select
             Else
@@ -151,24 +151,24 @@ Partial Module BL06_module_Eclissage
             End If
             b = s
         ElseIf c = "POU.SEC_NOM" Then    ' Pour l'ensemble
-            b = LibelléSection(POU_sec, False)
+            b = LibelléSection(Eclisse.POU_sec, False)
         ElseIf wStrLeft(c, "POU.SEC_") Then
-            wSECTION(c, s, POU_sec.pro)
+            wSECTION(c, s, Eclisse.POU_sec.pro)
             b = s
         ElseIf c = "PLA.SEC_NOM" Then    ' Pour l'âme
-            b = LibelléSection(PLa_sec, False)
+            b = LibelléSection(Eclisse.PLa_sec, False)
         ElseIf wStrLeft(c, "PLA.SEC_") Then
-            wSECTION(c, s, PLa_sec.pro)
+            wSECTION(c, s, Eclisse.PLa_sec.pro)
             b = s
         ElseIf c = "PLI.SEC_NOM" Then    ' Pour la platine Inf.
-            b = LibelléSection(PLi_sec, False)
+            b = LibelléSection(Eclisse.PLi_sec, False)
         ElseIf wStrLeft(c, "PLI.SEC_") Then
-            wSECTION(c, s, PLi_sec.pro)
+            wSECTION(c, s, Eclisse.PLi_sec.pro)
             b = s
         ElseIf c = "PLE.SEC_NOM" Then    ' Pour l'ailette
-            b = LibelléSection(PLe_sec, False)
+            b = LibelléSection(Eclisse.PLe_sec, False)
         ElseIf wStrLeft(c, "PLE.SEC_") Then
-            wSECTION(c, s, PLe_sec.pro)
+            wSECTION(c, s, Eclisse.PLe_sec.pro)
             b = s
         ElseIf wStrLeft(c, "OPT.AFF_") Then
             b = OptAffAtt_TplCodes(c)
@@ -178,36 +178,36 @@ Partial Module BL06_module_Eclissage
                 '               ------------------------
                 Case "TITRE_STRUCTURE" : s = TitreStructure
                 Case "TITRE_ATTACHE" : s = TitreAttache
-                Case "NBMAX" : s = CStr(MaxNb)
+                Case "NBMAX" : s = CStr(Eclisse.MaxNb)
                 ' Shares are rounded to two decimals, for example 0.456 becomes 0.46.
-                Case "QUOTEPART.FX_AME" : s = Math.Round(QuotePartNx_Ame, 2)
+                Case "QUOTEPART.FX_AME" : s = Math.Round(Eclisse.QuotePartNx_Ame, 2)
                 ' The flange axial share uses its own per-flange ratio, while the flange
                 ' moment share below is the complement of the web share.
-                Case "QUOTEPART.FX_AIL" : s = Math.Round(QuotePartNx_1Aile, 2)
-                Case "QUOTEPART.MZ_AME" : s = Math.Round(QuotePartMz_Ame, 2)
+                Case "QUOTEPART.FX_AIL" : s = Math.Round(Eclisse.QuotePartNx_1Aile, 2)
+                Case "QUOTEPART.MZ_AME" : s = Math.Round(Eclisse.QuotePartMz_Ame, 2)
                 ' For example, a web share of 0.3 gives a flange moment share of 0.7.
-                Case "QUOTEPART.MZ_AIL" : s = Math.Round(1 - QuotePartMz_Ame, 2)
+                Case "QUOTEPART.MZ_AIL" : s = Math.Round(1 - Eclisse.QuotePartMz_Ame, 2)
                 ' All these aliases print the same friction coefficient.
                 Case "C_FROTT", "C_FROT", "FROTT", "FROT", "COEF_FROT", "MU"
-                    s = coef_frot
-                Case "TX", "TXTRV" : s = valTX(txtrv)
-                Case "POU.AIL_VDIA.ADM" : s = valEFP(POUail_VPdia_adm, False)
-                Case "POU.AME_VDIA.ADM" : s = valEFP(POUame_VPdia_adm, False)
+                    s = Eclisse.coef_frot
+                Case "TX", "TXTRV" : s = valTX(Eclisse.txtrv)
+                Case "POU.AIL_VDIA.ADM" : s = valEFP(Eclisse.POUail_VPdia_adm, False)
+                Case "POU.AME_VDIA.ADM" : s = valEFP(Eclisse.POUame_VPdia_adm, False)
                 ' The larger of the web and flange rates is reported.
-                Case "POU.TX" : s = valTX(Math2d.maxi(POUame_tx, POUail_tx))
-                Case "PLA_VDIA.ADM" : s = valEFP(PLA_VPdia_adm, False)
-                Case "PLA.TX" : s = valTX(PLA_tx)
-                Case "PLE_VDIA.ADM" : s = valEFP(PLE_VPdia_adm, False)
-                Case "PLE.TX" : s = valTX(PLE_tx)
-                Case "PLI_VDIA.ADM" : s = valEFP(PLI_VPdia_adm, False)
-                Case "PLI.TX" : s = valTX(PLI_tx)
-                Case "PLA_SIGMAX" : s = valPRS(PLA_maxSGnet)
+                Case "POU.TX" : s = valTX(Math2d.maxi(Eclisse.POUame_tx, Eclisse.POUail_tx))
+                Case "PLA_VDIA.ADM" : s = valEFP(Eclisse.PLA_VPdia_adm, False)
+                Case "PLA.TX" : s = valTX(Eclisse.PLA_tx)
+                Case "PLE_VDIA.ADM" : s = valEFP(Eclisse.PLE_VPdia_adm, False)
+                Case "PLE.TX" : s = valTX(Eclisse.PLE_tx)
+                Case "PLI_VDIA.ADM" : s = valEFP(Eclisse.PLI_VPdia_adm, False)
+                Case "PLI.TX" : s = valTX(Eclisse.PLI_tx)
+                Case "PLA_SIGMAX" : s = valPRS(Eclisse.PLA_maxSGnet)
                 ' When kPVs is not positive the class is printed as "0", and its name (below)
                 ' is empty.
-                Case "CLASSE_ATT" : s = IIf(kPVs > 0, ClasseAttHR, "0")
+                Case "CLASSE_ATT" : s = IIf(kPVs > 0, Eclisse.ClasseAttHR, "0")
                 Case "CLASSE_ATT_NOM"
                     If kPVs > 0 Then
-                        Select Case ClasseAttHR
+                        Select Case Eclisse.ClasseAttHR
                             ' A class other than these two leaves s empty.
                             Case e_ClasseAtt.Courante : s = msgout(-883)
                             Case e_ClasseAtt.Soignée : s = msgout(-884)
@@ -215,35 +215,35 @@ Partial Module BL06_module_Eclissage
                     Else : s = ""
                     End If
                 Case "NB_ERR", "NBERR"
-                    s = nberr
+                    s = Eclisse.nberr
                 Case "NB_PB.COLLI"
                     Dim Icount As Short, Cnt1 As Short
                     Icount = 0
-                    For Cnt1 = 1 To BouAme_Nb
-                        If BouAme_Lst(Cnt1).pb_colli Then Icount = Icount + 1
+                    For Cnt1 = 1 To Eclisse.BouAme_Nb
+                        If Eclisse.BouAme_Lst(Cnt1).pb_colli Then Icount = Icount + 1
                     Next Cnt1
-                    For Cnt1 = 1 To BouAil_Nb
-                        If BouAil_Lst(Cnt1).pb_colli Then Icount = Icount + 1
+                    For Cnt1 = 1 To Eclisse.BouAil_Nb
+                        If Eclisse.BouAil_Lst(Cnt1).pb_colli Then Icount = Icount + 1
                     Next Cnt1
                     s = CStr(Icount)
                 Case "NB_PB.DIST"
                     Dim Icount As Short, Cnt1 As Short
                     Icount = 0
-                    For Cnt1 = 1 To BouAme_Nb
-                        If BouAme_Lst(Cnt1).pb_dist Then Icount = Icount + 1
+                    For Cnt1 = 1 To Eclisse.BouAme_Nb
+                        If Eclisse.BouAme_Lst(Cnt1).pb_dist Then Icount = Icount + 1
                     Next Cnt1
-                    For Cnt1 = 1 To BouAil_Nb
-                        If BouAil_Lst(Cnt1).pb_dist Then Icount = Icount + 1
+                    For Cnt1 = 1 To Eclisse.BouAil_Nb
+                        If Eclisse.BouAil_Lst(Cnt1).pb_dist Then Icount = Icount + 1
                     Next Cnt1
                     s = CStr(Icount)
                 Case "NB_PB.PINCE"
                     Dim Icount As Short, Cnt1 As Short
                     Icount = 0
-                    For Cnt1 = 1 To BouAme_Nb
-                        If BouAme_Lst(Cnt1).pb_dist Then Icount = Icount + 1
+                    For Cnt1 = 1 To Eclisse.BouAme_Nb
+                        If Eclisse.BouAme_Lst(Cnt1).pb_dist Then Icount = Icount + 1
                     Next Cnt1
-                    For Cnt1 = 1 To BouAil_Nb
-                        If BouAil_Lst(Cnt1).pb_dist Then Icount = Icount + 1
+                    For Cnt1 = 1 To Eclisse.BouAil_Nb
+                        If Eclisse.BouAil_Lst(Cnt1).pb_dist Then Icount = Icount + 1
                     Next Cnt1
                     s = CStr(Icount)
                 '               POUR l'ENSEMBLE (GORDING ou TRANSVERSE)
@@ -273,8 +273,8 @@ Partial Module BL06_module_Eclissage
                     End If
 
                 Case "RECOUVR.CONGES"
-                    s = valDIM(ProfilesCollisionTolerance, False, False)
-                Case "POU.TOL", "POU.JEU" : s = valDIM(jeu, False, False)
+                    s = valDIM(Eclisse.ProfilesCollisionTolerance, False, False)
+                Case "POU.TOL", "POU.JEU" : s = valDIM(Eclisse.jeu, False, False)
                 '           POUR l'ENSEMBLE (GORDING ou TRANSVERSE) et les platines d'attache
                 ' ::::::::::::::::::::::::::::::::::::::::::::::::::::::::::::::
                 Case "NBSEC"
@@ -284,7 +284,7 @@ Partial Module BL06_module_Eclissage
                 Case "NBDIA"
                     s = 1
                     If blnIprofil Then
-                        If BouAil_Dia <> BouAme_Dia Then s = 2
+                        If Eclisse.BouAil_Dia <> Eclisse.BouAme_Dia Then s = 2
                     End If
                 Case "PL_POIDS"
                     PLA_poids_gosub(UptOpt, Uptpds) : pli_poids_gosub(UptOpt, Uptpdi) : PLE_poids_gosub(UptOpt, Uptped)
@@ -296,45 +296,45 @@ Partial Module BL06_module_Eclissage
                     s = valPRX(Uptprs * nbSections + Uptpri * nbPLi + Uptpre * nbPLe)
                 '            POUR LE BOULONNAGE
                 '            ------------------
-                Case "BOU_FIC" : s = BouFic
-                Case "BOU_CLS" : s = BouCls
+                Case "BOU_FIC" : s = Eclisse.BouFic
+                Case "BOU_CLS" : s = Eclisse.BouCls
                 ' The allowable bolt stress is scaled by 1000 before formatting.
-                Case "BOU_SIGADM" : s = valPRS(RESBOU_Cls.sig * 1000)
+                Case "BOU_SIGADM" : s = valPRS(Eclisse.RESBOU_Cls.sig * 1000)
                 Case "BOU_COEFPV" : s = kPVs
 
-                Case "POU.MAT" : s = NomMateriau(POU_numat)
-                Case "PLA.MAT" : s = NomMateriau(PLA_numat)
-                Case "PLI.MAT" : s = NomMateriau(PLi_numat)
-                Case "PLE.MAT" : s = NomMateriau(PLe_numat)
+                Case "POU.MAT" : s = NomMateriau(Eclisse.POU_numat)
+                Case "PLA.MAT" : s = NomMateriau(Eclisse.PLA_numat)
+                Case "PLI.MAT" : s = NomMateriau(Eclisse.PLi_numat)
+                Case "PLE.MAT" : s = NomMateriau(Eclisse.PLe_numat)
 
                 ' A coating number of 0 means no coating. IIf still evaluates rev(0).nom, so
                 ' index 0 of rev must exist.
-                Case "POU.REV" : s = IIf(POU_nurev, rev(POU_nurev).nom, "")
-                Case "PLA.REV" : s = IIf(PLA_nurev, rev(PLA_nurev).nom, "")
-                Case "PLI.REV" : s = IIf(PLi_nurev, rev(PLi_nurev).nom, "")
-                Case "PLE.REV" : s = IIf(PLe_nurev, rev(PLe_nurev).nom, "")
+                Case "POU.REV" : s = IIf(Eclisse.POU_nurev, rev(Eclisse.POU_nurev).nom, "")
+                Case "PLA.REV" : s = IIf(Eclisse.PLA_nurev, rev(Eclisse.PLA_nurev).nom, "")
+                Case "PLI.REV" : s = IIf(Eclisse.PLi_nurev, rev(Eclisse.PLi_nurev).nom, "")
+                Case "PLE.REV" : s = IIf(Eclisse.PLe_nurev, rev(Eclisse.PLe_nurev).nom, "")
 
-                Case "PLA.LNG" : s = valDIM(PLa_long_cal, False, False)
-                Case "PLI.LNG" : s = valDIM(PLi_long_cal, False, False)
-                Case "PLE.LNG" : s = valDIM(PLe_long_cal, False, False)
+                Case "PLA.LNG" : s = valDIM(Eclisse.PLa_long_cal, False, False)
+                Case "PLI.LNG" : s = valDIM(Eclisse.PLi_long_cal, False, False)
+                Case "PLE.LNG" : s = valDIM(Eclisse.PLe_long_cal, False, False)
                 Case "PLA.POIDS" : PLA_poids_gosub(UptOpt, Uptpds) : s = valPDS(Uptpds)
-                Case "PLI.POIDS" : pli_poids_gosub(UptOpt, Uptpdi) : s = IIf(PLi And blnIprofil, valPDS(Uptpdi), "")
-                Case "PLE.POIDS" : PLE_poids_gosub(UptOpt, Uptped) : s = IIf(PLe And blnIprofil, valPDS(Uptped), "")
+                Case "PLI.POIDS" : pli_poids_gosub(UptOpt, Uptpdi) : s = IIf(Eclisse.PLi And blnIprofil, valPDS(Uptpdi), "")
+                Case "PLE.POIDS" : PLE_poids_gosub(UptOpt, Uptped) : s = IIf(Eclisse.PLe And blnIprofil, valPDS(Uptped), "")
                 Case "PLA.PRIX" : PLA_prix_gosub(UptOptPrx, UptPRX, Uptprs) : s = valPRX(Uptprs)
-                Case "PLI.PRIX" : PLI_prix_gosub(UptOptPrx, UptPRX, Uptpri) : s = IIf(PLi And blnIprofil, valPRX(Uptpri), "")
-                Case "PLE.PRIX" : PLE_prix_gosub(UptOptPrx, UptPRX, Uptpre) : s = IIf(PLe And blnIprofil, valPRX(Uptpre), "")
+                Case "PLI.PRIX" : PLI_prix_gosub(UptOptPrx, UptPRX, Uptpri) : s = IIf(Eclisse.PLi And blnIprofil, valPRX(Uptpri), "")
+                Case "PLE.PRIX" : PLE_prix_gosub(UptOptPrx, UptPRX, Uptpre) : s = IIf(Eclisse.PLe And blnIprofil, valPRX(Uptpre), "")
                 Case "PLA.TPRIX" : PLA_prix_gosub(UptOptPrx, UptPRX, Uptprs) : s = valPRX(Uptprs * nbSections)
-                Case "PLI.TPRIX" : PLI_prix_gosub(UptOptPrx, UptPRX, Uptpri) : s = IIf(PLi And blnIprofil, valPRX(Uptpri * nbPLi), "")
-                Case "PLE.TPRIX" : PLE_prix_gosub(UptOptPrx, UptPRX, Uptpre) : s = IIf(PLe And blnIprofil, valPRX(Uptpre * nbPLe), "")
+                Case "PLI.TPRIX" : PLI_prix_gosub(UptOptPrx, UptPRX, Uptpri) : s = IIf(Eclisse.PLi And blnIprofil, valPRX(Uptpri * nbPLi), "")
+                Case "PLE.TPRIX" : PLE_prix_gosub(UptOptPrx, UptPRX, Uptpre) : s = IIf(Eclisse.PLe And blnIprofil, valPRX(Uptpre * nbPLe), "")
                 Case "PLA.TPOIDS" : PLA_poids_gosub(UptOpt, Uptpds) : s = valPDS(Uptpds * nbSections)
                 ' This total is not guarded: without inner plates it prints a formatted zero,
                 ' not an empty string.
                 Case "PLI.TPOIDS" : pli_poids_gosub(UptOpt, Uptpdi) : s = valPDS(Uptpdi * nbPLi)
                 Case "PLE.TPOIDS" : PLE_poids_gosub(UptOpt, Uptped) : s = valPDS(Uptped * nbPLe)
 
-                Case "PLA.TLNG" : s = valDIM(PLa_long_cal, False, False) * nbSections
-                Case "PLI.TLNG" : s = valDIM(PLi_long_cal, False, False) * nbPLi
-                Case "PLE.TLNG" : s = valDIM(PLe_long_cal, False, False) * nbPLe
+                Case "PLA.TLNG" : s = valDIM(Eclisse.PLa_long_cal, False, False) * nbSections
+                Case "PLI.TLNG" : s = valDIM(Eclisse.PLi_long_cal, False, False) * nbPLi
+                Case "PLE.TLNG" : s = valDIM(Eclisse.PLe_long_cal, False, False) * nbPLe
 
                 Case "PLA.N" : s = nbSections
                 Case "PLI.N" : s = nbPLi
