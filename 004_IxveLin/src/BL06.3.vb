@@ -73,22 +73,22 @@ Partial Friend Class BL06
             For i As Short = 1 To 2
                 cmbBouAme_PosP0(i - 1).SelectedIndex = .BouAME(i).PosP0
                 Call Affi_DIMdef(txtBouAme_Dx(i - 1), .BouAME(i).dX) : Call Affi_DIMdef(txtBouAme_Dy(i - 1), .BouAME(i).dy)
-                If (0 = i - 1) Then TXTBouAme_nx_0.Value = .BouAME(i).Nx
-                If (1 = i - 1) Then TXTBouAme_nx_1.Value = .BouAME(i).Nx
+                If (0 = i - 1) Then _TXTBouAme_nx_0.Value = .BouAME(i).Nx
+                If (1 = i - 1) Then _TXTBouAme_nx_1.Value = .BouAME(i).Nx
 
                 Call Affi_DIMdef(txtBouAme_ex(i - 1), .BouAME(i).ex)
-                If (0 = i - 1) Then TXTBouAme_ny_0.Value = .BouAME(i).Ny
-                If (1 = i - 1) Then TXTBouAme_ny_1.Value = .BouAME(i).Ny
+                If (0 = i - 1) Then _TXTBouAme_ny_0.Value = .BouAME(i).Ny
+                If (1 = i - 1) Then _TXTBouAme_ny_1.Value = .BouAME(i).Ny
 
                 Call Affi_DIMdef(txtBouAme_ey(i - 1), .BouAME(i).ey)
 
                 cmbBouAil_PosP0(i - 1).SelectedIndex = .BouAIL(i).PosP0
                 Call Affi_DIMdef(txtBouAil_Dx(i - 1), .BouAIL(i).dX) : Call Affi_DIMdef(txtBouAil_Dy(i - 1), .BouAIL(i).dy)
-                If (0 = i - 1) Then TXTBouAil_nx_0.Value = .BouAIL(i).Nx
-                If (1 = i - 1) Then TXTBouAil_nx_1.Value = .BouAIL(i).Nx
+                If (0 = i - 1) Then _TXTBouAil_nx_0.Value = .BouAIL(i).Nx
+                If (1 = i - 1) Then _TXTBouAil_nx_1.Value = .BouAIL(i).Nx
                 Call Affi_DIMdef(txtBouAil_ex(i - 1), .BouAIL(i).ex)
-                If (0 = i - 1) Then TXTBouAil_ny_0.Value = .BouAIL(i).Ny
-                If (1 = i - 1) Then TXTBouAil_ny_1.Value = .BouAIL(i).Ny
+                If (0 = i - 1) Then _TXTBouAil_ny_0.Value = .BouAIL(i).Ny
+                If (1 = i - 1) Then _TXTBouAil_ny_1.Value = .BouAIL(i).Ny
                 Call Affi_DIMdef(txtBouAil_ey(i - 1), .BouAIL(i).ey)
             Next i
             ' The list starts one below zero, so PLa_pos -1 selects item 0 and PLa_pos 1 selects
