@@ -17,18 +17,16 @@ Partial Module GRAPH
     Public Enum e_Periph_graph As Integer
         ecran = 1
         impr = 2
-        microfiche = 3  ' small copies of a drawing: no frame and no title block
-        calque = 4      ' tracing layer over another drawing: no frame and no title block
         fic_hpgl = 6
         fic_dxf = 9
         tableur = 10
         PDF = 11
         exceldde = 12
         ' Devices that only some drawings test for, to leave parts out.
-        calque = 4
+        calque = 4      ' tracing layer over another drawing: no frame and no title block
         e_minigr = 7
         mfich = 8
-        microfiche = mfich
+        microfiche = mfich ' small copies of a drawing: no frame and no title block
         ' Edition targets of the document list (GDoc_Edit): the devices above.
         e_EDT_DISK = ecran
         e_EDT_PRINT = impr
