@@ -25,7 +25,7 @@ Partial Module COMMUN
                         multiplier = 1.0F
                     Case 2      'Point
                     Case 3      'Twip
-                        multiplier = Support.TwipsToPixelsX( 1 )
+                        multiplier = VB6.Support.TwipsToPixelsX( 1 )
                     Case 4      'point
                     Case 5      'Char
                     Case 6      'Millimeter
@@ -34,7 +34,7 @@ Partial Module COMMUN
                     Case Else
                         multiplier = 1.0F
                 End Select
-                Return Support.PixelsToTwipsX( x1 / multiplier )
+                Return VB6.Support.PixelsToTwipsX( x1 / multiplier )
             Else
                 ' Clamping to the image keeps the result between Scale_xmin and Scale_xmax.
                 If x1 < 0 Then x1 = 0
@@ -64,7 +64,7 @@ Partial Module COMMUN
                         multiplier = 1.0F
                     Case 2      'Point
                     Case 3      'Twip
-                        multiplier = Support.TwipsToPixelsY( 1 )
+                        multiplier = VB6.Support.TwipsToPixelsY( 1 )
                     Case 4      'point
                     Case 5      'Char
                     Case 6      'Millimeter
@@ -73,7 +73,7 @@ Partial Module COMMUN
                     Case Else
                         multiplier = 1.0F
                 End Select
-                Return Support.PixelsToTwipsY( y1 / multiplier )
+                Return VB6.Support.PixelsToTwipsY( y1 / multiplier )
             Else
                 If y1 < 0 Then y1 = 0
                 If y1 > img.Height Then y1 = img.Height

@@ -453,7 +453,7 @@ Partial Module COMMUN
             xai(i) = fax
             For ifi = i1 To i2 Step iinc
                 Select Case ifi
-                    Case 1 To XX_Module.nef
+                    Case 1 To nef
                         selec(ifi) = True
                     ' 99 or 999 selects every entry. Other numbers outside 1..nef are ignored, and
                     ' nothing is unselected after the reset above.

@@ -570,7 +570,7 @@ Partial Module COMMUN
 
         ' This runs before the load loop, so any entry it adds up to nPEN is also read from
         ' PENTAB.
-        XX_Module.PEN_TabInit_Prog()
+        PEN_TabInit_Prog()
 
 
         For i = 1 To nPEN

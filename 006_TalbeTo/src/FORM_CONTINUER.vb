@@ -54,7 +54,7 @@ Friend Class FORM_CONTINUER
 	Sub xcmd(ByRef c As String)
 		Select Case c
 			Case "OPT_AFF" : OptAff_Don.ShowDialog()
-			Case "IMPRIMER" : XX_Module.mlgraph(GRAPH.e_Periph_graph.impr)
+			Case "IMPRIMER" : mlgraph(GRAPH.e_Periph_graph.impr)
 			Case "OUI"
 				'message response
 				cancel_continue = 0

@@ -375,11 +375,11 @@ GLABE1:
             Case e_Periph_graph.ecran
                 If IsUINT(x1) And IsUINT(x2) And IsUINT(y1) And IsUINT(y2) Then
                     With MainForm.GRAPH
-                        Call TalbeTo.COMMUN.DrawLineEx(.BackgroundImage, x1, y1, x2, y2, color_loc, -1, 0)
+                        Call COMMUN.DrawLineEx(.BackgroundImage, x1, y1, x2, y2, color_loc, -1, 0)
                     End With
                 End If
             Case e_Periph_graph.impr
-                With TalbeTo.COMMUN.Printer
+                With COMMUN.Printer
                     ps = .DrawWidth
                     ' EpAxe_tj_1 vaut 1 si la fonction est ax,lgcqut,lgctxt,lgtraite
                     If (EpAxe_tj_1 And (.DrawStyle = 3)) Then .DrawWidth = 1

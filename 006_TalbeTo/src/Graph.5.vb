@@ -148,7 +148,7 @@ Partial Module GRAPH
             xmaxZoom = xmaxZoom + gx
             yminZoom = yminZoom + gy
             ymaxZoom = ymaxZoom + gy
-            XX_Module.redess()
+            redess()
         End If
     End Sub
 
@@ -210,7 +210,7 @@ Partial Module GRAPH
             NoZoomAuto = True
             xminZoom = newy : yminZoom = ymin
             xmaxZoom = newx : ymaxZoom = ymax
-            XX_Module.redess()
+            redess()
         End If
     End Sub
 

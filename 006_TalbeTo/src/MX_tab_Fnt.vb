@@ -80,10 +80,10 @@ Partial Friend Class MX_tab_Fnt
     Private Sub TabFNT_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Activated
 
         COMMUN.xaX = 1000
-        XX_Module.inisaisie()
+        inisaisie()
         ' Loops while XX_Module.NbNivmac > 0. Each pass that leaves COMMUN.xi > 0 sends
         ' COMMUN.xac(1) through xcmd.
-        Do While XX_Module.NbNivmac > 0
+        Do While NbNivmac > 0
             Dim fsaisie As Boolean = False
             cmn_ml_jv.saisieDon(fsaisie)
             If COMMUN.xi > 0 Then

@@ -128,7 +128,7 @@ Friend Class OPT_EXPORT_SML
     End Sub
     Private Sub OPT_EXPORT_SML_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated
         COMMUN.xaX = 5
-        Call XX_Module.inisaisie()
+        Call inisaisie()
         ' Queued input is replayed while NbNivmac is positive.
         While NbNivmac > 0
             Call saisieDon()

@@ -329,7 +329,7 @@ Partial Module cmn_ml_jv
                 ' Without the filter file, every existing element is taken, as in tout mode.
                 If My.Computer.FileSystem.FileExists(filtre) Then
                     tables.Filtre_Charger(filtre)
-                    XX_tables.Filtre_Sélection(False, False, False, True)
+                    Filtre_Sélection(False, False, False, True)
                 Else
                     For j = 1 To Nb
                         cmn(j).selec_ed = (cmn(j).exist)

@@ -177,7 +177,7 @@ Partial Module tables
 					' Each RTF row must be opened before its cells are added.
 					If isRtf Then RTF_module.RTFtab_init_Text()
 					For iCol = 1 To Ncol
-						buf = XX_tables.ValPropXXX(iLig, iCol, 0, "", "", False)
+						buf = ValPropXXX(iLig, iCol, 0, "", "", False)
 						prn_gosub(col, iCol, periph, numColRtf, ligne, largeur, buf, COMMUN.Printer)
 					Next
 					fin_ligne_gosub(isRtf, periph, ligne, rtf, COMMUN.Printer)

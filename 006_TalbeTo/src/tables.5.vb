@@ -167,7 +167,7 @@ L0:
 	''' </summary>
 	Public Sub Table_Ini_bas()
 		Dim i As Short
-		XX_tables.table_ini_selec()
+		table_ini_selec()
 		For i = 1 To NbTab
 			' -2147484 is the "no value" mark. Table_Aff_bas leaves a cell blank while its
 			' statistic still holds it, so a statistic that really equals this number also shows
