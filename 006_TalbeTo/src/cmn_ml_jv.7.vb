@@ -70,15 +70,16 @@ Partial Module cmn_ml_jv
     End Sub
 
     ''' <summary>
-    ''' Shows the window of this program named nom; a window that this program does not hold is
-    ''' reported as an unknown command.
+    ''' Shows the window of the running program named nom (its default instance), for the shared
+    ''' code that opens a window only one program holds; in the other program it is reported as
+    ''' unknown.
     ''' </summary>
-    Private Sub OuvreFormPrg(ByVal nom As String)
+    Public Sub OuvreFormPrg(ByVal nom As String)
         Dim frm As Form
         Try
             frm = CallByName(My.Forms, nom, CallType.Get)
         Catch ex As MissingMemberException
-            affmsg(-37, "CMD " & cmd, Prog)
+            affmsg(-37, "FRM " & nom, Prog)
             Exit Sub
         End Try
         frm.ShowDialog()
