@@ -1,4 +1,4 @@
-Option Strict Off
+﻿Option Strict Off
 Option Explicit On
 
 Imports VB = Microsoft.VisualBasic
@@ -10,9 +10,6 @@ Partial Friend Class BL13
     Dim IsInitializing As Boolean
     Public WithEvents cmbFicBLS As System.Windows.Forms.ComboBox
     Public WithEvents cmdPOTsec As System.Windows.Forms.Label
-    Public WithEvents cmbEPRE As System.Windows.Forms.ComboBox
-    Public WithEvents cmbECAL As System.Windows.Forms.ComboBox
-    Public WithEvents lblECAL As System.Windows.Forms.Label
 #End Region
 #Region "Appel de la gestion des erreurs"
     Private Sub imgQUIT_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles imgQUIT.MouseDown
@@ -53,7 +50,7 @@ Partial Friend Class BL13
         xcmd("EXPORT_VISION")
     End Sub
 
-    Private Sub lblOptEd_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub lblOptEd_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles lblOptEd.Click
 
         ' OuvreOnglet has to be set before the modal ShowDialog call.
         OuvreOnglet = 2
@@ -64,7 +61,7 @@ Partial Friend Class BL13
 
     End Sub
 
-    Private Sub lblPOTSEC_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub lblPOTSEC_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles lblPOTSEC.Click
         ' The label shares the command's click behaviour.
         cmdPOTsec_Click(cmdPOTsec, New System.EventArgs())
     End Sub
@@ -95,7 +92,7 @@ Partial Friend Class BL13
     End Sub
 
 
-    Private Sub txtPLA_E_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub txtPLA_E_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbPLA_E.TextChanged
         If IsInitializing Then Exit Sub
         Call VerifAuto()
 
@@ -107,12 +104,12 @@ Partial Friend Class BL13
 
     End Sub
 
-    Private Sub txtRepChapitr2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub txtRepChapitr2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtRepChapitr2.TextChanged
         If IsInitializing Then Exit Sub
         Call VerifAuto()
     End Sub
 
-    Private Sub txtRepChapitre_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub txtRepChapitre_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtRepChapitre.TextChanged
         If IsInitializing Then Exit Sub
         Call VerifAuto()
     End Sub
@@ -133,19 +130,19 @@ Partial Friend Class BL13
         VerifAuto()
     End Sub
 
-    Private Sub txtTitre_Etude_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub txtTitre_Etude_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtTitre_Etude.TextChanged
         If IsInitializing Then Exit Sub
         Call VerifAuto()
 
     End Sub
 
-    Private Sub txtTitre_Structure_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub txtTitre_Structure_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtTitre_Structure.TextChanged
         If IsInitializing Then Exit Sub
         Call VerifAuto()
 
     End Sub
 
-    Private Sub cmbFicBLS_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub cmbFicBLS_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbFicBLS.SelectedIndexChanged
 
         Dim OldLoadForm As Boolean
         Dim fic_util As String

@@ -240,7 +240,7 @@ Partial Friend Class G_APPLICATIONS
 	Private Function Cv_FileName_Blanc(ByVal champ As String) As String
 		Dim p As Integer = InStr(champ, ">")
 		If p = 0 Then Return champ
-		Return Replace(Left(champ, p - 1) & Mid(champ, p + 1), "#", " ")
+		Return Replace(VB.Left(champ, p - 1) & Mid(champ, p + 1), "#", " ")
 	End Function
 
 	''' <summary>

@@ -425,6 +425,8 @@ Partial Module COMMUN
         Tool_GrpBou_Cis = 16 '07/03/2024
 
         Tool_CarSec_PRS = 17 '07/03/2024
+        ''' <summary>The shear-key check tool (BL96), whose settings section is ML_ATT96.</summary>
+        T_ML_ATT96 = 96
 
         Base_Cut = 18   '06/2017
         Clip_Plate = 19
@@ -432,6 +434,20 @@ Partial Module COMMUN
         Clip_AngleSkewed = 21
         VirtualHinge = 22   '04/2020
         Splice2 = 23
+
+        ''' <summary>The current joint (ATT_typ), for the display options opened from the drawing.</summary>
+        CM = 9999
+        ''' <summary>No type given: OptAff_Show then takes the current joint, as for Aucun.</summary>
+        Undefined = 0
+        ' Names the dialogs use beside the joint types: Platine is the end-plate joint (tab 1 of the
+        ' display options), TubeCirc the tube joint (tab 5), TXT the text note, Dimensions the
+        ' drawing dimensions, all "no type given" (the value the upgraded callers pass).
+        Platine = 1
+        TubeCirc = 5
+        TXT = 24
+        Dimensions = 25
+        all = -2147484
+        Paterne_Att = 4     ' angles on a gusset (truss node), the BL04 forms
 
     End Enum
 
@@ -457,6 +473,8 @@ Partial Module COMMUN
         EQ
         ELU
         TEMP
+        ''' <summary>Accidental case (NA, VA or ACC, after its e_AccType).</summary>
+        ACC
 
     End Enum
 
