@@ -25,10 +25,8 @@ Partial Module GRAPH
         PDF = 11
         exceldde = 12
         ' Devices that only some drawings test for, to leave parts out.
-        calque = 4
         e_minigr = 7
-        mfich = 8
-        microfiche = mfich
+        mfich = microfiche
         ' Edition targets of the document list (GDoc_Edit): the devices above.
         e_EDT_DISK = ecran
         e_EDT_PRINT = impr
