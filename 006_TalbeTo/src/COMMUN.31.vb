@@ -17,8 +17,17 @@ Partial Module COMMUN
     Public Sub initializeImage(ByVal ctrl As Control)
         Dim img As Image = Nothing
         getImageFromControl(ctrl, img)
-        If img IsNot Nothing AndAlso Not TypeOf img.Tag Is Picture_VB6Data Then img.Tag = New Picture_VB6Data
+        If img IsNot Nothing Then VB6Data(img)
     End Sub
+
+    ''' <summary>
+    ''' The VB6 drawing state of an image; an image made elsewhere (a loaded picture, a bitmap
+    ''' of its own) starts with the default state.
+    ''' </summary>
+    Private Function VB6Data(ByVal img As Image) As Picture_VB6Data
+        If Not TypeOf img.Tag Is Picture_VB6Data Then img.Tag = New Picture_VB6Data
+        Return img.Tag
+    End Function
 
     Private Function ScaleMultiplier(ByVal ScaleMode As Integer, ByVal horizontal As Boolean) As Single
         ' The same table as transformFromPixelsX/Y, so that a length measured there and a
@@ -36,7 +45,7 @@ Partial Module COMMUN
     End Function
 
     Public Function transformToPixelsX(ByRef img As Image, ByVal x As Single) As Single
-        With CType(img.Tag, Picture_VB6Data)
+        With VB6Data(img)
             If Not .ScaleChanged Then
                 Return Microsoft.VisualBasic.Compatibility.VB6.Support.TwipsToPixelsX(x) * ScaleMultiplier(.ScaleMode, True)
             End If
@@ -46,7 +55,7 @@ Partial Module COMMUN
     End Function
 
     Public Function transformToPixelsY(ByRef img As Image, ByVal y As Single) As Single
-        With CType(img.Tag, Picture_VB6Data)
+        With VB6Data(img)
             If Not .ScaleChanged Then
                 Return Microsoft.VisualBasic.Compatibility.VB6.Support.TwipsToPixelsY(y) * ScaleMultiplier(.ScaleMode, False)
             End If
@@ -77,7 +86,7 @@ Partial Module COMMUN
     ''' </summary>
     Public Sub DrawLineEx(ByRef img As Image, ByVal x1 As Single, ByVal y1 As Single, ByVal x2 As Single, ByVal y2 As Single, ByVal nColor As Integer, Optional ByVal nDrawWidth As Integer = -1, Optional ByVal nBox As Integer = 0)
         If img Is Nothing Then Exit Sub
-        Dim p As Picture_VB6Data = CType(img.Tag, Picture_VB6Data)
+        Dim p As Picture_VB6Data = VB6Data(img)
         Dim px1 As Single = transformToPixelsX(img, x1), py1 As Single = transformToPixelsY(img, y1)
         Dim px2 As Single = transformToPixelsX(img, x2), py2 As Single = transformToPixelsY(img, y2)
         Using g As Graphics = Graphics.FromImage(img), pn As Pen = VB6Pen(p, nColor, nDrawWidth)
@@ -105,7 +114,7 @@ Partial Module COMMUN
         Dim img As Image = Nothing
         getImageFromControl(ctrl, img)
         If img Is Nothing Then Exit Sub
-        Dim p As Picture_VB6Data = CType(img.Tag, Picture_VB6Data)
+        Dim p As Picture_VB6Data = VB6Data(img)
         Dim w As Single = Math.Max(p.DrawWidth, 1)
         Using g As Graphics = Graphics.FromImage(img), b As New SolidBrush(ColorTranslator.FromOle(nColor))
             g.FillRectangle(b, transformToPixelsX(img, x) - w / 2, transformToPixelsY(img, y) - w / 2, w, w)
@@ -123,12 +132,11 @@ Partial Module COMMUN
         Dim img As Image = Nothing
         getImageFromControl(ctrl, img, True)
         If img Is Nothing Then Exit Sub
-        If Not TypeOf img.Tag Is Picture_VB6Data Then img.Tag = New Picture_VB6Data
         Using g As Graphics = Graphics.FromImage(img)
             g.Clear(ctrl.BackColor)
         End Using
-        img.Tag.CurrentX = 0
-        img.Tag.CurrentY = 0
+        VB6Data(img).CurrentX = 0
+        VB6Data(img).CurrentY = 0
         ctrl.Invalidate()
     End Sub
 
