@@ -40,12 +40,18 @@ Partial Module GRAPH
     End Function
 
     ''' <summary>
-    ''' Gives the program-wide arrays and structures that a plain declaration leaves as Nothing
-    ''' their allocated form, before anything reads them. Both programs call it first in
+    ''' Creates the program-wide tables, objects, arrays and structures that a plain declaration
+    ''' leaves as Nothing, before anything reads them. Both programs call it first in
     ''' Main_Load.
     ''' </summary>
     Public Sub initGlobalVariables()
         Dim i, j As Short
+        ' The table of open file numbers, which FileOpen and FreeFile read from the first call.
+        hashOpenedFiles = New Hashtable
+        ' The printer wrapper that IniPrinter points at the chosen printer.
+        Printer = New ObvaLin
+        ' The tooltips that CopieImg gives the toolbar images.
+        initializeStandardIconsTooltips()
         ' Qdessin holds the drawing state, indices up to 93 are used.
         ReDim Qdessin(100)
         ReDim table(e_Pt_Tab.qplan, MAXTABG)
