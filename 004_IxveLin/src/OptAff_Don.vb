@@ -41,6 +41,8 @@ Friend Class OptAff_Don
         If OuvreOnglet < 0 Then OuvreOnglet = Math.Max(Math.Min(CShort(ATT_typ), 5), 0)
         System_Renamed.SSTab_LastTab(Me, SSTab1, False, OuvreOnglet)
         Affiche(SSTab1.SelectedIndex)
+        ' Restores the window's place and translates the captions.
+        SetupFormRead(Me, "")
     End Sub
 
     Private Sub SSTab1_SelectedIndexChanged(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles SSTab1.SelectedIndexChanged
@@ -100,6 +102,7 @@ Friend Class OptAff_Don
 
     Private Sub OptAff_Don_FormClosed(ByVal eventSender As Object, ByVal eventArgs As FormClosedEventArgs) Handles MyBase.FormClosed
         System_Renamed.SSTab_SaveDer(Me, SSTab1, False)
+        SetupFormSave(Me, "")
         Me.Dispose()
     End Sub
 

@@ -91,7 +91,7 @@ Partial Class PROP_GAM
         Me.lblMat.Location = New System.Drawing.Point(26, 14)
         Me.lblMat.Name = "lblMat"
         Me.lblMat.Size = New System.Drawing.Size(110, 18)
-        Me.lblMat.Text = "#-549#''matériau"
+        Me.lblMat.Text = "#-549#''Matériau"
         Me.cmbMat.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmbMat.Location = New System.Drawing.Point(140, 10)
         Me.cmbMat.Name = "cmbMat"

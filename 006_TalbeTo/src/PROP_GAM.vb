@@ -95,6 +95,8 @@ Friend Class PROP_GAM
         End If
 
         System_Renamed.SSTab_LastTab(Me, SSTab1, False, OuvreOnglet)
+        ' Restores the window's place and translates the #-n# captions.
+        SetupFormRead(Me, "")
         iniLoadForm = False
     End Sub
 
