@@ -75,21 +75,42 @@ Partial Module COMMUN
         it.Text = MsgNum1(caption)
         it.Tag = COMMANDE
         it.Visible = True
-        If Not TypeOf it Is ToolStripSeparator Then
+        ' A designer item that belongs to a control array already reaches the form through the
+        ' array's Click handler.
+        If Not TypeOf it Is ToolStripSeparator AndAlso Not InControlArray(it) Then
             RemoveHandler it.Click, AddressOf createMenuItems_Click
             AddHandler it.Click, AddressOf createMenuItems_Click
         End If
     End Sub
 
-    Private Sub createMenuItems_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs)
-        Dim it As ToolStripItem = eventSender
+    ''' <summary>
+    ''' The form whose menu holds the item, else the main window.
+    ''' </summary>
+    Private Function MenuOwnerForm(ByVal it As ToolStripItem) As Form
         Dim top As ToolStripItem = it
-        Dim frm As Object = Nothing
+        Dim frm As Form = Nothing
         Do While top.OwnerItem IsNot Nothing
             top = top.OwnerItem
         Loop
         If top.Owner IsNot Nothing Then frm = top.Owner.FindForm()
         If frm Is Nothing Then frm = My.Forms.MainForm
+        Return frm
+    End Function
+
+    Private Function InControlArray(ByVal it As ToolStripItem) As Boolean
+        Dim frm As Form = MenuOwnerForm(it)
+        For Each f As System.Reflection.FieldInfo In frm.GetType().GetFields(System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.NonPublic)
+            If GetType(Microsoft.VisualBasic.Compatibility.VB6.BaseControlArray).IsAssignableFrom(f.FieldType) Then
+                Dim arr As Microsoft.VisualBasic.Compatibility.VB6.BaseControlArray = f.GetValue(frm)
+                If arr IsNot Nothing AndAlso arr.GetIndex(it) >= 0 Then Return True
+            End If
+        Next
+        Return False
+    End Function
+
+    Private Sub createMenuItems_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs)
+        Dim it As ToolStripItem = eventSender
+        Dim frm As Object = MenuOwnerForm(it)
         frm.tag2cmd(CStr(it.Tag))
     End Sub
 
