@@ -325,4 +325,55 @@ Partial Module BL01_module
         Next lig
     End Sub
 
+    ' Bolt file of the joints given by the configuration (BOU line of the INI), as the class.
+    Public BL1_FicBou_Defaut As String
+
+    ''' <summary>
+    ''' Value of a title-block code of the moment joint ("T01_" then the code): TYPE, TX, the
+    ''' bolts (BOU_FIC, BOU_LIB, BOU_CLS, BOU_DIA, BOU_NB), the end plate (PLA.E, PLA.B, PLA.H),
+    ''' the column and the beam (POT.SEC.*, POT.MAT.*, TRA.SEC.*, TRA.MAT.*). Unknown codes give "".
+    ''' </summary>
+    Public Function BL01_TplCodes(ByVal c As String) As String
+        Dim s As String = ""
+        wStrLeft(c, "T01_")
+        If wStrLeft(c, "BOU_") Then
+            Select Case c
+                Case "FIC" : s = plx.ficbou
+                Case "LIB" : s = plx.libbou
+                Case "CLS" : s = plx.cla.ClasBou
+                Case "DIA" : s = plx.bou.diabou
+                Case "NB" : s = Nb * plx.Nf
+            End Select
+        ElseIf wStrLeft(c, "PLA.") Then
+            Select Case c
+                Case "E" : s = FormatDIM(plx.e / 1000)
+                Case "B" : s = FormatDIM(plx.b / 1000)
+                Case "H" : s = FormatDIM(plx.h / 1000)
+            End Select
+        ElseIf wStrLeft(c, "POT.") Then
+            If wStrLeft(c, "MAT.") Then
+                s = TplCode_Mat(c, poto_numat)
+            ElseIf wStrLeft(c, "SEC.") Then
+                wSECTION(c, s, poto)
+            End If
+        ElseIf wStrLeft(c, "TRA.") Then
+            If wStrLeft(c, "MAT.") Then
+                s = TplCode_Mat(c, IIf(tra = "G", tg_numat, td_numat))
+            ElseIf wStrLeft(c, "SEC.") Then
+                wSECTION(c, s, trax)
+            End If
+        Else
+            Select Case c
+                Case "TX" : s = FormatTX(txtrvmax)
+                Case "TYPE"
+                    Select Case typ_enc1
+                        Case e_typ_enc1.POUPOU : s = "POUTRE-POUTRE"
+                        Case e_typ_enc1.POUPOT : s = "POUTRE-POTEAU"
+                        Case e_typ_enc1.POTPOU : s = "POTEAU-POUTRE"
+                    End Select
+            End Select
+        End If
+        BL01_TplCodes = s
+    End Function
+
 End Module
