@@ -373,7 +373,7 @@ Partial Module BL04_module_AttCORN_Gousset
         Dim dx As Single
         Dim ptmoy As Math2d.point2D
         Dim mil As Math2d.vecteur2D
-        Dim pts As Math2d.t_cercle2d
+        Dim pts As COMMUN.Tcercle
         Dim drayon As Single
         Dim pTQ As Math2d.t_line2d
         Dim pLdia As Math2d.t_line2d
