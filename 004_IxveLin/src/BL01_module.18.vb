@@ -376,4 +376,56 @@ Partial Module BL01_module
         BL01_TplCodes = s
     End Function
 
+    ''' <summary>
+    ''' Results of the moment joint into the link file (*.UTI) of the structure, in the DON_ATT
+    ''' block the link reader takes back (BL_UTI2: checks, steel, rules, then the plate, its bolt
+    ''' rows and stiffeners, the haunch), then its result, bolts and plates.
+    ''' </summary>
+    Public Sub BL01_SaveUTI()
+        Dim nuatt, attNUM As Short
+        If Not FichierExiste(ficlia, False) Then Exit Sub
+
+        For nuatt = 1 To nbAtt
+            delBlocUTI(ficlia, "???_ATT", ATT_info(nuatt).att_num)
+        Next nuatt
+
+        savUTI_nufic = FreeFile()
+        FileOpen(savUTI_nufic, ficlia, OpenMode.Append, OpenAccess.Default, OpenShare.Default, -1)
+        savUTI_NbColN = 5
+        A01_Métré_LstBou()
+        A01_Métré_LstSec()
+
+        For nuatt = 1 To nbAtt
+            attNUM = ATT_info(nuatt).att_num
+            savUTI_nulin = 0
+            DecBlocUTI(savUTI_nufic, "DON_ATT", 19, savUTI_NbColN, 2, attNUM)
+            With plx
+                savUTI_WLin("SOUD_PLA", "", .ewf, .eww)
+                savUTI_WLin("RES1", "", okcis2, sigcismax, okdia, okbou)
+                savUTI_WLin("RES2", "", okmz, effN, okq, kPVs)
+                savUTI_WLin("ACIER", "", sigmae, Classe, nuf, CShort(ecretage))
+                savUTI_WLin("REGLT", "", atmosX, NoArt91N, 0, CShort(A01_NoCisAmePot))
+                savUTI_WLin("GEOM", "", FormRaidExt)
+                savUTI_WLin("PLA", "", .e, .b, .h, .Y)
+                savUTI_WLin("FIL", "", .Nf, .s, .sp)
+                savUTI_WLin("BOU_TRA", "", .sr1.a, .sr1.s, .sr1.n)
+                savUTI_WLin("BOU_REN", "", .sr2.a, .sr2.s, .sr2.n)
+                savUTI_WLin("BOU_DIA", .ficbou, .bou.diabou, .cla.ClasBou, .bou.DiaTrou, .src.a)
+                savUTI_WLin("RAI_POT_TRA_SUP", "", .rdsup.ep, .rdsup.Ty, .rdsup.ew)
+                savUTI_WLin("RAI_POT_TRA_INF", "", .rdinf.ep, .rdinf.Ty, .rdinf.ew)
+                savUTI_WLin("BOU_EXT_SUP", .libbou, .srxs.a, .rxs.b, .rxs.e, .rxs.l)
+                savUTI_WLin("BOU_EXT_INF", "", .srxi.a, .rxi.b, .rxi.e, .rxi.l)
+                savUTI_WLin("RAI_TRA", "", renx.rdt.ep, renx.rdt.Ty, renx.rdt.ew)
+                savUTI_WLin("REN_SEM_INF", "", .ers)
+                savUTI_WLin("REN", "", renx.sec.h, renx.lng)
+                savUTI_WLin("TXTRV", "", txtrvmax, CShort(okass), Nb)
+            End With
+            savUTIRES(e_JType.enc, attNUM, txtrvmax, okass, 0)
+            ATT_Métré_LstBou_SaveUTI(attNUM)
+            ATT_Métré_LstSec_SaveUTI(attNUM)
+        Next nuatt
+
+        FileClose(savUTI_nufic)
+    End Sub
+
 End Module
