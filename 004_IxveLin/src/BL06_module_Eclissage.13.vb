@@ -236,7 +236,7 @@ Partial Module BL06_module_Eclissage
 			COMMUN.WCfgStr(nprg, a & "MSQ_ELT", CStr(CShort(.msk_PouG)) & " " & CStr(CShort(.msk_PouD)) & " " & CStr(CShort(.msk_PLa)) & " " & CStr(CShort(.msk_PLe)), False)
 			.msk_trouAIL = frm.chk6_Msk_trouAIL(nuvue).Checked
 			.msk_trouAME = frm.chk6_Msk_trouAME(nuvue).Checked
-			COMMUN.WCfgStr(nprg, a & "MSQ_TROU", CStr(CShort(.msk_trouAME)) & " " & CStr(CShort(.msk_trouAIL)), False)
+			COMMUN.WCfgStr(nprg, a & "MSQ_TROU", CStr(CShort(.msk_trouAIL)) & " " & CStr(CShort(.msk_trouAME)), False)
 			' The combo indices are saved as numbers, so adding or reordering combo items changes
 			' the meaning of saved configurations.
 			.BouAME_Axe = frm.cmbBL06_BouAME_Axe(nuvue).SelectedIndex

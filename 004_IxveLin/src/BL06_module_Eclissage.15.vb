@@ -258,9 +258,11 @@ Partial Module BL06_module_Eclissage
 
 #End Region
 
+  ''' <summary>
+  ''' Reads the splice's own lines (BL6) of a .BLG06 file, the ones BL06_OPTGRA_save writes.
+  ''' </summary>
   Public Sub BL06_OPTGRA_Load(ByVal f As String)
-
-
+    OPTGRA_Load(f, attTYP)
   End Sub
 
 #Region "Ancien Report_RTF"

@@ -1,0 +1,367 @@
+Imports IxveLin.COMMUN
+Imports IxveLin.METAL
+
+Partial Module BL06_module_Eclissage
+
+    ''' <summary>
+    ''' The two spliced members: their forces are the bars 1 and 2 of a joint (EFF1 and EFF2 lines).
+    ''' </summary>
+    Public Enum e_ColumPos As Short
+        part1 = 1
+        part2 = 2
+    End Enum
+
+    ''' <summary>
+    ''' Slot of OptAffAtt that holds the splice's display options (attTYP).
+    ''' </summary>
+    Public Enum e_Att_Eff As Short
+        Eclisse = 6
+    End Enum
+
+#Region "INIT"
+
+    ''' <summary>
+    ''' A flat plate h wide and ep thick, with its section properties.
+    ''' </summary>
+    Private Function BL06_Plat(ByVal h As Single, ByVal ep As Single) As t_section
+        Dim s As t_section = Nothing
+        s.pro.typ = e_SectionForm.R
+        s.pro.h = h
+        s.pro.tw = ep
+        CarGeoR(s.car, h, ep)
+        Return s
+    End Function
+
+    ''' <summary>
+    ''' The default splice: an IPE 300 in S235, a 10 mm web plate on both sides between the root
+    ''' radii, and for the Splice1 type 10 mm outer and inner flange plates; one bolt group on the
+    ''' web and one on the flanges, all sizes left to the calculation (0), bolts from the "BOU"
+    ''' setting.
+    ''' </summary>
+    Public Sub BL06_Data_Def()
+        Dim gam As String = "IPE"
+        Dim ref As Single = 300
+        Dim h As Single
+
+        Eclisse = New t_eclisse(0)
+        With Eclisse
+            profcar_metre(gam, ref, .POU_sec.nuprf, .POU_sec.car, .POU_sec.pro, 0)
+            .POU_numat = numat_S235
+            .POU_nurev = 0
+            .jeu = 0.01
+
+            h = .POU_sec.pro.h - 2 * (.POU_sec.pro.tf + .POU_sec.pro.r)
+            h = Int(h * 100) / 100
+            .PLa_sec = BL06_Plat(h, 0.01)
+            .PLA_numat = numat_S235
+            .PLa_pos = 0
+            .PLA_long_ini = 0
+
+            .PLe = (ATT_typ <> e_JType.Splice2)
+            .PLe_sec = BL06_Plat(.POU_sec.pro.b, 0.01)
+            .PLe_numat = numat_S235
+            .PLe_long_ini = 0
+
+            .PLi = .PLe
+            h = (.POU_sec.pro.b - .POU_sec.pro.tw - 2 * .POU_sec.pro.r) / 2
+            h = Int(h * 100) / 100
+            .PLi_sec = BL06_Plat(h, 0.01)
+            .PLi_numat = numat_S235
+            .PLi_long_ini = 0
+
+            .DeformationGenante = False
+            .Verif_MaxDistance = 0
+            .Filetage_NoCis = False
+            .NoTest_MaxEdgeX = True
+            .ProfilesCollisionTolerance = 0
+            .coef_frot = 0.3
+            .ClasseAttHR = e_ClasseAtt.Courante
+
+            DecompCfgStr("BOU", "HR 10.9", False, nprg)
+            .BouFic = xac(1)
+            .BouCls = xas(2)
+            .BouAme_Dia = 16
+            .BouAil_Dia = 16
+            .BouAme_Jeu = -2147484.0F
+            .BouAil_Jeu = -2147484.0F
+            .BouAme_NbGrp = 1
+            .BouAil_NbGrp = IIf(.PLe Or .PLi, 1, 0)
+            For i As Short = 1 To BL06_MAXGRPBOU
+                .BouAME(i).Nx = 1 : .BouAME(i).Ny = 2
+                .BouAIL(i).Nx = 2 : .BouAIL(i).Ny = 1
+            Next
+            .nberr = 0
+            .txtrv = 0
+        End With
+        Etude = "" : TitreStructure = "" : TitreAttache = ""
+        BOLERO1.ATT_nbbar = 2
+    End Sub
+
+    ''' <summary>
+    ''' Display and note options kept in the INI file, under the keys BL06_OptAff and BL06_Recup_OptAff_Vue
+    ''' write.
+    ''' </summary>
+    Public Sub BL06_Load_Cfg()
+        DecompCfgStr("AFF.MAX", "0", False, nprg)
+        BL06_OptAff_Max_nu = xai(1)
+        DecompCfgStr("AFF.MAX_BOU.AME", "0 0", False, nprg)
+        BL06_OptAff_Max_BouAME_vec = xai(1)
+        BL06_OptAff_Max_BouAME_val = (xai(2) <> 0)
+        DecompCfgStr("OptAff_MISE.PAGE", "0 0", False, nprg)
+        BL06_Vue_DxElevCoupe_ini = xas(1)
+        BL06_Vue_DyElevDessus_ini = xas(2)
+        DecompCfgStr("OptAff_POS.VUES", "-1 -1", False, nprg)
+        BL06_Vue_PosDessus = xai(1)
+        BL06_Vue_PosCoupe = xai(2)
+        DecompCfgStr("OptAff_COUPE.DIV", "0", False, nprg)
+        BL06_VueCoupe_DessinCongés = (xai(1) <> 0)
+        DecompCfgStr("OptAff_Persp.DIV", "0", False, nprg)
+        BL06_VuePersp_DessinCongés = (xai(1) <> 0)
+
+        ' Web bolts are numbered with their ratio in the elevation, axes only elsewhere.
+        BL06_Load_Cfg_OptAff_Vue(BL06_OptAff_Elev, BL06_nuElev, "2 -1 2 -1", "2 0 0 0")
+        BL06_Load_Cfg_OptAff_Vue(BL06_OptAff_Coupe, BL06_nuCoupe, "1 0 0 0", "2 0 0 0")
+        BL06_Load_Cfg_OptAff_Vue(BL06_OptAff_Dessus, BL06_nuDessus, "1 0 0 0", "2 -1 2 -1")
+        BL06_Load_Cfg_OptAff_Vue(A06_OptAff_Persp, BL06_nuPersp, "1 0 0 0", "1 0 0 0")
+    End Sub
+
+#End Region
+
+#Region "LOAD / SAVE"
+
+    ''' <summary>
+    ''' Reads a flange plate block (PLE or PLI) until FIN: material, coating, section and lengths.
+    ''' The plate is present once its block is read.
+    ''' </summary>
+    Private Sub BL06_Load_AttAile(ByRef nufic As Short, ByRef nlf As Short, ByRef sec As t_section, ByRef numat As Short,
+                                  ByRef long_ini As Single, ByRef long_cal As Single, ByRef nurev As Short,
+                                  ByRef coefDim As Single, ByRef present As Boolean)
+        present = True
+        Do Until EOF(nufic)
+            Call LectDecode(nufic, True, False)
+            nlf = nlf + 1
+            If Not StrLeft(xac(1), "'", False) Then
+                Select Case xac(1)
+                    Case "MAT" : numat = NuMaterio(xac(2), True, -2147484)
+                    Case "REV" : nurev = REV_Name2nu(xac(2), True)
+                    Case "SECTION" : LoadSec_m(sec, "", 0, 2, coefDim)
+                    Case "LONG_INI" : long_ini = xas(2)
+                    Case "LONG_CAL" : long_cal = xas(2)
+                    Case ""
+                    Case "FIN" : Exit Sub
+                    Case Else : affmsg(-62, fic, CStr(nlf), xac(1), "")
+                End Select
+            End If
+        Loop
+    End Sub
+
+    ''' <summary>
+    ''' Reads a bolt group from its GRn line: start point, its offsets, then columns (number and
+    ''' spacing) and rows (number and spacing), in the order BL06_Save and BL06_SaveUTI write them.
+    ''' </summary>
+    Private Sub BL06_LoadGrpBou(ByRef grp As t6_GrpBou, ByRef nlf As Short)
+        grp.PosP0 = xai(2)
+        grp.dX = xas(3)
+        grp.dy = xas(4)
+        grp.Nx = xai(5)
+        grp.ex = xas(6)
+        grp.Ny = xai(7)
+        grp.ey = xas(8)
+    End Sub
+
+    Private Sub BL06_SaveGrpBou(ByVal nf As Short, ByVal nugrp As Short, ByRef grp As t6_GrpBou)
+        PrintLine(nf, "  GR" & nugrp & " " & CInt(grp.PosP0) & " " & ChgComma(CStr(grp.dX), CStr(grp.dy)) & " " & grp.Nx & " " & ChgComma(CStr(grp.ex)) & " " & grp.Ny & " " & ChgComma(CStr(grp.ey)))
+    End Sub
+
+    Private Sub BL06_SavePlat(ByVal nf As Short, ByVal nom As String, ByRef sec As t_section, ByVal numat As Short, ByVal nurev As Short,
+                              ByVal long_ini As Single, ByVal long_cal As Single)
+        PrintLine(nf, "  MAT " & NomMateriau(numat))
+        If nurev > 0 Then PrintLine(nf, "  REV " & rev(nurev).nom)
+        SaveSec(nf, "SECTION", sec, False)
+        PrintLine(nf, "  LONG_INI " & ChgComma(CStr(long_ini)))
+        PrintLine(nf, "  LONG_CAL " & ChgComma(CStr(long_cal)))
+    End Sub
+
+    ''' <summary>
+    ''' Writes the splice to fx in the blocks BL06_load reads: GEN (bolt file, class and the
+    ''' OPT_CAL options), POU (beam and the forces of each joint), PLA, BOU_AME, BOU_AILE, then PLE
+    ''' and PLI when present, the combinations and, out of the standards folder, the result and
+    ''' quantities.
+    ''' </summary>
+    Public Sub BL06_Save(ByRef fx As String)
+        Dim blf As Boolean
+        Dim inSTD As Boolean
+        Dim nf As Short
+        Dim i As Short
+
+        BOLERO1.ATT_Save_Deb(fx, ATT_typ, blf, nf, inSTD, False)
+        With Eclisse
+            PrintLine(nf, "  FICBOU " & .BouFic)
+            PrintLine(nf, "  CLSBOU " & ChgComma(CStr(.BouCls)))
+            PrintLine(nf, "  OPT_CAL " & CShort(.DeformationGenante) & " " & .Verif_MaxDistance & " " & CShort(.Filetage_NoCis) & " " &
+                      ChgComma(CStr(.ProfilesCollisionTolerance), CStr(.coef_frot)) & " " & CInt(.ClasseAttHR) & " " & CShort(.NoTest_MaxEdgeX))
+            If Not inSTD Then
+                PrintLine(nf, "")
+                BL_Save_taux(nf, .txtrv, "")
+                PrintLine(nf, "   'NBERR " & .nberr)
+                If blf And .nberr > 0 Then BL_SavBlkERR(nf, .nberr, .lsterr)
+            End If
+            PrintLine(nf, "FIN")
+
+            PrintLine(nf)
+            PrintLine(nf, "POU")
+            PrintLine(nf, "  MAT " & NomMateriau(.POU_numat))
+            If .POU_nurev > 0 Then PrintLine(nf, "  REV " & rev(.POU_nurev).nom)
+            SaveSec(nf, "SECTION", .POU_sec, False)
+            PrintLine(nf, "  JEU " & ChgComma(CStr(.jeu)))
+            If blf Then
+                For i = 1 To nbAtt
+                    PrintLine(nf, "  ATT.NUM " & CStr(i))
+                    ATT_Save_eff(nf, i, e_ColumPos.part1)
+                    ATT_Save_eff(nf, i, e_ColumPos.part2)
+                Next
+            End If
+            PrintLine(nf, "FIN")
+
+            PrintLine(nf)
+            PrintLine(nf, "PLA")
+            BL06_SavePlat(nf, "PLA", .PLa_sec, .PLA_numat, .PLA_nurev, .PLA_long_ini, .PLa_long_cal)
+            PrintLine(nf, "  POS " & .PLa_pos)
+            PrintLine(nf, "  Y " & ChgComma(CStr(.PLI_x)))
+            PrintLine(nf, "FIN")
+
+            PrintLine(nf)
+            PrintLine(nf, "BOU_AME")
+            PrintLine(nf, "  FIC " & .BouFic)
+            PrintLine(nf, "  CLS " & ChgComma(CStr(.BouCls)))
+            PrintLine(nf, "  SYMX " & CShort(.BouAME_SymX))
+            PrintLine(nf, "  DIA " & .BouAme_Dia)
+            PrintLine(nf, "  JEU " & ChgComma(CStr(.BouAme_Jeu)))
+            PrintLine(nf, "  N_GR " & .BouAme_NbGrp)
+            For i = 1 To .BouAme_NbGrp
+                BL06_SaveGrpBou(nf, i, .BouAME(i))
+            Next
+            PrintLine(nf, "FIN")
+
+            PrintLine(nf)
+            PrintLine(nf, "BOU_AILE")
+            PrintLine(nf, "  DIA " & .BouAil_Dia)
+            PrintLine(nf, "  JEU " & ChgComma(CStr(.BouAil_Jeu)))
+            PrintLine(nf, "  SYMX " & CShort(.BouAIL_SymX))
+            PrintLine(nf, "  N_GR " & .BouAil_NbGrp)
+            For i = 1 To .BouAil_NbGrp
+                BL06_SaveGrpBou(nf, i, .BouAIL(i))
+            Next
+            PrintLine(nf, "FIN")
+
+            ' A flange plate block exists only for a plate that is there: reading the block turns
+            ' the plate on.
+            If .PLe Then
+                PrintLine(nf)
+                PrintLine(nf, "PLE")
+                BL06_SavePlat(nf, "PLE", .PLe_sec, .PLe_numat, .PLe_nurev, .PLe_long_ini, .PLe_long_cal)
+                PrintLine(nf, "FIN")
+            End If
+            If .PLi Then
+                PrintLine(nf)
+                PrintLine(nf, "PLI")
+                BL06_SavePlat(nf, "PLI", .PLi_sec, .PLi_numat, .PLi_nurev, .PLi_long_ini, .PLi_long_cal)
+                PrintLine(nf, "FIN")
+            End If
+        End With
+
+        If blf Then
+            CBU_Module.CBU_PrintFile(nf, True)
+            CmbAuto_Module.CmbAuto_PrintFile(nf)
+        End If
+        If Not inSTD Then
+            A06_Métré_LstBou()
+            ATT_Métré_LstBou_SaveBLF(nf)
+            A06_Métré_LstSec()
+            ATT_Métré_LstSec_SaveBLF(nf)
+        End If
+        FileClose(nf)
+        affmsg(-17, fx, "", "", "")
+        If blf Then OnSaveBLF(fx)
+    End Sub
+
+    ''' <summary>
+    ''' Writes the display options to a .BLG06 file: the common options, then this joint's own as
+    ''' "BL6" lines in the layout BL06_OPTGRA_LoadLine reads.
+    ''' </summary>
+    Public Sub BL06_OPTGRA_save(ByRef f As String)
+        Dim nu As Short = FreeFile()
+        FileOpen(nu, f, OpenMode.Output, OpenAccess.Default, OpenShare.Default, -1)
+        OPTGRA_Save_Cmn(nu, e_JType.Splice1, "BL6 ")
+
+        ' Each DIV line carries both flags; the reader of each keyword takes its own position.
+        Dim div As String = CShort(BL06_VueCoupe_DessinCongés) & " " & CShort(BL06_VuePersp_DessinCongés)
+        PrintLine(nu, "BL6 COUPE.DIV " & div)
+        PrintLine(nu, "BL6 PERSP.DIV " & div)
+        PrintLine(nu, "BL6 BL06_AFF.MAX " & BL06_OptAff_Max_nu)
+        PrintLine(nu, "BL6 BL06_AFF.MAX_BOU.AME " & BL06_OptAff_Max_BouAME_vec & " " & CShort(BL06_OptAff_Max_BouAME_val))
+        PrintLine(nu, "BL6 MISE.PAGE " & ChgComma(CStr(BL06_Vue_DxElevCoupe_ini), CStr(BL06_Vue_DyElevDessus_ini)))
+        PrintLine(nu, "BL6 POS.VUES " & BL06_Vue_PosDessus & " " & BL06_Vue_PosCoupe)
+        BL06_OPTGRA_save_Vue(nu, "ELEV", BL06_OptAff_Elev)
+        BL06_OPTGRA_save_Vue(nu, "COUPE", BL06_OptAff_Coupe)
+        BL06_OPTGRA_save_Vue(nu, "DESSUS", BL06_OptAff_Dessus)
+        BL06_OPTGRA_save_Vue(nu, "PERSP", A06_OptAff_Persp)
+        OptAff_FileName = f
+        FileClose(nu)
+    End Sub
+
+    Private Sub BL06_OPTGRA_save_Vue(ByVal nu As Short, ByVal vue As String, ByRef o As t6_OptAff_Vue)
+        Dim t As String = "BL6 " & vue & " "
+        With o
+            PrintLine(nu, t & "POU 0 " & CShort(.TraitCoupe))
+            PrintLine(nu, t & "BOU_AME " & CInt(.BouAME_Axe) & " " & CShort(.BouAME_Num) & " " & .BouAME_Tx & " " & CShort(.BouAME_cdg))
+            PrintLine(nu, t & "BOU_AIL " & CInt(.BouAIL_Axe) & " " & CShort(.BouAIL_Num) & " " & .BouAIL_Tx & " " & CShort(.BouAIL_cdg))
+            PrintLine(nu, t & "COT_BOU.AME " & CShort(.cotY_bouAME_Pou) & " " & CShort(.cotX_bouAME_Pou) & " " & CShort(.cotY_bouAME_PLa) & " " & CShort(.cotX_bouAME_PLa))
+            PrintLine(nu, t & "COT_BOU.AIL " & CShort(.cotY_bouAIL_Pou) & " " & CShort(.cotX_bouAIL_Pou) & " " & CShort(.cotY_bouAIL_PLe) & " " & CShort(.cotX_bouAIL_PLe))
+            PrintLine(nu, t & "MSQ_ELT " & CShort(.msk_PouG) & " " & CShort(.msk_PouD) & " " & CShort(.msk_PLa) & " " & CShort(.msk_PLe))
+            PrintLine(nu, t & "MSQ_TROU " & CShort(.msk_trouAIL) & " " & CShort(.msk_trouAME))
+        End With
+    End Sub
+
+#End Region
+
+#Region "METRES"
+
+    ''' <summary>
+    ''' Bolt list: web bolts on both members (BouAme_Nb each side), flange bolts on the four
+    ''' flange halves of an I section; the grip is the beam wall plus the plates it clamps.
+    ''' </summary>
+    Private Sub A06_Métré_LstBou()
+        Dim lng As Single
+        Dim nbPLa As Short = IIf(Eclisse.PLa_pos = 0, 2, 1)
+
+        BOLERO1.ATT_Métré_LstBou_ini()
+        With Eclisse
+            lng = (.POU_sec.pro.tw + nbPLa * .PLa_sec.pro.tw) * 1000
+            BOLERO1.ATT_Métré_LstBou_add(METAL.libbou, CShort(.BouAme_Nb * 2), .BouAme_Dia, .BouCls, lng)
+            If .POU_sec.pro.typ = e_SectionForm.I And (.PLe Or .PLi) Then
+                lng = .POU_sec.pro.tf
+                If .PLe Then lng = lng + .PLe_sec.pro.tw
+                If .PLi Then lng = lng + .PLi_sec.pro.tw
+                BOLERO1.ATT_Métré_LstBou_add(METAL.libbou, CShort(.BouAil_Nb * 4), .BouAil_Dia, .BouCls, lng * 1000)
+            End If
+        End With
+    End Sub
+
+    ''' <summary>
+    ''' Plate list: the web plates (two when they sit on both sides), two outer flange plates and
+    ''' four inner ones on an I section, at their calculated lengths (metres, as BL02 lists them).
+    ''' </summary>
+    Private Sub A06_Métré_LstSec()
+        Dim blnI As Boolean = Eclisse.POU_sec.pro.typ = e_SectionForm.I
+        BOLERO1.ATT_Métré_LstSec_ini()
+        With Eclisse
+            BOLERO1.ATT_Métré_LstSec_add(.PLa_sec, .PLA_numat, .PLA_nurev, .PLa_long_cal, IIf(.PLa_pos = 0, 2, 1), 1)
+            If .PLe And blnI Then BOLERO1.ATT_Métré_LstSec_add(.PLe_sec, .PLe_numat, .PLe_nurev, .PLe_long_cal, 2, 1)
+            If .PLi And blnI Then BOLERO1.ATT_Métré_LstSec_add(.PLi_sec, .PLi_numat, .PLi_nurev, .PLi_long_cal, 4, 1)
+        End With
+    End Sub
+
+#End Region
+
+End Module
