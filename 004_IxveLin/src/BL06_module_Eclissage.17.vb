@@ -107,7 +107,7 @@ Partial Module BL06_module_Eclissage
         DecompCfgStr("AFF.MAX_BOU.AME", "0 0", False, nprg)
         BL06_OptAff_Max_BouAME_vec = xai(1)
         BL06_OptAff_Max_BouAME_val = (xai(2) <> 0)
-        DecompCfgStr("OptAff_MISE.PAGE", "0 0", False, nprg)
+        DecompCfgStr("OptAff_MISE.PAGE", "-2147484 -2147484", False, nprg)
         BL06_Vue_DxElevCoupe_ini = xas(1)
         BL06_Vue_DyElevDessus_ini = xas(2)
         DecompCfgStr("OptAff_POS.VUES", "-1 -1", False, nprg)
