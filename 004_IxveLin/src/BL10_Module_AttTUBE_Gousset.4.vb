@@ -310,6 +310,36 @@ Partial Module BL10_Module_AttTUBE_Gousset
         lp = xmx - xmn
     End Sub
 
+    ''' <summary>
+    ''' Extent of the drawing, as BL04_limStr gives it: the primary member along its drawn axis and each
+    ''' diagonal out to its drawn length, around the work point, with a margin of the larger exploded
+    ''' distance (0.05 when the view is not exploded).
+    ''' </summary>
+    Public Sub BL10_limStr(ByRef Xmin As Single, ByRef Xmax As Single, ByRef Ymin As Single, ByRef Ymax As Single)
+        Dim lp As Single
+        Dim diag As Short
+        Dim ecart As Single = 0
+
+        ini_OA()
+        BL10_ini_sec()
+        BL10_ini_Plntrv_diags()
+        BL10_cal_lng_bar(lp)
+
+        Xmin = 0 : Xmax = 0
+        Ymin = 0 : Ymax = 0
+        Maxmin(l_axe.Deb.x, Xmax, Xmin, True) : Maxmin(l_axe.Deb.y, Ymax, Ymin, True)
+        Maxmin(l_axe.fin.x, Xmax, Xmin, True) : Maxmin(l_axe.fin.y, Ymax, Ymin, True)
+        For diag = 1 To att10.nbre_diag
+            Maxmin(CSng(lng_bar(diag) * Math.Cos(ang_diag_global(diag))), Xmax, Xmin, True)
+            Maxmin(CSng(lng_bar(diag) * Math.Sin(ang_diag_global(diag))), Ymax, Ymin, True)
+        Next
+
+        If OA.Elev_Eclatée Then ecart = CSng(maxi(OA.Elev_Eclatée_DistP, OA.Elev_Eclatée_DistS))
+        If ecart = 0 Then ecart = 0.05F
+        Xmin = Xmin - ecart : Xmax = Xmax + ecart
+        Ymin = Ymin - ecart : Ymax = Ymax + ecart
+    End Sub
+
     Public Sub BL10_graph(ByRef qtyp As e_Periph_graph, Optional ByRef qfic As String = "")
         Dim diag As Short
         Dim lpl As Short
