@@ -231,19 +231,19 @@ Partial Module BL06_module_Eclissage
     Dim nufic As Short = FreeFile()
     FileOpen(nufic, f, OpenMode.Output)
 
-    PrintLine(nufic, "TAB_BOU_AME " & ED06_tabbou_AME)
-    PrintLine(nufic, "TAB_BOU_AIL " & ED06_tabbou_AIL)
+    PrintLine(nufic, "TAB_BOU_AME " & CShort(ED06_tabbou_AME))
+    PrintLine(nufic, "TAB_BOU_AIL " & CShort(ED06_tabbou_AIL))
 
     ' The value order on each COLn line must match the w, w_val(3), w_val(4), w_val(5) order read
-    ' back in BL06_NoteLoad.
-    PrintLine(nufic, "TAB_BOU.COL1 " & ED06_tabbou_xy & " " & ED06_tabbou_pb & " " & ED06_tabbou_grp & " " & ED06_tabbou_Tmax)
-    PrintLine(nufic, "TAB_BOU.COL2 " & ED06_tabbou_NuMax & " " & ED06_tabbou_dCDG & " " & ED06_TabBou_VxNx & " " & ED06_TabBou_VxMz)
-    PrintLine(nufic, "TAB_BOU.COL3 " & ED06_TabBou_Vx & " " & ED06_TabBou_VyTy & " " & ED06_TabBou_VyMz & " " & ED06_TabBou_Vy)
-    PrintLine(nufic, "TAB_BOU.COL4 " & ED06_TabBou_TxTrv)
+    ' back in BL06_NoteLoad. Flags are written as numbers (-1/0), which its Val reads back.
+    PrintLine(nufic, "TAB_BOU.COL1 " & CShort(ED06_tabbou_xy) & " " & CShort(ED06_tabbou_pb) & " " & CShort(ED06_tabbou_grp) & " " & CShort(ED06_tabbou_Tmax))
+    PrintLine(nufic, "TAB_BOU.COL2 " & CShort(ED06_tabbou_NuMax) & " " & CShort(ED06_tabbou_dCDG) & " " & CShort(ED06_TabBou_VxNx) & " " & CShort(ED06_TabBou_VxMz))
+    PrintLine(nufic, "TAB_BOU.COL3 " & CShort(ED06_TabBou_Vx) & " " & CShort(ED06_TabBou_VyTy) & " " & CShort(ED06_TabBou_VyMz) & " " & CShort(ED06_TabBou_Vy))
+    PrintLine(nufic, "TAB_BOU.COL4 " & CShort(ED06_TabBou_TxTrv))
 
-    PrintLine(nufic, "DETAIL_SIGMAX.PLA " & ED06_DétailSigMax_PLA)
-    PrintLine(nufic, "DETAIL_SIGMAX.PLE " & ED06_DétailSigMax_PLe)
-    PrintLine(nufic, "DETAIL_SIGMAX.PLI " & ED06_DétailSigMax_PLi)
+    PrintLine(nufic, "DETAIL_SIGMAX.PLA " & CShort(ED06_DétailSigMax_PLA))
+    PrintLine(nufic, "DETAIL_SIGMAX.PLE " & CShort(ED06_DétailSigMax_PLe))
+    PrintLine(nufic, "DETAIL_SIGMAX.PLI " & CShort(ED06_DétailSigMax_PLi))
 
 
     AttOptED_SaveNote(nufic, e_JType.Splice1)
