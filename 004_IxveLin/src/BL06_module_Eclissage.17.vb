@@ -325,6 +325,40 @@ Partial Module BL06_module_Eclissage
 
 #End Region
 
+#Region "NOTE"
+
+    ''' <summary>
+    ''' The calculation note of the splice, part by part as the note options ask (AttOptED(6) for the
+    ''' parts all joints share, ED06_* for its own), in the order of the other joints' notes: result,
+    ''' sections, loads, combinations, extreme forces, bolt tables, plate stress details, errors and
+    ''' quantity lists.
+    ''' </summary>
+    Public Sub BL06_Ed(Optional ByRef rtf As RTFENGINECOMLib.GrRtfDocumentEngine = Nothing)
+        With AttOptED(attTYP)
+            If .Gen Then BL06_FullReport(rtf)
+            If .BarSec Then BL06_Ed_TabSec(rtf)
+            If .CHAeff1 Or .CHAeff2 Then Ed_EffDon(rtf, .CHAeff1, .CHAeff2)
+            If .CmbPerso Then editRDMcmb(rtf, 0)
+            If .CmbAuto Then ATT_EdCmbAuto(rtf)
+            If .EffMax Then BL06_Ed_EffMax(rtf)
+            If ED06_tabbou_AME Or ED06_tabbou_AIL Then BL06_Ed_TabBou(rtf)
+            If ED06_DétailSigMax_PLA Then BL06_Ed_DétailSigMax_PLA(rtf)
+            If ED06_DétailSigMax_PLe And Eclisse.PLe Then BL06_Ed_DétailSigMax_PLE(rtf)
+            If ED06_DétailSigMax_PLi And Eclisse.PLi Then BL06_Ed_DétailSigMax_PLI(rtf)
+            If .lsterr And (Eclisse.nberr > 0) Then Ed_LstErr(Eclisse.nberr, Eclisse.lsterr, rtf, False)
+            If .MétréBOU Then
+                A06_Métré_LstBou()
+                ATT_Métré_LstBou_Ed(rtf)
+            End If
+            If .MétréSEC Then
+                A06_Métré_LstSec()
+                ATT_Métré_LstSec_Ed(rtf)
+            End If
+        End With
+    End Sub
+
+#End Region
+
 #Region "METRES"
 
     ''' <summary>
