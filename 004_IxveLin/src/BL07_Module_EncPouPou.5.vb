@@ -9,6 +9,7 @@ Partial Module BL07_Module_EncPouPou
         Dim Ax1 As String
         Dim NuProf As Short
         Dim PRO As Tprof = Nothing
+        BL07_Alloc()
         Etude = "" : TitreStructure = "" : TitreAttache = "" : Noe = 0
         Dim RBedf As Single
         Dim A7RBo1 As t07_RenBouExt
