@@ -325,6 +325,196 @@ Partial Module BL06_module_Eclissage
 
 #End Region
 
+#Region "GRAPH"
+
+    ''' <summary>
+    ''' Distinct values of v(1..n), ascending, each with the index of one item holding it.
+    ''' </summary>
+    Private Sub BL06_Distincts(ByVal n As Short, ByVal v() As Single, ByRef nd As Short, ByRef vd() As Single, ByRef ind() As Short)
+        nd = 0
+        For i As Short = 1 To n
+            Dim k As Short = 0
+            For j As Short = 1 To nd
+                If Math.Abs(vd(j) - v(i)) < 0.0001 Then k = j : Exit For
+            Next
+            If k = 0 Then
+                nd = nd + 1 : vd(nd) = v(i) : ind(nd) = i
+            End If
+        Next
+        ' Insertion sort, ascending, keeping each value with its item.
+        For i As Short = 2 To nd
+            Dim x As Single = vd(i) : Dim ix As Short = ind(i) : Dim j As Short = i - 1
+            Do While j >= 1
+                If vd(j) <= x Then Exit Do
+                vd(j + 1) = vd(j) : ind(j + 1) = ind(j) : j = j - 1
+            Loop
+            vd(j + 1) = x : ind(j + 1) = ix
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Drawing of the splice: the elevation, and beside it the section and the top view where the
+    ''' display options place them, or the perspective. Each view routine takes the values worked out
+    ''' here: half sizes of the beam, web plate offsets on the side(s) PLa_pos names, the plates'
+    ''' drawn axes (their calculated lengths, centred on the joint), the beams' stubs, the bolt
+    ''' columns and rows, the section outlines and the pens (the failure pen for a ratio above 1).
+    ''' </summary>
+    Public Sub BL06_graph(ByRef qtyp As GRAPH.e_Periph_graph, Optional ByRef qfic As String = "")
+        Const NMAX As Short = 100
+        Dim h02, b02, tf0, tw02, b12, j2, DxPLa As Single
+        Dim zBaD, zBaG, yBs0, yBs1 As Single
+        Dim fPLaD, fPLaG, blnI, ok, PLaCaché As Boolean
+        Dim nPLE, nPLI As Short
+        Dim AxePouD, AxePouG, AxePla, AxePle, AxePLi, AxeTmp As Math2d.t_line2d
+        Dim PenPou, PenPLa, PenPLe, PenPLi, PenNul As GRAPH.t_trait
+        Dim Pou_Con, PLaD, PlaG, con, BouCon0, BouCon As GRAPH.t_contour
+        Dim Ple_Con(2), Pli_Con(4) As GRAPH.t_contour
+        Dim Pou_DC, PLa_DC, PLe_DC, PLi_DC, DCnul As GRAPH.t_DétailContour
+        Dim Cota As New GRAPH.t_NewCotation(0)
+        Dim CotaP0, CotaP1 As Math2d.point2D
+        Dim Pcota(NMAX) As Math2d.point2D
+        Dim fibre_y(20) As Single
+        Dim Nbre_fibre, nbPcota, LorgHoriz As Short
+        Dim v(BL06_MAXBOU) As Single
+        Dim xBa(BL06_MAXBOU), yBa(BL06_MAXBOU), xBs(BL06_MAXBOU), zBs(BL06_MAXBOU) As Single
+        Dim ixBa(BL06_MAXBOU), iyBa(BL06_MAXBOU), ixBs(BL06_MAXBOU), izBs(BL06_MAXBOU) As Short
+        Dim nxBa, nyBa, nxBs, nzBs As Short
+        Dim typAXEbou As e6_typAXEbou
+        Dim tmpSEC As METAL.t_section
+        Dim tmp, xcot, ycot, DepassTraitRappel, r, r2, z1, xv, yv, X, Y As Single
+        Dim i, j, ir, iy, sensx, sensy As Short
+        Dim xmn, xmx, ymn, ymx As Single
+
+        ini_OA()
+        BL06_sections_mmTOm()
+        ' As in BL06_limstr: h is the larger plate dimension.
+        If PLiSec.pro.tw > PLiSec.pro.h Then Math2d.swap(PLiSec.pro.h, PLiSec.pro.tw)
+        If PLeSec.pro.tw > PLeSec.pro.h Then Math2d.swap(PLeSec.pro.h, PLeSec.pro.tw)
+        If plasec.pro.typ = e_SectionForm.R And plasec.pro.tw > plasec.pro.h Then Math2d.swap(plasec.pro.h, plasec.pro.tw)
+
+        G_Gzon = False
+        GRAPH.Ginit(qtyp, qfic)
+        If qtyp = GRAPH.e_Periph_graph.ecran Then Gclear()
+        LicenseEDU_GraphicMSG()
+        BL06_Init_graph()
+        GRAPH.Gdegre()
+
+        If Math.Abs(CInt(qtyp)) <> 9 Then
+            MsgAssOK(Math.Round(Eclisse.txtrv * 100), Eclisse.nberr = 0, "")
+            Select Case template.Aff_Tpl(CInt(template.nutpl))
+                Case 2 : TPL_draw(qtyp)
+                Case 1 : MLcartouche(qtyp)
+                Case 0 : Aff_Titre_Graphique(qtyp)
+            End Select
+            If (template.Aff_Tpl(CInt(template.nutpl)) <> 2) And OptAffAtt(attTYP).Aff_NbErr > 0 And Eclisse.nberr > 0 Then
+                Gpoint(0, 90)
+                glorg(CONSTANT.e_lorg.sup_gauche)
+                Gtrait(GRAPH.TPLtxt)
+                Gcsize(3.0!, 0.6)
+                BL06_Graph_LstErr()
+            End If
+        End If
+        ' BL06_limstr also places the section and top views beside the elevation.
+        BL06_limstr(xmn, xmx, ymn, ymx)
+        If Not NoZoomAuto Then BL_GRAPH.LimStr(xminZoom, xmaxZoom, yminZoom, ymaxZoom)
+        GRAPH.Gshow(xminZoom, xmaxZoom, yminZoom, ymaxZoom)
+        CMN_PTQ_ATT.GCsizeTXT(0)
+
+        '--- sizes
+        h02 = pousec.pro.h / 2 : b02 = pousec.pro.b / 2
+        tf0 = pousec.pro.tf : tw02 = pousec.pro.tw / 2
+        b12 = IIf(plasec.pro.typ = e_SectionForm.C, plasec.pro.b / 2, plasec.pro.tw / 2)
+        j2 = Eclisse.jeu / 2
+        ' PLa_pos: -1 left only, 0 both sides, 1 right only.
+        fPLaD = Eclisse.PLa_pos >= 0
+        fPLaG = Eclisse.PLa_pos <= 0
+        zBaD = tw02 + IIf(fPLaD, 2 * b12, 0)
+        zBaG = -(tw02 + IIf(fPLaG, 2 * b12, 0))
+        blnI = pousec.pro.typ = e_SectionForm.I
+        nPLE = IIf(Eclisse.PLe And blnI, 2, 0)
+        nPLI = IIf(Eclisse.PLi And blnI, 4, 0)
+        yBs1 = h02 + IIf(nPLE > 0, PLeSec.pro.tw, 0)
+        yBs0 = h02 - tf0 - IIf(nPLI > 0, PLiSec.pro.tw, 0)
+
+        '--- drawn axes, centred on the joint
+        AxePla.Deb = Math2d.xy2p(-Eclisse.PLa_long_cal / 2, 0) : AxePla.fin = Math2d.xy2p(Eclisse.PLa_long_cal / 2, 0)
+        AxePle.Deb = Math2d.xy2p(-Eclisse.PLe_long_cal / 2, 0) : AxePle.fin = Math2d.xy2p(Eclisse.PLe_long_cal / 2, 0)
+        AxePLi.Deb = Math2d.xy2p(-Eclisse.PLi_long_cal / 2, 0) : AxePLi.fin = Math2d.xy2p(Eclisse.PLi_long_cal / 2, 0)
+        DxPLa = Eclisse.PLa_long_cal
+        If Eclisse.PLe Then DxPLa = Math2d.maxi(DxPLa, Eclisse.PLe_long_cal)
+        If Eclisse.PLi Then DxPLa = Math2d.maxi(DxPLa, Eclisse.PLi_long_cal)
+        AxePouD.Deb = Math2d.xy2p(j2, 0) : AxePouD.fin = Math2d.xy2p(DxPLa / 2 + OA.BarP_amorce, 0)
+        AxePouG.Deb = Math2d.xy2p(-j2, 0) : AxePouG.fin = Math2d.xy2p(-(DxPLa / 2 + OA.BarS_amorce), 0)
+
+        '--- bolt columns and rows
+        For i = 1 To Eclisse.BouAme_Nb : v(i) = Eclisse.BouAme_Lst(i).X : Next
+        BL06_Distincts(Eclisse.BouAme_Nb, v, nxBa, xBa, ixBa)
+        For i = 1 To Eclisse.BouAme_Nb : v(i) = Eclisse.BouAme_Lst(i).Y : Next
+        BL06_Distincts(Eclisse.BouAme_Nb, v, nyBa, yBa, iyBa)
+        For i = 1 To Eclisse.BouAil_Nb : v(i) = Eclisse.BouAil_Lst(i).X : Next
+        BL06_Distincts(Eclisse.BouAil_Nb, v, nxBs, xBs, ixBs)
+        For i = 1 To Eclisse.BouAil_Nb : v(i) = Eclisse.BouAil_Lst(i).Y : Next
+        BL06_Distincts(Eclisse.BouAil_Nb, v, nzBs, zBs, izBs)
+
+        '--- pens
+        PenPou = BL_GRAPH.BarTrait
+        If Eclisse.POUame_tx > 1 Or Eclisse.POUail_tx > 1 Or Eclisse.POU_pb_colli Then PenPou = GRAPH.TraitRuin
+        PenPLa = BL_GRAPH.PlaTrait : If Eclisse.PLA_tx > 1 Or Eclisse.PLa_pb_colli Then PenPLa = GRAPH.TraitRuin
+        PenPLe = BL_GRAPH.PlaTrait : If Eclisse.PLE_tx > 1 Or Eclisse.PLe_pb_colli Then PenPLe = GRAPH.TraitRuin
+        PenPLi = BL_GRAPH.PlaTrait : If Eclisse.PLI_tx > 1 Or Eclisse.PLi_pb_colli Then PenPLi = GRAPH.TraitRuin
+        With COMMUN.PEN_tab(COMMUN.penBOU)
+            PenNul.DrawColor = .Color
+            PenNul.DrawStyle = .Style
+            PenNul.DrawWidth = .Width
+        End With
+
+        '--- outlines in the section plane (across, up); the right web plate is on the + side
+        Pou_Con = GRAPH.contour(pousec.pro, True, 0)
+        con = New GRAPH.t_contour(0)
+        BouCon0 = New GRAPH.t_contour(0)
+        BouCon = New GRAPH.t_contour(0)
+        PLaD = GRAPH.formR2Contour(2 * b12, plasec.pro.h, tw02 + b12, 0)
+        PlaG = GRAPH.formR2Contour(2 * b12, plasec.pro.h, -(tw02 + b12), 0)
+        For sensy = -1 To 1 Step 2
+            Ple_Con(IIf(sensy < 0, 1, 2)) = GRAPH.formR2Contour(PLeSec.pro.h, PLeSec.pro.tw, 0, sensy * (h02 + PLeSec.pro.tw / 2))
+            For sensx = -1 To 1 Step 2
+                Pli_Con(IIf(sensy < 0, 1, 3) + IIf(sensx < 0, 0, 1)) = GRAPH.formR2Contour(PLiSec.pro.h, PLiSec.pro.tw, sensx * Eclisse.PLI_x, sensy * (h02 - tf0 - PLiSec.pro.tw / 2))
+            Next
+        Next
+        Pou_DC = New GRAPH.t_DétailContour(0) : PLa_DC = New GRAPH.t_DétailContour(0)
+        PLe_DC = New GRAPH.t_DétailContour(0) : PLi_DC = New GRAPH.t_DétailContour(0)
+        DCnul = New GRAPH.t_DétailContour(0)
+
+        '--- views
+        Select Case OptAffAtt(attTYP).ModeDessin
+            Case COMMUN.e_VueDessin.perspective
+                Persp(PLe_DC, PenPLe, PenPLi, AxePLi, Ple_Con, Pli_Con, nPLE, AxePle, PLa_DC, PLi_DC, PenPLa, PLaD, PlaG, AxePla,
+                      Pou_DC, PenPou, Pou_Con, AxePouG, AxePouD, h02, tf0, yBs0, nPLI, sensy, yBs1, r2, typAXEbou, A06_OptAff_Persp,
+                      fPLaG, fPLaD, DCnul, PenNul, tw02, r, tmpSEC, BouCon0, BouCon, z1, i, zBaD, zBaG, Y, sensx, X, xv)
+            Case Else
+                Elev(tf0, AxePLi, PenPLi, PenPLe, nPLE, nPLI, ok, h02, typAXEbou, fPLaD, PenPou, AxePouD, AxePouG, BL06_OptAff_Elev,
+                     AxePle, j2, tmp, xcot, yBa, nyBa, r, j, nxBs, ixBs, sensx, sensy, yBs0, yBs1, ir, xBs, nxBa, xBa,
+                     DepassTraitRappel, CotaP0, CotaP1, Pcota, nbPcota, ycot, AxePla, Cota, PenPLa, fibre_y, Nbre_fibre, AxeTmp,
+                     PLaCaché, i, xv, yv, X, Y, LorgHoriz)
+                If BL06_Vue_PosCoupe <> 0 Then
+                    coupe(yBs0, yBs1, izBs, Ple_Con, Pli_Con, PLaD, PlaG, fPLaG, fPLaD, nPLI, PenPLa, PenPLe, PenPLi, Pou_Con, con, b12,
+                          nPLE, PenPou, j, iyBa, sensy, zBaD, zBaG, r, b02, h02, nzBs, zBs, i, nbPcota, Pcota, tmp, ycot, xv, yv, X, Y,
+                          BL06_OptAff_Coupe, Cota, CotaP0, CotaP1, LorgHoriz, DepassTraitRappel, xcot, nyBa, yBa)
+                End If
+                If BL06_Vue_PosDessus <> 0 Then
+                    PLaCaché = False
+                    dessus(PLaCaché, b12, PenPLa, PenPLe, PenPLi, fPLaG, fPLaD, tw02, ir, zBaD, zBaG, AxePla, typAXEbou, sensx, xBa, xcot,
+                           j2, xBs, zBs, nxBs, nzBs, Pcota, nbPcota, ycot, nxBa, ixBa, r, j, i, xv, yv, X, Y, BL06_OptAff_Dessus,
+                           Nbre_fibre, fibre_y, AxeTmp, AxePouD, AxePouG, AxePle, AxePLi, PenPou, sensy, nPLE, nPLI, b02, iy,
+                           CotaP0, CotaP1, Cota, DepassTraitRappel, LorgHoriz, tmp)
+                End If
+        End Select
+
+        If qtyp <> GRAPH.e_Periph_graph.ecran Then galpha()
+    End Sub
+
+#End Region
+
 #Region "NOTE"
 
     ''' <summary>
