@@ -17,6 +17,8 @@ Partial Module GRAPH
     Public Enum e_Periph_graph As Integer
         ecran = 1
         impr = 2
+        microfiche = 3  ' small copies of a drawing: no frame and no title block
+        calque = 4      ' tracing layer over another drawing: no frame and no title block
         fic_hpgl = 6
         fic_dxf = 9
         tableur = 10
