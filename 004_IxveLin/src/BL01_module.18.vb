@@ -428,4 +428,12 @@ Partial Module BL01_module
         FileClose(savUTI_nufic)
     End Sub
 
+    ''' <summary>
+    ''' Drawing of a column under a beam (POTPOU): the elevation of the joint, whose limits and
+    ''' plates MLgraph_BL already set out for this arrangement.
+    ''' </summary>
+    Public Sub BL01_Graph_POTsousPOU(ByRef qtyp As e_Periph_graph, Optional ByRef qfic As String = "")
+        MLgraph_BL(qtyp, qfic)
+    End Sub
+
 End Module
