@@ -87,6 +87,8 @@ Partial Module BL01_module
         '----------------------------------------------------------
         '  Verification de l'effort Normal
         '----------------------------------------------------------
+        ' A is the area of the beam's section (mm2), flanges and web.
+        airt = BOLERO1.trax.tw * (BOLERO1.trax.h - 2 * BOLERO1.trax.tf) + 2 * BOLERO1.trax.b * BOLERO1.trax.tf
         EfNorAdm = Math2d.mini(0.15 * airt * BL1_SigAdmPou, 0.15 * nn * BL1_PV)
         ' w1 is the symbolic formula for the report and w2 is the same formula with values. Areas
         ' are divided by 1000000 and forces by 1000 for display.

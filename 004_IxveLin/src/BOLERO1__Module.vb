@@ -34,8 +34,10 @@ Partial Module BOLERO1
         SCPLIB = ""
         DimZoomMini = 0.01
         If ToutInit Then
-            ' ATT_info must have an upper bound of at least 40.
+            ' ATT_info must have an upper bound of at least 40. Each joint record gets its bars
+            ' and force tables here (t_ATT_InfoEff leaves them unallocated until New).
             For ii = 1 To 40  'VDIS    'ecran graphique
+                ATT_info(ii) = New t_ATT_InfoEff(0)
                 Mat_raz(ATT_info(ii).eff, 0)
                 Mat_raz(ATT_info(ii).eff0, 0)
             Next ii
