@@ -191,4 +191,15 @@ Partial Friend Class BL03
     VerifAuto()
   End Sub
 
+
+  Private Sub txtRepChapitre_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtRepChapitre.TextChanged
+    If IsInitializing Then Exit Sub
+    VerifAuto()
+  End Sub
+
+  Private Sub txtRepChapitr2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtRepChapitr2.TextChanged
+    If IsInitializing Then Exit Sub
+    VerifAuto()
+  End Sub
+
 End Class

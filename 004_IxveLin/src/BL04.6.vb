@@ -466,4 +466,20 @@ Partial Friend Class BL04
         VerifAuto()
     End Sub
 
+
+    Private Sub txtRepChapitre_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtRepChapitre.TextChanged
+        If IsInitializing Then Exit Sub
+        VerifAuto()
+    End Sub
+
+    Private Sub txtRepChapitr2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtRepChapitr2.TextChanged
+        If IsInitializing Then Exit Sub
+        VerifAuto()
+    End Sub
+
+    Private Sub chk_CopieDiag1_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles chk_CopieDiag1.CheckStateChanged
+        If IsInitializing Then Exit Sub
+        VerifAuto()
+    End Sub
+
 End Class

@@ -362,4 +362,10 @@ Partial Class BL5_att
 
 #End Region 'Evènements propres à la feuille
 
+
+    ' The display options of the tube joints (their tab of the options dialog).
+    Private Sub imgoption_aff_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles imgoption_aff.Click
+        BOLERO1.OptAff_Show(COMMUN.e_JType.Tube)
+    End Sub
+
 End Class
