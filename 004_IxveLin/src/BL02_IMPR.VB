@@ -93,4 +93,9 @@ Friend Class BL02_IMPR
         n = Math.Abs(CShort(n <> 0))
         chg_Res_Soud.CheckState = n
     End Sub
+
+    ' Help on the print options of the column bases.
+    Private Sub imgAIDE_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles imgAIDE.Click
+        CHMatt(e_JType.Base_Isection, "A02_IMPR")
+    End Sub
 End Class

@@ -107,4 +107,9 @@ Friend Class BL04_Impr
         chg_POINTS.CheckState = X
         chg_Weld.CheckState = X
     End Sub
+
+	' Help on the print options of the gusset joints.
+	Private Sub imgAIDE_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles imgAIDE.Click
+		CHMatt(e_JType.AngleGusset, "A04_IMPR")
+	End Sub
 End Class
