@@ -103,14 +103,16 @@ Partial Module BL01_module
         If ModeBatch Then
         Else
             If CTRLB_visible Then
-                If Not Encas_CtrlB_Form.Created Then
+                If Encas_CtrlB_Form Is Nothing OrElse Not Encas_CtrlB_Form.Created Then
                     Encas_CtrlB_Form = New BL_CTRLB
                     VB6.ShowForm(Encas_CtrlB_Form, 0, MainForm)
                 End If
             Else
                 ' When the window is turned off it is closed and disposed, and the routine returns
                 ' at once. The bolt verification and the height fit below are then skipped too.
-                With Encas_CtrlB_Form : .Close() : .Dispose() : End With
+                If Not Encas_CtrlB_Form Is Nothing Then
+                    With Encas_CtrlB_Form : .Close() : .Dispose() : End With
+                End If
                 Exit Sub
             End If
             clearGraphics_Form(Encas_CtrlB_Form)
