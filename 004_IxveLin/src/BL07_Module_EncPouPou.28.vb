@@ -156,6 +156,14 @@ Partial Module BL07_Module_EncPouPou
         Next
         pou.NbCal = 2
 
+        ' The beam's web, between the inner faces of its flanges.
+        AmeSimple(pou, fy, tw, d)
+        With pou.Ame(1)
+            .Xsup = pou.Aile(1).Xinf
+            .Xinf = pou.Aile(2).Xsup
+            .Xaxe = (.Xsup + .Xinf) / 2
+        End With
+
         ' Flange reinforcement, on the outer face.
         With pou.RenAileSup
             If .e > 0 Then
@@ -193,22 +201,11 @@ Partial Module BL07_Module_EncPouPou
                 pou.Aile(k).Xaxe = (pou.Aile(k).Xsup + pou.Aile(k).Xinf) / 2
             End If
         End With
+        ' Haunches under or over the beam at the plate.
+        BL07_Jarret(pou, pou.JarretInf, d, u, n, angP, False)
+        BL07_Jarret(pou, pou.JarretSup, d, u, n, angP, True)
         pou.NbCal = pou.NbAile
         pou.derNDXaile = pou.NbAile
-
-        ' The web runs between the inner faces of the beam's own flanges.
-        Dim iSup As Short = IIf(pou.Aile(1).ren_ajouté, 2, 1)
-        Dim iInf As Short = IIf(pou.Aile(pou.NbAile).ren_ajouté, pou.NbAile - 1, pou.NbAile)
-        pou.NbAme = 1
-        With pou.Ame(1)
-            .fy = fy : .e = tw
-            .CDeb = Not d : .CFin = d
-            .Lsup = pou.Aile(iSup).Linf
-            .Linf = pou.Aile(iInf).Lsup
-            .Xsup = pou.Aile(iSup).Xinf
-            .Xinf = pou.Aile(iInf).Xsup
-            .Xaxe = (.Xsup + .Xinf) / 2
-        End With
 
         ' Anchor points: each flange face and axis, the beam axis and the work point.
         For a As Short = 1 To pou.NbAile
@@ -220,6 +217,93 @@ Partial Module BL07_Module_EncPouPou
         Next
         BL07_Stock_PA(IIf(d, axe.Deb, axe.fin), e07_PA_typ.PA_Poutre, CONSTANT.e_PosV.middle, 0, coté)
         BL07_Stock_PA(A07_P0, e07_PA_typ.PA_Epure, CONSTANT.e_PosV.middle, 0, coté)
+    End Sub
+
+    ''' <summary>
+    ''' A haunch under (sup False) or over the beam at the plate: its flange runs from the plate, Hpla
+    ''' away from the beam's outer flange face, to Hfin away from it at the haunch length, where it
+    ''' is cut square to the beam (JAR_Step0, JAR_CoupeFin); it becomes the last (or first) flange,
+    ''' with its web against the beam's flange.
+    ''' </summary>
+    Private Sub BL07_Jarret(ByRef pou As t07_Poutre, ByRef Jar As t07_Jarret, ByVal d As Boolean, ByRef u As Math2d.point2D,
+                            ByRef n As Math2d.point2D, ByVal angP As Single, ByVal sup As Boolean)
+        Dim h As Single
+        If d Then POUD_Jar(h, Jar) Else POUG_Jar(h, Jar)
+        If Jar.typ = e07_TypJarret.JarretAucun Or Jar.lng <= 0 Then Exit Sub
+        If pou.NbAile >= a07_MAX_AILE Then Exit Sub
+
+        Dim nupou As Short = IIf(sup, 1, -1)
+        Dim k As Short
+        Dim l As Math2d.t_line2d
+        Dim pfin, p, pPLApou, pPLA As Math2d.point2D
+        Dim PlanFin As Math2d.t_line2d
+        Dim tf As Single = Jar.sec.pro.tf
+        Dim tw As Single = Jar.sec.pro.tw
+        Dim es As Single = tf / Sin(angP)
+        Dim fy As Single = Materiau(IIf(pou.numat > 0, pou.numat, nuMatAcier)).fy
+
+        If sup Then
+            InsertAile1(pou) : InsertAme1(pou)
+            k = 1
+            l = pou.Aile(2).Lsup
+        Else
+            pou.NbAile = pou.NbAile + 1 : pou.NbAme = pou.NbAme + 1
+            k = pou.NbAile
+            l = pou.Aile(k - 1).Linf
+        End If
+        ' The flange line is taken with its plate end first, whichever beam it belongs to.
+        If Not d Then Dim t As Math2d.point2D = l.Deb : l.Deb = l.fin : l.fin = t
+        JAR_Step0(True, pfin, l, pou, p, pPLApou, pPLA, Jar.hdeb, nupou, Jar.lng, PlanFin, n.x, n.y, Jar.hfin, k, es, Jar.sec.pro.b)
+
+        ' The outer face of the haunch flange, then its inner face and axis toward the beam.
+        Dim w As Math2d.t_line2d
+        w.Deb = pPLA : w.fin = pfin
+        Dim wx As Single = pfin.x - pPLA.x, wy As Single = pfin.y - pPLA.y
+        Dim wl As Single = Sqrt(wx * wx + wy * wy)
+        If wl = 0 Then wl = 1
+        Dim m As Math2d.point2D = Math2d.xy2p(-wy / wl, wx / wl)
+        If (m.x * n.x + m.y * n.y) * nupou > 0 Then m = Math2d.xy2p(-m.x, -m.y)
+        Dim wi, wa As Math2d.t_line2d
+        wi.Deb = Math2d.xy2p(pPLA.x + m.x * tf, pPLA.y + m.y * tf) : wi.fin = Math2d.xy2p(pfin.x + m.x * tf, pfin.y + m.y * tf)
+        wa.Deb = Math2d.xy2p(pPLA.x + m.x * tf / 2, pPLA.y + m.y * tf / 2) : wa.fin = Math2d.xy2p(pfin.x + m.x * tf / 2, pfin.y + m.y * tf / 2)
+        wi.Deb = Math2d.Pt_Intersection_2lignes(A07_PlaPlan, wi, False)
+        wa.Deb = Math2d.Pt_Intersection_2lignes(A07_PlaPlan, wa, False)
+
+        With pou.Aile(k)
+            .e = tf : .fy = fy : .ang = angP : .ren_ajouté = False
+            If sup Then
+                .Lsup = w : .Linf = wi
+            Else
+                .Linf = w : .Lsup = wi
+            End If
+            .Laxe = wa
+            JAR_CoupeFin(pou, k, p, True, PlanFin)
+            .Xsup = P_local(A07_P0, A07_DIRPLA, .Lsup.Deb, False).x
+            .Xinf = P_local(A07_P0, A07_DIRPLA, .Linf.Deb, False).x
+            .Xaxe = P_local(A07_P0, A07_DIRPLA, .Laxe.Deb, False).x
+            ' The left beam's lines run toward the plate.
+            If Not d Then
+                Dim t As Math2d.point2D
+                t = .Lsup.Deb : .Lsup.Deb = .Lsup.fin : .Lsup.fin = t
+                t = .Linf.Deb : .Linf.Deb = .Linf.fin : .Linf.fin = t
+                t = .Laxe.Deb : .Laxe.Deb = .Laxe.fin : .Laxe.fin = t
+            End If
+        End With
+
+        ' Its web, from the beam's flange to the haunch flange.
+        Dim a As Short = IIf(sup, 1, pou.NbAme)
+        With pou.Ame(a)
+            .e = tw : .fy = fy
+            .CDeb = Not d : .CFin = d
+            If sup Then
+                .Lsup = pou.Aile(1).Linf : .Linf = pou.Aile(2).Lsup
+                .Xsup = pou.Aile(1).Xinf : .Xinf = pou.Aile(2).Xsup
+            Else
+                .Lsup = pou.Aile(k - 1).Linf : .Linf = pou.Aile(k).Lsup
+                .Xsup = pou.Aile(k - 1).Xinf : .Xinf = pou.Aile(k).Xsup
+            End If
+            .Xaxe = (.Xsup + .Xinf) / 2
+        End With
     End Sub
 
     ''' <summary>
@@ -361,6 +445,8 @@ Partial Module BL07_Module_EncPouPou
         BL07_Bou_GenPA()
         BL07_Bou_VerifDIST()
 
+        ' The bolt's own tension capacity opens each bolt's list of limits (NiEff(0)).
+        BL07_Bou_MaxEff0()
         BL07_Calcul_Side(a07_BAR.PouD, a07_VAL.PLaD, 1, "PouD")
         BL07_Calcul_Side(a07_BAR.PouG, a07_VAL.PLaG, -1, "PouG")
     End Sub
