@@ -435,10 +435,6 @@ Partial Module COMMUN
         VirtualHinge = 22   '04/2020
         Splice2 = 23
 
-        ''' <summary>The current joint (ATT_typ), for the display options opened from the drawing.</summary>
-        CM = 9999
-        ''' <summary>No type given: OptAff_Show then takes the current joint, as for Aucun.</summary>
-        Undefined = 0
         ' Names the dialogs use beside the joint types: Platine is the end-plate joint (tab 1 of the
         ' display options), TubeCirc the tube joint (tab 5), TXT the text note, Dimensions the
         ' drawing dimensions, all "no type given" (the value the upgraded callers pass).
@@ -448,6 +444,10 @@ Partial Module COMMUN
         Dimensions = 25
         all = -2147484
         Paterne_Att = 4     ' angles on a gusset (truss node), the BL04 forms
+        ''' <summary>The current joint (ATT_typ), for the display options opened from the drawing.</summary>
+        CM = 9999
+        ''' <summary>No type given: OptAff_Show then takes the current joint, as for Aucun.</summary>
+        Undefined = 0
 
     End Enum
 
