@@ -345,7 +345,7 @@ Partial Module BL07_Module_EncPouPou
                 Dim i0 As Short = BL07_RecherchePA(.p0)
                 Dim i1 As Short = BL07_RecherchePA(.p1)
                 If i0 = 0 Or i1 = 0 Then
-                    BL07_AjErr("GrpBou" & CStr(g), "#-644#")
+                    BL07_AjErr("GrpBou" & CStr(g), "point d'accroche introuvable")
                     Continue For
                 End If
                 If .Origine = 0 Then
