@@ -52,9 +52,9 @@ Partial Module BL07_Module_EncPouPou
             .bou = f.chk_PA_Bou(i).Checked
             .Epure = f.chk_PA_Epure(i).Checked
 
-            ' The order is Aile, AxeAile, AxePou, pla, then the literal token SOUD, then bou and
-            ' Epure. A parser has to skip SOUD when it counts fields.
-            WCfgStr(nprg, "OptAff_" & key & ".PA_LIN", affPA.Aile & " " & affPA.AxeAile & " " & affPA.AxePou & " " & affPA.pla & " SOUD " & affPA.bou & " " & affPA.Epure, False)
+            ' The order is the one BL07_Load_Cfg_AffPA reads: Aile, AxeAile, AxePou, pla, pou, bou,
+            ' Epure.
+            WCfgStr(nprg, "OptAff_" & key & ".PA_LIN", affPA.Aile & " " & affPA.AxeAile & " " & affPA.AxePou & " " & affPA.pla & " " & affPA.pou & " " & affPA.bou & " " & affPA.Epure, False)
 
             .nu = f.chk_PA_nu(i).Checked
             .xg = f.chk_PA_xg(i).Checked

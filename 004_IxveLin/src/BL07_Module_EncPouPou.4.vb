@@ -161,16 +161,19 @@ Partial Module BL07_Module_EncPouPou
     ''' <summary>
     ''' Fills one view's anchor-point display flags from the keys A07_OptAff_&lt;key&gt;.PA_*.
     ''' </summary>
+    ''' <summary>
+    ''' Reads back what BL07_Recu_PA writes for the view key (section nprg, keys OptAff_key.PA_*).
+    ''' </summary>
     Private Sub BL07_Load_Cfg_AffPA(ByRef key As String, ByRef affPA As t07_AffPA)
         ' The default "0 0 -1 0" turns on PlanD only.
-        DecompCfgStr("A07_OptAff_" & key & ".PA_Plans", "0 0 -1 0", False, "")
+        DecompCfgStr("OptAff_" & key & ".PA_Plans", "0 0 -1 0", False, nprg)
         affPA.PlanJ = xai(1) <> 0
         affPA.PlanG = xai(2) <> 0
         affPA.PlanD = xai(3) <> 0
         affPA.Used = xai(4) <> 0
 
         ' The default "-1 0 -1 -1 0 0 0" turns on Aile, AxePou and pla.
-        DecompCfgStr("A07_OptAff_" & key & ".PA_LIN", "-1 0 -1 -1 0 0 0", False, "")
+        DecompCfgStr("OptAff_" & key & ".PA_LIN", "-1 0 -1 -1 0 0 0", False, nprg)
         affPA.Aile = xai(1) <> 0
         affPA.AxeAile = xai(2) <> 0
         affPA.AxePou = xai(3) <> 0
@@ -179,12 +182,13 @@ Partial Module BL07_Module_EncPouPou
         affPA.bou = xai(6) <> 0
         affPA.Epure = xai(7) <> 0
 
-        DecompCfgStr("A07_OptAff_" & key & ".PA_TXT", "", False, "")
+        DecompCfgStr("OptAff_" & key & ".PA_TXT", "", False, nprg)
         affPA.nu = xai(1) <> 0
         affPA.xg = xai(2) <> 0
         affPA.yg = xai(3) <> 0
         affPA.xl = xai(4) <> 0
         affPA.nuAILE = xai(5) <> 0
+        affPA.dimAILE = xai(6) <> 0
     End Sub
     ''' <summary>
     ''' Loads the printout, display and calculation options and fills the distribution-mode name
