@@ -110,7 +110,9 @@ Partial Module BL06_module_Eclissage
         DecompCfgStr("OptAff_MISE.PAGE", "-2147484 -2147484", False, nprg)
         BL06_Vue_DxElevCoupe_ini = xas(1)
         BL06_Vue_DyElevDessus_ini = xas(2)
-        DecompCfgStr("OptAff_POS.VUES", "-1 -1", False, nprg)
+        ' By default the views stand as in a first-angle drawing: top view below, section on the
+        ' right.
+        DecompCfgStr("OptAff_POS.VUES", "-1 1", False, nprg)
         BL06_Vue_PosDessus = xai(1)
         BL06_Vue_PosCoupe = xai(2)
         DecompCfgStr("OptAff_COUPE.DIV", "0", False, nprg)
