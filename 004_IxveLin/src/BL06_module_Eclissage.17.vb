@@ -34,9 +34,9 @@ Partial Module BL06_module_Eclissage
 
     ''' <summary>
     ''' The default splice: an IPE 300 in S235, a 10 mm web plate on both sides between the root
-    ''' radii, and for the Splice1 type 10 mm outer and inner flange plates; one bolt group on the
-    ''' web and one on the flanges, all sizes left to the calculation (0), bolts from the "BOU"
-    ''' setting.
+    ''' radii, and for the Splice1 type 10 mm outer and inner flange plates beside the web root; one
+    ''' bolt group on the web and one on the flanges, counts, spacings and lengths left to the
+    ''' calculation (0), bolts from the "BOU" setting.
     ''' </summary>
     Public Sub BL06_Data_Def()
         Dim gam As String = "IPE"
@@ -66,6 +66,8 @@ Partial Module BL06_module_Eclissage
             h = (.POU_sec.pro.b - .POU_sec.pro.tw - 2 * .POU_sec.pro.r) / 2
             h = Int(h * 100) / 100
             .PLi_sec = BL06_Plat(h, 0.01)
+            ' The inner plates sit beside the web root, either side of it.
+            .PLI_x = .POU_sec.pro.tw / 2 + .POU_sec.pro.r + h / 2
             .PLi_numat = numat_S235
             .PLi_long_ini = 0
 
@@ -86,9 +88,10 @@ Partial Module BL06_module_Eclissage
             .BouAil_Jeu = -2147484.0F
             .BouAme_NbGrp = 1
             .BouAil_NbGrp = IIf(.PLe Or .PLi, 1, 0)
+            ' Counts and spacings 0: the bolt generator (BL06_GenLstBou) sets them.
             For i As Short = 1 To BL06_MAXGRPBOU
-                .BouAME(i).Nx = 1 : .BouAME(i).Ny = 2
-                .BouAIL(i).Nx = 2 : .BouAIL(i).Ny = 1
+                .BouAME(i).Nx = 0 : .BouAME(i).Ny = 0
+                .BouAIL(i).Nx = 0 : .BouAIL(i).Ny = 0
             Next
             .nberr = 0
             .txtrv = 0
