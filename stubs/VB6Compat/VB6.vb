@@ -81,6 +81,8 @@ Namespace Microsoft.VisualBasic.Compatibility.VB6
         ''' </summary>
         Public Function Format(ByVal Expression As Object, Optional ByVal Style As String = "", Optional ByVal DayOfWeek As FirstDayOfWeek = FirstDayOfWeek.Sunday, Optional ByVal WeekOfYear As FirstWeekOfYear = FirstWeekOfYear.Jan1) As String
             If Style Is Nothing Then Style = ""
+            ' An enum is a plain number in VB6.
+            If TypeOf Expression Is [Enum] Then Expression = Convert.ToInt64(Expression)
             If TypeOf Expression Is String AndAlso Style <> "" Then
                 If IsNumeric(Expression) Then
                     Expression = CDbl(Expression)
