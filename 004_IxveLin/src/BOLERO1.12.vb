@@ -276,7 +276,7 @@ Partial Module BOLERO1
     End Sub
 
     Public Function StockEff(ByRef nucas As Short, ByRef nuelt As Short, ByVal V1 As Double,
-                             ByVal V2 As Double, ByVal V3 As Double, ByRef TypEff As e_ForceType, ByRef DirEff As e_ForceDir,
+                             ByVal V2 As Double, ByVal V3 As Double, ByRef TypEff As e_type_eff, ByRef DirEff As e_dir_eff,
                              Optional ByVal NoAffMsg As Boolean = False,
                              Optional ByVal hERR As Short = 0, Optional ByVal nERR As Short = 0) As Boolean
 

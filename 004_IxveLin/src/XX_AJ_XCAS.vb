@@ -546,7 +546,7 @@ Friend Class XX_AJ_XCAS
                 ' max_bar = nombre de barres différentes
                 For i = 1 To max_bar
                     Call StockEff(nbcas, bar_lst(i), nTempDiff, ds(j), 0.0#, _
-                      e_ForceType.TE, 0.0#, False, 0, 0)
+                      e_type_eff.TE, 0.0#, False, 0, 0)
                 Next    ' barre suivante
             Next
         End If 'ne retenir que les barres chauffées
