@@ -28,7 +28,7 @@ Partial Module BL04_module_AttCORN_Gousset
     ''' or a built-up section is a chord, any other a column. With fModule the module's prim_type
     ''' takes it too.
     ''' </summary>
-    Private Function BL04_TypePrim(ByVal fModule As Boolean) As e04_prim_type
+    Public Function BL04_TypePrim(ByVal fModule As Boolean) As e04_prim_type
         Dim t As e04_prim_type
         Select Case Att04.prim_section.pro.typ
             Case METAL.e_SectionForm.C, METAL.e_SectionForm.L, METAL.e_SectionForm.T
