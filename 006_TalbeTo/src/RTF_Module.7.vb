@@ -8,7 +8,7 @@ Partial Module RTF_module
 
         'lecture du fichier d'unité ED_UNIT.mlx pour chargement des unités par défaut
         Dim i As Short
-        Dim s(5) As String
+        Dim s(6) As String
         Dim nbpays As Short
         Dim Liste_Pays(100) As String
         Dim Liste_DefOfPays(100) As String

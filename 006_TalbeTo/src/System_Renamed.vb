@@ -224,7 +224,8 @@ Module System_Renamed
 		If s.EndsWith("\") Then
 			s = s.Remove(s.LastIndexOf("\"))
 		End If
-		s = s.Remove(s.LastIndexOf("\"))
+		' Under Mono on Linux the system folder is empty: there is no folder to go up from.
+		If s.LastIndexOf("\") >= 0 Then s = s.Remove(s.LastIndexOf("\"))
 		Return s & "\"
 
 	End Function

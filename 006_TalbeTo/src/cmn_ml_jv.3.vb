@@ -229,7 +229,7 @@ Partial Module cmn_ml_jv
     Private Sub DiaMLA2_gosub(ByRef f As String)
         If f > "" Then
             NomApplic = f
-            G_APPLICATIONS.ShowDialog()
+            OuvreFormPrg("G_APPLICATIONS")
         End If
         MainForm.dia1Open.Title = ""
     End Sub

@@ -55,7 +55,7 @@ Partial Module cmn_ml_jv
             If Not NoRemplaceComma Then Call RemplaceComma(ligne)
             TRAITLIGNE(ligne, ok)
         Else
-            saisie.ShowDialog()
+            OuvreFormPrg("saisie")
         End If
     End Sub
 
