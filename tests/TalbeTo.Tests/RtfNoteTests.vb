@@ -4,8 +4,8 @@ Public Class RtfNoteTests
     ' A note as RTF_module writes one: open, title, table, text, page break, close.
     <Fact>
     Public Sub Note_TitleTableTextAndPageBreak_GiveATwoPageRtf()
-        Dim dir As String = Path.Combine(Path.GetTempPath(), "rtfnote_" & Guid.NewGuid().ToString("N"))
-        Directory.CreateDirectory(dir)
+        MainWindow()
+        Dim dir As String = NewFolder("rtfnote")
         Dim file As String = Path.Combine(dir, "NOTE.RTF")
         Dim rtf As GrRtfDocumentEngine = New GrRtfDocumentEngine
         RTF_module.uRTF = True
