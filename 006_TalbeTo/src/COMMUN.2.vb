@@ -167,8 +167,11 @@ Partial Module COMMUN
                 If Not hashWriteOpenedFiles.Contains(FileName) Then
                     Dim SW As System.IO.StreamWriter
                     ' Append is False, so an existing file is truncated. Encoding.Default is the
-                    ' system ANSI code page.
-                    SW = My.Computer.FileSystem.OpenTextFileWriter(FileName, False, System.Text.Encoding.Default)
+                    ' system code page; where that is UTF-8 (Mono on Linux) the file gets no
+                    ' byte-order mark, which the runtime's Input would read as text.
+                    Dim enc As System.Text.Encoding = System.Text.Encoding.Default
+                    If enc.CodePage = 65001 Then enc = New System.Text.UTF8Encoding(False)
+                    SW = My.Computer.FileSystem.OpenTextFileWriter(FileName, False, enc)
                     hashWriteOpenedFiles.Add(FileName, SW)
                     boolNextWriteIsOnNewLine.Add(FileName, True)
                 End If

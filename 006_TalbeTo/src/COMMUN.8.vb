@@ -148,7 +148,7 @@ Partial Module COMMUN
         Fic_CvMat_Export = GCfgStr("MELODY", "FIC_CVMAT_EXPORT", "defaut", False)
         ' The name is cleared when dprg & name & ".cv_MAT" does not exist. An empty name marks the
         ' export file as unavailable.
-        If Not My.Computer.FileSystem.FileExists(dprg & Fic_CvMat_Export & ".cv_MAT") Then Fic_CvMat_Export = ""
+        If Not My.Computer.FileSystem.FileExists(dprg & Fic_CvMat_Export & ".cv_mat") Then Fic_CvMat_Export = ""
 
         Fic_CvMat_ExportADV = GCfgStr("MELODY", "FIC_CVMAT_EXPORT_ADV", "advance_metal", False)
         If Not My.Computer.FileSystem.FileExists(dprg & Fic_CvMat_ExportADV & ".cv_MAT") Then Fic_CvMat_ExportADV = ""

@@ -617,7 +617,7 @@ suivant:
         rep = f
         If rep > "" Then
 
-            nomFic = dprg + f + ".cv_Mat"
+            nomFic = dprg + f + ".cv_mat"
             If Not FichierExiste(nomFic) Then Exit Sub
 
             Fic_CvMat_Export = f

@@ -299,9 +299,9 @@ Friend Class PROP_MAT
 		If chgNomX Then nomx = txtNomExport.Text
 		If chgEC3code Then EC3code = CMB_ItemData(cmbEC3Code)
 		If chgEC3Standard Then EC3Standard = CMB_ItemData(cmbEC3Standard)
-		' Index 0 gives False and any other index True (-1). Load maps back with
-		' Abs(CShort(mask)), so True shows as index 1.
-		If chgMASK Then mask = -cmbMASK.SelectedIndex
+		' Index 1 gives True; index 0, and no choice (-1, a new material), give False. Load
+		' maps back with Abs(CShort(mask)), so True shows as index 1.
+		If chgMASK Then mask = (cmbMASK.SelectedIndex > 0)
 	End Sub
 
 	Private Function Test_MaterialName(ByRef nom As String) As Boolean

@@ -118,8 +118,9 @@ Partial Module RTF_module
                 ' With tout True every numbered row is printed; with False only the selected ones.
                 If u > 0 And (it.Selected Or tout) Then
                     If nutab(1) > 0 Then RTFtab_text(nutab(1)) = u
-                    For j = 1 To it.SubItems.Count
-                        If nutab(1 + j) > 0 Then RTFtab_text(nutab(1 + j)) = it.SubItems(j - 1).Text
+                    ' Subitem j (subitem 0 is the item's own text) is column j, report column nutab(1 + j).
+                    For j = 1 To it.SubItems.Count - 1
+                        If nutab(1 + j) > 0 Then RTFtab_text(nutab(1 + j)) = it.SubItems(j).Text
                     Next
                     RTFtab_WriteLine(rtf, False, False, False, 0, False)
                 End If
