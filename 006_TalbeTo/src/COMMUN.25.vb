@@ -86,12 +86,13 @@ suiv_PEN:
             While (Not System.IO.Directory.Exists(strPath)) And (strPath <> root)
                 strPath = System.IO.Directory.GetParent(strPath).FullName
             End While
-            ' The drive root itself may not exist (e.g. a missing drive), so fall back to "c:\".
+            ' The drive root itself may not exist (e.g. a missing drive), so fall back to the root of
+            ' the program's drive, "/" on Linux.
             If Not System.IO.Directory.Exists(strPath) Then
-                strPath = "c:\"
+                strPath = System.IO.Path.GetPathRoot(dprg)
             End If
         Catch ex As Exception
-            strPath = "c:\"
+            strPath = System.IO.Path.GetPathRoot(dprg)
         End Try
     End Sub
     Public Sub cmb_ini_SnowRegions(ByRef cmb As ComboBox, ByVal country As Short, Optional ByVal AddFirstLine_NoneRegion As Boolean = False, Optional ByVal AddImposedValue As Boolean = False)

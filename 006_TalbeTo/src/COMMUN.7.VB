@@ -174,7 +174,7 @@ GARBERO_ExeFolder_OK2:
       GetKeyValue(ll, "SOFTWARE\Welvidex\GARBERO Platform\" & GARBERO_Release, "CurrentStudy", disc)
       KeepFirstExistingFolder(disc)
       Value = Right$(disc, 1)
-      If (Value <> ":") And (Value <> "\") And (disc > "") Then disc = disc & "\"
+      If (Value <> ":") And (Value <> "\") And (Value <> "/") And (disc > "") Then disc = disc & "\"
 
       sys(27) = sys(27) Or 1
 

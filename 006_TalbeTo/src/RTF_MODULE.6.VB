@@ -235,6 +235,9 @@ Partial Module RTF_module
         DecompCfgStr("ED_STP_AUTO", "", False, "")
         Ed_STP_auto = (xai(1) <> 0)
 
+        DecompCfgStr("ED_SAV_PAGE_OPTIONS", "0", False, "")
+        EdSavMisePage = (xai(1) <> 0)
+
         ' MARGES
         DecompCfgStr("ED_MARGES", "1.5 1.5 1.5 1.5", False, "MELODY")
         RTF_LeftMargin = xas(1)

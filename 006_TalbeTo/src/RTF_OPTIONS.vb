@@ -68,7 +68,7 @@ Partial Friend Class RTF_Options
 	''' Class-level Dim fields are Private and start at 0 until assigned. As Short, each is limited
 	''' to -32768 to 32767.
 	''' </summary>
-	Dim nuROT, nuvol, nudim4, nudim As Short
+	Dim nuROT, nuvol, nudim4, nudim, nuDIMba As Short
 	Dim nuDIS, nudim3, nuSEC, nuDEP As Short
 	Dim nuPNT, nuEFP As Short
 	Dim nuEFS, nuEFL As Short

@@ -127,6 +127,7 @@ Partial Friend Class RTF_Options
         valide_cv(RTF_cvSEC, nuSEC, "SEC")
 
         valide_cv(RTF_cvDIM, nudim, "DIM")
+        valide_cv(RTF_cvDIMba, nuDIMba, "DIMBA")
         valide_cv(RTF_cvDIM3, nudim3, "DIM3")
         valide_cv(RTF_cvDIM4, nudim4, "DIM4")
 

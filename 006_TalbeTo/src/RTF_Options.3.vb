@@ -32,8 +32,8 @@ Partial Friend Class RTF_Options
     Call RTFoptions_IniUnit(Me, nudim, "DIM", "Dimensions", RTF_cvDIM, RTFdef_cvDIM, lstU)
 
     i = i + 1
-    nudim = i
-    Call RTFoptions_IniUnit(Me, nudim, "DIMBA", "Dim Béton", RTF_cvDIMba, RTFdef_cvDIMBA, lstU)
+    nuDIMba = i
+    Call RTFoptions_IniUnit(Me, nuDIMba, "DIMBA", "Dim Béton", RTF_cvDIMba, RTFdef_cvDIMBA, lstU)
 
     i = i + 1
     nuSEC = i
