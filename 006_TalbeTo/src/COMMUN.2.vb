@@ -167,8 +167,9 @@ Partial Module COMMUN
                 If Not hashWriteOpenedFiles.Contains(FileName) Then
                     Dim SW As System.IO.StreamWriter
                     ' Append is False, so an existing file is truncated. Encoding.Default is the
-                    ' system ANSI code page.
-                    SW = My.Computer.FileSystem.OpenTextFileWriter(FileName, False, System.Text.Encoding.Default)
+                    ' system ANSI code page; where that is UTF-8 (Mono), it is written without the
+                    ' byte-order mark, which LineInput would read as the first line's text.
+                    SW = My.Computer.FileSystem.OpenTextFileWriter(FileName, False, If(System.Text.Encoding.Default.CodePage = 65001, New System.Text.UTF8Encoding(False), System.Text.Encoding.Default))
                     hashWriteOpenedFiles.Add(FileName, SW)
                     boolNextWriteIsOnNewLine.Add(FileName, True)
                 End If
