@@ -610,6 +610,7 @@ Err_BOUT:
         COMMUN.TitleFontSize = Fsize(0)
         COMMUN.TitleBold = FBold(0)
         COMMUN.TitleUnderline = FUnderline(0)
+        COMMUN.TitleStrikeThru = FStrikethru(0)
         COMMUN.TitleItalic = FItalic(0)
         COMMUN.TitleRetraitG = Val(txtRETRAIT(0).Text)
         COMMUN.TitleColor = Fcolor(0)

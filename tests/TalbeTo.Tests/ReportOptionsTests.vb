@@ -101,9 +101,11 @@ Public Class ReportOptionsTests
                       f.chkEntTIME.CheckState = CheckState.Checked
                       f.cmbJust.SelectedIndex = 1
                       f.cmbCASSE.SelectedIndex = 2
+                      ' "Barré" ticked for the titles in the font dialog
+                      CType(f.GetType().GetField("FStrikethru", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(f), Short())(0) = -1
                       Command(f, "valide")
 
-                      COMMUN.client = "" : COMMUN.PageMargeG = 0 : COMMUN.TitleAlign = 0 : COMMUN.titlecasse = 0
+                      COMMUN.client = "" : COMMUN.PageMargeG = 0 : COMMUN.TitleAlign = 0 : COMMUN.titlecasse = 0 : COMMUN.TitleStrikeThru = 0
                       COMMUN.initCMN()
                       Assert.Equal("Dupont", COMMUN.client)
                       Assert.Equal(25S, COMMUN.PageMargeG)
@@ -111,6 +113,7 @@ Public Class ReportOptionsTests
                       Assert.Equal(1S, COMMUN.EntTIMe)
                       Assert.Equal(1S, COMMUN.TitleAlign)
                       Assert.Equal(2S, COMMUN.titlecasse)
+                      Assert.Equal(-1S, COMMUN.TitleStrikeThru)
                       Assert.Equal("Arial", COMMUN.TitleFontName)
                       Dim f2 As New Cfg_Ed
                       f2.Show()
