@@ -400,6 +400,148 @@ Partial Module BL02_module_PIEDS
       End With
    End Sub
 
+   ''' <summary>
+   ''' Draws the column base from the last calculation (qval, pied): elevation, side view and plan,
+   ''' as the options show them, with the title block or title and the error list or notes. The
+   ''' plate state the view routines share is set first: grout (calage) under the plate, plate
+   ''' thickness, its shift from the column and its hole radius, all in mm as the views draw them.
+   ''' </summary>
+   Public Sub BL02_Graph(ByRef qtyp As e_Periph_graph, Optional ByRef qfic As String = "")
+      Dim hpla, lpla, rlon, hlon, rtra, htra, Lbeche, BECHE_dx, yPotoInf, ypotosup, BAR_lng, ldeb, zt As Single
+      Dim NRaidLong, NRaidTra, ibeche, ncot, i As Short
+      Dim POTO_ruine, PLAT_ruine, BECHE_ruine As Boolean
+      Dim X(10) As Single, Y(10) As Single
+      Dim raidlong(2) As TPlatContour, RaidTra(4) As TPlatContour
+      Dim TigeFileExt As New TTige(0), TigeFileInt As New TTige(0), TigeFileCen As New TTige(0)
+
+      ini_OA()
+      '--------plate: qval in cm, Calage_Ep and the hole diameter in m
+      hpla = qval(2, 1) * 10
+      lpla = qval(2, 2) * 10
+      Epla = qval(2, 3) * 10
+      epcal = pied.Calage_Ep * 1000
+      yPLAinf = epcal
+      yPLAsup = epcal + Epla
+      RTrouPLA = pied.Platine_DiaTrou_ValCal * 1000 / 2
+      BL02_DxPlatine(DxPlatine, ixD, ixG)
+      Init_TigesFiles(TigeFileExt, TigeFileInt, TigeFileCen, 0, BAR_lng)
+
+      POTO_ruine = pied.PotoArt_ame_Ntmax > 0 And pied.PotoArt_Nt > pied.PotoArt_ame_Ntmax
+      PLAT_ruine = BL2_EpPla_Out Or (BL2_EpPlaMode > 0 And BL2_Pla_Sigma4 > Plats_sigmaAdm * psiac)
+      yPotoInf = yPLAsup
+      ypotosup = yPLAsup + OA.BarP_amorce
+
+      '--------shear key, placed on a fixed base as the 3D export places it
+      Lbeche = qval(2, 34) * 10
+      ibeche = IIf(Lbeche > 0, 1, 0)
+      BECHE_ruine = beche_txtrv > 1
+      If BL2_encas Then
+         If TigeFileExt.n Mod 2 = 0 And TigeFileExt.n > 0 Then
+            BECHE_dx = TigeFileExt.xg * BL2_ENC_Beche_Pos
+         ElseIf TigeFileInt.n Mod 2 = 0 And TigeFileInt.n > 0 Then
+            BECHE_dx = TigeFileInt.xg * BL2_ENC_Beche_Pos
+         End If
+      End If
+
+      '--------stiffeners: longitudinal ones in the flange planes over the plate length (qval 41-44),
+      ' transverse ones prolonging the flanges out to the plate edge (qval 47-50)
+      If qval(2, 41) <> 0 Then
+         rlon = 1 : NRaidLong = 1 : hlon = qval(2, 43) * 10
+         raidlong(1) = New TPlatContour(0)
+         With raidlong(1)
+            .n = 4 : .e = qval(2, 44) * 10 : .plan = e_plan_AnEl.Elev
+            .X(1) = -qval(2, 42) * 10 / 2 : .X(2) = -.X(1) : .X(3) = .X(2) : .X(4) = .X(1)
+            .Y(1) = 0 : .Y(2) = 0 : .Y(3) = hlon : .Y(4) = hlon
+         End With
+      End If
+      If qval(2, 47) <> 0 Then
+         rtra = 1 : NRaidTra = 4 : htra = qval(2, 49) * 10
+         ldeb = poto.b / 2 + IIf(qval(2, 41) <> 0, qval(2, 44) * 10, 0)
+         For i = 1 To 4
+            RaidTra(i) = New TPlatContour(0)
+            With RaidTra(i)
+               ' 1 and 2 on the positive side, 1 and 3 at the positive flange
+               zt = IIf(i <= 2, 1, -1)
+               .n = 4 : .e = qval(2, 50) * 10 : .plan = e_plan_AnEl.An
+               .xg = IIf(i Mod 2 = 1, 1, -1) * (poto.h - poto.tf) / 2
+               .zg = zt * ldeb
+               .X(1) = 0 : .X(2) = zt * qval(2, 48) * 10 : .X(3) = .X(2) : .X(4) = 0
+               .Y(1) = 0 : .Y(2) = 0 : .Y(3) = htra : .Y(4) = htra
+            End With
+         Next
+      End If
+
+      '--------views: elevation at the origin, side view on its right, plan under it
+      With VueElev
+         .X = 0 : .Y = 0
+         .dxg = maxi(hpla, poto.h) / 2 + Math.Abs(DxPlatine)
+         .DxD = .dxg
+         .DySup = ypotosup
+         .DyInf = maxis(pied.PRE_e * 10, Lbeche - yPLAinf, qval(2, 23) * 10 + 2 * TigeFileExt.d, -939393, -939393, -939393, -939393)
+      End With
+      With VueCote
+         .dxg = maxi(lpla, poto.b) / 2
+         .DxD = .dxg
+         .X = VueElev.X + VueElev.DxD + DxEntreVue + .dxg
+         .Y = VueElev.Y
+         .DySup = VueElev.DySup
+         .DyInf = VueElev.DyInf
+      End With
+      With VueDessus
+         .dxg = VueElev.dxg
+         .DxD = VueElev.DxD
+         .DySup = maxi(lpla, poto.b) / 2
+         .DyInf = .DySup
+         .X = VueElev.X
+         .Y = VueElev.Y - VueElev.DyInf - DxEntreVue - .DySup
+      End With
+      RC_Xmax = -10000 : RC_Xmin = 10000 : RC_Ymax = -10000 : RC_Ymin = 10000
+      If BL2_VueElev <> 0 Then BL02_MaxiVue(VueElev)
+      If BL2_VueCote <> 0 Then BL02_MaxiVue(VueCote)
+      If BL2_VueDessus <> 0 Then BL02_MaxiVue(VueDessus)
+
+      '--------drawing
+      VuePers = False
+      G_Gzon = False
+      GRAPH.Ginit(qtyp, qfic)
+      If qtyp = GRAPH.e_Periph_graph.ecran Then GRAPH.Gclear()
+      LicenseEDU_GraphicMSG()
+      GRAPH.Gdegre()
+      MsgAssOK(Math.Round(maxis(pied.Tige_TxMax, beche_txtrv, pied.ENC_RAIDL_txtrv, pied.ENC_RAIDT_txtrv, don2.R_Art.txtrv, -939393, -939393) * 100), (pied.nberr = 0))
+      If Math.Abs(qtyp) <> 9 Then
+         Select Case template.Aff_Tpl(template.nutpl)
+            Case 2 : template.TPL_draw(qtyp)
+            Case 1 : BL_GRAPH.MLcartouche(qtyp)
+            Case 0 : Aff_Titre_Graphique(qtyp)
+         End Select
+         If template.Aff_Tpl(template.nutpl) <> 2 Then
+            GRAPH.Gpoint(0, 99)
+            GRAPH.glorg(e_lorg.sup_gauche)
+            GRAPH.FNT_set(fntNOTA)
+            If (OA.Aff_NbErr > 0 And pied.nberr > 0) Or OA.notas Then BL02_Graph_LstErr()
+         End If
+      End If
+      If Not NoZoomAuto Then BL_GRAPH.LimStr(xminZoom, xmaxZoom, yminZoom, ymaxZoom)
+      GRAPH.Gshow(xminZoom, xmaxZoom, yminZoom, ymaxZoom)
+      GRAPH.Gcsize(8 * taille, 0.6)
+      dc = Ghcar2()
+      dg = dc * 3
+
+      If BL2_VueElev <> 0 Then
+         RC_VueElevation(hpla, PLAT_ruine, yPotoInf, NRaidLong, X, Y, POTO_ruine, rlon, hlon, rtra, htra, ypotosup,
+                         TigeFileInt, TigeFileExt, TigeFileCen, raidlong, RaidTra, BECHE_ruine, Lbeche, BECHE_dx, ibeche, ncot)
+      End If
+      If BL2_VueCote <> 0 Then
+         BL2_VueCote_gosub(NRaidTra, NRaidLong, TigeFileInt, TigeFileExt, TigeFileCen, RaidTra, raidlong, Y, lpla,
+                           POTO_ruine, BECHE_ruine, PLAT_ruine, rlon, rtra, htra, Lbeche, yPotoInf, ypotosup)
+      End If
+      If BL2_VueDessus <> 0 Then
+         BL2_VueDessus_gosub(TigeFileCen, TigeFileInt, TigeFileExt, POTO_ruine, Lbeche, BECHE_dx, BECHE_ruine, hpla, lpla,
+                             PLAT_ruine, raidlong, NRaidLong, rtra, NRaidTra, RaidTra, X, Y, ncot, qtyp)
+      End If
+      If qtyp <> GRAPH.e_Periph_graph.ecran Then GRAPH.galpha()
+   End Sub
+
    Public Sub BL02_Graph_LstErr()
       Dim i, n_lignes, n_erreur As Short
       Dim text(100) As String

@@ -505,7 +505,7 @@ mod_label:
         ' Selec and LstJFiles share the same 1-based index, up to NbJFile.
         For I = 1 To BL_Table.NbJFile
             If COMMUN.Selec(I) <> 0 Then
-                BOLERO1.BL00_Load(BL_Table.LstJFiles(I))
+                BOLERO1.loadDATA(BL_Table.LstJFiles(I))
                 COMMUN.MainMESSAGE(COMMUN.Etude, False)
                 BOLERO1.ATT_Calcul()
                 GRAPH.recadre()

@@ -434,6 +434,8 @@ Partial Module COMMUN
         Clip_AngleSkewed = 21
         VirtualHinge = 22   '04/2020
         Splice2 = 23
+        ''' <summary>Upper bound of the joint-type numbers (tables of types are sized 0 To 30).</summary>
+        LimiteEntreAttEnc = 30
 
         ' Names the dialogs use beside the joint types: Platine is the end-plate joint (tab 1 of the
         ' display options), TubeCirc the tube joint (tab 5), TXT the text note, Dimensions the
@@ -475,6 +477,8 @@ Partial Module COMMUN
         TEMP
         ''' <summary>Accidental case (NA, VA or ACC, after its e_AccType).</summary>
         ACC
+        ''' <summary>Crane case that leads its pair as the secondary one (PR leads as the main one).</summary>
+        PR2
 
     End Enum
 

@@ -67,6 +67,7 @@ Partial Module COMMUN
         Dim EC1_NA As e_EC1_NA
         Dim TempType As e_TempType
         Dim PermType As e_PermType
+        Dim AccType As Integer             'type de cas accidentel (e_AccType d'IxveLin)
         Dim EC8_PHImode As e_EC8_coefPHI_mode
         Dim EC8_coefPHI_fixed As Single
         Dim EC8_coefPHI_calcul As Single

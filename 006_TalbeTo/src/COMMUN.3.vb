@@ -23,13 +23,14 @@ Partial Module COMMUN
     ''' <summary>
     ''' The form is reached late-bound, so a form without ToolTip1, or a control on no form, is
     ''' skipped silently. Empty text does nothing.
+    ''' traduire False sets the text as given, for callers that have expanded it already.
     ''' </summary>
-    Public Sub addTooltipToControl(ByVal ctrl As System.Windows.Forms.Control, Optional ByRef tooltipText As String = "")
+    Public Sub addTooltipToControl(ByVal ctrl As System.Windows.Forms.Control, Optional ByRef tooltipText As String = "", Optional ByVal traduire As Boolean = True)
         On Error GoTo L0
         If tooltipText > "" Then
             Dim LeForm As Object
             LeForm = ctrl.FindForm
-            LeForm.ToolTip1.SetToolTip(ctrl, MsgNum(tooltipText))
+            LeForm.ToolTip1.SetToolTip(ctrl, If(traduire, MsgNum(tooltipText), tooltipText))
         End If
         Exit Sub
 L0:

@@ -110,6 +110,8 @@ Partial Module METAL
         formIrenf2I = 1105 ' MPB_Pass_15iIr2iI2'
         formIrenfH = 1106  ' MPB_Pass_16iIr2iH2'
         formIrenf2H = 1107 ' MPB_Pass_17iIr2iHH2'
+        formI2rfI = 1108   ' I renforcé par I, côté opposé à formIrenfI
+        formI2i_2H = 1109  ' 2 I et 2 H
         '-------------------------------
 
         '------ U ------------------
@@ -215,6 +217,15 @@ Partial Module METAL
         form2LP_U1 = 8702           ' 2L en portefeuille avec R  
         form2LG_U2 = 8703           ' 2L en gerbe avec 2 R 
         form2LP_U2 = 8704           ' 2L en portefeuille avec R  
+        ' The same 2L arrangements turned a half turn (read with rot_sec = 180).
+        form2LG_V = 705
+        form2LP_V = 706
+        form2LG_V1 = 8705
+        form2LP_V1 = 8706
+        form2LG_V2 = 8707
+        form2LP_V2 = 8708
+        form2LG_RR = 5703
+        form2LP_RR = 5704
 
         formK_2U_2plat = 5801      'K et 2 U avec platine
 
@@ -234,6 +245,69 @@ Partial Module METAL
         formUàplat2Lmêmecoté = 7803
 
         formI_2T1pl = 5601   ' avec 1 platine rectangulaire
+
+        '------ names of the upgrade for the arrangements listed by operations (PrfCmb_Op_Lst):
+        ' the number after U1to is the code of the arrangement where the enum has one.
+        U1to101_U2U1_SYM_DAxeX = 101
+        U1to105_U2U1_SYM_GAxeY = 105
+        U1to601_601_ = 601
+        U1to701_701_ = 701
+        U1to702_702_ = 702
+        U1to703_1793CD = 703
+        U1to704_1793CD = 704
+        U1to1102 = 1102
+        U1to1105 = 1105
+        U1to3103 = 3103
+        U1to3104 = 3104
+        U1to4101_4101 = 4101
+        U1to4102 = 4102
+        U1to5110 = 5110
+        U1to5111 = 5111
+        U1to5112 = 5112
+        U1to5113 = 5113
+        U1to5502_5502 = 5502
+        U1to5507 = 5507
+        U1to5508 = 5508
+        U1to5601 = 5601
+        U1to5802 = 5802
+        U1to5803 = 5803
+        U1to5804 = 5804
+        U1to5805 = 5805
+        U1to6401_6401 = 6401
+        U1to6402_6402 = 6402
+        U1to2U7109 = 7109
+        U1to2U7110 = 7110
+        U1to7801 = 7801
+        U1to2U7802 = 7802
+        U1to2U7803 = 7803
+        U1to8103_8103 = 8103
+        U1to8104_8104 = 8104
+        U1to8105 = 8105
+        U1to8106 = 8106
+        U1to8107_8107 = 8107
+        U1to8108 = 8108
+        U1to8401 = 8401
+        U1to8402 = 8402
+        U1to8701_1793DP = 8701
+        U1to8702_1793DP = 8702
+        U1to8703_1793DP = 8703
+        U1to8704_1793DP = 8704
+        ' U arrangements with no other name: the _O_ form takes its number, the others distinct
+        ' free codes of the same range.
+        U1to1789_1789_O_ = 1789
+        U1to1789_1789_I_ = 1781
+        U1to1791_1791_O_ = 1791
+        U1to1791_1791_I_ = 1782
+        U1to1792_1792_O_ = 1792
+        U1to1792_1792_I_ = 1783
+        U1to1796_1793_I_ = 1793
+        U1to1796_1796_O_ = 1796
+        U1to1796_1797_H_I = 1797
+        U1to1796_1798_H_H_O_ = 1784
+        U1to1796_1798_H_H_I_ = 1785
+        U1to1798_1798_O_ = 1798
+        U1to1798_1798_I_ = 1786
+        U1to1000S = 1787
     End Enum
 
     Public Enum e_sec_chem
