@@ -37,7 +37,7 @@ Partial Friend Class RTF_Options
                     pNotations = RTF_Notations
                     RTF_Notations = cmb_Notations.SelectedIndex
                     wcfgInt("MELODY", "RTF_Notations", RTF_Notations)
-                    If pNotations = RTF_Notations Then Ini_Notations()
+                    If pNotations <> RTF_Notations Then Ini_Notations()
                     RTF_AutoNumFile = (chkAutoNumFile.CheckState = CheckState.Checked)
                     RTF_SavDerMnu = (chkSavDerMnu.CheckState = CheckState.Checked)
                     ' CShort(True) is -1, so these flags are stored as -1 or 0. Load turns -1 back

@@ -38,7 +38,10 @@ Public Class ReportOptionsTests
                       f.txtLeftMargin.Text = "2,5"
                       f.cmbPapier_Orientation.SelectedIndex = 1
                       f.cmbCentralHeader.Text = "Etude %TITRE%"
+                      f.cmb_Notations.SelectedIndex = 2
                       Command(f, "xcmd", "VALIDER")
+                      ' the Eurocode notations apply at once
+                      Assert.Equal("N" & RTF_module.RTFindice("Ed"), RTF_module.CH_NEd)
 
                       RTF_module.EdSavMisePage = False : RTF_module.Ed_STP_auto = False : RTF_module.Ed_Unit = 1
                       RTF_module.RTF_LeftMargin = 0 : RTF_module.RTF_Landscape = False : RTF_module.CentralHeader = ""
@@ -49,6 +52,7 @@ Public Class ReportOptionsTests
                       Assert.Equal(2.5!, RTF_module.RTF_LeftMargin)
                       Assert.True(RTF_module.RTF_Landscape)
                       Assert.Equal("Etude %TITRE%", RTF_module.CentralHeader)
+                      Assert.Equal(2S, RTF_module.RTF_Notations)
                       Dim f2 As New RTF_Options
                       f2.Show()
                       Assert.True(f2.chk_Sav_MisePage.Checked)
