@@ -69,8 +69,8 @@ Partial Module BL01_module
 
     Public dnzz(,) As Single, dnz2(,) As Single
 
-    Public O1_UseDefaultFile() As Short
-    Public O1_DefaultFileName() As String
+    Public O1_UseDefaultFile(2) As Short
+    Public O1_DefaultFileName(2) As String
 
 #End Region
 #Region "CTRLB"

@@ -150,9 +150,9 @@ Partial Module BL02_module_PIEDS
                     For i = 1 To 14 : Input(NuFic, RcTab2(i)) : Next i
 
                 Case "RC_TABLEAU3"
-                    ' Tables 3 and 125 start with their point count, and their arrays must already
-                    ' have room for that many entries.
+                    ' Tables 3 and 125 start with their point count, which sizes their arrays.
                     Input(NuFic, RcTab3_n)
+                    ReDim RcTab3_x(RcTab3_n), RcTab3_y(RcTab3_n)
                     For i = 1 To RcTab3_n
                         Input(NuFic, RcTab3_x(i))
                         Input(NuFic, RcTab3_y(i))
@@ -160,6 +160,7 @@ Partial Module BL02_module_PIEDS
 
                 Case "RC_TABLEAU125"
                     Input(NuFic, RcTab125_n)
+                    ReDim RcTab125_x(RcTab125_n), RcTab125_y(RcTab125_n)
                     For i = 1 To RcTab125_n
                         Input(NuFic, RcTab125_x(i))
                         Input(NuFic, RcTab125_y(i))

@@ -74,10 +74,10 @@ Partial Module BL02_module_PIEDS
     Private ixG, ixD As Short        'nombre maxi des lignes de tiges
     Public Ebeton As Single, sigbet As Single, lmas As Single, hmas As Single, rotmax As Single, psiac As Single
     Public psiac_enc As Single, psiac_art As Single
-    Public qval(,) As Single    ' 1=poteau    2=Pied
-    Public Vimpose() As Short
+    Public qval(2, 57) As Single    ' 1=poteau    2=Pied
+    Public Vimpose(57) As Short
     Public Const MAXTYANCR As Short = 4
-    Public lonMINI() As Short
+    Public lonMINI(MAXTYANCR) As Short
     Public LGANCR As Single        'longueur minimum d'ancrage des tiges
     'maxima cumules des differentes combinaisons
     Public MomenMax As Single
@@ -94,14 +94,14 @@ Partial Module BL02_module_PIEDS
     Public Const MAX_RCTAB1 As Short = 11
     Public Const MAX_RCTAB2 As Short = 14
     Public Const MAX_RCTAB5 As Short = 22
-    Public RcTab1() As Single                       ' les CC cote gauche et droit
-    Public RcTab2() As Single                       ' les diamètres des plats
-    Public rctab5(,) As Single                      ' rctab5(md,j) contrainte dans le béton sous la semelle
+    Public RcTab1(MAX_RCTAB1) As Single                       ' les CC cote gauche et droit
+    Public RcTab2(MAX_RCTAB2) As Single                       ' les diamètres des plats
+    Public rctab5(5, MAX_RCTAB5) As Single                      ' rctab5(md,j) contrainte dans le béton sous la semelle
     Public RcTab3_n As Short, RcTab3_x() As Single, RcTab3_y() As Single
     Public RcTab125_n As Short, RcTab125_x() As Single, RcTab125_y() As Single     'tableau de recherche des diamètres des plats
     ' «««««««« Bêche «««««««««
-    Public O2_UseDefaultFile() As Short
-    Public O2_DefaultFileName() As String
+    Public O2_UseDefaultFile(1) As Short
+    Public O2_DefaultFileName(1) As String
     Public pBECHE As METAL.Tprof, gamBECHE As String, refBECHE As Single
     Public BL2_Beche_nugam As Short, NuPrfBECHE As Short
     Public Pied_numat As Short

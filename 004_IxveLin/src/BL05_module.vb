@@ -3,8 +3,8 @@ Partial Module BL05_module
     Private Const nprg As String = "ML_ATT05"
     Private OA As CMN_PTQ_ATT.t_OptAffAtt
     Private Ybou_centraux As Single
-    Public O5_UseDefaultFile() As Short
-    Public O5_DefaultFileName() As String
+    Public O5_UseDefaultFile(6) As Short
+    Public O5_DefaultFileName(6) As String
     Public BL5_OptCal_NoVerifElément As Short
     Public don5 As BL05_module.t_don5
     Public res5 As BL05_module.t_res5

@@ -72,7 +72,7 @@ Partial Module BL07_Module_EncPouPou
     Public ED07_ResRecap As Boolean    'XC
     Public ED07_vbou As Boolean
     Public UTI2_A07_Fic_Faitages, UTI2_A07_Fic_Autres As String
-    Public A07_LstRepartMode() As String
+    Public A07_LstRepartMode(e07_Bou_RepartMode.a07_BouRepartMode_LstX) As String
     Public A07_NbRepartMode As Short
 
     Public A07_AffPointAccroch As Short
@@ -84,7 +84,7 @@ Partial Module BL07_Module_EncPouPou
 
 
     Public Const A07_VueElev As Short = 0, A07_VuePlat As Short = 1, A07_VuePers As Short = 2
-    Public A07_AffPA() As t07_AffPA
+    Public A07_AffPA(2) As t07_AffPA
     Public A07_XVuePlat As Single
     Public A07_YVuePlat As Single
     Public A07_Pla_Debordsup_Cot As Short

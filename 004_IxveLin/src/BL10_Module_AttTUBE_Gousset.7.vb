@@ -16,6 +16,7 @@ Partial Module BL10_Module_AttTUBE_Gousset
     Sub BL10_Data_Def()
         Dim nu As Short
 
+        att10 = New t_att10(0)
         uLong_Renamed = 1
 
         ''les soudures

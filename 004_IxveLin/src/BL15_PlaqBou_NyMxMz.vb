@@ -101,6 +101,15 @@ Module BL15_PlaqBou_NyMxMz
         <VBFixedArray(20)> Public lsterr() As String
 
         ''' <summary>
+        ''' The argument is not used: it sizes the arrays, PlatD's included, to the bounds declared above.
+        ''' </summary>
+        Public Sub New(ByVal dummy As Integer)
+            ReDim GRP(MAXGRP15)
+            ReDim lsterr(20)
+            PlatD = New t_PiedPlat_Datas(0)
+        End Sub
+
+        ''' <summary>
         ''' PlatD is copied through its own setFrom so its arrays are not shared. GRP elements are
         ''' structures without arrays, so copying each element is enough.
         ''' </summary>
@@ -166,7 +175,7 @@ Module BL15_PlaqBou_NyMxMz
         Public rMy As Single
     End Structure
 
-    Public tool15 As t_tool15
+    Public tool15 As t_tool15 = New t_tool15(0)
     Private OA As CMN_PTQ_ATT.t_OptAffAtt
 
     Public Sub BL15_Load_Cfg()

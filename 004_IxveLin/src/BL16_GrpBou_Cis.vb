@@ -2,7 +2,7 @@ Module BL16_GrpBou_Cis
 	Private Const attTYP As Short = 16
 	Const nprg As String = "ML_ATT16"
 	Private OA As CMN_PTQ_ATT.t_OptAffAtt
-	Public tool16 As t_tool16
+	Public tool16 As t_tool16 = New t_tool16(0)
 
 	Public Sub BL16_Data_Def()
 		Dim Pre As String
@@ -769,6 +769,16 @@ suivant:
 		Public nberr As Short
 		<VBFixedArray(20)> _
 		Public lsterr() As String
+
+		''' <summary>
+		''' The argument is not used: it sizes the arrays, PlatD's included, to the bounds declared above.
+		''' </summary>
+		Public Sub New(ByVal dummy As Integer)
+			ReDim GRP(3)
+			ReDim lsterr(20)
+			PlatD = New BL15_PlaqBou_NyMxMz.t_PiedPlat_Datas(0)
+			GrpBou_Cis_Result = New t_GrpBou_Cis_Results(0)
+		End Sub
 
 		''' <summary>
 		''' lsterr and GRP are re-created here rather than shared with val. PlatD and the results

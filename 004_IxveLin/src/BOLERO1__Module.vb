@@ -182,7 +182,8 @@ Partial Module BOLERO1
             ' any named file found in neither folder.
             For jt = e_JType.enc To 30    'toutes les attaches 
 
-                FN = (FICTPL(jt))
+                ' & "" turns an unset slot into "": under Mono a Nothing string cannot reach the INI call.
+                FN = FICTPL(jt) & ""
 
                 ' The standard folder is searched before the program folder. Slot 23 names the
                 ' same splice template as slot 6.
