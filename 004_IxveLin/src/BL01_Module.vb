@@ -63,11 +63,11 @@ Partial Module BL01_module
 
     Public Encas_CtrlB_Form As BL_CTRLB
 
-    Public d(,) As Single   'y'=d(,Trav)
-    Public nzz() As Single
+    Public d(BL1_NBMAX, 2) As Single   'y'=d(,Trav)
+    Public nzz(BL1_NBMAX) As Single
     Public BouC() As TBC
 
-    Public dnzz(,) As Single, dnz2(,) As Single
+    Public dnzz(BL1_NBMAX, 2) As Single, dnz2(BL1_NBMAX, 2) As Single
 
     Public O1_UseDefaultFile(2) As Short
     Public O1_DefaultFileName(2) As String
