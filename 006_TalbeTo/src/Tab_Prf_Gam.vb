@@ -1,4 +1,4 @@
-Option Strict Off
+﻿Option Strict Off
 Option Explicit On
 Imports VB = Microsoft.VisualBasic
 Friend Class Tab_Prf_Gam
@@ -860,8 +860,8 @@ fin2:
                     testListDoublons = ""
                     If nucolFicSec > 0 Then
                         testListDoublons = IIf(gamori.FicSec, msgout(-674, "", "", ""), "")
+                        Call ListView_AddSubItem(ligne, nucolFicSec, testListDoublons)
                     End If
-                    Call ListView_AddSubItem(ligne, nucolFicSec, testListDoublons)
 
                     testListDoublons = ""
                     ' A value of 0 means no previous range; the same holds for the next range

@@ -1,0 +1,78 @@
+Imports System.Reflection
+Imports TalbeTo
+
+''' <summary>
+''' The profile jobs: ranges (Tab_Prf_Gam), references (Tab_Prf_Ref, PROP_REF) and one range
+''' (PROP_GAM). They write beside the program (dprg), in the work folder (dtrv), the study folder
+''' (disc) and the INI file: each test points these at a scratch copy of the shipped profile
+''' files, and puts them back after.
+''' </summary>
+Public Class ProfileTests
+    Private savDprg, savDtrv, savDisc, savIni, savEditor As String
+
+    Private Function Scratch() As String
+        MainWindow()
+        Dim dir As String = NewFolder("profils")
+        savDprg = COMMUN.dprg : savDtrv = COMMUN.dtrv : savDisc = COMMUN.disc
+        savIni = COMMUN.FicWinIni : savEditor = COMMUN.RTF_Editor
+        For Each f As String In {"profil2.mlx", "Affichage.cv_prf"}
+            File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, f), Path.Combine(dir, f))
+        Next
+        COMMUN.dprg = dir & "\" : COMMUN.dtrv = COMMUN.dprg : COMMUN.disc = COMMUN.dprg
+        COMMUN.FicWinIni = COMMUN.dprg & "MELODY2013.INI"
+        ' the listings open in the word processor: here a program that does nothing
+        COMMUN.RTF_Editor = "/bin/true"
+        METAL.lectprof("")
+        Return dir
+    End Function
+
+    Private Sub Restore()
+        COMMUN.dprg = savDprg : COMMUN.dtrv = savDtrv : COMMUN.disc = savDisc
+        COMMUN.FicWinIni = savIni : COMMUN.RTF_Editor = savEditor
+        METAL.lectprof("")
+    End Sub
+
+    ''' <summary>Runs a form's command routine, which its buttons, keys and menus call.</summary>
+    Private Shared Sub Cmd(ByVal f As Form, ByVal c As String)
+        f.GetType().GetMethod("xcmd", BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).Invoke(f, New Object() {c})
+        Application.DoEvents()
+    End Sub
+
+    ' Job 1: the ranges of profil2.mlx are listed; a CSV range is appended and listed; a colour
+    ' is saved in GAMM_COL.MLT and read back; the RTF listing holds the ranges.
+    <Fact>
+    Public Sub Ranges_ImportACsvRangeColourItAndListThem()
+        Dim dir As String = Scratch()
+        Try
+            Dim f As New Tab_Prf_Gam
+            f.Show()
+            Assert.Equal({"IPE", "HEA"}, f.ListView1.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(1).Text))
+
+            ' the range is named after the file; the program's paths are joined with "\"
+            Dim csv As String = dir & "\HEB.CSV"
+            File.WriteAllLines(csv, {"I", "ref;A;Iy;Wely;Iz;Welz;It;h;b;tw;tf;r;sp;Wply;Wplz;Avy;Avz;Wt;Iw",
+                                     "100;26.04;449.5;89.91;167.3;33.45;9.25;100;100;6;10;12;0;104.2;51.42;9.04;21.71;0;3.38",
+                                     "120;34.01;864.4;144.1;317.5;52.92;13.84;120;120;6.5;11;12;0;165.2;80.97;11.26;27.33;0;9.41"})
+            f.ImportProfilCSV(csv, False)
+            Dim lines() As String = File.ReadAllLines(Path.Combine(dir, "profil2.mlx"))
+            Assert.Equal(17, lines.Length)
+            Assert.StartsWith("HEB   I", lines(14))
+            Assert.StartsWith("120    34.01", lines(16))
+            Assert.Equal(3, METAL.ngam)
+            Assert.Equal(2, METAL.gam(3).nref)
+            Assert.Equal("HEB", f.ListView1.Items(2).SubItems(1).Text)
+
+            f.ListView1.Items(2).Selected = True
+            f.tag2cmd("SEL_C255")
+            Assert.Equal({"HEB,255"}, File.ReadAllLines(Path.Combine(dir, "GAMM_COL.MLT")))
+
+            f.tag2cmd("EDIT_TOUT")
+            Dim rtf As String = File.ReadAllText(Path.Combine(dir, "MELODY - Liste gammes profilés.RTF"))
+            Assert.Contains("Poutrelles IPE", rtf)
+            Assert.Contains("HEB", rtf)
+            f.Close()
+        Finally
+            Restore()
+        End Try
+    End Sub
+End Class
