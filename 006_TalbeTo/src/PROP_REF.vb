@@ -81,9 +81,9 @@ Friend Class PROP_REF
                 End If
 
                 If ModifVisible Then
-                    prfVisibleIni = ProRef_Visible(nugam, nuprof)
+                    prfVisibleIni = ProRef_Visible(nuprof)
                     If prfVisibleIni <> prfVisible Then
-                        FilePut(nufic_vis_prf, prfVisible, nuprof)
+                        ProRef_SetVisible(prfVisible, nuprof)
                         CptPrfMod2 = True
                     End If
                 End If
@@ -292,7 +292,7 @@ Friend Class PROP_REF
         txtREF.Text = x
         FileGet(nufic_prx_prf, x, nuprof)
         txtPrix.Text = CStr(x)
-        FileGet(nufic_vis_prf, prfvisible, nuprof)
+        prfvisible = ProRef_Visible(nuprof)
         cmb_Visible.SelectedIndex = -(prfvisible = False)
 
         ' The arrows are hidden at either end, so SUIVANT and PRECEDENT never step outside 1 to

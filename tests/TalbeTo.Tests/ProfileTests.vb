@@ -75,4 +75,47 @@ Public Class ProfileTests
             Restore()
         End Try
     End Sub
+
+    ' Job 2: a reference of the IPE range gets a price (PRX_PRF.MLT and the supplier's price file)
+    ' and is hidden (PRO_OBSO.MLX) through PROP_REF; the references' listing holds it.
+    <Fact>
+    Public Sub References_PriceAndVisibilityOfOneReference()
+        Dim dir As String = Scratch()
+        Try
+            tables.TABPRF_nugam = 1
+            Dim t As Tab_Prf_Ref = Global.TalbeTo.My.MyProject.Forms.Tab_Prf_Ref
+            t.Show()
+            ' a row of units, then the 6 references
+            Assert.Equal(7, t.ListView1.Items.Count)
+            Assert.Equal("IPE240", t.ListView1.Items(2).SubItems(1).Text)
+            ' the user picks IPE 240, the second reference, and opens its properties
+            COMMUN.Mat_raz(COMMUN.Selec, 0)
+            COMMUN.Selec(2) = True
+            Dim p As PROP_REF = Global.TalbeTo.My.MyProject.Forms.PROP_REF
+            p.Show()
+            Application.DoEvents()
+            Assert.Equal("240", p.txtREF.Text)
+            p.txtPrix.Text = "1.25"
+            p.cmb_Visible.SelectedIndex = 1
+            Cmd(p, "VALIDER")
+
+            ' PRX_PRF.MLT: 8-byte records, IPE 240 is record 1 * 101 + 2
+            Dim rec(7) As Byte
+            Using fs As New FileStream(Path.Combine(dir, "PRX_PRF.MLT"), FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
+                fs.Seek(102 * 8, SeekOrigin.Begin)
+                fs.Read(rec, 0, 8)
+            End Using
+            Assert.Equal(1.25F, BitConverter.ToSingle(rec, 0))
+            Assert.False(METAL.ProRef_Visible(1, 2))
+            Assert.True(METAL.ProRef_Visible(1, 1))
+            Assert.Equal({"IPE/kg", "240:1.25", "HEA/kg"}, File.ReadAllLines(Path.Combine(dir, "DEFAUT.ML_PRF_PRX")))
+
+            Cmd(t, "EDIT_TOUT")
+            Dim rtf As String = File.ReadAllText(Path.Combine(dir, "MELODY - Liste profilés de la gammeIPE.RTF"))
+            Assert.Contains("240", rtf)
+            t.Close()
+        Finally
+            Restore()
+        End Try
+    End Sub
 End Class
