@@ -416,7 +416,8 @@ erreur:
         Dim n As Short
 
         n = InStr(s, "\\")
-        If 0 < n Then OuvreOnglet = CShort(Val(Mid(s, n + 1))) Else OuvreOnglet = -1
+        If 0 < n Then OuvreOnglet = CShort(Val(Mid(s, n + 2))) Else OuvreOnglet = -1
+        StrGetTab = OuvreOnglet
     End Function
 
     Public Function StrMidDot(ByRef s As String, Optional ByRef c As String = ".") As String

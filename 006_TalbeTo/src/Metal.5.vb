@@ -647,7 +647,7 @@ Partial Module METAL
             i = (InStr(ligne, "/"))
             If i > 0 Then
                 nomgam = Trim(Left(ligne, i - 1))
-                s = UCase(Trim(Mid(ligne, i + 1)))
+                s = UCase(Str1ierMot(Mid(ligne, i + 1)))
                 Select Case s
                     Case "M", "ML" : t = 2
                     Case "KG" : t = 0
@@ -665,10 +665,8 @@ Partial Module METAL
                 If nugam > 0 Then
                     With gam(nugam)
                         .ModePrixRef = t
-                        ' The unit is read from everything after the slash, so the default-price
-                        ' part of the line is included in it. A range name that matches no loaded
-                        ' range leaves nugam 0, but the name is still kept for the price lines
-                        ' that follow.
+                        ' A range name that matches no loaded range leaves nugam 0, but the name
+                        ' is still kept for the price lines that follow.
                         .PrixDefaut = PrixDefaut
                     End With
                 End If

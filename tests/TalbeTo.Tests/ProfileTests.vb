@@ -118,4 +118,33 @@ Public Class ProfileTests
             Restore()
         End Try
     End Sub
+
+    ' Job 3: /NUGAM=2\\1 opens range 2 in PROP_GAM on its second tab; its default price and unit
+    ' are saved in the supplier's price file and read back as the next start reads them.
+    <Fact>
+    Public Sub OneRange_OpensOnTheTabAskedAndSavesItsPrice()
+        Dim dir As String = Scratch()
+        Try
+            ' what MainForm's start does with the switch, once /NUGAM= is taken off
+            Dim CodeMat As String = "2\\1"
+            COMMUN.Mat_raz(COMMUN.Selec, 0)
+            COMMUN.OuvreOnglet = COMMUN.StrGetTab(CodeMat) : COMMUN.Selec(CShort(Val(CodeMat))) = True
+            Dim f As New PROP_GAM
+            f.Show()
+            Application.DoEvents()
+            Assert.Equal("HEA", f.lblNomGam.Text)
+            Assert.Equal(1, f.SSTab1.SelectedIndex)
+            f.txtPrix.Text = "900"
+            f.cmbModePrix.SelectedIndex = 1
+            Cmd(f, "VALIDER")
+
+            Assert.Equal({"IPE/kg", "HEA/m3 DEF=900"}, File.ReadAllLines(Path.Combine(dir, "DEFAUT.ML_PRF_PRX")))
+            METAL.gam(2).PrixDefaut = 0 : METAL.gam(2).ModePrixRef = 0
+            METAL.PrixProfils_Load(METAL.Profil_Fournisseur)
+            Assert.Equal(900.0F, METAL.gam(2).PrixDefaut)
+            Assert.Equal(1S, CShort(METAL.gam(2).ModePrixRef))
+        Finally
+            Restore()
+        End Try
+    End Sub
 End Class
