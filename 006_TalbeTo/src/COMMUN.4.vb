@@ -341,12 +341,15 @@ Partial Module COMMUN
         If f = "" Then Exit Sub
         'indice du dernier séparateur drive path:id
         idd = 0
-        ' Each pass moves idd to a later ":" or "\", so the loop ends at the last one. Example
+        ' Each pass moves idd to a later ":", "\" or "/" (the folder separator on Linux), so the
+        ' loop ends at the last one. Example
         ' "C:\UTIL\VSB\ESSAI.BAS": idd = 12, U = "C:", c = "\UTIL\VSB\", p = "ESSAI", e = "BAS".
-        Do While (InStr(idd + 1, f, ":") > 0 Or InStr(idd + 1, f, "\") > 0)
+        Do While (InStr(idd + 1, f, ":") > 0 Or InStr(idd + 1, f, "\") > 0 Or InStr(idd + 1, f, "/") > 0)
             i = InStr(idd + 1, f, ":")
             If i > idd Then idd = i     '  \ OU:?
             i = InStr(idd + 1, f, "\")
+            If i > idd Then idd = i
+            i = InStr(idd + 1, f, "/")
             If i > idd Then idd = i
         Loop
         If idd > 0 Then c = Microsoft.VisualBasic.Left(f, idd)

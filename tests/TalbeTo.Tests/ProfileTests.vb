@@ -48,8 +48,8 @@ Public Class ProfileTests
             f.Show()
             Assert.Equal({"IPE", "HEA"}, f.ListView1.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(1).Text))
 
-            ' the range is named after the file; the program's paths are joined with "\"
-            Dim csv As String = dir & "\HEB.CSV"
+            ' the range is named after the file, whose path the file dialog gives
+            Dim csv As String = Path.Combine(dir, "HEB.CSV")
             File.WriteAllLines(csv, {"I", "ref;A;Iy;Wely;Iz;Welz;It;h;b;tw;tf;r;sp;Wply;Wplz;Avy;Avz;Wt;Iw",
                                      "100;26.04;449.5;89.91;167.3;33.45;9.25;100;100;6;10;12;0;104.2;51.42;9.04;21.71;0;3.38",
                                      "120;34.01;864.4;144.1;317.5;52.92;13.84;120;120;6.5;11;12;0;165.2;80.97;11.26;27.33;0;9.41"})
