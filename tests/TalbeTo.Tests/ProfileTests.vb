@@ -65,6 +65,8 @@ Public Class ProfileTests
             f.ListView1.Items(2).Selected = True
             f.tag2cmd("SEL_C255")
             Assert.Equal({"HEB,255"}, File.ReadAllLines(Path.Combine(dir, "GAMM_COL.MLT")))
+            METAL.lectprof("")
+            Assert.Equal(255, METAL.gam(3).col)
 
             f.tag2cmd("EDIT_TOUT")
             Dim rtf As String = File.ReadAllText(Path.Combine(dir, "MELODY - Liste gammes profilés.RTF"))
