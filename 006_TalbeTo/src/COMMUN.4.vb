@@ -574,7 +574,7 @@ erreur:
         DecompNomFic(FileName, dqte, CurChar, pt, nf)
         CurChar = dqte & CurChar
         'ajoute un \ final si besoin
-        If Not (Microsoft.VisualBasic.Right(CurChar, 1) = ":") And Not (Microsoft.VisualBasic.Right(CurChar, 1) = "\") And CurChar > "" Then CurChar = CurChar & "\"
+        If Not (Microsoft.VisualBasic.Right(CurChar, 1) = ":") And Not (Microsoft.VisualBasic.Right(CurChar, 1) = "\") And Not (Microsoft.VisualBasic.Right(CurChar, 1) = "/") And CurChar > "" Then CurChar = CurChar & "\"
         ExtractPath = CurChar
     End Function
     Public Function ExtractNameFile(ByVal FullName As String) As String
