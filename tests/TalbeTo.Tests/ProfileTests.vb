@@ -149,4 +149,16 @@ Public Class ProfileTests
             Restore()
         End Try
     End Sub
+
+    ' The file names the dialogs give on Linux: / separates the folders, and a folder ending in /
+    ' (the study folder / when there is none) takes no added \.
+    <Fact>
+    Public Sub FileNames_SlashSeparatesTheFolders()
+        MainWindow()
+        Dim u As String = "", c As String = "", p As String = "", e As String = ""
+        COMMUN.DecompNomFic("/tmp/cat/HEB.CSV", u, c, p, e)
+        Assert.Equal({"/tmp/cat/", "HEB", "CSV"}, {c, p, e})
+        Assert.Equal("/", COMMUN.ExtractPath("/NOTE.RTF"))
+        Assert.Equal("C:\UTIL\", COMMUN.ExtractPath("C:\UTIL\ESSAI.BAS"))
+    End Sub
 End Class
