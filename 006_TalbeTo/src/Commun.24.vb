@@ -423,9 +423,9 @@ Partial Module COMMUN
         If i Then
             Dim CMDstart As String = Mid(WW, i + 5)
             i = InStr(CMDstart, " ")
-            If i Then CMDstart = StrLeft(CMDstart, i - 1)
+            If i Then CMDstart = Left(CMDstart, i - 1)
             i = InStr(CMDstart, "/")  ' des première données passées au CMD
-            If i Then CMDstart = StrLeft(CMDstart, i - 1)
+            If i Then CMDstart = Left(CMDstart, i - 1)
             Return CMDstart
         End If
         Return ""

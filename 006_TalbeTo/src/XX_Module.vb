@@ -267,7 +267,11 @@ Module XX_Module
     End Sub
     '_______________________________________________________________________________
     Public Sub PRG_SendAnEmail()
-
+        ' The catalogues have no study file: the mail carries the files every program attaches.
+        Dim Nb As Short = 0
+        Dim FileList(12) As String
+        Add_CommonAttachedFiles(Nb, FileList)
+        SendAnEmail(titre_prog, "", "", , Nb, FileList, True)
     End Sub
     '_______________________________________________________________________________
     Public Sub PEN_TabInit_Prog()
