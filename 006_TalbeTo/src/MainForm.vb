@@ -171,8 +171,8 @@ Friend Class MainForm
 			Case "UNITES_EDITION" : OuvreOnglet = 2 : RTF_Options.ShowDialog()
 			Case "OPT_RTF" : OuvreOnglet = 0 : RTF_Options.ShowDialog()
 			' End stops the process at once without raising FormClosed, so SetupFormSave is not
-			' reached on this path.
-			Case "QUITTER" : End
+			' reached on this path; the session history is closed first (under Mono, End closes no file).
+			Case "QUITTER" : FileClose(nuHIS) : End
 			Case "CFG.EDITION" : Cfg_Ed.ShowDialog()
 			Case Else
 				If ExecCmd_mnuConsult(c) Then Exit Sub

@@ -152,20 +152,22 @@ Public Class MenuTests
         End Try
     End Sub
 
-    ' Job 15: TalbeTo started with /CMD:QUITTER and more switches after it runs QUITTER at start
-    ' and ends.
+    ' Jobs 15 and 14: TalbeTo started with /CMD:QUITTER and more switches after it runs QUITTER at
+    ' start: it ends, and its session history, in the temporary folder, holds the command.
     <Fact>
-    Public Sub StartCommand_RunsTheCommandAtStart()
+    Public Sub StartCommand_RunsTheCommandAtStart_AndQuitKeepsTheHistory()
         MainWindow()
         Dim exe As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "TalbeTo.exe")
+        Dim temp As String = NewFolder("cmd")
         Dim psi As New Diagnostics.ProcessStartInfo("mono", """" & exe & """ ""/CMD:QUITTER /X""")
         psi.UseShellExecute = False
-        psi.EnvironmentVariables("TEMP") = NewFolder("cmd")
+        psi.EnvironmentVariables("TEMP") = temp
         Using p As Diagnostics.Process = Diagnostics.Process.Start(psi)
             Dim ended As Boolean = p.WaitForExit(90000)
             If Not ended Then p.Kill()
             Assert.True(ended, "TalbeTo did not end")
             Assert.Equal(0, p.ExitCode)
         End Using
+        Assert.Contains("QUITTER", File.ReadAllLines(Path.Combine(temp, "HISTORIC.MXT")))
     End Sub
 End Class
