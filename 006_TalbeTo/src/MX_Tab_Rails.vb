@@ -217,6 +217,8 @@ Friend Class MX_Tab_Rails
 		End With
 		
 		Call Aff_TabRail()
+		' The list is fitted to the window once here, as Tab_Mat does.
+		MX_Tab_Rails_Resize(Me, EventArgs.Empty)
 		
 		xcmd("INIT")
 				

@@ -539,6 +539,9 @@ Friend Class Tab_Mat
 
         LoadListView_setup(ListView1, "TAB_MAT")
         SetupFormRead(Me)
+        ' The list is fitted to the window once here: a window shown at its designed size gets no
+        ' Resize after the one InitializeComponent raises.
+        Tab_Mat_Resize(Me, EventArgs.Empty)
         Aff_TabMat()
         xcmd("INIT")
     End Sub

@@ -290,6 +290,8 @@ bye:
             AjMnu_C(js, ja, BasicColors(qm))
         Next
 
+        ' The list is fitted to the window once here, as Tab_Mat does.
+        Tab_Rev_Resize(Me, EventArgs.Empty)
         Aff_TabRev()
         xcmd("INIT")
     End Sub
