@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ' The catalogue jobs: materials, coatings, rails. Each test points the program's folders at a
 ' scratch folder, and puts them back with the shipped tables read again.
 Public Class CatalogueTests
@@ -25,10 +23,10 @@ Public Class CatalogueTests
 
     ' Runs a form's own command routine, as its buttons and keys do.
     Private Shared Sub Cmd(ByVal f As Form, ByVal c As String)
-        f.GetType().GetMethod("xcmd", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f, New Object() {c})
+        f.GetType().GetMethod("xcmd", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f, New Object() {c})
     End Sub
 
-    ' Closes the next message box the program shows (a user pressing OK) and gives its text.
+    ' Closes the next message box the program shows (a user pressing OK); gives its buttons and title.
     Private Shared Function AnswerNextMessageBox() As Func(Of String)
         Dim text As String = Nothing
         Dim tm As New Timer With {.Interval = 100}
