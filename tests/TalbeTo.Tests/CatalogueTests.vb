@@ -80,7 +80,7 @@ Public Class CatalogueTests
             t.Show()
             t.tag2cmd("EDIT_TOUT")
             t.Close()
-            Dim rtf As String = File.ReadAllText(dir & "MELODY - Catalogue des matériaux.RTF")
+            Dim rtf As String = File.ReadAllText(dir & Product() & " - Catalogue des matériaux.RTF")
             ' the number cell, then the name cell
             Assert.Matches("\{[^{}]* " & n & "\}\\cell[^{}]*\{[^{}]* S460\}\\cell", rtf)
         Finally

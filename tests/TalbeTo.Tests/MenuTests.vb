@@ -55,7 +55,7 @@ Public Class MenuTests
     Public Sub PreferencesGamme_OpensThePreferences_AndValiderWritesTheIniKey()
         Dim w = MainWindow()
         Dim ini As String = COMMUN.FicWinIni
-        COMMUN.FicWinIni = Path.Combine(NewFolder("pref"), "MELODY2013.INI")
+        COMMUN.FicWinIni = Path.Combine(NewFolder("pref"), Product() & "2013.INI")
         Try
             Answer(GetType(XX_Preferences), New Action(Of Form)(
                 Sub(f)
@@ -102,7 +102,7 @@ Public Class MenuTests
         Finally
             Environment.CurrentDirectory = cwd
         End Try
-        Dim table As String = File.ReadAllText(COMMUN.dtrv & "MELODY_STATISTIQUES.TXT")
+        Dim table As String = File.ReadAllText(COMMUN.dtrv & Product() & "_STATISTIQUES.TXT")
         Assert.Contains("Modules", table)
         Assert.Contains("total", table)
         Assert.Contains("total", shown)
@@ -120,9 +120,9 @@ Public Class MenuTests
                    GetType(About), New Action(Of Form)(AddressOf CloseDialog))
             MenuItem(w.mnuHLP, "ABOUT").PerformClick()
             Dim report As String = File.ReadAllText(COMMUN.dprg & "PROTECTION_REPORT.TXT")
-            Assert.Contains("Programme : MELODY Catalogues", report)
+            Assert.Contains("Programme : " & COMMUN.titre_prog, report)
             Assert.Contains("Dossiers", report)
-            Assert.Matches("MELODY Attaches +Module non disponible dans la licence", report)
+            Assert.Matches(Product() & " Attaches +Module non disponible dans la licence", report)
         Finally
             COMMUN.dprg = dprg
         End Try
@@ -135,7 +135,7 @@ Public Class MenuTests
         Dim w = MainWindow()
         Dim ini As String = COMMUN.FicWinIni
         Dim was As Drawing.Rectangle = w.Bounds
-        COMMUN.FicWinIni = Path.Combine(NewFolder("layout"), "MELODY2013.INI")
+        COMMUN.FicWinIni = Path.Combine(NewFolder("layout"), Product() & "2013.INI")
         Try
             w.SetBounds(120, 90, 640, 420)
             COMMUN.SetupFormSave(w, "")

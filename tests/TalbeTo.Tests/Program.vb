@@ -28,6 +28,11 @@ Friend Module Program
         Return Global.TalbeTo.My.MyProject.Forms.MainForm
     End Function
 
+    ''' <summary>The product name the program's title starts with (its file names carry it).</summary>
+    Public Function Product() As String
+        Return Split(Global.TalbeTo.COMMUN.titre_prog, " ")(0)
+    End Function
+
     ''' <summary>A new empty folder under the temporary folder.</summary>
     Public Function NewFolder(ByVal name As String) As String
         Dim dir As String = Path.Combine(Path.GetTempPath(), name & "_" & Guid.NewGuid().ToString("N"))

@@ -13,7 +13,7 @@ Public Class ReportOptionsTests
         MainWindow()
         Dim dir As String = NewFolder("reportoptions") & Path.DirectorySeparatorChar
         Dim ini As String = COMMUN.FicWinIni, study As String = COMMUN.disc, std As String = COMMUN.dSTANDARD
-        COMMUN.FicWinIni = dir & "MELODY2013.INI"
+        COMMUN.FicWinIni = dir & Product() & "2013.INI"
         COMMUN.disc = dir
         COMMUN.dSTANDARD = dir
         Try
