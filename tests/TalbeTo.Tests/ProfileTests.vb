@@ -19,7 +19,7 @@ Public Class ProfileTests
             File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, f), Path.Combine(dir, f))
         Next
         COMMUN.dprg = dir & "\" : COMMUN.dtrv = COMMUN.dprg : COMMUN.disc = COMMUN.dprg
-        COMMUN.FicWinIni = COMMUN.dprg & "MELODY2013.INI"
+        COMMUN.FicWinIni = COMMUN.dprg & Product() & "2013.INI"
         ' the listings open in the word processor: here a program that does nothing
         COMMUN.RTF_Editor = "/bin/true"
         METAL.lectprof("")
@@ -69,7 +69,7 @@ Public Class ProfileTests
             Assert.Equal(255, METAL.gam(3).col)
 
             f.tag2cmd("EDIT_TOUT")
-            Dim rtf As String = File.ReadAllText(Path.Combine(dir, "MELODY - Liste gammes profilés.RTF"))
+            Dim rtf As String = File.ReadAllText(Path.Combine(dir, Product() & " - Liste gammes profilés.RTF"))
             Assert.Contains("Poutrelles IPE", rtf)
             Assert.Contains("HEB", rtf)
             f.Close()
@@ -113,7 +113,7 @@ Public Class ProfileTests
             Assert.Equal({"IPE/kg", "240:1.25", "HEA/kg"}, File.ReadAllLines(Path.Combine(dir, "DEFAUT.ML_PRF_PRX")))
 
             Cmd(t, "EDIT_TOUT")
-            Dim rtf As String = File.ReadAllText(Path.Combine(dir, "MELODY - Liste profilés de la gammeIPE.RTF"))
+            Dim rtf As String = File.ReadAllText(Path.Combine(dir, Product() & " - Liste profilés de la gammeIPE.RTF"))
             Assert.Contains("240", rtf)
             t.Close()
         Finally
