@@ -162,8 +162,10 @@ int32_t GetPrivateProfileStringA(const char *lpAppName, const char *lpKeyName, c
     ini_load(lpFileName, &ini);
     sec = ini_section(&ini, lpAppName);
     if (sec < 0 || ini_key(&ini, sec, lpKeyName, value, sizeof value) < 0) {
-        /* Not there: the default, less its trailing blanks. */
-        size_t n = strlen(lpDefault);
+        /* Not there: the default (none given reads as empty), less its trailing blanks. */
+        size_t n;
+        if (!lpDefault) lpDefault = "";
+        n = strlen(lpDefault);
         while (n && lpDefault[n - 1] == ' ') n--;
         snprintf(value, sizeof value, "%.*s", (int)n, lpDefault);
     }
