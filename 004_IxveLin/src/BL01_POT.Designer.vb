@@ -11,6 +11,7 @@ Partial Class BL01_POT
         MyBase.Dispose(Disposing)
     End Sub
     Private components As System.ComponentModel.IContainer
+    Public ToolTip1 As System.Windows.Forms.ToolTip
     Public WithEvents imgVAL As System.Windows.Forms.PictureBox
     Public WithEvents imgQUIT As System.Windows.Forms.PictureBox
     Public WithEvents lblGAM As System.Windows.Forms.Label
@@ -23,6 +24,7 @@ Partial Class BL01_POT
     Public WithEvents cmbCON As System.Windows.Forms.ComboBox
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
+        Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
         Me.imgVAL = New System.Windows.Forms.PictureBox()
         Me.imgQUIT = New System.Windows.Forms.PictureBox()
         Me.SuspendLayout()

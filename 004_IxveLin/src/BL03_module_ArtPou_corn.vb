@@ -749,7 +749,6 @@ Module BL03_module_ArtPou_corn
         '------------------------------------------------------------
         '-----------OUVERTURE DU FICHIER DONNEES
         '------------------------------------------------------------
-        f = UCase(f)
         SetCurrentCursor(Cursors.WaitCursor)
 
         Dim nufic As Short = FreeFile()

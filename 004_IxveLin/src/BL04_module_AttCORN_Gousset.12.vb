@@ -83,7 +83,6 @@ Partial Module BL04_module_AttCORN_Gousset
         End If
         ATT_typ = e_JType.AngleGusset
         uLong_Renamed = 0.001
-        f = UCase(f)
         ' The old format gives its lengths in mm.
         If StrRight(f, ".BL4", False) Then coefDim = 0.001
 

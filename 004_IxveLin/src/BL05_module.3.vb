@@ -164,7 +164,6 @@ Partial Module BL05_module
         ATT_typ = e_JType.Tube
         ' f is ByRef, so the caller's string is upper-cased too; the extension tests below compare
         ' against upper-case suffixes.
-        f = UCase(f)
         SetCurrentCursor(Cursors.WaitCursor)
         nufic = FreeFile()
         FileOpen(nufic, f, OpenMode.Input, OpenAccess.Default, OpenShare.Default, -1)

@@ -110,9 +110,16 @@ Partial Friend Class BL07
 	' False -> boulons créés ou modifiés manuellement
 	Dim ModifBolt_ByWizard As Boolean
 	''' <summary>
-	''' The flag starts False, so every event raised before it is set True runs its full handler. It
-	''' has to be set before the first control is filled and cleared after the last one.
+	''' Set while InitializeComponent runs (New) and while the form is filled, so the handlers of
+	''' the controls skip their work until the form is complete.
 	''' </summary>
 	Dim IsInitializing As Boolean 'indicates if the page is loading or not (prevent triggering events during the Load)
+
+	<System.Diagnostics.DebuggerNonUserCode()> Public Sub New()
+		MyBase.New()
+		IsInitializing = True
+		InitializeComponent()
+		IsInitializing = False
+	End Sub
 
 End Class

@@ -268,7 +268,6 @@ Partial Module BL07_Module_EncPouPou
 		FicL = f
 		' f is ByRef, so the caller's string also becomes upper case. FicL keeps the original case
 		' for the caption, the recent-file list and fic.
-		f = UCase(f)
 
 		Call SetCurrentCursor(Cursors.WaitCursor)
 

@@ -155,7 +155,6 @@ Partial Module BL09_Module_AttTUBE_Brides
 		
 		
 		' f is ByRef, so the caller's string is also changed to upper case.
-		f = UCase(f)
 		COMMUN.SetCurrentCursor(Cursors.WaitCursor)
 		
 		'lecture fichier

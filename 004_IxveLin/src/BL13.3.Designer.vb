@@ -3,6 +3,7 @@
     ' The controls the form's code reads and writes that the other designer pieces do not declare,
     ' and the creation and placing of every control.
     Private components As System.ComponentModel.IContainer
+    Public ToolTip1 As System.Windows.Forms.ToolTip
     Public WithEvents _SSTab1_TabPage0 As System.Windows.Forms.TabPage
     Public WithEvents txtTitre_Etude As System.Windows.Forms.TextBox
     Public WithEvents txtTitre_Structure As System.Windows.Forms.TextBox
@@ -42,6 +43,7 @@
         Dim lblQsoud As New System.Windows.Forms.Label
         Dim lblTIG_Pos As New System.Windows.Forms.Label
         Me.components = New System.ComponentModel.Container
+        Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
         Me.imgQUIT = New System.Windows.Forms.PictureBox
         Me.imgVALIDER = New System.Windows.Forms.PictureBox
         Me.imgAPPLIQUER = New System.Windows.Forms.PictureBox

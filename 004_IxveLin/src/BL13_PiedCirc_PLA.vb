@@ -842,7 +842,6 @@ p_ERR:
         ' At least one attachment always exists, even before any ATT.NUM is read.
         If nbAtt = 0 Then nbAtt = 1 'tjs 1 attache minimum pour une structure inconnue
         '
-        f = UCase(f)
         SetCurrentCursor(Windows.Forms.Cursors.WaitCursor)
         ' nu starts at 1, so forces read before any ATT.NUM go to attachment 1.
         nu = 1

@@ -175,7 +175,6 @@ Module BL14_PiedCirc_BRD
         ATT_nbbar = 1 : If nbAtt = 0 Then nbAtt = 1 'au chargement on s'attend à une attache
         'Ouverture
 
-        f = UCase(f)
         SetCurrentCursor(Cursors.WaitCursor)
         lastnu = 1
         nufic = CShort(FreeFile())

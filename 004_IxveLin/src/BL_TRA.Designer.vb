@@ -11,6 +11,7 @@ Partial Class BL_TRA
         MyBase.Dispose(Disposing)
     End Sub
     Private components As System.ComponentModel.IContainer
+    Public ToolTip1 As System.Windows.Forms.ToolTip
     Public WithEvents imgVAL As System.Windows.Forms.PictureBox
     Public WithEvents imgQUIT As System.Windows.Forms.PictureBox
     Public WithEvents lblGAM As System.Windows.Forms.Label
@@ -29,6 +30,7 @@ Partial Class BL_TRA
     Public WithEvents txtREN_H As System.Windows.Forms.TextBox
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
+        Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
         Me.imgVAL = New System.Windows.Forms.PictureBox()
         Me.imgQUIT = New System.Windows.Forms.PictureBox()
         Me.SuspendLayout()

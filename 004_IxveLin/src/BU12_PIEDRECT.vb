@@ -328,7 +328,6 @@ Module BL12_PiedRect
         ATT_typ = e_JType.Base_RectTube
         ATT_nbbar = 1
         If nbAtt = 0 Then nbAtt = 1
-        f = UCase(f)
         SetCurrentCursor(Windows.Forms.Cursors.WaitCursor)
         nu = 1
         nufichi = FreeFile()

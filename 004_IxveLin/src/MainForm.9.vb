@@ -430,21 +430,23 @@ Partial Friend Class MainForm
 	End Sub
 
 	Sub Ini_mnuEC3tools()
-		Aj_MnuEC3Tools(0, "Caractéristiques de sections simples", "EC3.CAR.SEC", 0)
-		Aj_MnuEC3Tools(0, "Caractéristiques d'une paroi en console", "EC3.PAROI_CONSOLE", 0)
-		Aj_MnuEC3Tools(0, "Caractéristiques d'une paroi intérieure", "EC3.PAROI_INTERIEURE", 0)
-		Aj_MnuEC3Tools(0, "17 Résistance d'un PRS en flexion simple", "EC3.CAR.PRS", 0)
+		Dim i As Short
+		Aj_MnuEC3Tools(i, "Caractéristiques de sections simples", "EC3.CAR.SEC", 0)
+		Aj_MnuEC3Tools(i, "Caractéristiques d'une paroi en console", "EC3.PAROI_CONSOLE", 0)
+		Aj_MnuEC3Tools(i, "Caractéristiques d'une paroi intérieure", "EC3.PAROI_INTERIEURE", 0)
+		Aj_MnuEC3Tools(i, "17 Résistance d'un PRS en flexion simple", "EC3.CAR.PRS", 0)
 	End Sub
 
 	Sub Ini_Sauver()
-		Aj_MnuSauver(0, CStr(-388), "ENREG", 0)
+		Dim i As Short
+		Aj_MnuSauver(i, CStr(-388), "ENREG", 0)
 
-		Aj_MnuSauver(0, "#-388# sous", "ENREG.SOUS", 0)
-		Aj_MnuSauver(0, "#-388# #-959# UTI", "ENREG_UTI", 0)
-		Aj_MnuSauver(0, "#-388# comme #-891#", "ENREG_STD_BLF", 0)
-		Aj_MnuSauver(0, "#-388# comme #-890#", "ENREG_STD_BLS", 0)
-		Aj_MnuSauver(0, "-", "", 0)
-		Aj_MnuSauver(0, CStr(-501), "AFFICHER_SAVE", 0)
+		Aj_MnuSauver(i, "#-388# sous", "ENREG.SOUS", 0)
+		Aj_MnuSauver(i, "#-388# #-959# UTI", "ENREG_UTI", 0)
+		Aj_MnuSauver(i, "#-388# comme #-891#", "ENREG_STD_BLF", 0)
+		Aj_MnuSauver(i, "#-388# comme #-890#", "ENREG_STD_BLS", 0)
+		Aj_MnuSauver(i, "-", "", 0)
+		Aj_MnuSauver(i, CStr(-501), "AFFICHER_SAVE", 0)
 	End Sub
 
 	Private Sub imgSAUVE_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles imgSAUVE.Click
@@ -482,42 +484,43 @@ Partial Friend Class MainForm
 		DerButtonMouse = Button
 	End Sub
 	Sub Ini_Ouvrir()
-		Call Aj_MnuOuvrir(0, "#-519# MELODY Portique", "OUVRE.UTI2", 0)
-		Call Aj_MnuOuvrir(0, "Tous les types d'attaches", "OUVRE.BLF*", 0)
-		Call Aj_MnuOuvrir(0, "Table #-696#", "TAB_FIC", 0)
-		Call Aj_MnuOuvrir(0, CStr(-693), "CHG.DISC", 0)
-		Call Aj_MnuOuvrir(0, "-", "", 0)
-		Call Aj_MnuOuvrir(0, "02" & " #-534# section I", "OUVRE.BLF02", 0)
+		Dim i As Short
+		Call Aj_MnuOuvrir(i, "#-519# MELODY Portique", "OUVRE.UTI2", 0)
+		Call Aj_MnuOuvrir(i, "Tous les types d'attaches", "OUVRE.BLF*", 0)
+		Call Aj_MnuOuvrir(i, "Table #-696#", "TAB_FIC", 0)
+		Call Aj_MnuOuvrir(i, CStr(-693), "CHG.DISC", 0)
+		Call Aj_MnuOuvrir(i, "-", "", 0)
+		Call Aj_MnuOuvrir(i, "02" & " #-534# section I", "OUVRE.BLF02", 0)
 
 		' Types 12 to 14 are listed only when their OptAffAtt entry reports them as existing.
-		If OptAffAtt(12).exist Then Call Aj_MnuOuvrir(0, "12 #-892#", "OUVRE.BLF12", 0)
-		If OptAffAtt(13).exist Then Call Aj_MnuOuvrir(0, "13 #-893#", "OUVRE.BLF13", 0)
-		If OptAffAtt(14).exist Then Call Aj_MnuOuvrir(0, "14 #-895#", "OUVRE.BLF14", 0)
-		Call Aj_MnuOuvrir(0, "-", "", 0)
-		Call Aj_MnuOuvrir(0, "01 Anciens encastrements", "OUVRE.BLF01", 0)
-		Call Aj_MnuOuvrir(0, "03 #-531#", "OUVRE.BLF03", 0)
-		Call Aj_MnuOuvrir(0, "04 #-753#", "OUVRE.BLF04", 0)
-		Call Aj_MnuOuvrir(0, "05 Attaches de tubes", "OUVRE.BLF05", 0)
-		Call Aj_MnuOuvrir(0, "06 #-520#", "OUVRE.BLF06", 0)
-		Call Aj_MnuOuvrir(0, "07 #-522#", "OUVRE.BLF07", 0)
-		Call Aj_MnuOuvrir(0, "07 Import ancien encastrement", "BL07_IMPORT_BL01", 0)
-		Call Aj_MnuOuvrir(0, "09 #-526#", "OUVRE.BLF09", 0)
-		Call Aj_MnuOuvrir(0, "10 #-755#", "OUVRE.BLF10", 0)
-		Call Aj_MnuOuvrir(0, "11 #-754#", "OUVRE.BLF11", 0)
-		Call Aj_MnuOuvrir(0, "-", "", 0)
+		If OptAffAtt(12).exist Then Call Aj_MnuOuvrir(i, "12 #-892#", "OUVRE.BLF12", 0)
+		If OptAffAtt(13).exist Then Call Aj_MnuOuvrir(i, "13 #-893#", "OUVRE.BLF13", 0)
+		If OptAffAtt(14).exist Then Call Aj_MnuOuvrir(i, "14 #-895#", "OUVRE.BLF14", 0)
+		Call Aj_MnuOuvrir(i, "-", "", 0)
+		Call Aj_MnuOuvrir(i, "01 Anciens encastrements", "OUVRE.BLF01", 0)
+		Call Aj_MnuOuvrir(i, "03 #-531#", "OUVRE.BLF03", 0)
+		Call Aj_MnuOuvrir(i, "04 #-753#", "OUVRE.BLF04", 0)
+		Call Aj_MnuOuvrir(i, "05 Attaches de tubes", "OUVRE.BLF05", 0)
+		Call Aj_MnuOuvrir(i, "06 #-520#", "OUVRE.BLF06", 0)
+		Call Aj_MnuOuvrir(i, "07 #-522#", "OUVRE.BLF07", 0)
+		Call Aj_MnuOuvrir(i, "07 Import ancien encastrement", "BL07_IMPORT_BL01", 0)
+		Call Aj_MnuOuvrir(i, "09 #-526#", "OUVRE.BLF09", 0)
+		Call Aj_MnuOuvrir(i, "10 #-755#", "OUVRE.BLF10", 0)
+		Call Aj_MnuOuvrir(i, "11 #-754#", "OUVRE.BLF11", 0)
+		Call Aj_MnuOuvrir(i, "-", "", 0)
 
-		Call Aj_MnuOuvrir(0, "15 #42#", "OUVRE.BLF15", 0)
-		Call Aj_MnuOuvrir(0, "16 #51#", "OUVRE.BLF16", 0)
-		Call Aj_MnuOuvrir(0, "17 #118#", "OUVRE.BLF17", 0)
+		Call Aj_MnuOuvrir(i, "15 #42#", "OUVRE.BLF15", 0)
+		Call Aj_MnuOuvrir(i, "16 #51#", "OUVRE.BLF16", 0)
+		Call Aj_MnuOuvrir(i, "17 #118#", "OUVRE.BLF17", 0)
 
-		Call Aj_MnuOuvrir(0, "-", "", 0)
-		Call Aj_MnuOuvrir(0, "Dernière attache sauvée", "DER.ATT", 0)
-		Call Aj_MnuOuvrir(0, "Changer anciennes extensions", "CHG_EXTENSIONS", 0)
-		Call Aj_MnuOuvrir(0, "-", "", 0)
+		Call Aj_MnuOuvrir(i, "-", "", 0)
+		Call Aj_MnuOuvrir(i, "Dernière attache sauvée", "DER.ATT", 0)
+		Call Aj_MnuOuvrir(i, "Changer anciennes extensions", "CHG_EXTENSIONS", 0)
+		Call Aj_MnuOuvrir(i, "-", "", 0)
 
-		Call Aj_MnuOuvrir(0, CStr(-501), "AFFICHER_LOAD", 0)
+		Call Aj_MnuOuvrir(i, CStr(-501), "AFFICHER_LOAD", 0)
 
-		Call Aj_MnuOuvrir(0, CStr(-636), "OUVRE.TPL", 0)
+		Call Aj_MnuOuvrir(i, CStr(-636), "OUVRE.TPL", 0)
 	End Sub
 
 End Class

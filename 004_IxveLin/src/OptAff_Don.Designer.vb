@@ -13,6 +13,7 @@ Partial Class OptAff_Don
     End Sub
 
     Private components As System.ComponentModel.IContainer
+    Public ToolTip1 As System.Windows.Forms.ToolTip
     Public WithEvents imgQUITTER As System.Windows.Forms.PictureBox
     Public WithEvents imgVALIDER As System.Windows.Forms.PictureBox
     Public WithEvents SSTab1 As System.Windows.Forms.TabControl
@@ -34,6 +35,7 @@ Partial Class OptAff_Don
 
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container
+        Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
         Me.imgQUITTER = New System.Windows.Forms.PictureBox
         Me.imgVALIDER = New System.Windows.Forms.PictureBox
         Me.SSTab1 = New System.Windows.Forms.TabControl

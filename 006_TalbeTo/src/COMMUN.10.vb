@@ -329,8 +329,8 @@ Partial Module COMMUN
         For n = 1 To 9
             NomDer(n) = f0(n)
             ' Keys run from "Dernier1" to "Dernier9". The Chr arithmetic only yields one digit, so
-            ' the list cannot grow past nine without changing this. Empty slots are written too.
-            WCfgStr(Prog, "Dernier" & VB.Chr(Asc("0") + n), NomDer(n), True)
+            ' the list cannot grow past nine without changing this. Empty slots are written empty.
+            WCfgStr(Prog, "Dernier" & VB.Chr(Asc("0") + n), NomDer(n) & "", True)
         Next
 
         affMnuDer()

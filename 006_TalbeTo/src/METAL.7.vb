@@ -315,7 +315,7 @@ Partial Module METAL
             For j = 1 To nepl
                 If epmini <= EPLAQ(j) And EPLAQ(j) <= epmaxi Then
                     If UseRTFdim Then
-                        E = valDIM(CSng(EPLAQ(j) / 1000), False, False)
+                        E = DBLval(valDIM(CSng(EPLAQ(j) / 1000), False, False))
                     Else
                         E = EPLAQ(j)
                     End If

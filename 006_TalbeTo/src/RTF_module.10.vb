@@ -143,7 +143,7 @@ Partial Module RTF_module
     Public Function val_mm(ByVal e_mm As Single) As Single
         ' Millimetres are turned into the base length before the DIM unit is applied. For example,
         ' 250 gives 0.25.
-        val_mm = valDIM(e_mm / 1000, False, False)
+        val_mm = DBLval(valDIM(e_mm / 1000, False, False))
     End Function
 
 #End Region
@@ -246,7 +246,11 @@ nOK:
         ' was.
         If Landscape And Not RTF_Landscape Then img0.RotateFlip(System.Drawing.RotateFlipType.Rotate270FlipNone)
         'sauve et récupère le fichier image du printscreen
-        img0.Save(fic, Imaging.ImageFormat.Jpeg)
+        ' Through a file stream, whose path the runtime maps as it does the engine's; the image
+        ' library alone takes a Windows path as a file name.
+        Using st As New IO.FileStream(fic, IO.FileMode.Create)
+            img0.Save(st, Imaging.ImageFormat.Jpeg)
+        End Using
 
         'détermine la hauteur du printscreen pour la largeur maxi de l'éditeur RTF
         wp = rtf.GetMaximalAvailableWidth

@@ -45,6 +45,67 @@ Friend Module Program
         Return Global.IxveLin.My.MyProject.Forms.MainForm
     End Function
 
+    ''' <summary>
+    ''' Answers the windows a modal path opens, in order: each step is a window type, or the text a
+    ''' message box shows part of, followed by the action run on that window once its own message
+    ''' loop is running. A step still waiting after 30 s closes the dialogs left open, so that the
+    ''' test fails instead of hanging. Message boxes no step asks for are answered with their
+    ''' Cancel (their texts kept in Messages).
+    ''' </summary>
+    Public Function Answer(ParamArray steps As Object()) As Timer
+        Dim queue As New Queue(Of Object)(steps)
+        Dim t As New Timer With {.Interval = 100}
+        Dim ticks As Integer = 0
+        AddHandler t.Tick, Sub()
+                               ticks += 1
+                               If ticks > 300 Then
+                                   queue.Clear()
+                                   For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
+                                       If f.Modal Then CloseDialog(f)
+                                   Next
+                               End If
+                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
+                                   If Not f.Visible Then Continue For
+                                   If queue.Count > 0 AndAlso Fits(queue.Peek(), f) Then
+                                       queue.Dequeue()
+                                       Dim act As Action(Of Form) = queue.Dequeue()
+                                       f.BeginInvoke(act, f)
+                                       Exit For
+                                   ElseIf IsMessageBox(f) Then
+                                       Messages.Add(MessageText(f))
+                                       f.BeginInvoke(New Action(Of Form)(AddressOf CloseDialog), f)
+                                       Exit For
+                                   End If
+                               Next
+                               If queue.Count = 0 AndAlso ticks > 20 Then t.Stop()
+                           End Sub
+        t.Start()
+        Return t
+    End Function
+
+    ''' <summary>The texts of the message boxes Answer closed on its own.</summary>
+    Public ReadOnly Messages As New List(Of String)
+
+    Private Function Fits(ByVal wanted As Object, ByVal f As Form) As Boolean
+        If TypeOf wanted Is Type Then Return CType(wanted, Type).IsInstanceOfType(f)
+        Return IsMessageBox(f) AndAlso MessageText(f).Contains(CStr(wanted))
+    End Function
+
+    Public Function IsMessageBox(ByVal f As Form) As Boolean
+        Return f.GetType().Name = "MessageBoxForm"
+    End Function
+
+    ''' <summary>The text a message box shows (its form keeps it in a private field).</summary>
+    Public Function MessageText(ByVal f As Form) As String
+        Dim fi = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Return If(fi Is Nothing, f.Text, CStr(fi.GetValue(f)))
+    End Function
+
+    Public Sub CloseDialog(ByVal f As Form)
+        f.DialogResult = DialogResult.Cancel
+        f.Close()
+    End Sub
+
     ''' <summary>A new empty folder under the temporary folder.</summary>
     Public Function NewFolder(ByVal name As String) As String
         Dim dir As String = Path.Combine(Path.GetTempPath(), name & "_" & Guid.NewGuid().ToString("N"))
