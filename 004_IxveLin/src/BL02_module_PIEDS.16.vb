@@ -269,6 +269,17 @@ Partial Module BL02_module_PIEDS
         <VBFixedArray(20, 3)> Public MaxEff(,) As Single
 
         ''' <summary>
+        ''' The argument only selects this constructor: it sizes the arrays as their VBFixedArray
+        ''' attributes say, and the rod's own list.
+        ''' </summary>
+        Public Sub New(ByVal dummy As Integer)
+            ReDim lsterr(20)
+            ReDim MaxNfo(20)
+            ReDim MaxEff(20, 3)
+            TIG = New t_PiedTige(0)
+        End Sub
+
+        ''' <summary>
         ''' Copies field by field so the arrays become independent copies. TIG goes through its own
         ''' setFrom for the same reason. lsterr, MaxNfo and MaxEff in val must all be allocated, or
         ''' UBound fails.

@@ -75,7 +75,7 @@ Partial Module BL02_module_PIEDS
     Public Ebeton As Single, sigbet As Single, lmas As Single, hmas As Single, rotmax As Single, psiac As Single
     Public psiac_enc As Single, psiac_art As Single
     Public qval(2, 57) As Single    ' 1=poteau    2=Pied
-    Public Vimpose(57) As Short
+    Public Vimpose(60) As Short    ' the note reads 1 to 60
     Public Const MAXTYANCR As Short = 4
     Public lonMINI(MAXTYANCR) As Short
     Public LGANCR As Single        'longueur minimum d'ancrage des tiges
@@ -156,7 +156,7 @@ Partial Module BL02_module_PIEDS
 
     Public don2 As t_bl2
 
-    Public pied As t_Pied
+    Public pied As t_Pied = New t_Pied(0)
 
 
     ''' <summary>

@@ -135,7 +135,7 @@ Partial Friend Class BL12
                 If LireValeurs() Then Export_Vision()
             Case "EFFORTS"
                 ML_val(1) = 0
-                BL_CHA2.ShowDialog()
+                BL_REA3D.ShowDialog()
                 VerifAuto()
             Case "PREDIM_EPLA"
                 ' The best standard thickness replaces the entered one and is shown.

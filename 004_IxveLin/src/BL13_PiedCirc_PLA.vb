@@ -15,7 +15,7 @@ Module BL13_PiedCirc_PLA
     'module dédié aux pieds de poteaux circulaires sur plateau
     'positions des vues
     Dim OA As t_OptAffAtt
-    Dim Vue() As TVue
+    Dim Vue(2) As TVue ' the elevation (1) and the plan (2)
     '
     Public PiedCirc_PLA As t_PiedCirc_PLA
     Dim VueELEV_p As Math2d.point2D

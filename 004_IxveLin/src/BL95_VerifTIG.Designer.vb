@@ -3,8 +3,10 @@ Partial Class BL95_VerifTIG
 #Region "Windows Form Designer generated code "
 	<System.Diagnostics.DebuggerNonUserCode()> Public Sub New()
 		MyBase.New()
+		IsInitializing = True
 		'This call is required by the Windows Form Designer.
 		InitializeComponent()
+		IsInitializing = False
 	End Sub
 	'Form overrides dispose to clean up the component list.
 	<System.Diagnostics.DebuggerNonUserCode()> Protected Overloads Overrides Sub Dispose(ByVal Disposing As Boolean)

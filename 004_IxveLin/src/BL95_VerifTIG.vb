@@ -19,7 +19,7 @@ Friend Class BL95_VerifTIG
     Dim fic As String ' nom du fichier en cours
     Dim titre As String 'titre pour fichier
 
-    Dim TIG As t_PiedTige
+    Dim TIG As t_PiedTige = New t_PiedTige(0)
     Dim BET As t_PiedBeton
 
     Dim efN, efV As Single

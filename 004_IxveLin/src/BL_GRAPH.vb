@@ -291,7 +291,7 @@ Partial Module BL_GRAPH
                 ' Otherwise the length is scaled by coef_dim and rounded to that many decimals.
                 Case Is < 0
                     valu = Math.Abs(X(i + 1) - X(i))
-                    valu = valDIM(valu, False, False)
+                    valu = DBLval(valDIM(valu, False, False))
 
                 Case Is >= 0
 
