@@ -23,6 +23,10 @@ namespace Welvidex.WelneRel
             InitializeComponent();
             m_ParentPanel = parentPanel;
             m_FeedService = new AstRssFeedService(strFeedUrl);
+            // The entry the service gives for an address that is not a web address.
+            AstRssFeedService.TitleOffline = parentPanel.GetString((int)eString.kC_RSS_TitleOffline, "Offline");
+            AstRssFeedService.FeedOffline = parentPanel.GetString((int)eString.kC_RSS_FeedOffline, "The news can be read when you are online");
+            AstRssFeedService.OfflineLink = strFeedUrl;
             if (m_ParentPanel.IsOnLeftSide)
             {
                 tbChannel.TextAlignment = TextAlignment.Right;

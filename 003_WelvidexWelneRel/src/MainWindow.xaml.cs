@@ -38,6 +38,7 @@ namespace Welvidex.WelneRel
             ProductDate = strProductDate;
             m_Strings = new Strings(nLanguage);
             this.InitializeComponent();
+            this.SizeChanged += (s, e) => ResizePanels();
 
             chbDoNotShowThisAgain.Foreground = this.FindResource("BrushTextBlockSubTitle") as System.Windows.Media.SolidColorBrush;
             chbDoNotShowThisAgain.Content = GetString(53, "Do not show Start Page next time");

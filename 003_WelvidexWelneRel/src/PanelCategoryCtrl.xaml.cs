@@ -283,6 +283,7 @@ namespace Welvidex.WelneRel
                     case eCategorySubItem.kWordpress:
                     case eCategorySubItem.kTwitter:
                     case eCategorySubItem.kFacebook:
+                    case eCategorySubItem.kLinkedIn:
                         if (CategContent.Children.Count == 0)
                         {
                             WebResourcesCtrl wrc = new WebResourcesCtrl(m_ParentPanel);

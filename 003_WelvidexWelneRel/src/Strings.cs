@@ -26,7 +26,9 @@ namespace Welvidex.WelneRel
         kC_StartWizard_CustomerProjects,
         kC_RSS_News,
         kC_RSS_Events,
-        kC_RSS_CustomerProjects
+        kC_RSS_CustomerProjects,
+        kC_RSS_TitleOffline,
+        kC_RSS_FeedOffline
     }
 
     //**************************************************************************

@@ -71,18 +71,20 @@ namespace WelneRel.Tests
         [Fact]
         public void AnAddressThatIsNotHttpGivesTheOfflineEntry()
         {
+            // as the feed control sets them (AstRssFeedControl, with the string table's defaults)
+            string address = "C:\\feeds\\news.xml";
             AstRssFeedService.TitleOffline = "Offline";
-            AstRssFeedService.FeedOffline = "No connection to the news";
-            AstRssFeedService.OfflineLink = "news.html";
-            AstRssFeedService service = new AstRssFeedService("C:\\feeds\\news.xml");
+            AstRssFeedService.FeedOffline = "The news can be read when you are online";
+            AstRssFeedService.OfflineLink = address;
+            AstRssFeedService service = new AstRssFeedService(address);
 
             var items = service.GetLatest();
 
             Assert.Equal("Offline", service.Channel);
             AstFeedData entry = Assert.Single(items);
-            Assert.Equal("No connection to the news", entry.Title);
-            Assert.Equal("news.html", entry.Url);
-            Assert.Equal("news.html", entry.Data);
+            Assert.Equal("The news can be read when you are online", entry.Title);
+            Assert.Equal(address, entry.Url);
+            Assert.Equal(address, entry.Data);
         }
     }
 }
