@@ -46,7 +46,7 @@ Public Class ProfileTests
         Try
             Dim f As New Tab_Prf_Gam
             f.Show()
-            Assert.Equal({"IPE", "HEA"}, f.ListView1.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(1).Text))
+            Assert.Equal({"IPE", "HEA", "TCARF", "TCARC", "TRECF", "TRONF", "CAR", "REC", "RON"}, f.ListView1.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(1).Text))
 
             ' the range is named after the file, whose path the file dialog gives
             Dim csv As String = Path.Combine(dir, "HEB.CSV")
@@ -55,18 +55,18 @@ Public Class ProfileTests
                                      "120;34.01;864.4;144.1;317.5;52.92;13.84;120;120;6.5;11;12;0;165.2;80.97;11.26;27.33;0;9.41"})
             f.ImportProfilCSV(csv, False)
             Dim lines() As String = File.ReadAllLines(Path.Combine(dir, "profil2.mlx"))
-            Assert.Equal(17, lines.Length)
-            Assert.StartsWith("HEB   I", lines(14))
-            Assert.StartsWith("120    34.01", lines(16))
-            Assert.Equal(3, METAL.ngam)
-            Assert.Equal(2, METAL.gam(3).nref)
-            Assert.Equal("HEB", f.ListView1.Items(2).SubItems(1).Text)
+            Assert.Equal(56, lines.Length)
+            Assert.StartsWith("HEB   I", lines(53))
+            Assert.StartsWith("120    34.01", lines(55))
+            Assert.Equal(10, METAL.ngam)
+            Assert.Equal(2, METAL.gam(10).nref)
+            Assert.Equal("HEB", f.ListView1.Items(9).SubItems(1).Text)
 
-            f.ListView1.Items(2).Selected = True
+            f.ListView1.Items(9).Selected = True
             f.tag2cmd("SEL_C255")
             Assert.Equal({"HEB,255"}, File.ReadAllLines(Path.Combine(dir, "GAMM_COL.MLT")))
             METAL.lectprof("")
-            Assert.Equal(255, METAL.gam(3).col)
+            Assert.Equal(255, METAL.gam(10).col)
 
             f.tag2cmd("EDIT_TOUT")
             Dim rtf As String = File.ReadAllText(Path.Combine(dir, Product() & " - Liste gammes profilés.RTF"))
@@ -110,7 +110,7 @@ Public Class ProfileTests
             Assert.Equal(1.25F, BitConverter.ToSingle(rec, 0))
             Assert.False(METAL.ProRef_Visible(1, 2))
             Assert.True(METAL.ProRef_Visible(1, 1))
-            Assert.Equal({"IPE/kg", "240:1.25", "HEA/kg"}, File.ReadAllLines(Path.Combine(dir, "DEFAUT.ML_PRF_PRX")))
+            Assert.Equal({"IPE/kg", "240:1.25", "HEA/kg"}, File.ReadAllLines(Path.Combine(dir, "DEFAUT.ML_PRF_PRX")).Take(3))
 
             Cmd(t, "EDIT_TOUT")
             Dim rtf As String = File.ReadAllText(Path.Combine(dir, Product() & " - Liste profilés de la gammeIPE.RTF"))
@@ -140,7 +140,7 @@ Public Class ProfileTests
             f.cmbModePrix.SelectedIndex = 1
             Cmd(f, "VALIDER")
 
-            Assert.Equal({"IPE/kg", "HEA/m3 DEF=900"}, File.ReadAllLines(Path.Combine(dir, "DEFAUT.ML_PRF_PRX")))
+            Assert.Equal({"IPE/kg", "HEA/m3 DEF=900"}, File.ReadAllLines(Path.Combine(dir, "DEFAUT.ML_PRF_PRX")).Take(2))
             METAL.gam(2).PrixDefaut = 0 : METAL.gam(2).ModePrixRef = 0
             METAL.PrixProfils_Load(METAL.Profil_Fournisseur)
             Assert.Equal(900.0F, METAL.gam(2).PrixDefaut)
