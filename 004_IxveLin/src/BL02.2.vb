@@ -124,8 +124,8 @@ Partial Friend Class BL02
         ' written back to pied before the list is set.
         If pied.TIG.SensCrosses = Nothing Then pied.TIG.SensCrosses = 1 'Chgt du 040606
         Cmb_ListIndex_ItemData(cmb_SensCrosses, pied.TIG.SensCrosses, -2)
-        IniLstEp(cmb_EpCalage, valDIM((pied.Calage_Ep), False, False), 0, 0, False, True)
-        IniLstEp(cmb_EpPlaquette, valDIM((pied.Plaquette_Ep), False, False), 0, 0, False, True)
+        IniLstEp(cmb_EpCalage, DBLval(valDIM((pied.Calage_Ep), False, False)), 0, 0, False, True)
+        IniLstEp(cmb_EpPlaquette, DBLval(valDIM((pied.Plaquette_Ep), False, False)), 0, 0, False, True)
 
         'BECHE
         affiQvalmm(txtLBECHE, chkLBECHE, 34)

@@ -79,9 +79,9 @@ Partial Friend Class BL12
             REV_IniCmb(cmbPLArev, .PLA_nurev, True, True, "Aucun")
             txtPLA_h.Text = valDIM(.PLA_h_ini, False, False)
             txtPLA_b.Text = valDIM(.PLA_b_ini, False, False)
-            IniLstEp(cmbPLA_E, valDIM(.PLA_e_ini, False, False), 0, 0, False, True)
-            IniLstEp(cmbEPRE, valDIM(.PRE_e, False, False), 0, 0, False, True)
-            IniLstEp(cmbECAL, valDIM(.CAL_e, False, False), 0, 0, False, True)
+            IniLstEp(cmbPLA_E, DBLval(valDIM(.PLA_e_ini, False, False)), 0, 0, False, True)
+            IniLstEp(cmbEPRE, DBLval(valDIM(.PRE_e, False, False)), 0, 0, False, True)
+            IniLstEp(cmbECAL, DBLval(valDIM(.CAL_e, False, False)), 0, 0, False, True)
 
             mdl_pieds.TIG_affi_val(Me, .TIG)
             mdl_pieds.BCH_affi_val(Me, .BCH)
@@ -142,7 +142,7 @@ Partial Friend Class BL12
                 If LireValeurs() Then
                     BL12_Predim_Epla()
                     iniLoadForm = True
-                    IniLstEp(cmbPLA_E, valDIM(PiedR.PLA_e_ini, False, False), 0, 0, False, True)
+                    IniLstEp(cmbPLA_E, DBLval(valDIM(PiedR.PLA_e_ini, False, False)), 0, 0, False, True)
                     iniLoadForm = False
                 End If
             Case "POT_SEC", "POTSEC_PREM", "POTSEC_PREC", "POTSEC_SUIV", "POTSEC_DERN"

@@ -88,9 +88,9 @@ Partial Friend Class BL13
             BL_CmbMat_Init(cmbPLAmat, .PLA_numat_ini, "=Poteau")
             REV_IniCmb(cmbPLArev, .PLA_nurev_ini, True, True, "=Poteau")
             txtPLA_b.Text = valDIM(.PLA_b_ini, False, False)
-            IniLstEp(cmbPLA_E, valDIM(.PLA_e_ini, False, False), 0, 0, False, True)
-            IniLstEp(cmbEPRE, valDIM(.PRE_e, False, False), 0, 0, False, True)
-            IniLstEp(cmbECAL, valDIM(.CAL_e, False, False), 0, 0, False, True)
+            IniLstEp(cmbPLA_E, DBLval(valDIM(.PLA_e_ini, False, False)), 0, 0, False, True)
+            IniLstEp(cmbEPRE, DBLval(valDIM(.PRE_e, False, False)), 0, 0, False, True)
+            IniLstEp(cmbECAL, DBLval(valDIM(.CAL_e, False, False)), 0, 0, False, True)
             ' BL13_calcul keeps ksi only at the folded-base value ksi_PLA; any other value is 1.
             chk_PLA_ksi.CheckState = IIf(.PLA_ksi = mdl_pieds.ksi_PLA, System.Windows.Forms.CheckState.Checked, System.Windows.Forms.CheckState.Unchecked)
             chk_Verif_PLA_soudable.CheckState = IIf(.Verif_PLA_soudable, System.Windows.Forms.CheckState.Checked, System.Windows.Forms.CheckState.Unchecked)
@@ -159,7 +159,7 @@ Partial Friend Class BL13
                 If LireValeurs() Then
                     BL13_Predim_Epla()
                     iniLoadForm = True
-                    IniLstEp(cmbPLA_E, valDIM(PiedCirc_PLA.PLA_e_ini, False, False), 0, 0, False, True)
+                    IniLstEp(cmbPLA_E, DBLval(valDIM(PiedCirc_PLA.PLA_e_ini, False, False)), 0, 0, False, True)
                     iniLoadForm = False
                 End If
             Case "POT_SEC", "POTSEC_PREM", "POTSEC_PREC", "POTSEC_SUIV", "POTSEC_DERN"

@@ -246,8 +246,7 @@ Partial Module BOLERO1
             RemoveHandler .FileOk, AddressOf HandleSaveDialogSaveClicked
             AddHandler .FileOk, AddressOf HandleSaveDialogSaveClicked
             .OverwritePrompt = False
-            .ShowDialog()
-            ftype = .FileName
+            If .ShowDialog() = DialogResult.OK Then ftype = .FileName Else ftype = ""
         End With
         If ftype > "" Then SaveDATA(ftype)
         ' Restores the folder, since this dialog is shared with other saves.

@@ -521,23 +521,26 @@ Partial Module BOLERO1
     End Sub
 
     Public Sub loadDATA(ByRef f As String, Optional ByRef RelireTout As Boolean = False)
-        ' The last five characters are compared in upper case. Any other ending does nothing,
-        ' including names shorter than five characters.
-        Select Case UCase(Right(f, 5))
+        ' The extension is compared in upper case, the old ones (.BL1 to .BL6, .BLF, .RCF) with
+        ' the type they became. Any other extension does nothing.
+        Select Case ExtractExtFile(f)
 
-            Case "BLF02"
+            Case "BL1", "BLF", "BLF01"
+                BL01_module.BL01_Load(f, True)
+
+            Case "BL2", "RCF", "BLF02"
                 BL02_module_PIEDS.BL02_Load(f, True, False, False)
 
-            Case "BLF03"
+            Case "BL3", "BLF03"
                 BL03_module_ArtPou_corn.BL03_Load(f, True, False, False)
 
-            Case "BLF04"
+            Case "BL4", "BLF04"
                 BL04_module_AttCORN_Gousset.BL04_load(f, True, False, False)
 
-            Case "BLF05"
+            Case "BL5", "BLF05"
                 BL05_module.BL05_Load(f, True, False)
 
-            Case "BLF06"
+            Case "BL6", "BLF06"
                 BL06_module_Eclissage.BL06_load(f, True, False, False)
 
             Case "BLF07"

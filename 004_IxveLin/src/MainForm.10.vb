@@ -112,7 +112,7 @@ Partial Friend Class MainForm
         Dim i As Short
         Dim m As Short
         '+++++++++++++++++++++++++++++++
-        f = Dir$(disc & "*." & old & vbNullChar)
+        f = Dir$(disc & "*." & old)
         m = Len(old)
         While f > ""
             ' Only files whose extension is exactly old are renamed; anything else the search

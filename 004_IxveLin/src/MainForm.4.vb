@@ -160,8 +160,7 @@ Testcmnd_End:
                     ' the load and conversion below are passed over without a message.
                     On Error Resume Next
                     .CheckFileExists = True
-                    .ShowDialog(Me)
-                    nomfich = .FileName
+                    If .ShowDialog(Me) = DialogResult.OK Then nomfich = .FileName Else nomfich = ""
                 End With
 
                 If nomfich > "" Then
@@ -515,7 +514,7 @@ Testcmnd_End:
                 dia1Open.Filter = "Attaches Tubes|*.BLF05|ancien BL5|*.BL5"
                 GoTo OpenDataFile
 			Case "OUVRE.BLF06" 'ouvre un fichier .  etude simplifiée
-                dia1Open.Filter = "#-520#|*.BLF06"
+                dia1Open.Filter = "#-520#|*.BLF06|ancien BL6|*.BL6"
                 GoTo OpenDataFile
 			Case "OUVRE.BLF07" 'ouvre un fichier .  d'edf
                 dia1Open.Filter = "#-522#|*.BLF07"
@@ -717,7 +716,7 @@ Testcmnd_End:
                     OuvreOnglet = 4
                     BL03.ShowDialog(Me)
                 End If
-            Case "ART_POUPOT"
+            Case "ART_POUPOT", "ART_POTPOU"
                 ATT_typ = e_JType.Clip_AngleSimple
                 Call BL03_init(TypObjetML.POT, False)
                 redess()
@@ -796,8 +795,7 @@ OpenDataFile: ' ------------------------------------- OPEN
             ' Error skipping stays on until OpenDataEnd.
             On Error Resume Next
             .CheckFileExists = True
-            .ShowDialog(Me)
-            f_fic = .FileName
+            If .ShowDialog(Me) = DialogResult.OK Then f_fic = .FileName Else f_fic = ""
         End With
         If f_fic > "" Then
             GoTo OpenData2
@@ -849,7 +847,7 @@ OpenData2:
                     redess()
                     BL05.ShowDialog(Me)
                 End If
-            Case "BLF06" 'Lecture directe des fichiers 
+            Case "BL6", "BLF06" 'Lecture directe des fichiers 
                 BL06_load(f_fic, True, False, False)
                 If OpenData_OnMnuNew Then
                     redess()

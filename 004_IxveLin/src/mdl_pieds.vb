@@ -182,7 +182,7 @@ End Sub
         f.cmbTIG_ModeFlexion.SelectedIndex = Math.Abs(TIG.FlexionMode)
         If outil = False Then
             COMMUN.Cmb_ListIndex_ItemData(f.cmb_SensCrosses, TIG.SensCrosses, -2)
-            METAL.IniLstEp(f.cmb_EpPlaquette, RTF_module.valDIM(TIG.Plaquette_e, False, False), 0, 0, False, True)
+            METAL.IniLstEp(f.cmb_EpPlaquette, DBLval(RTF_module.valDIM(TIG.Plaquette_e, False, False)), 0, 0, False, True)
             f.txtPLAQUETTE_b.Text = RTF_module.valDIM(TIG.Plaquette_b_ini, False, False)
         End If
     End Sub
