@@ -204,7 +204,7 @@ Module BL14_PiedCirc_BRD
                 Case xac(1) = "POT" : LectPot_gosub(nufic, n)
                 Case xac(1) = "BCH" : LectBCH_gosub(nufic, n)
                 Case xac(1) = "SML" : LectSML_gosub(nufic, n)
-                Case xac(1) = "EFF1"
+                Case xac(1) = "EFF1", xac(1) = "REA"
                     ' nbAtt grows to the highest ATT.NUM seen, capped at 40. With lastnu = 3 and
                     ' nbAtt = 1, nbAtt becomes 3. With lastnu = 55, nbAtt becomes 40 and the
                     ' efforts of that block are not loaded.

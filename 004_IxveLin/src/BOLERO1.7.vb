@@ -450,6 +450,7 @@ Partial Module BOLERO1
             Case COMMUN.e_JType.TubeGusset : BL10_OptAff.ShowDialog()
             Case COMMUN.e_JType.TubeSoudure : BL11_OptAff.ShowDialog()
             Case COMMUN.e_JType.Pied_TubeCirc_PLA : BL13_OptAff.ShowDialog()
+            Case COMMUN.e_JType.Base_RectTube : Mat_raz(Selec) : Selec(ATT_typ) = -1 : PROP_TYJ.ShowDialog()
             Case Else : MsgBox("pas d'options secondaires d'affichage")
         End Select
     End Sub
