@@ -1,6 +1,7 @@
 ﻿<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> Partial Class BL13_OptAff
     Inherits System.Windows.Forms.Form
     Private components As System.ComponentModel.IContainer
+    Public ToolTip1 As System.Windows.Forms.ToolTip
     Public WithEvents imgQUIT As System.Windows.Forms.PictureBox
     Public WithEvents imgVALIDER As System.Windows.Forms.PictureBox
     Public WithEvents imgAPPLIQUER As System.Windows.Forms.PictureBox
@@ -38,6 +39,7 @@
         Dim lblModeDessin As New System.Windows.Forms.Label
         Dim lblVPLA_Pos As New System.Windows.Forms.Label
         Me.components = New System.ComponentModel.Container
+        Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
         Me.imgQUIT = New System.Windows.Forms.PictureBox
         Me.imgVALIDER = New System.Windows.Forms.PictureBox
         Me.imgAPPLIQUER = New System.Windows.Forms.PictureBox

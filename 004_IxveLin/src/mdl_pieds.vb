@@ -172,10 +172,12 @@ End Sub
         For n = 1 To nTigClas
             If TIGCLAS(n).ClasBou = TIG.cls Then f.cmbTIG_CLS.SelectedIndex = n - 1 : Exit For
         Next n
-        f.cmbTIG_DIA.SelectedIndex = -1
+        ' The index is set once: a form may follow the list with a spinner that cannot show -1.
+        Dim k As Short = -1
         For n = 1 To ntigdia
-            If tigbou(n).diabou = CInt(TIG.dia * 1000) Then f.cmbTIG_DIA.SelectedIndex = n - 1 : Exit For
+            If tigbou(n).diabou = CInt(TIG.dia * 1000) Then k = n - 1 : Exit For
         Next n
+        f.cmbTIG_DIA.SelectedIndex = k
         f.cmbTIG_TYP.SelectedIndex = TIG.typ - 1
         f.cmbTIG_ADHERENCE.SelectedIndex = IIf(TIG.coefadh = 1.5!, 1, 0)
         f.txtTIG_H.Text = RTF_module.valDIM(TIG.h, False, False)

@@ -18,7 +18,7 @@ Public Class ColumnBaseTests
     Private Shared Function TypeFileName(ByVal name As String) As Action(Of Form)
         Return Sub(f)
                    Dim boxes = Controls(f).OfType(Of ComboBox)().Where(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown AndAlso c.GetType() Is GetType(ComboBox))
-                   boxes.Last().Text = name
+                   boxes.Last().Text = name.Replace("\", "/")
                    Controls(f).OfType(Of Button)().First(Function(b) b.Text = "Open" OrElse b.Text = "Save").PerformClick()
                End Sub
     End Function
@@ -50,6 +50,8 @@ Public Class ColumnBaseTests
         Finally
             t.Stop()
         End Try
+        ' an exception in a window's event is thrown here
+        MainWindow()
     End Sub
 
     ''' <summary>
@@ -131,5 +133,60 @@ Public Class ColumnBaseTests
         Finally
             disc = disc0
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' A tool form's check (BL95 rod, BL96 shear key): with the other load at zero, the load typed in
+    ''' box raises the ratio the form's record holds; the data saved with ENREG_SOUS and opened again
+    ''' with OUVRIR bring the load and the ratio back; EDITER writes the note file. Returns the two
+    ''' ratios, the load and ratio read back, and the note.
+    ''' </summary>
+    Private Shared Function ToolRoundTrip(ByVal command As String, ByVal form As Type, ByVal box As String, ByVal other As String, ByVal noteName As String) As Object()
+        Dim w = MainWindow()
+        Dim disc0 As String = disc
+        disc = NewFolder("tool") & "\"
+        Dim file As String = disc & "essai." & CStr(form.GetField("eprg", Flags Or Reflection.BindingFlags.Static).GetValue(Nothing))
+        Dim rec As String = If(form Is GetType(BL95_VerifTIG), "TIG", "BCH")
+        Dim ratio = Function(f As Form) CSng(CallByName(form.GetField(rec, Flags).GetValue(f), "tx", CallType.Get))
+        Dim r1, r2, r3 As Single, text As String = ""
+        Try
+            Run(w, command, form, New Action(Of Form)(
+                Sub(f)
+                    f.Controls.Find(other, True)(0).Text = "0"
+                    Dim t As TextBox = CType(f.Controls.Find(box, True)(0), TextBox)
+                    t.Text = "1" : r1 = ratio(f)
+                    t.Text = "2" : r2 = ratio(f)
+                    Answer(FileWindow, TypeFileName(file))
+                    Xcmd(f, "ENREG_SOUS")
+                    t.Text = "0"
+                    Answer(FileWindow, TypeFileName(file))
+                    Xcmd(f, "OUVRIR")
+                    text = t.Text : r3 = ratio(f)
+                    Answer(FileWindow, New Action(Of Form)(AddressOf CloseDialog))
+                    Xcmd(f, "EDITER")
+                    f.Close()
+                End Sub))
+            Return {r1, r2, text, r3, IO.File.ReadAllText(disc & noteName)}
+        Finally
+            disc = disc0
+        End Try
+    End Function
+
+    <Fact>
+    Public Sub RodToolChecksSavesAndReopens()
+        Dim r = ToolRoundTrip("TOOL|TIG_VERIF", GetType(BL95_VerifTIG), "txtN", "txtV", "CalculTige.RTF")
+        Assert.InRange(CSng(r(0)), 0.01!, CSng(r(1)) - 0.01!)
+        Assert.Equal("2", r(2))
+        Assert.Equal(r(1), r(3))
+        Assert.Contains("TIGES", CStr(r(4)))
+    End Sub
+
+    <Fact>
+    Public Sub ShearKeyToolChecksSavesAndReopens()
+        Dim r = ToolRoundTrip("TOOL|BCH_VERIF", GetType(BL96_VerifBCH), "txtV2", "txtV1", "CalculBeche.RTF")
+        Assert.InRange(CSng(r(0)), 0.01!, CSng(r(1)) - 0.01!)
+        Assert.Equal("2", r(2))
+        Assert.Equal(r(1), r(3))
+        Assert.Contains("figure125", CStr(r(4)))
     End Sub
 End Class
