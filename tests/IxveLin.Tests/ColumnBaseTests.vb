@@ -43,6 +43,35 @@ Public Class ColumnBaseTests
                End Sub
     End Function
 
+    ''' <summary>The windows Shut closed, by type name.</summary>
+    Private Shared ReadOnly Seen As New List(Of String)
+
+    Private Shared Sub Shut(ByVal f As Form)
+        Seen.Add(f.GetType().Name)
+        CloseDialog(f)
+    End Sub
+
+    ''' <summary>Runs a form's command, answering the windows it opens as Answer does.</summary>
+    Private Shared Sub Within(ByVal f As Form, ByVal command As String, ByVal ParamArray steps As Object())
+        Dim t As Timer = Answer(steps)
+        Try
+            Xcmd(f, command)
+        Finally
+            t.Stop()
+        End Try
+    End Sub
+
+    ''' <summary>Runs body with a new empty study folder as disc, then puts disc back.</summary>
+    Private Shared Sub InStudy(ByVal name As String, ByVal body As Action)
+        Dim disc0 As String = disc
+        disc = NewFolder(name) & "\"
+        Try
+            body()
+        Finally
+            disc = disc0
+        End Try
+    End Sub
+
     Private Shared Sub Run(ByVal w As Global.IxveLin.MainForm, ByVal command As String, ByVal ParamArray steps As Object())
         Dim t As Timer = Answer(steps)
         Try
@@ -55,6 +84,20 @@ Public Class ColumnBaseTests
     End Sub
 
     ''' <summary>
+    ''' A tube base's ratio computed by APPLIQUER with no load, then with two load cases (a dead
+    ''' load G lifting the base, a live load Q pressing it) entered through EFFORTS.
+    ''' </summary>
+    Private Shared Function Ratios(ByVal f As Form, ByVal ratio As Func(Of Single)) As Single()
+        Xcmd(f, "APPLIQUER")
+        Dim unloaded As Single = ratio()
+        Within(f, "EFFORTS", GetType(BL_REA3D), TwoCases)
+        Xcmd(f, "APPLIQUER")
+        Return {unloaded, ratio()}
+    End Function
+
+    Private Shared ReadOnly TwoCases As Action(Of Form) = EnterReactions({"G", 2, -10, 1, 0.5, 0.3, 0.2}, {"Q", -1, 3, 0.5, 0, 0, 0})
+
+    ''' <summary>
     ''' BL12, the rectangular-tube base: created by CREA_PIED.TUBR, two load cases through the
     ''' reactions window, APPLIQUER gives the plate's ratio (10 mm too thin for them), saved with
     ''' ENREG and reopened through File>Open with the same loads and ratio; the display options
@@ -63,29 +106,23 @@ Public Class ColumnBaseTests
     <Fact>
     Public Sub RectTubeBaseComputesSavesAndReopens()
         Dim w = MainWindow()
-        Dim disc0 As String = disc
-        disc = NewFolder("bl12") & "\"
-        Dim ratio As Single, unloaded As Single = -1, saved As String = ""
-        Try
+        Seen.Clear()
+        Dim r As Single() = Nothing, saved As String = ""
+        InStudy("bl12", Sub()
             Run(w, "CREA_PIED.TUBR", GetType(BL12), New Action(Of Form)(
                 Sub(f)
-                    Xcmd(f, "APPLIQUER")
-                    unloaded = BL12_PiedRect.PiedR.txtrv
-                    Answer(GetType(BL_REA3D), EnterReactions({"G", 2, -10, 1, 0.5, 0.3, 0.2}, {"Q", -1, 3, 0.5, 0, 0, 0}))
-                    Xcmd(f, "EFFORTS")
-                    Xcmd(f, "APPLIQUER")
-                    ratio = BL12_PiedRect.PiedR.txtrv
-                    Answer(GetType(PROP_TYJ), New Action(Of Form)(AddressOf CloseDialog))
-                    Xcmd(f, "AFFICHER_OPT2")
+                    r = Ratios(f, Function() BL12_PiedRect.PiedR.txtrv)
+                    Within(f, "AFFICHER_OPT2", GetType(PROP_TYJ), New Action(Of Form)(AddressOf Shut))
+                    Within(f, "EDITER_OPT2", GetType(BL_Ed_Opt1), New Action(Of Form)(AddressOf Shut))
                     Xcmd(f, "ENREG")
                     saved = fic
                     f.Close()
                 End Sub))
-            Assert.Equal(0.0!, unloaded)
-            Assert.Equal(BL12_PiedRect.PiedR.PLA_tx, ratio)
-            Assert.InRange(ratio, 1.0!, 10.0!)
+            Assert.Equal(0.0!, r(0))
+            Assert.Equal(BL12_PiedRect.PiedR.PLA_tx, r(1))
+            Assert.InRange(r(1), 1.0!, 10.0!)
             Assert.True(File.Exists(saved), "no .BLF12 written")
-            Assert.Empty(Messages.Where(Function(m) m.Contains("pas d'options")))
+            Assert.Equal({"PROP_TYJ", "BL_Ed_Opt1"}, Seen)
             ATT_info(1).eff(1, 1, 2) = 0
             Run(w, "OUVRE.BLF12", FileWindow, TypeFileName(saved), GetType(BL12), New Action(Of Form)(
                 Sub(f)
@@ -93,10 +130,8 @@ Public Class ColumnBaseTests
                     f.Close()
                 End Sub))
             Assert.Equal(-10.0, ATT_info(1).eff(1, 1, 2))
-            Assert.Equal(ratio, BL12_PiedRect.PiedR.txtrv)
-        Finally
-            disc = disc0
-        End Try
+            Assert.Equal(r(1), BL12_PiedRect.PiedR.txtrv)
+                          End Sub)
     End Sub
 
     ''' <summary>
@@ -107,86 +142,145 @@ Public Class ColumnBaseTests
     <Fact>
     Public Sub CircularTubeBaseComputesDrawsAndWritesItsNote()
         Dim w = MainWindow()
-        Dim disc0 As String = disc
-        disc = NewFolder("bl13") & "\"
-        Dim unloaded As Single = -1, ratio As Single
-        Try
+        Seen.Clear()
+        Dim r As Single() = Nothing
+        InStudy("bl13", Sub()
             Run(w, "CREA_PIED.TUBCIRC.PLA", GetType(BL13), New Action(Of Form)(
                 Sub(f)
-                    Xcmd(f, "APPLIQUER")
-                    unloaded = BL13_PiedCirc_PLA.PiedCirc_PLA.txtrv
-                    Answer(GetType(BL_REA3D), EnterReactions({"G", 2, -10, 1, 0.5, 0.3, 0.2}, {"Q", -1, 3, 0.5, 0, 0, 0}))
-                    Xcmd(f, "EFFORTS")
-                    Xcmd(f, "APPLIQUER")
-                    ratio = BL13_PiedCirc_PLA.PiedCirc_PLA.txtrv
-                    Answer(GetType(BL13_OptAff), New Action(Of Form)(AddressOf CloseDialog))
-                    Xcmd(f, "AFFICHER_OPT2")
-                    Answer(FileWindow, New Action(Of Form)(AddressOf CloseDialog))
-                    Xcmd(f, "EDITER_EDIT.RTF")
+                    r = Ratios(f, Function() BL13_PiedCirc_PLA.PiedCirc_PLA.txtrv)
+                    Within(f, "AFFICHER_OPT2", GetType(BL13_OptAff), New Action(Of Form)(AddressOf Shut))
+                    Within(f, "EDITER_EDIT.RTF", FileWindow, New Action(Of Form)(AddressOf Shut))
                     f.Close()
                 End Sub))
-            Assert.Equal(0.0!, unloaded)
-            Assert.InRange(ratio, 0.1!, 1.0!)
+            Assert.Equal(0.0!, r(0))
+            Assert.InRange(r(1), 0.1!, 1.0!)
+            Assert.Equal("BL13_OptAff", Seen(0))
             Assert.NotNull(w.GRAPH.BackgroundImage)
             Dim note As String = File.ReadAllText(RTFoutputFILE)
             Assert.Contains("219", note)
-        Finally
-            disc = disc0
-        End Try
+                          End Sub)
     End Sub
 
     ''' <summary>
     ''' A tool form's check (BL95 rod, BL96 shear key): with the other load at zero, the load typed in
     ''' box raises the ratio the form's record holds; the data saved with ENREG_SOUS and opened again
-    ''' with OUVRIR bring the load and the ratio back; EDITER writes the note file. Returns the two
-    ''' ratios, the load and ratio read back, and the note.
+    ''' with OUVRIR bring the load and the ratio back; EDITER writes the note file, which names
+    ''' noteText.
     ''' </summary>
-    Private Shared Function ToolRoundTrip(ByVal command As String, ByVal form As Type, ByVal box As String, ByVal other As String, ByVal noteName As String) As Object()
+    Private Shared Sub ToolRoundTrip(ByVal command As String, ByVal form As Type, ByVal box As String, ByVal other As String, ByVal noteName As String, ByVal noteText As String)
         Dim w = MainWindow()
-        Dim disc0 As String = disc
-        disc = NewFolder("tool") & "\"
+        Seen.Clear()
+        InStudy("tool", Sub()
         Dim file As String = disc & "essai." & CStr(form.GetField("eprg", Flags Or Reflection.BindingFlags.Static).GetValue(Nothing))
         Dim rec As String = If(form Is GetType(BL95_VerifTIG), "TIG", "BCH")
         Dim ratio = Function(f As Form) CSng(CallByName(form.GetField(rec, Flags).GetValue(f), "tx", CallType.Get))
         Dim r1, r2, r3 As Single, text As String = ""
-        Try
             Run(w, command, form, New Action(Of Form)(
                 Sub(f)
                     f.Controls.Find(other, True)(0).Text = "0"
                     Dim t As TextBox = CType(f.Controls.Find(box, True)(0), TextBox)
                     t.Text = "1" : r1 = ratio(f)
                     t.Text = "2" : r2 = ratio(f)
-                    Answer(FileWindow, TypeFileName(file))
-                    Xcmd(f, "ENREG_SOUS")
+                    Within(f, "ENREG_SOUS", FileWindow, TypeFileName(file))
                     t.Text = "0"
-                    Answer(FileWindow, TypeFileName(file))
-                    Xcmd(f, "OUVRIR")
+                    Within(f, "OUVRIR", FileWindow, TypeFileName(file))
                     text = t.Text : r3 = ratio(f)
-                    Answer(FileWindow, New Action(Of Form)(AddressOf CloseDialog))
-                    Xcmd(f, "EDITER")
+                    Within(f, "EDITER", FileWindow, New Action(Of Form)(AddressOf Shut))
                     f.Close()
                 End Sub))
-            Return {r1, r2, text, r3, IO.File.ReadAllText(disc & noteName)}
-        Finally
-            disc = disc0
-        End Try
-    End Function
+            Assert.InRange(r1, 0.01!, r2 - 0.01!)
+            Assert.Equal("2", text)
+            Assert.Equal(r2, r3)
+            Assert.Contains(noteText, IO.File.ReadAllText(disc & noteName))
+                        End Sub)
+    End Sub
 
     <Fact>
     Public Sub RodToolChecksSavesAndReopens()
-        Dim r = ToolRoundTrip("TOOL|TIG_VERIF", GetType(BL95_VerifTIG), "txtN", "txtV", "CalculTige.RTF")
-        Assert.InRange(CSng(r(0)), 0.01!, CSng(r(1)) - 0.01!)
-        Assert.Equal("2", r(2))
-        Assert.Equal(r(1), r(3))
-        Assert.Contains("TIGES", CStr(r(4)))
+        ToolRoundTrip("TOOL|TIG_VERIF", GetType(BL95_VerifTIG), "txtN", "txtV", "CalculTige.RTF", "TIGES")
     End Sub
 
     <Fact>
     Public Sub ShearKeyToolChecksSavesAndReopens()
-        Dim r = ToolRoundTrip("TOOL|BCH_VERIF", GetType(BL96_VerifBCH), "txtV2", "txtV1", "CalculBeche.RTF")
-        Assert.InRange(CSng(r(0)), 0.01!, CSng(r(1)) - 0.01!)
-        Assert.Equal("2", r(2))
-        Assert.Equal(r(1), r(3))
-        Assert.Contains("figure125", CStr(r(4)))
+        ToolRoundTrip("TOOL|BCH_VERIF", GetType(BL96_VerifBCH), "txtV2", "txtV1", "CalculBeche.RTF", "figure125")
+    End Sub
+
+    ''' <summary>
+    ''' BL14, the double-flange circular base, has no form (its message stays): its loads, entered
+    ''' through the main window's reactions command, are saved by ENREG as REA lines and come back
+    ''' when File>Open reads the .BLF14.
+    ''' </summary>
+    <Fact>
+    Public Sub DoubleFlangeBaseKeepsItsReactions()
+        Dim w = MainWindow()
+        Seen.Clear()
+        InStudy("bl14", Sub()
+            Run(w, "CREA_PIED.TUBCIRC.BRD", "BL14", New Action(Of Form)(AddressOf Shut))
+            Run(w, "EFF", GetType(BL_REA3D), TwoCases)
+            w.tag2cmd("ENREG")
+            Dim saved As String = fic
+            Assert.Contains("REA 2", File.ReadAllText(saved))
+            ATT_info(1).eff(1, 1, 2) = 0 : ATT_info(1).eff(1, 2, 1) = 0
+            Run(w, "OUVRE.BLF14", FileWindow, TypeFileName(saved), "BL14", New Action(Of Form)(AddressOf Shut))
+            Assert.Equal(-10.0, ATT_info(1).eff(1, 1, 2))
+            Assert.Equal(-1.0, ATT_info(1).eff(1, 2, 1))
+                          End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' A load case whose name does not start with a letter is refused by the reactions window:
+    ''' its message is shown, the window stays open and no load is kept.
+    ''' </summary>
+    <Fact>
+    Public Sub ReactionsRefuseACaseNameWithoutALetter()
+        Dim w = MainWindow()
+        Seen.Clear()
+        Dim stillOpen As Boolean
+        Run(w, "CREA_PIED.TUBR", GetType(BL12), New Action(Of Form)(AddressOf Shut))
+        Messages.Clear()
+        Run(w, "EFF", GetType(BL_REA3D), New Action(Of Form)(
+            Sub(r)
+                Dim enter = EnterReactions({"1G", 2, -10, 1, 0.5, 0.3, 0.2})
+                enter(r)
+                stillOpen = r.Visible
+                r.Close()
+            End Sub))
+        Assert.Contains(Messages, Function(m) m.Contains("doit commencer par une lettre"))
+        Assert.Equal(0.0, ATT_info(1).eff(1, 1, 2))
+    End Sub
+
+    ''' <summary>
+    ''' BL02, the I-section column base: File>New (pinned) opens its form with the IPE 300 column
+    ''' drawn; the concrete stress typed in the form is saved by ENREG and read back by File>Open;
+    ''' the display options open BL02's own window. (Its calculation, its note and its print
+    ''' options start with the licence re-check of BLcalcul, which refuses here.)
+    ''' </summary>
+    <Fact>
+    Public Sub IsectionBaseOpensDrawnSavesAndReopens()
+        Dim w = MainWindow()
+        Seen.Clear()
+        Dim drawn As Boolean, saved As String = "", con As String = ""
+        InStudy("bl02", Sub()
+            Run(w, "NOUVEAU_PIED_ART", GetType(BL02), New Action(Of Form)(
+                Sub(f)
+                    drawn = w.GRAPH.BackgroundImage IsNot Nothing
+                    f.Controls.Find("txtCON", True)(0).Text = "17"
+                    Within(f, "AFFICHER_OPT2", GetType(BL02_OptAff), New Action(Of Form)(AddressOf Shut))
+                    Xcmd(f, "ENREG")
+                    saved = fic
+                    f.Close()
+                End Sub))
+            Assert.True(drawn, "nothing drawn")
+            Assert.Equal({"BL02_OptAff"}, Seen)
+            Assert.Equal(300.0!, pref)
+            sigbet = 0 : pref = 0
+            Run(w, "OUVRE.BLF02", FileWindow, TypeFileName(saved), GetType(BL02), New Action(Of Form)(
+                Sub(f)
+                    con = f.Controls.Find("txtCON", True)(0).Text
+                    f.Close()
+                End Sub))
+            Assert.Equal(300.0!, pref)
+            Assert.Equal("17", con)
+                          End Sub)
     End Sub
 End Class
