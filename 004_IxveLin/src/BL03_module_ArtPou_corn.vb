@@ -1039,7 +1039,9 @@ Module BL03_module_ArtPou_corn
         Etude = ""
         TitreStructure = ""
         TitreAttache = ""
-
+        For i As Short = 0 To UBound(A03_CoupeNette)
+            A03_CoupeNette(i) = New t_CoupeNette(0)
+        Next
 
     End Sub
     '****************************

@@ -99,8 +99,9 @@ Partial Module BL04_module_AttCORN_Gousset
     ''' force MMaxi: f1x its share, f1y the share of the moment of the eccentricity kexc taken by
     ''' the end bolt (elastic, M.rmax/Sum r2), f1 their resultant; then the bolt shear stress
     ''' (1.54 f1 on ncis planes of area Ant), and the bearing stresses on the cis angles of
-    ''' thickness cw and on the gusset of thickness nb, hole diameter di. Ed and header are those
-    ''' of the caller.
+    ''' thickness cw and on the gusset of thickness nb, bolt diameter di, as the caller's note
+    ''' prints them: f1x = N/nt, f1 = √(f1x²+f1y²), τ = 1.54·f1/Ant/ncis, f1/cis/(cw·di) and
+    ''' f1/(nb·di) (BL04_calcul_NbrBou). Ed and header are those of the caller.
     ''' </summary>
     Private Sub test_nb_bou_gosub(ByVal cw As Single, ByRef MTRV As Single, ByRef MCRV As Single, ByRef F1 As Single, ByVal MMaxi As Single, _
                                   ByVal nt As Short, ByVal di As Single, ByRef F1X As Single, ByRef F1Y As Single, ByVal Ed As Boolean, ByVal header As String, _

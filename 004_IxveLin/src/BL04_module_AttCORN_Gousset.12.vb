@@ -12,6 +12,7 @@ Partial Module BL04_module_AttCORN_Gousset
     Public Sub BL04_Data_Def()
         Dim nuCls As Short, nudiag As Short
         Att04 = New t_ATT04(0)
+        ReDim LD_axe(A04_MAXDIAG), LD_axe_trv(A04_MAXDIAG), ang_diag_prim(A04_MAXDIAG)
         uLong_Renamed = 0.001
         nuCls = BouCls2nuCLS(8.8, False)
         WELD_Init(Att04.weld)

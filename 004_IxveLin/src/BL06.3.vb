@@ -226,7 +226,7 @@ Partial Friend Class BL06
                     End If
 
                 Case "APPLIQUER" : If (LireValeurs()) Then Call BL_GRAPH.redess()
-                Case "VALIDER" : If (LireValeurs()) Then .Close()
+                Case "VALIDER" : If (LireValeurs()) Then Call BL_GRAPH.redess() : .Close()
 
                 Case Else
                     ' Every save command first reads the form. If LireValeurs returns False,

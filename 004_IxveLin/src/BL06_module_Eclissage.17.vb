@@ -105,6 +105,7 @@ Partial Module BL06_module_Eclissage
     ''' write.
     ''' </summary>
     Public Sub BL06_Load_Cfg()
+        BL_GRAPH.OptAffAtt_Gcfg(e_JType.Splice1)
         DecompCfgStr("AFF.MAX", "0", False, nprg)
         BL06_OptAff_Max_nu = xai(1)
         DecompCfgStr("AFF.MAX_BOU.AME", "0 0", False, nprg)
@@ -390,6 +391,8 @@ Partial Module BL06_module_Eclissage
         Dim i, j, ir, iy, sensx, sensy As Short
         Dim xmn, xmx, ymn, ymx As Single
 
+        ' The drawing shows the results, so the calculation runs first, as for the other joints.
+        BL06_calcul()
         ini_OA()
         BL06_sections_mmTOm()
         ' As in BL06_limstr: h is the larger plate dimension.

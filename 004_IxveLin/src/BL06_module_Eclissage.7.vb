@@ -20,7 +20,7 @@ Partial Module BL06_module_Eclissage
             RTFtab_TabSec_ini(rtf, "", 4, False)
 
             'impression Poutre
-            RTFtab_TabSec_lin(rtf, Poutre, Eclisse.POU_sec, Eclisse.POU_numat, False, 0.001, -2147484)
+            RTFtab_TabSec_lin(rtf, Poutre, Eclisse.POU_sec, Eclisse.POU_numat, False, 1, -2147484)
         Else 'reimp par traçage
             'impression Poutre
             ImprSec(Poutre, Eclisse.POU_sec, True, False, Eclisse.POU_numat, False, 1)
@@ -37,7 +37,7 @@ Partial Module BL06_module_Eclissage
             Titre = "1 Eclisse d'ame"
         End If
         If uRTF Then
-            RTFtab_TabSec_lin(rtf, Titre, Eclisse.PLa_sec, Eclisse.PLA_numat, False, 0.001, -2147484)
+            RTFtab_TabSec_lin(rtf, Titre, Eclisse.PLa_sec, Eclisse.PLA_numat, False, 1, -2147484)
         Else
             ImprSec(Titre, Eclisse.PLa_sec, False, False, Eclisse.PLA_numat, False, 1)
         End If
@@ -48,7 +48,7 @@ Partial Module BL06_module_Eclissage
             ' The title states the plate count: 2 outer flange plates.
             Titre = "2 Eclisses ext d'ailes"
             If uRTF Then
-                RTFtab_TabSec_lin(rtf, Titre, Eclisse.PLe_sec, Eclisse.PLe_numat, False, 0.001, -2147484)
+                RTFtab_TabSec_lin(rtf, Titre, Eclisse.PLe_sec, Eclisse.PLe_numat, False, 1, -2147484)
             Else
                 ImprSec(Titre, Eclisse.PLe_sec, False, False, Eclisse.PLe_numat, False, 1)
             End If
@@ -58,7 +58,7 @@ Partial Module BL06_module_Eclissage
             ' The title states the plate count: 4 inner flange plates, two per flange.
             Titre = "4 Eclisses int d'ailes"
             If uRTF Then
-                RTFtab_TabSec_lin(rtf, Titre, Eclisse.PLi_sec, Eclisse.PLi_numat, False, 0.001, -2147484)
+                RTFtab_TabSec_lin(rtf, Titre, Eclisse.PLi_sec, Eclisse.PLi_numat, False, 1, -2147484)
             Else
                 ImprSec(Titre, Eclisse.PLi_sec, False, False, Eclisse.PLi_numat, False, 1)
             End If

@@ -41,7 +41,7 @@ Partial Module BL06_module_Eclissage
             BL06_Data_Def()        ' redimensionnement de la structure de données
 
             ' fic is set before reading so that unknown-key messages name the file being read.
-            If StrRight(f, ".BLF06", False) Then fic = f
+            If StrRight(f, ".BLF06", False) Or StrRight(f, ".BLF23", False) Then fic = f
         End If
 
         ATT_typ = e_JType.Splice1
@@ -163,7 +163,7 @@ Partial Module BL06_module_Eclissage
 
         ' The file is closed before the graphics file is opened.
         FileClose(nufic)
-        If StrRight(f, ".BLF06", False) Then
+        If StrRight(f, ".BLF06", False) Or StrRight(f, ".BLF23", False) Then
             fic = f
             DecompNomFic(f, ext, lettre, ficref, nomficref)
 

@@ -515,7 +515,7 @@ Testcmnd_End:
                 dia1Open.Filter = "Attaches Tubes|*.BLF05|ancien BL5|*.BL5"
                 GoTo OpenDataFile
 			Case "OUVRE.BLF06" 'ouvre un fichier .  etude simplifiée
-                dia1Open.Filter = "#-520#|*.BLF06"
+                dia1Open.Filter = "#-520#|*.BLF06;*.BLF23"
                 GoTo OpenDataFile
 			Case "OUVRE.BLF07" 'ouvre un fichier .  d'edf
                 dia1Open.Filter = "#-522#|*.BLF07"
@@ -615,11 +615,13 @@ Testcmnd_End:
                 init_données_prog(True, False)
                 ATT_typ = e_JType.Splice1
                 BL06_Data_Def()
+                redess()
                 BL06.ShowDialog(Me)
             Case "BL06.NOUVEAU.DEFAUT2"
                 init_données_prog(True, False)
                 ATT_typ = e_JType.Splice2
                 BL06_Data_Def()
+                redess()
                 BL06.ShowDialog(Me)
             Case "POT.RAID" 'Affiche la Form de la description des raidisseurs du poteau
                 If ATT_typ = e_JType.enc Then BL01_POT_RAID.ShowDialog(Me)
@@ -849,7 +851,7 @@ OpenData2:
                     redess()
                     BL05.ShowDialog(Me)
                 End If
-            Case "BLF06" 'Lecture directe des fichiers 
+            Case "BLF06", "BLF23" 'Lecture directe des fichiers 
                 BL06_load(f_fic, True, False, False)
                 If OpenData_OnMnuNew Then
                     redess()

@@ -134,7 +134,7 @@ Partial Friend Class MainForm
 
                     Case "BLF05"
                         BL05_Load(w, True, False) : Call redess() : If OpenData_OnMnuNew Then Call BL05_calcul(Nothing) : Call redess() : BL5_att.ShowDialog(Me)
-                    Case "BLF06"
+                    Case "BLF06", "BLF23"
                         BL06_load(w, True, False, False) : Call redess() : If OpenData_OnMnuNew Then Call BL06_calcul() : Call redess() : BL06.ShowDialog(Me)
                     Case "BLF07"
                         BL07_Load(w, True, False, False) : Call recadre() : If OpenData_OnMnuNew Then Call BL07_calcul() : Call redess() : BL07.ShowDialog(Me)

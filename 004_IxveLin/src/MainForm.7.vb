@@ -374,7 +374,7 @@ Next_i:
                 Case "BL5", "BLF05"
                     BL05_Load(Cmd_Line, True, False)
 
-                Case "BL6", "BLF06"
+                Case "BL6", "BLF06", "BLF23"
                     BL06_load(Cmd_Line, True, False, False)
 
                 Case "BLF07"
