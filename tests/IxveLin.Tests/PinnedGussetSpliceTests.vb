@@ -1,0 +1,163 @@
+
+''' <summary>
+''' The pinned beam with angle cleats (BL03), the angles on a gusset (BL04) and the beam splice
+''' (BL06): each new joint opens its form, takes two load cases in the forces window, computes
+''' from them, is saved in the study folder and reopened as the latest joint with the same result.
+''' </summary>
+Public Class PinnedGussetSpliceTests
+
+    <Fact>
+    Public Sub PinnedBeamWithCleatsComputesItsBoltsFromTheLoadsAndReopens()
+        Dim ratio, reopened, maxRy As Single
+        Study(Sub(w)
+                  Answer(GetType(BL03), Commands("EFFORTS", "APPLIQUER", "ENREG", "VALIDER"),
+                         GetType(BL_CHA2), Loads({"10", "-20"}, {"5", "-30"}))
+                  w.tag2cmd("ART_POUPOU")
+                  ratio = BL03_module_ArtPou_corn.At3_res.txtrv_sec_cis
+                  maxRy = BL03_module_ArtPou_corn.At3_don.MaxAbsRy
+                  Reopen(w, GetType(BL03), ".BLF03", Sub(f) reopened = BL03_module_ArtPou_corn.At3_res.txtrv_sec_cis)
+              End Sub)
+        ' the largest shear of the two cases, and the bolt shear it gives
+        Assert.Equal(30.0!, maxRy, 3)
+        Assert.True(ratio > 0, "no bolt shear ratio")
+        Assert.Equal(ratio, reopened, 4)
+    End Sub
+
+    <Fact>
+    Public Sub PinnedBeamRefusesAConnectorOtherThanAngles()
+        Dim computed As Boolean = True
+        Study(Sub(w)
+                  Answer(GetType(BL03), Guarded(Sub(f)
+                                                    Dim o As Object = f
+                                                    o.cmb_ConnecTyp.SelectedIndex = METAL.e_typ_elt_connec.plat_plié
+                                                    BL03_module_ArtPou_corn.At3_don.cal = False
+                                                    Xcmd(f, "VALIDER")
+                                                    computed = BL03_module_ArtPou_corn.At3_don.cal Or Not f.Visible
+                                                End Sub),
+                         "réservé aux cornières", New Action(Of Form)(AddressOf CloseDialog))
+                  w.tag2cmd("ART_POUPOT")
+              End Sub)
+        Assert.False(computed, "a bent plate was computed as angles")
+    End Sub
+
+    <Fact>
+    Public Sub GussetAnglesTakeTheDiagonalForcesAndReopen()
+        Dim maxFx, minFx, ratio, reopened As Single
+        Study(Sub(w)
+                  Answer(GetType(BL04), Commands("EFFORTS_DIAG", "APPLIQUER", "ENREG", "VALIDER"),
+                         GetType(BL_CHA2), Loads({"100"}, {"-80"}))
+                  w.tag2cmd("CREA_NOE_L_CVT")
+                  maxFx = BL04_module_AttCORN_Gousset.Att04.diag(1).MaxEff.MaxFx
+                  minFx = BL04_module_AttCORN_Gousset.Att04.diag(1).MaxEff.MinFx
+                  ratio = BL04_module_AttCORN_Gousset.Att04.Max_TxTrv
+                  Reopen(w, GetType(BL04), ".BLF04", Sub(f) reopened = BL04_module_AttCORN_Gousset.Att04.Max_TxTrv)
+              End Sub)
+        Assert.Equal(100.0!, maxFx, 3)
+        Assert.Equal(-80.0!, minFx, 3)
+        Assert.True(ratio > 0, "no ratio")
+        Assert.Equal(ratio, reopened, 4)
+    End Sub
+
+    <Fact>
+    Public Sub WebOnlySpliceComputesWritesItsNoteAndReopensFromItsOwnExtension()
+        Dim ratio, reopened As Single
+        Dim note As String = ""
+        Dim editor As String = COMMUN.RTF_Editor
+        Study(Sub(w)
+                  COMMUN.RTF_Editor = "/bin/true"
+                  Answer(GetType(BL06), Commands("EFFORTS", "APPLIQUER", "ENREG", "VALIDER"),
+                         GetType(BL_CHA2), Loads({"10", "20"}, {"30", "-40"}))
+                  w.tag2cmd("BL06.NOUVEAU.DEFAUT2")
+                  ratio = BL06_module_Eclissage.Eclisse.txtrv
+                  Reopen(w, GetType(BL06), ".BLF23", Sub(f)
+                                                         reopened = BL06_module_Eclissage.Eclisse.txtrv
+                                                         Xcmd(f, "EDITER_EDIT.RTF")
+                                                         note = File.ReadAllText(RTF_module.RTFoutputFILE)
+                                                     End Sub)
+              End Sub, Sub() COMMUN.RTF_Editor = editor)
+        Assert.True(ratio > 0, "the loads gave no ratio")
+        Assert.Equal(ratio, reopened, 4)
+        ' the note's chapters follow the display options read at start: the loads table is in it,
+        ' and the sections are given in metres (the IPE 300 is 0,3 high)
+        Assert.Contains("Chargements", note)
+        Assert.DoesNotContain("0,0003", note)
+    End Sub
+
+    Private fault As Exception
+
+    ''' <summary>
+    ''' Runs a job in a new study folder, raises what failed in its windows, then puts back the
+    ''' folder, the load cases and the file name it changed.
+    ''' </summary>
+    Private Sub Study(ByVal job As Action(Of Global.IxveLin.MainForm), Optional ByVal restore As Action = Nothing)
+        Dim w As Global.IxveLin.MainForm = MainWindow()
+        Dim disc0 As String = COMMUN.disc
+        Dim fic0 As String = COMMUN.fic
+        COMMUN.disc = NewFolder("joint") & "\"
+        fault = Nothing
+        Try
+            job(w)
+            If fault IsNot Nothing Then Throw New Exception("The job failed: " & fault.Message, fault)
+        Finally
+            COMMUN.disc = disc0
+            COMMUN.fic = fic0
+            CMN_CM.nbcas = 0
+            If restore IsNot Nothing Then restore()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The joint was saved in the study folder with the given extension: the latest joint
+    ''' (DER.ATT) opens it in its form, check runs on it and the form is closed.
+    ''' </summary>
+    Private Sub Reopen(ByVal w As Global.IxveLin.MainForm, ByVal form As Type, ByVal ext As String, ByVal check As Action(Of Form))
+        Dim saved As String = COMMUN.fic
+        Assert.True(saved.EndsWith(ext) AndAlso File.Exists(saved), "not saved as " & ext & ": " & saved)
+        COMMUN.fic = ""
+        Answer(form, Guarded(check))
+        w.tag2cmd("DER.ATT")
+        Assert.Equal(saved.Replace("\\", "\"), COMMUN.fic.Replace("\\", "\"))
+    End Sub
+
+    ''' <summary>
+    ''' A step on a window that closes it whatever happens, so that a failing job fails its test
+    ''' instead of leaving a modal window open; Study raises the failure.
+    ''' </summary>
+    Private Function Guarded(ByVal act As Action(Of Form)) As Action(Of Form)
+        Return Sub(f)
+                   Try
+                       act(f)
+                   Catch ex As Exception
+                       If fault Is Nothing Then fault = ex
+                   Finally
+                       If f.Visible Then f.Close()
+                   End Try
+               End Sub
+    End Function
+
+    Private Function Commands(ParamArray cmds As String()) As Action(Of Form)
+        Return Guarded(Sub(f)
+                           For Each c As String In cmds
+                               Xcmd(f, c)
+                           Next
+                       End Sub)
+    End Function
+
+    ''' <summary>Fills the forces window: one row a case (ELU, named A, B ...), then validates it.</summary>
+    Private Function Loads(ParamArray rows As String()()) As Action(Of Form)
+        Return Guarded(Sub(f)
+                           Dim o As Object = f
+                           For k As Short = 1 To rows.Length
+                               If k > CMN_CM.nbcas Then o.xcmd("AJOUT.POND")
+                               o.txtNOM(k).Text = ChrW(64 + k)
+                               o.txtEFF1(k).Text = rows(k - 1)(0)
+                               If rows(k - 1).Length > 1 Then o.txtEFF2(k).Text = rows(k - 1)(1)
+                           Next
+                           f.GetType().GetMethod("valide", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, Nothing)
+                       End Sub)
+    End Function
+
+    Private Sub Xcmd(ByVal f As Form, ByVal c As String)
+        f.GetType().GetMethod("xcmd", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {c})
+    End Sub
+End Class
