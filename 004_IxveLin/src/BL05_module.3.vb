@@ -415,6 +415,20 @@ Partial Module BL05_module
     ''' before BL5_Init for them to take effect.
     ''' </summary>
     Public Sub BL05_Data_Def()
+        Dim i As Short
+        don5 = New t_don5(0)
+        res5 = New t_res5(0)
+        res5.memb = New t_barre_treillis(0)
+        res5.ResRuineMemb = New t_res_ruine(0)
+        For i = 0 To MAX5_NDIAG
+            res5.barre(i) = New t_barre_treillis(0)
+            res5.ResRuineBarre(i) = New t_res_ruine(0)
+        Next
+        ReDim R5max(MAXMAX), lstcmb(MAXMAX), CodeCas(MAXMAX), ef5(MAXMAX, 3), exc(80, 3), excMAX(5, 3)
+        For i = 0 To MAXMAX : R5max(i) = New t_R5max(0) : Next
+        ReDim lng_bar(MAX5_NDIAG), LD_axe(MAX5_NDIAG), LD_axe_trv(MAX5_NDIAG), ang_diag_prim(MAX5_NDIAG)
+        ReDim ang_diag_global(MAX5_NDIAG), sgn_yl(MAX5_NDIAG), yl_mat(MAX5_NDIAG)
+
         DecompCfgStr("OPT_CALCUL", "", False, nprg)
         BL5_OptCal_NoVerifElément = xai(1)
 

@@ -18,8 +18,8 @@ Partial Module BL05_module
         Dim pla As t_contour
         Dim lignes(10) As Single
 
-        pla = New t_contour
-        bou = New t_contour
+        pla = New t_contour(0)
+        bou = New t_contour(0)
 
 
 #Region "Variables Locales"
@@ -368,7 +368,7 @@ cadrage:
 
 
         Dim c As t_contour
-        c = New t_contour
+        c = New t_contour(0)
 
         Dim b As Single
         Dim ang As Single
@@ -611,8 +611,8 @@ cadrage:
         Dim d As Single
         Dim a As Single
 
-        pla = New t_contour
-        bou = New t_contour
+        pla = New t_contour(0)
+        bou = New t_contour(0)
 
 
         e = don5.Plat_E
@@ -720,7 +720,7 @@ cadrage:
         Dim d As Single
         Dim ang As Single
 
-        c = New t_contour
+        c = New t_contour(0)
 
         d = pro.h / 2
 

@@ -322,6 +322,8 @@ Partial Module BL09_Module_AttTUBE_Brides
         TitreStructure = ""
         TitreAttache = ""
 
+        Att09 = New t09_att(0)
+
         'Flag calculé
         Att09.cal = False
 

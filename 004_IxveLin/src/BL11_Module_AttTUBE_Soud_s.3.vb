@@ -21,6 +21,7 @@ Partial Module BL11_Module_AttTUBE_Soudés
         With Att11
             ReDim .diag(2)
             ReDim .barre(2)
+            ReDim lng_bar(2), LD_axe(2), LD_axe_trv(2), ang_diag_prim(2), ang_diag_global(2), sgn_yl(2), yl_mat(2)
             For i = 0 To 2
                 .diag(i).ResRuineBarre = New BL05_module.t_res_ruine(0)
                 .barre(i) = New BL05_module.t_barre_treillis(0)
