@@ -263,6 +263,10 @@ Partial Module BL10_Module_AttTUBE_Gousset
         For diag = 1 To att10.nbre_diag
             ang_diag_global(diag) = D2R(att10.diag(diag).angle)
             ang_diag_prim(diag) = D2R(att10.diag(diag).angle - att10.prim_angle)
+            ' Axis of the diagonal from the work point, and the side of the primary it lies on.
+            LD_axe(diag).Deb = pEpure
+            LD_axe(diag).fin = Math2d.Pt_add_pol(pEpure, 1, att10.diag(diag).angle, False)
+            sgn_yl(diag) = Math.Sign(Math2d.pt_xyg2trv(LD_axe(diag).fin, True, True).y)
         Next
 
         z = att10.sec.pro.h / 2
@@ -273,11 +277,11 @@ Partial Module BL10_Module_AttTUBE_Gousset
                 If att10.prim_tourne Then z = att10.sec.pro.b / 2
         End Select
         ReDim yl_mat(1)
-        yl_mat(1) = z
+        yl_mat(1) = z * sgn_yl(1)
         LP_axe.Deb = Math2d.pt_trv2xyg(Math2d.xy2p(-1, 0), True, True)
         LP_axe.fin = Math2d.pt_trv2xyg(Math2d.xy2p(1, 0), True, True)
-        LP_mat.Deb = Math2d.pt_trv2xyg(Math2d.xy2p(-1, z), True, True)
-        LP_mat.fin = Math2d.pt_trv2xyg(Math2d.xy2p(1, z), True, True)
+        LP_mat.Deb = Math2d.pt_trv2xyg(Math2d.xy2p(-1, yl_mat(1)), True, True)
+        LP_mat.fin = Math2d.pt_trv2xyg(Math2d.xy2p(1, yl_mat(1)), True, True)
     End Sub
 
     ''' <summary>

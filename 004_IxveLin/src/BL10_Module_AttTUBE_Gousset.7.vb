@@ -48,6 +48,7 @@ Partial Module BL10_Module_AttTUBE_Gousset
                 .angle = 45
                 .tourne = False
                 Profcar_metre("TCARF", 1003, .sec_ini.nuprf, .sec_ini.car, .sec_ini.pro, 0)
+                BL10_Init_Gchp(.gchp)
                 .gchp.debord = 0#
                 .gchp.Bou_Pince1_ini = -1.5 : .gchp.Bou_Pince2_ini = -1.5
                 .gchp.Jeu_Chape = 0.01 : .gchp.jeu_prim = 0.01

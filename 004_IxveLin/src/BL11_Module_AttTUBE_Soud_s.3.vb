@@ -30,6 +30,7 @@ Partial Module BL11_Module_AttTUBE_Soudés
             .memb = New BL05_module.t_barre_treillis(0)
             ReDim .VerifK(80)
             ReDim .MaxNfo(20)
+            ReDim .MaxEff(20, 2, 3), .MaxEf0(20, 2, 3)
             ReDim .NuArticle(16)
             ReDim .lsterr(20)
             .MaxNb = 0
