@@ -17,7 +17,7 @@ Partial Module BL10_Module_AttTUBE_Gousset
         Dim nu As Short
 
         att10 = New t_att10(0)
-        ReDim sgn_yl(A10_MAXDIAG), LD_axe(A10_MAXDIAG), LD_axe_trv(A10_MAXDIAG)
+        ReDim sgn_yl(A10_MAXDIAG), LD_axe(A10_MAXDIAG)
         uLong_Renamed = 1
 
         ''les soudures
