@@ -541,7 +541,7 @@ Partial Module BL05_module
         If RTF_module.uRTF Then
             RTF_module.rtfSTL(rtf, 1)
             Calcul_Attaches_Planchers.RTFtab_TabSec_ini(rtf, "", 4, False)
-            Calcul_Attaches_Planchers.RTFtab_TabSec_lin(rtf, w, don5.prim_section, don5.prim_numat, False)
+            Calcul_Attaches_Planchers.RTFtab_TabSec_lin(rtf, w, cvSECTION_mm2m(don5.prim_section), don5.prim_numat, False)
         Else
             BOLERO1.ImprSec(w, don5.prim_section, True, False, don5.prim_numat, False, 1)
         End If
@@ -555,7 +555,7 @@ Partial Module BL05_module
             With don5.diag(nudiag)
                 w = "Diag " & nudiag
                 If RTF_module.uRTF Then
-                    Calcul_Attaches_Planchers.RTFtab_TabSec_lin(rtf, w, .section, .numat, False)
+                    Calcul_Attaches_Planchers.RTFtab_TabSec_lin(rtf, w, cvSECTION_mm2m(.section), .numat, False)
                 Else
                     BOLERO1.ImprSec(w, .section, False, False, .numat, False, 1)
                 End If
