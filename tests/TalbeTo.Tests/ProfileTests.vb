@@ -46,7 +46,7 @@ Public Class ProfileTests
         Try
             Dim f As New Tab_Prf_Gam
             f.Show()
-            Assert.Equal({"IPE", "HEA", "TCARF", "TCARC", "TRECF", "TRONF", "CAR", "REC", "RON"}, f.ListView1.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(1).Text))
+            Assert.Equal({"IPE", "HEA", "TCARF", "TCARC", "TRECF", "TRONF", "CAR", "REC", "RON", "CAE", "CAI"}, f.ListView1.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(1).Text))
 
             ' the range is named after the file, whose path the file dialog gives
             Dim csv As String = Path.Combine(dir, "HEB.CSV")
@@ -55,18 +55,18 @@ Public Class ProfileTests
                                      "120;34.01;864.4;144.1;317.5;52.92;13.84;120;120;6.5;11;12;0;165.2;80.97;11.26;27.33;0;9.41"})
             f.ImportProfilCSV(csv, False)
             Dim lines() As String = File.ReadAllLines(Path.Combine(dir, "profil2.mlx"))
-            Assert.Equal(56, lines.Length)
-            Assert.StartsWith("HEB   I", lines(53))
-            Assert.StartsWith("120    34.01", lines(55))
-            Assert.Equal(10, METAL.ngam)
-            Assert.Equal(2, METAL.gam(10).nref)
-            Assert.Equal("HEB", f.ListView1.Items(9).SubItems(1).Text)
+            Assert.Equal(69, lines.Length)
+            Assert.StartsWith("HEB   I", lines(66))
+            Assert.StartsWith("120    34.01", lines(68))
+            Assert.Equal(12, METAL.ngam)
+            Assert.Equal(2, METAL.gam(12).nref)
+            Assert.Equal("HEB", f.ListView1.Items(11).SubItems(1).Text)
 
-            f.ListView1.Items(9).Selected = True
+            f.ListView1.Items(11).Selected = True
             f.tag2cmd("SEL_C255")
             Assert.Equal({"HEB,255"}, File.ReadAllLines(Path.Combine(dir, "GAMM_COL.MLT")))
             METAL.lectprof("")
-            Assert.Equal(255, METAL.gam(10).col)
+            Assert.Equal(255, METAL.gam(12).col)
 
             f.tag2cmd("EDIT_TOUT")
             Dim rtf As String = File.ReadAllText(Path.Combine(dir, Product() & " - Liste gammes profilés.RTF"))
