@@ -87,7 +87,7 @@ Partial Friend Class BL07
         End Select
         ListView_AddSubItem(itm, TabBou_P_dx, RTF_module.valDIM(dX, False, False))
     End Sub
-    Private Sub BL07_FormLoad(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub BL07_FormLoad(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         Dim i As Short
         Dim nbcol As Short
         Dim it_col As ColumnHeader

@@ -71,7 +71,7 @@ Partial Friend Class BL07
 	''' Saves the layout, the last active tabs and the bolt-list columns before Dispose, while the
 	''' controls still exist.
 	''' </summary>
-	Private Sub BL07_FormClosed(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosedEventArgs)
+	Private Sub BL07_FormClosed(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
 
 		Call SetupFormSave(Me, nprg)
 

@@ -244,7 +244,7 @@ Partial Friend Class BL07
 	'= ENCASTREMENT POUTRES - POUTRES
 	'=========================================================
 
-	Private Sub BL07_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub BL07_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Activated
 
 		' The tab controls are restored only on the first activation. Later activations keep the
 		' tab the user is on.
@@ -258,7 +258,7 @@ Partial Friend Class BL07
 	End Sub
 
 
-	Private Sub BL07_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs)
+	Private Sub BL07_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
 		Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
 		' Escape closes the window, through BOU_QUITTER when ModifBOU is set.
 		If KeyAscii = System.Windows.Forms.Keys.Escape Then

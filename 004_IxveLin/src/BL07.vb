@@ -48,12 +48,11 @@ Partial Friend Class BL07
 
 
 	''' <summary>
-	''' These section arrays start as Nothing with no bounds, so each needs a ReDim before any
-	''' element is read or written. A ReDim without Preserve discards the entries already held.
+	''' The sections of the two beams and haunches: index 0 the right one, 1 the left one.
 	''' </summary>
-	Dim POU_sec() As METAL.t_section
-	Dim JarSup_Sec() As METAL.t_section
-	Dim JarInf_Sec() As METAL.t_section
+	Dim POU_sec(1) As METAL.t_section
+	Dim JarSup_Sec(1) As METAL.t_section
+	Dim JarInf_Sec(1) As METAL.t_section
 
 	''' <summary>
 	''' A Single holds about seven significant digits, so comparing it with a Double using "=" can
@@ -76,10 +75,10 @@ Partial Friend Class BL07
 	Dim NbGrpBou As Short ' Nombre de groupes de boulons
 	Dim nulinTABBOU As Short ' numéro de ligne du tableau des boulons
 	''' <summary>
-	''' GrpBou is Nothing until its first ReDim, and indexing it or taking UBound before then raises
-	''' an exception. NbGrpBou is a separate field and is not derived from the array's length.
+	''' The bolt groups being edited, 1 to NbGrpBou. NbGrpBou is a separate field and is not
+	''' derived from the array's length.
 	''' </summary>
-	Dim GrpBou() As BL07_Module_EncPouPou.t07_GrpBou
+	Dim GrpBou(A07_MAXGRPBOU) As BL07_Module_EncPouPou.t07_GrpBou
 
 	' variables temporaires de saisie d'un groupe de boulons
 	Dim TabBou_RepartMode As Short

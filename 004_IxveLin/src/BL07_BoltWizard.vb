@@ -4,7 +4,7 @@ Public Class BL07_BoltWizard
 
     Dim key As String
 
-    Friend tmpGrp As BL07_Module_EncPouPou.t07_GrpBou
+    Friend tmpGrp As New BL07_Module_EncPouPou.t07_GrpBou(0)
     Friend BoltType As e_BoltWizard_Mode
     Private Distance As Single
     Private Number As Short

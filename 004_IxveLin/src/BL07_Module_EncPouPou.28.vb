@@ -146,7 +146,8 @@ Partial Module BL07_Module_EncPouPou
             With pou.Aile(a)
                 .e = tf : .b = b : .fy = fy
                 .es = tf / Sin(angP)
-                .ang = angP
+                ' ang is the flange's slope off square to the plate (0 when square).
+                .ang = PI / 2 - angP
                 .cal = True : .ren = False : .ren_ajouté = False
                 .Lsup = BL07_Face(pou, d, u, n, IIf(a = 1, h / 2, -h / 2 + tf), .Xsup)
                 .Linf = BL07_Face(pou, d, u, n, IIf(a = 1, h / 2 - tf, -h / 2), .Xinf)
@@ -201,6 +202,9 @@ Partial Module BL07_Module_EncPouPou
                 pou.Aile(k).Xaxe = (pou.Aile(k).Xsup + pou.Aile(k).Xinf) / 2
             End If
         End With
+        ' The beam's outer faces at the plate, for the groups over and under it.
+        BL07_Stock_PA(IIf(d, pou.Aile(1).Lsup.Deb, pou.Aile(1).Lsup.fin), e07_PA_typ.PA_Poutre, CONSTANT.e_PosV.Dessus, 0, coté)
+        BL07_Stock_PA(IIf(d, pou.Aile(pou.NbAile).Linf.Deb, pou.Aile(pou.NbAile).Linf.fin), e07_PA_typ.PA_Poutre, CONSTANT.e_PosV.Dessous, 0, coté)
         ' Haunches under or over the beam at the plate.
         BL07_Jarret(pou, pou.JarretInf, d, u, n, angP, False)
         BL07_Jarret(pou, pou.JarretSup, d, u, n, angP, True)
@@ -270,7 +274,7 @@ Partial Module BL07_Module_EncPouPou
         wa.Deb = Math2d.Pt_Intersection_2lignes(A07_PlaPlan, wa, False)
 
         With pou.Aile(k)
-            .e = tf : .fy = fy : .ang = angP : .ren_ajouté = False
+            .e = tf : .fy = fy : .ang = PI / 2 - angP : .ren_ajouté = False
             If sup Then
                 .Lsup = w : .Linf = wi
             Else
@@ -313,16 +317,18 @@ Partial Module BL07_Module_EncPouPou
     Private Sub BL07_Pla_Geom(ByRef pla As t07_Platine, ByRef pou As t07_Poutre, ByVal d As Boolean)
         Dim x0, x1 As Single
         Dim coté As CONSTANT.e_PosH = IIf(d, CONSTANT.e_PosH.right, CONSTANT.e_PosH.left)
-        pla.iPA0 = BL07_RecherchePA(pla.p0)
-        pla.iPA1 = BL07_RecherchePA(pla.p1)
-        If pla.iPA0 > 0 Then x0 = a07_PA(pla.iPA0).X + pla.P0_dx Else x0 = pou.Aile(1).Xsup
-        If pla.iPA1 > 0 Then x1 = a07_PA(pla.iPA1).X + pla.P1_dx Else x1 = pou.Aile(pou.NbAile).Xinf
+        Dim i0 As Short = BL07_RecherchePA(pla.p0)
+        Dim i1 As Short = BL07_RecherchePA(pla.p1)
+        If i0 > 0 Then x0 = a07_PA(i0).X + pla.P0_dx Else x0 = pou.Aile(1).Xsup
+        If i1 > 0 Then x1 = a07_PA(i1).X + pla.P1_dx Else x1 = pou.Aile(pou.NbAile).Xinf
         pla.Xsup = Math.Max(x0, x1)
         pla.Xinf = Math.Min(x0, x1)
         pla.lng = pla.Xsup - pla.Xinf
         pla.numat = IIf(pla.numat_ini > 0, pla.numat_ini, IIf(pou.numat > 0, pou.numat, nuMatAcier))
-        BL07_Stock_PA(Point_axelocal_2pt(A07_P0, A07_DIRPLA, pla.Xsup, 0), e07_PA_typ.PA_Platine, CONSTANT.e_PosV.Dessus, 0, coté)
-        BL07_Stock_PA(Point_axelocal_2pt(A07_P0, A07_DIRPLA, pla.Xinf, 0), e07_PA_typ.PA_Platine, CONSTANT.e_PosV.Dessous, 0, coté)
+        ' iPA0 and iPA1 are the plate's own ends (its P0 and P1 sides), where the welds, bolt
+        ' checks and drawing read its limits.
+        pla.iPA0 = BL07_Stock_PA(Point_axelocal_2pt(A07_P0, A07_DIRPLA, x0, 0), e07_PA_typ.PA_Platine, IIf(x0 >= x1, CONSTANT.e_PosV.Dessus, CONSTANT.e_PosV.Dessous), 0, coté)
+        pla.iPA1 = BL07_Stock_PA(Point_axelocal_2pt(A07_P0, A07_DIRPLA, x1, 0), e07_PA_typ.PA_Platine, IIf(x0 >= x1, CONSTANT.e_PosV.Dessous, CONSTANT.e_PosV.Dessus), 0, coté)
     End Sub
 
     ''' <summary>
@@ -419,6 +425,7 @@ Partial Module BL07_Module_EncPouPou
         a07_VAL.txtrv = 0 : a07_VAL.txtrv_obj = "" : a07_VAL.txtrv_pou = 0
 
         BL07_sections_mmTOm()
+        BL07_Bou_Fic()
         Mat_RenAile(a07_BAR.PouD.RenAileSup, a07_VAL.PLaD.numat_ini, a07_BAR.PouD.numat)
         Mat_RenAile(a07_BAR.PouD.RenAileInf, a07_VAL.PLaD.numat_ini, a07_BAR.PouD.numat)
         Mat_RenAile(a07_BAR.PouG.RenAileSup, a07_VAL.PLaG.numat_ini, a07_BAR.PouG.numat)
@@ -449,6 +456,25 @@ Partial Module BL07_Module_EncPouPou
         BL07_Bou_MaxEff0()
         BL07_Calcul_Side(a07_BAR.PouD, a07_VAL.PLaD, 1, "PouD")
         BL07_Calcul_Side(a07_BAR.PouG, a07_VAL.PLaG, -1, "PouG")
+    End Sub
+
+    ''' <summary>
+    ''' The bolts' class and diameter from their file, as BL09 reads them: the stress in t/m²
+    ''' (kg/mm² in the file), the diameters in m and the area in m² (mm and mm² in the file); a
+    ''' clearance given replaces the file's hole.
+    ''' </summary>
+    Private Sub BL07_Bou_Fic()
+        LireFicBou(a07_VAL.BouFic, False)
+        If BOU_VerifClass(a07_VAL.BouClasse.ClasBou, a07_VAL.BouClasse) Then
+            a07_VAL.BouClasse.sig = a07_VAL.BouClasse.sig * 1000
+        Else
+            BL07_AjErr("#-615#", "Classe " & a07_VAL.BouClasse.ClasBou & " inconnue dans fichier " & a07_VAL.BouFic)
+            a07_VAL.BouClasse.sig = 0
+        End If
+        If Not BOU_VerifDiam(a07_VAL.BouDia.diabou, a07_VAL.BouDia, 0.001) Then
+            BL07_AjErr("#-615#", "Diamètre " & a07_VAL.BouDia.diabou & " inconnu dans fichier " & a07_VAL.BouFic)
+        End If
+        If a07_VAL.BouJeu > 0 Then a07_VAL.BouDia.DiaTrou = a07_VAL.BouDia.diabou / 1000 + a07_VAL.BouJeu
     End Sub
 
     ''' <summary>

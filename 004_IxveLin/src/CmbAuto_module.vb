@@ -2613,7 +2613,7 @@ Module CmbAuto_Module
                         End If
                     Else
                         nbFicCmbAuto += 1
-                        FicCmbAuto(nbFicCmbAuto) = xac(2)
+                        FicCmbAuto(nbFicCmbAuto) = xac0(2)
                     End If
             End Select
         Loop

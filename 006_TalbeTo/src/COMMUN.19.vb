@@ -676,9 +676,11 @@ p:
             w = VB.Left(w, pos - 1)
         End If
 
-        ' A wholly numeric text is taken as a message number unless IsNotNumeric is set.
-        If VB.IsNumeric(w) And Not IsNotNumeric Then
-            w = msgout(VB.Val(w), "", "", "")
+        ' A whole number that a message number can hold is taken as one unless IsNotNumeric is set;
+        ' a value shown without its unit (a stress of 90000 in a tooltip) stays as it is.
+        Dim nomess As Short
+        If Short.TryParse(w, nomess) And Not IsNotNumeric Then
+            w = msgout(nomess, "", "", "")
         Else
             Do While InStr(w, "#") > 0
                 pos = InStr(w, "#")

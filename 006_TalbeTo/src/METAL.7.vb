@@ -319,7 +319,8 @@ Partial Module METAL
                     Else
                         E = EPLAQ(j)
                     End If
-                    .Items.Add(CStr(E))
+                    ' With a point, as valDIM writes the thickness the form selects by its text.
+                    .Items.Add(ChgComma(CStr(E)))
                     If ep = E Then Nu = .Items.Count - 1
                 End If
             Next j
