@@ -59,7 +59,8 @@ Partial Module BL01_module
     Public BL1_AffPente As Short
     Public xENC_Aff_DebRenf As Boolean
 
-    Private X(), Y() As Single
+    ' The column's outline in the drawing, corners 1 to 4.
+    Private X(4), Y(4) As Single
 
     Public Encas_CtrlB_Form As BL_CTRLB
 

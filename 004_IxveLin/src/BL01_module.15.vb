@@ -8,10 +8,11 @@ Partial Module BL01_module
     Private xd As Single ' X droite [en mm]
     Private xg As Single ' X gauche [en mm]
 
-    Private xtg() As Single ' xtg indique la distance du bord gauche de 1 si de la colonne
-    Private ytg() As Single ' ytg indique allure de la poutre en fonction de la distance au bord de la colonne
-    Private xtd() As Single ' xtd indique la distance du bord droit de 1 si de la colonne
-    Private ytd() As Single ' ytd indique allure de la poutre en fonction de la distance au bord de la colonne
+    ' The beam outlines of BL_CalculTrav, points 1 to 10.
+    Private xtg(10) As Single ' xtg indique la distance du bord gauche de 1 si de la colonne
+    Private ytg(10) As Single ' ytg indique allure de la poutre en fonction de la distance au bord de la colonne
+    Private xtd(10) As Single ' xtd indique la distance du bord droit de 1 si de la colonne
+    Private ytd(10) As Single ' ytd indique allure de la poutre en fonction de la distance au bord de la colonne
 
     Public Sub BL01_to_BL07()
         Dim gorge As Single

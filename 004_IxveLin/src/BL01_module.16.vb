@@ -26,28 +26,30 @@ Partial Module BL01_module
     Public ENC_PlaqAmePot_Yinf As Single
     Public ENC_PlaqAmePot_PenteSup As Single
     Public CoupeRenf_sens As Short
-    Private x2() As Single
-    Private y2() As Single
-    Private ybd() As Single
-    Private ybg() As Single
-    Private xARd() As Single
-    Private yARd() As Single
-    Private xSRd() As Single
-    Private ySRd() As Single
-    Private xRRd() As Single
-    Private yRRd() As Single
-    Private xRTd() As Single
-    Private yRTd() As Single
-    Private xARg() As Single
-    Private yARg() As Single
-    Private xSRg() As Single
-    Private ySRg() As Single
-    Private xRRg() As Single
-    Private yRRg() As Single
-    Private xRTg() As Single
-    Private yRTg() As Single
-    Private xra() As Single
-    Private yra() As Single
+    ' The points BL_CalculRen, BL_CalculYb and the column drawing fill: cap plate 4, bolt rows,
+    ' haunch 3, its flange 4, its plate 4 and angle, its stiffener 4, web stiffener 4.
+    Private x2(4) As Single
+    Private y2(4) As Single
+    Private ybd(BL1_NBMAX) As Single
+    Private ybg(BL1_NBMAX) As Single
+    Private xARd(3) As Single
+    Private yARd(3) As Single
+    Private xSRd(4) As Single
+    Private ySRd(4) As Single
+    Private xRRd(5) As Single
+    Private yRRd(5) As Single
+    Private xRTd(4) As Single
+    Private yRTd(4) As Single
+    Private xARg(3) As Single
+    Private yARg(3) As Single
+    Private xSRg(4) As Single
+    Private ySRg(4) As Single
+    Private xRRg(5) As Single
+    Private yRRg(5) As Single
+    Private xRTg(4) As Single
+    Private yRTg(4) As Single
+    Private xra(4) As Single
+    Private yra(4) As Single
 
 
     Private Sub ElevCoiffePoto(ByRef dyr As Single, ByRef erpts As Short, ByRef angp As Single, ByRef Yrdsup As Single, ByRef yp2 As Single, ByRef M As Short)

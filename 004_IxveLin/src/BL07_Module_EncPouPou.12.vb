@@ -331,9 +331,7 @@ Partial Module BL07_Module_EncPouPou
                             Case "COT_DEBORDS"
                                 A07_Pla_Debordsup_Cot = xai(3)
                                 A07_Pla_Debordinf_Cot = xai(4)
-                            ' PLAT PA and PERS PA both write A07_AffPA(2), so whichever line comes
-                            ' last in the file wins.
-                            Case "PA" : Call BL07_OPTGRA_Load_AffPA(A07_AffPA(2))
+                            Case "PA" : Call BL07_OPTGRA_Load_AffPA(A07_AffPA(1))
                             Case Else
                         End Select
 

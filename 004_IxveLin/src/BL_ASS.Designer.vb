@@ -13,6 +13,7 @@ Partial Class BL_ASS
         MyBase.Dispose(Disposing)
     End Sub
     Private components As System.ComponentModel.IContainer
+    Public ToolTip1 As System.Windows.Forms.ToolTip
     Public WithEvents txtA4S As System.Windows.Forms.TextBox
     Public WithEvents lblA4Smini As System.Windows.Forms.Label
     Public WithEvents lblA4Smaxi As System.Windows.Forms.Label
@@ -91,6 +92,7 @@ Partial Class BL_ASS
 
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
+        Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
         Me.SuspendLayout()
         Me.txtA4S = New System.Windows.Forms.TextBox
         Me.lblA4Smini = New System.Windows.Forms.Label
