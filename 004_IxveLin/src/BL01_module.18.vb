@@ -429,11 +429,42 @@ Partial Module BL01_module
     End Sub
 
     ''' <summary>
-    ''' Drawing of a column under a beam (POTPOU): the elevation of the joint, whose limits and
-    ''' plates MLgraph_BL already set out for this arrangement.
+    ''' Drawing of a column under a beam (POTPOU), in elevation: the beam (poto) runs level over
+    ''' the node, the column (trad) stands under it on its end plate (Pld), and the plate's bolt
+    ''' rows, placed from the column's flanges as its series give them, cross the beam's flange.
     ''' </summary>
     Public Sub BL01_Graph_POTsousPOU(ByRef qtyp As e_Periph_graph, Optional ByRef qfic As String = "")
-        MLgraph_BL(qtyp, qfic)
+        Dim hc As Single = trad.h / 2, e As Single = Pld.e
+        Dim lp As Single = maxi(Pld.h / 2, hc)
+        Dim lb As Single = maxi(3 * hc, 2 * poto.h), lc As Single = maxi(4 * hc, 2 * poto.h)
+        Dim n As Short, X(BL1_NBMAX) As Single
+        ini_OA()
+        Ginit(qtyp, qfic)
+        If qtyp = e_Periph_graph.ecran Then Gclear()
+        Select Case Aff_Tpl(nutpl)
+            Case 2 : TPL_draw(qtyp)
+            Case 1 : MLcartouche(qtyp)
+            Case 0 : Aff_Titre_Graphique(qtyp)
+        End Select
+        Gshow(-lb, lb, -e - lc, poto.h + lp)
+        Gtrait(BarTrait)
+        Grectangle(-lb, lb, 0, poto.h)
+        GLine(-lb, poto.tf, lb, poto.tf) : GLine(-lb, poto.h - poto.tf, lb, poto.h - poto.tf)
+        Grectangle(-hc, hc, -e, -e - lc)
+        GLine(-hc + trad.tf, -e, -hc + trad.tf, -e - lc) : GLine(hc - trad.tf, -e, hc - trad.tf, -e - lc)
+        Gtrait(PlaTrait)
+        Grectangle(-lp, lp, -e, 0)
+        ' Rows: outer ones beyond each flange, then the series inside the upper and lower flanges.
+        If Pld.srxs.a > 0 Then n += 1 : X(n) = hc + Pld.srxs.a
+        For i As Short = 0 To Pld.sr1.n - 1
+            n += 1 : X(n) = hc - trad.tf - Pld.sr1.a - i * Pld.sr1.s
+        Next
+        If Pld.src.a > 0 Then n += 1 : X(n) = -hc + trad.tf + Pld.src.a
+        If Pld.srxi.a > 0 Then n += 1 : X(n) = -hc - Pld.srxi.a
+        For i As Short = 1 To n
+            GLine(X(i), -e - Pld.bou.diabou, X(i), poto.tf + Pld.bou.diabou)
+        Next
+        If qtyp <> e_Periph_graph.ecran Then galpha()
     End Sub
 
 End Module
