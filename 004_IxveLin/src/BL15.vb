@@ -291,7 +291,7 @@ Partial Friend Class BL15
             Case "TRACER"
                 Call MLgraph(e_Periph_graph.impr, "")
             Case "LOAD"
-                ss = Main_ShowOpen("#42#|*.ML_ATT15", nprg, "", "", disc, "", False, False)
+                ss = Main_ShowOpen("#42#|*.BLF15", "BLF15", "", "", disc, "", False, False)
                 ' Only a non-empty path is loaded; otherwise tool15 and the controls stay
                 ' unchanged.
                 If ss > "" Then
@@ -302,7 +302,7 @@ Partial Friend Class BL15
                 End If
 
             Case "SAVE"
-                ss = Main_ShowSave(fic, "#42#|*.ML_ATT15", nprg, "", "")
+                ss = Main_ShowSave(fic, "#42#|*.BLF15", "BLF15", "", "")
                 If ss > "" Then
                     Call BL15_Save(ss)
                 End If

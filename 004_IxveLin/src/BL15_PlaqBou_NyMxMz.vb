@@ -340,12 +340,13 @@ Module BL15_PlaqBou_NyMxMz
                     If sortie Then Exit Sub
                 Next i    'bou
             End If
+            fin_nugrp(sortie)
         End With 'tool15
         '
     End Sub
     ''' <summary>
-    ''' In this file it is reached only from ajout when the bolt table is full. It computes the
-    ''' plane once if sortie was still False, then sets sortie so callers stop adding.
+    ''' Reached at the end of BL15_calcul, or from ajout when the bolt table is full. It computes
+    ''' the plane once if sortie was still False, then sets sortie so callers stop adding.
     ''' </summary>
     Public Sub fin_nugrp(ByRef sortie As Boolean)
         If sortie = False Then
@@ -487,8 +488,8 @@ Module BL15_PlaqBou_NyMxMz
         Dim Cota As New t_NewCotation(0)
         Dim lstP00() As g3d.point3d
         Dim n00 As Short
-        Dim lstPcota(100) As Math2d.point2D
-        Dim xy(100) As Single
+        Dim lstPcota(102) As Math2d.point2D
+        Dim xy(102) As Single
         Dim lstPLAC() As g3d.point3d
         Dim L_cota As Math2d.t_line2d
         Dim nbPcota As Short

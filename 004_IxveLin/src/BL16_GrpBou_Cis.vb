@@ -75,9 +75,9 @@ Module BL16_GrpBou_Cis
 				ElseIf Cmd = "GRP" Then
 
 					Dim nb As Short = xai(2)
-					' Only group numbers 1 and 2 are read, and group lines with any other number
-					' are ignored.
-					If 0 < nb And nb < 3 Then
+					' Group numbers 1 to 3 are read, and group lines with any other number are
+					' ignored.
+					If 0 < nb And nb <= 3 Then
 						Select Case UCase(xac(3))
 							Case "X" : tool16.GRP(nb).X = xas(4)
 							Case "Z" : tool16.GRP(nb).Z = xas(4)

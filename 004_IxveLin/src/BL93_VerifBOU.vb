@@ -165,7 +165,7 @@ Friend Class BL93_VerifBOU
     Const nprg As String = "ML_ATT93"
     Const eprg As String = "BLF93"
 
-    Dim vbou As mdl_verifBOU.t_verifBOU
+    Dim vbou As New mdl_verifBOU.t_verifBOU(0)
 
     Dim BouCls_ini As Single
     Dim BouDia_ini As Short

@@ -233,6 +233,12 @@ Friend Class BL_EC3_Paroi_Console
 		' No selected material means the default steel.
 		If EC3outils_numat = 0 Then EC3outils_numat = nuMatAcier
 		
+		c = Get_DIM(Me.txtC.Text)
+		' A missing or non-positive entry falls back to the same defaults as the saved
+		' configuration.
+		If c <= 0 Then c = 0.24
+		t = Get_DIM(Me.txtT.Text)
+		If t <= 0 Then t = 0.016
 		With Materiau(EC3outils_numat)
 			
 			fy = .fy
@@ -243,13 +249,6 @@ Friend Class BL_EC3_Paroi_Console
 				fy = EC3_FyT(EC3outils_numat, t)
 			End If
 		End With
-		
-		c = Get_DIM(Me.txtC.Text)
-		' A missing or non-positive entry falls back to the same defaults as the saved
-		' configuration.
-		If c <= 0 Then c = 0.24
-		t = Get_DIM(Me.txtT.Text)
-		If t <= 0 Then t = 0.016
 		
 		statut_ini = Me.imgcmb_Statut.SelectedItem.Index
 		LongComp = Get_DIM(Me.txtLongComp.Text, True)

@@ -274,6 +274,11 @@ Friend Class BL_EC3_Paroi_Intérieure
         ' With no steel selected, the default steel is used.
         If EC3outils_numat = 0 Then EC3outils_numat = nuMatAcier
 
+        c = Get_DIM(txtC.Text, False, False)
+        If c <= 0 Then c = 0.24
+
+        t = Get_DIM(txtT.Text, False, False)
+        If t <= 0 Then t = 0.016
         fy = Materiau(EC3outils_numat).fy
         fytemp = fy
 
@@ -281,12 +286,6 @@ Friend Class BL_EC3_Paroi_Intérieure
             'Norme EN10025
             fy = EC3_FyT(EC3outils_numat, t)
         End If
-
-        c = Get_DIM(txtC.Text, False, False)
-        If c <= 0 Then c = 0.24
-
-        t = Get_DIM(txtT.Text, False, False)
-        If t <= 0 Then t = 0.016
 
         statut_ini = imgcmb_Statut.SelectedItem.Index
         LongComp = Get_DIM(txtLongComp.Text, True, False)

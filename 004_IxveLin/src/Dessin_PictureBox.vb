@@ -20,13 +20,14 @@ Module Dessin_PictureBox
     Private GPIC_ox As Single
     Private GPIC_oy As Single
 
-    ''' <summary>A blank image the size of the picture, and no move or turn.</summary>
+    ''' <summary>A blank image the size of the picture, with its drawing state, and no move or turn.</summary>
     Public Sub GPIC_Init(ByVal pic As System.Windows.Forms.PictureBox)
         Dim w As Integer = System.Math.Max(pic.ClientSize.Width, 1)
         Dim h As Integer = System.Math.Max(pic.ClientSize.Height, 1)
         If pic.Image Is Nothing OrElse pic.Image.Width <> w OrElse pic.Image.Height <> h Then
             pic.Image = New System.Drawing.Bitmap(w, h)
         End If
+        initializeImage(pic)
         Using g As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(pic.Image)
             g.Clear(pic.BackColor)
         End Using
@@ -57,6 +58,8 @@ Module Dessin_PictureBox
         GPIC_qy = -s
         GPIC_ox = w / 2 / GPIC_qx - (xmin + xmax) / 2
         GPIC_oy = h / 2 / GPIC_qy - (ymin + ymax) / 2
+        ' the same scale for the text written at the drawing's current point (CurrentX, CurrentY)
+        SetImageScale(pic.Image, -GPIC_ox, -GPIC_oy, w / GPIC_qx - GPIC_ox, h / GPIC_qy - GPIC_oy)
         If axe Then
             Using g As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(pic.Image)
                 Using p As New System.Drawing.Pen(System.Drawing.Color.Gray)
@@ -80,6 +83,7 @@ Module Dessin_PictureBox
         yy = GPIC_yc + x * sa + y * ca + GPIC_oy
     End Sub
 
+    ''' <summary>A line from (x1, y1) to (x2, y2); its end becomes the current point.</summary>
     Public Sub GPIC_Line(ByVal pic As System.Windows.Forms.PictureBox, ByVal x1 As Single, ByVal y1 As Single,
                          ByVal x2 As Single, ByVal y2 As Single, ByVal col As Integer)
         Dim xx1, yy1, xx2, yy2 As Single
@@ -92,6 +96,7 @@ Module Dessin_PictureBox
             End Using
         End Using
         GPIC_derX = x2 : GPIC_derY = y2 : GPIC_derCOL = col
+        pic.Image.Tag.CurrentX = xx2 - GPIC_ox : pic.Image.Tag.CurrentY = yy2 - GPIC_oy
         pic.Invalidate()
     End Sub
 
@@ -122,7 +127,7 @@ Module Dessin_PictureBox
         pic.Invalidate()
     End Sub
 
-    ''' <summary>A point (a small dot) in the colour of the last line.</summary>
+    ''' <summary>A point (a small dot) in the colour of the last line; it becomes the current point.</summary>
     Public Sub GPIC_pset(ByVal pic As System.Windows.Forms.PictureBox, ByVal x As Single, ByVal y As Single)
         Dim xx, yy As Single
         If pic.Image Is Nothing Then GPIC_Init(pic)
@@ -133,6 +138,7 @@ Module Dessin_PictureBox
             End Using
         End Using
         GPIC_derX = x : GPIC_derY = y
+        pic.Image.Tag.CurrentX = xx - GPIC_ox : pic.Image.Tag.CurrentY = yy - GPIC_oy
         pic.Invalidate()
     End Sub
 End Module

@@ -517,7 +517,9 @@ Partial Class MainForm
 			Call METAL.GcfgCAR("EC3.CAR.SEC_CAR", section_tmp.car)
 			Call METAL.GcfgPRO("EC3.CAR.SEC_PRO", section_tmp.pro)
 		End If
-		' When no material is stored, the material number falls back to nuMatAcier.
+		' When no material is stored, the material number falls back to nuMatAcier. The dialog is
+		' kept by its instance: once closed it disposes itself, and SECTION would then be a new one.
+		Dim dlgSection As SECTION = SECTION
 		SECTION.numat = GCfgInt(Prog, "EC3.CAR.SEC_NUMAT", nuMatAcier)
 		ML_str(1) = "Caractéristiques section simple suivant EC3"
 		ML_val(1) = 999
@@ -528,9 +530,9 @@ Partial Class MainForm
 		' material stay as they were.
 		If ML_retour = -1 Then
 			Call METAL.WCfgSec("EC3.CAR.SEC", section_tmp)
-			' The material is read back from SECTION after the dialog closes, so changes made in
-			' the dialog are saved.
-			Call wcfgInt(Prog, "EC3.CAR.SEC_NUMAT", SECTION.numat)
+			' The material is read back from the dialog after it closes, so changes made in the
+			' dialog are saved.
+			Call wcfgInt(Prog, "EC3.CAR.SEC_NUMAT", dlgSection.numat)
 		End If
 	End Sub
 	
