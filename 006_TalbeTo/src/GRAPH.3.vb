@@ -173,6 +173,8 @@ GLABE1:
                 inf_tem = Qdessin(7)
                 Sup_tem = Qdessin(8)
             End If
+            ' As in Gmodif, the HPGL file's window may come with its y limits inverted.
+            If qper = e_Periph_graph.fic_hpgl And Sup_tem < inf_tem Then swap(inf_tem, Sup_tem)
             Select Case qper
                 Case e_Periph_graph.fic_dxf
                     PrintLine(nuGraOut, "0 " & cr & "TEXT")
@@ -207,7 +209,7 @@ GLABE1:
                     qp2 = (xx < Qdessin(5) Or xx > Qdessin(6))
                     If yy < inf_tem Or yy > Sup_tem Then qp2 = True
                     If Not qp2 Then
-                        PrintLine(nuGraOut, "CP" & qdeb & "," & qfin & ";")
+                        PrintLine(nuGraOut, "CP" & Uformat(qdeb) & "," & Uformat(qfin) & ";")
                         PrintLine(nuGraOut, "NDLE" & qqq & Chr(3) & ";")
                     End If
                 Case e_Periph_graph.ecran, e_Periph_graph.impr
@@ -254,7 +256,7 @@ GLABE1:
         If qper = e_Periph_graph.fic_hpgl Then
             cos_alpha = Math.Cos(alpha)
             sin_alpha = Math.Sin(alpha)
-            PrintLine(nuGraOut, "DI" & cos_alpha & "," & sin_alpha & ";")
+            PrintLine(nuGraOut, "DI" & Uformat(cos_alpha) & "," & Uformat(sin_alpha) & ";")
         Else
             ' The unit direction is mapped through Xltrad/Yltrad and then normalised again. The
             ' stored direction therefore follows the mapped axes, not the raw angle.
@@ -601,7 +603,7 @@ GLABE1:
             sup_tem = Qdessin(8)
         End If
         ' Inversion pour la palette
-        If Math.Abs(Qdessin(9)) = 9 Then
+        If Math.Abs(Qdessin(9)) = 9 Or Qdessin(9) = e_Periph_graph.fic_hpgl Then
             If sup_tem < inf_tem Then
                 swap(inf_tem, sup_tem)
             End If
@@ -730,7 +732,7 @@ GLABE1:
                 ncur = 0
                 qlu = "SP;"
             End If
-            If ((nparam = 3) Or (nparam = 5)) Then
+            If ((nparam = 3) Or (nparam = 5) Or (nparam = e_Periph_graph.fic_hpgl)) Then
                 PrintLine(nuGraOut, qlu)
             End If
             qcolor = ncur
@@ -741,10 +743,10 @@ GLABE1:
     Sub Gpenup()
         Dim nparam As e_Periph_graph
         nparam = Qdessin(9)
-        If (nparam = 3) Or (nparam = 5) Then
+        If (nparam = 3) Or (nparam = 5) Or (nparam = e_Periph_graph.fic_hpgl) Then
             PrintLine(nuGraOut, "PU;")
         End If
-        ' The pen is marked up for every device; "PU;" is written only for devices 3 and 5.
+        ' The pen is marked up for every device; "PU;" is written only for devices 3, 5 and the HPGL file.
         Qdessin(23) = 0
     End Sub
     ''' <summary>
@@ -792,7 +794,7 @@ GLABE1:
             ' For qp <= -1 the pen state is set before the move: -1 gives down (|2-1| mod 2 = 1)
             ' and -2 gives up. The routine then returns without a second pen change.
             lq = Int(Math.Abs(2 + qp)) Mod 2
-            If ((nparam = 3) Or (nparam = 5)) Then
+            If ((nparam = 3) Or (nparam = 5) Or (nparam = e_Periph_graph.fic_hpgl)) Then
                 qlu = "PU;"
                 If lq = 1 Then qlu = "PD;"
                 PrintLine(nuGraOut, qlu)
@@ -804,7 +806,7 @@ GLABE1:
         ' For qp >= 0 the move comes first and the pen state follows the parity of qp: even lifts,
         ' odd lowers. Qdessin(23) keeps 1 for down and 0 for up.
         lq = Int(qp) Mod 2
-        If ((nparam = 3) Or (nparam = 5)) Then
+        If ((nparam = 3) Or (nparam = 5) Or (nparam = e_Periph_graph.fic_hpgl)) Then
             qlu = "PU;"
             If lq = 1 Then qlu = "PD;"
             PrintLine(nuGraOut, qlu)

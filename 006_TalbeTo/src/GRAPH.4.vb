@@ -33,9 +33,9 @@ Partial Module GRAPH
             Case 3, 4, 5, e_Periph_graph.fic_hpgl
                 If Not modif Then
                     '-- Move to start of line
-                    If ((x1 <> U1) Or (y1 <> V1)) And Qdessin(23) <> 0 Then Print(nuGraOut, "PU;PA" & x1 & "," & y1 & ";PD;")
+                    If ((x1 <> U1) Or (y1 <> V1)) And Qdessin(23) <> 0 Then Print(nuGraOut, "PU;PA" & Uformat(x1) & "," & Uformat(y1) & ";PD;")
                     '-- Draw the line (Move to end of line)
-                    PrintLine(nuGraOut, "PA" & U2 & "," & V2 & ";")
+                    PrintLine(nuGraOut, "PA" & Uformat(U2) & "," & Uformat(V2) & ";")
                 End If
             ' DXF output takes data coordinates unchanged, not the translated plot units.
             Case -9, e_Periph_graph.fic_dxf

@@ -19,7 +19,7 @@ Friend Class OPT_EXPORT_CAD
 		chkExitMLW_MLCAD.CheckState = ExitMLW_MLCAD
 		' dprg is joined directly to the file pattern, so it must end with a path separator.
 		Cmb_Ini_FileNames(cmbCVPRF_ADM, dprg & "*.cv_prf", Fic_CvPrf_ExportADV, 0, True)
-		Cmb_Ini_FileNames(cmbCVMAT_ADM, dprg & "*.cv_MAT", Fic_CvMat_ExportADV, 0, True)
+		Cmb_Ini_FileNames(cmbCVMAT_ADM, dprg & "*.cv_mat", Fic_CvMat_ExportADV, 0, True)
 
 	End Sub
 

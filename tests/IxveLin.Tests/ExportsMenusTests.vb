@@ -1,0 +1,196 @@
+
+''' <summary>
+''' The main window's exports, applications list, consult and support menus, and the jobs that open
+''' a file in the text editor, run as a user runs them: the menu commands through tag2cmd, the
+''' dialogs answered as a user fills them. The programs a job starts (the text editor, TalbeTo) are
+''' found among this process's children and ended once seen, as a user closes them.
+''' </summary>
+Public Class ExportsMenusTests
+    Private Shared ReadOnly Shut As New Action(Of Form)(AddressOf CloseDialog)
+    Private Shared ReadOnly DialogForm As Type = GetType(CommonDialog).GetNestedType("DialogForm", Reflection.BindingFlags.NonPublic)
+    Private Const Hidden As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+
+    ''' <summary>What a user does in an open or save dialog: types the name, then Open or Save.</summary>
+    Private Shared Function Typed(ByVal name As String) As Action(Of Form)
+        Return Sub(f As Form)
+                   Dim dlg As Object = f.GetType().GetField("owner", Hidden).GetValue(f)
+                   CType(GetType(FileDialog).GetField("fileNameComboBox", Hidden).GetValue(dlg), ComboBox).Text = name
+                   CType(GetType(FileDialog).GetField("openSaveButton", Hidden).GetValue(dlg), Button).PerformClick()
+               End Sub
+    End Function
+
+    ''' <summary>Runs act on the window, then closes it.</summary>
+    Private Shared Function Then_(ByVal act As Action(Of Form)) As Action(Of Form)
+        Return Sub(f As Form)
+                   Try
+                       act(f)
+                   Finally
+                       If f.Visible Then CloseDialog(f)
+                   End Try
+               End Sub
+    End Function
+
+    ''' <summary>Runs a user's action, answering the windows it opens (see Program.Answer).</summary>
+    Private Shared Sub Run(ByVal act As Action, ParamArray steps As Object())
+        Dim t As Timer = Answer(steps)
+        Try
+            act()
+        Finally
+            t.Stop()
+        End Try
+    End Sub
+
+    Private Shared Sub Run(ByVal c As String, ParamArray steps As Object())
+        Run(Sub() MainWindow().tag2cmd(c), steps)
+    End Sub
+
+    ''' <summary>A form's own command dispatcher.</summary>
+    Private Shared Sub Xcmd(ByVal f As Form, ByVal c As String)
+        f.GetType().GetMethod("xcmd", Hidden).Invoke(f, {c})
+    End Sub
+
+    Private Shared Function Field(Of T)(ByVal f As Form, ByVal name As String) As T
+        Return CType(f.Controls.Find(name, True)(0), Object)
+    End Function
+
+    ''' <summary>
+    ''' Runs act and returns the command line of the program it started (a child of this process
+    ''' whose command line holds name), which is then ended by its id; Nothing when none started.
+    ''' </summary>
+    Private Shared Function Started(ByVal name As String, ByVal act As Action) As String
+        Dim found As String = Nothing
+        Dim self As String = CStr(Diagnostics.Process.GetCurrentProcess().Id)
+        Dim watcher As New Threading.Thread(
+            Sub()
+                For tick As Integer = 1 To 300
+                    For Each proc As String In Directory.GetDirectories("/proc")
+                        Try
+                            Dim stat As String = File.ReadAllText(proc & "/stat")
+                            Dim line As String = File.ReadAllText(proc & "/cmdline").Replace(ChrW(0), " ")
+                            If stat.Substring(stat.LastIndexOf(")") + 2).Split(" "c)(1) = self AndAlso
+                               line.IndexOf(name, StringComparison.OrdinalIgnoreCase) >= 0 Then
+                                found = line
+                                Diagnostics.Process.GetProcessById(CInt(Path.GetFileName(proc))).Kill()
+                                Return
+                            End If
+                        Catch ex As IOException
+                        End Try
+                    Next
+                    Threading.Thread.Sleep(100)
+                Next
+            End Sub)
+        watcher.Start()
+        act()
+        watcher.Join()
+        Return found
+    End Function
+
+    ''' <summary>Runs test with disc set to a new study folder (given with its "\"), then puts disc back.</summary>
+    Private Shared Sub InStudy(ByVal test As Action(Of String))
+        MainWindow()
+        Dim old As String = disc
+        disc = NewFolder("study") & "\"
+        Try
+            test(disc)
+        Finally
+            disc = old
+        End Try
+    End Sub
+
+    ''' <summary>The new joints of the families whose drawings are done, with their data forms.</summary>
+    Private Shared ReadOnly Families As Object()() = {
+        New Object() {"NOUVEAU_PIED_ART", GetType(BL02)},
+        New Object() {"ART_POUPOU", GetType(BL03)},
+        New Object() {"BL06.NOUVEAU.DEFAUT1", GetType(BL06)},
+        New Object() {"BL07.NOUVEAU.DEFAUT", GetType(BL07)},
+        New Object() {"CREA_PIED.TUBR", GetType(BL12)}}
+
+    <Fact>
+    Public Sub DxfAndHpglExportsWriteTheJointOfEachFamily()
+        InStudy(Sub(dir)
+                    For Each j As Object() In Families
+                        Run(CStr(j(0)), j(1), Shut)
+                        Run("EXPORT.DXF", DialogForm, Typed(dir & "j.DXF"))
+                        Run("EXPORT.HGL", DialogForm, Typed(dir & "j.HGL"))
+                        ' the joint's lines; the sheet's size (CACT-DXF.CFG) places the texts: no NaN
+                        Dim dxf As String() = File.ReadAllLines(dir & "j.DXF")
+                        Assert.True(dxf.Count(Function(l) l = "LINE" OrElse l = "VERTEX") > 10 AndAlso Not dxf.Contains("NaN"), j(0) & " DXF")
+                        ' the plotter draws (pen down) at coordinates with a decimal point
+                        Dim hpgl As String() = File.ReadAllText(dir & "j.HGL").Split({";"c, ControlChars.Cr, ControlChars.Lf}, StringSplitOptions.RemoveEmptyEntries)
+                        Assert.True(hpgl.Count(Function(l) l = "PD") > 10, j(0) & " HPGL draws nothing")
+                        Assert.All(hpgl.Where(Function(l) l.StartsWith("PA")), Sub(l) Assert.Matches("^PA-?[0-9.E-]+,-?[0-9.E-]+$", l))
+                        File.Delete(dir & "j.DXF")
+                        File.Delete(dir & "j.HGL")
+                    Next
+                End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub VisionWritesTheViewerFileThenStopsWithoutTheViewer()
+        InStudy(Sub(dir)
+                    For Each j As Object() In {Families(0), Families(1), Families(3)}
+                        Messages.Clear()
+                        Run(CStr(j(0)), j(1), Shut)
+                        Run("VISION")
+                        Assert.True(File.Exists(dir & "MEL_ATT" & CInt(ATT_typ).ToString("00") & "_VIS.DO4"), j(0) & " wrote no DO4")
+                        Assert.Contains(Messages, Function(m) m.Contains("mef.exe"))
+                    Next
+                    ' a family the viewer does not take: its message, no file
+                    Messages.Clear()
+                    Run("CREA_PIED.TUBR", GetType(BL12), Shut)
+                    Run("VISION")
+                    Assert.Contains(Messages, Function(m) m.Contains("VISION"))
+                    Assert.False(File.Exists(dir & "MEL_ATT12_VIS.DO4"))
+                End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub XstExportFillsTheTemplateOfTheBase()
+        Dim oldDir As String = GCfgStr(Prog, "DIR.XST", "")
+        Try
+            InStudy(Sub(dir)
+                        Run("NOUVEAU_PIED_ART", GetType(BL02), Shut)
+                        Run("SAVE_XST", DialogForm, Typed(dir & "base"))
+                        ' the template's keys in its order, each with the joint's value
+                        Dim lines As String() = File.ReadAllLines(dir & "base.J1004")
+                        Assert.Equal(File.ReadAllLines(dprg & "1004.XST").Select(Function(l) l.Split(" "c)(0)), lines.Select(Function(l) l.Split(" "c)(0)))
+                        Assert.Contains("joint.SAVEAS_FILE base", lines)
+                        Assert.Contains("joint.E1 " & CStr(poto.h / 2), lines)
+                        Messages.Clear()
+                        Run("ART_POUPOU", GetType(BL03), Shut)
+                        Run("SAVE_XST")
+                        Assert.Contains(Messages, Function(m) m.Contains("XSTEEL"))
+                    End Sub)
+        Finally
+            WCfgStr(Prog, "DIR.XST", oldDir)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ExportOptionsListTheMaterialNamesAndSaveTheChoice()
+        MainWindow()
+        Dim old As String = GCfgStr("MELODY", "FIC_CVMAT_EXPORT_ADV", "")
+        Try
+            WCfgStr("MELODY", "FIC_CVMAT_EXPORT_ADV", "", False)
+            Dim listed As New List(Of String)
+            Run("OPT_EXPORT_CAD", GetType(OPT_EXPORT_CAD), New Action(Of Form)(
+                Sub(f)
+                    listed.AddRange(Field(Of ComboBox)(f, "cmbCVMAT_ADM").Items.Cast(Of Object).Select(Function(i) CStr(i)))
+                    Xcmd(f, "VALIDER")
+                End Sub))
+            MainWindow()
+            Assert.Contains("defaut", listed)
+            Assert.Equal("defaut", GCfgStr("MELODY", "FIC_CVMAT_EXPORT_ADV", ""))
+        Finally
+            WCfgStr("MELODY", "FIC_CVMAT_EXPORT_ADV", old, False)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub SendToSaysThereIsNoMailSystem()
+        MainWindow()
+        Messages.Clear()
+        Run("SENDTO")
+        Assert.Contains(Messages, Function(m) m.Contains("messagerie"))
+    End Sub
+End Class
