@@ -500,7 +500,7 @@ Partial Friend Class G_APPLICATIONS
 					f = NameFile(f)
 				End If
 			End If
-			AppItm(X).nom = UCase(f)
+			AppItm(X).nom = f
 		Else
 			AppItm(X).nom = f
 		End If

@@ -168,8 +168,7 @@ Partial Friend Class G_APPLICATIONS
 				' The comparison is true for any non-empty name. A cancelled dialog leaves
 				' FileName empty, so nothing is renamed or saved.
 				If fi > "" Then
-					' The name is stored in upper case, as in every branch that sets NomApplic.
-					NomApplic = UCase(fi)
+					NomApplic = fi
 					Text = NomApplic
 					sauvApplic()
 				End If
@@ -372,7 +371,7 @@ Partial Friend Class G_APPLICATIONS
 				fi = Main_ShowOpen(fi2, fqapp, lg_mnu, "", SFich, "", False, True)
 				
 				If fi > "" Then
-					NomApplic = UCase(fi)
+					NomApplic = fi
 					LireApplic()
 					AffiApplic(False)
 					
@@ -386,7 +385,7 @@ Partial Friend Class G_APPLICATIONS
 				fqapp = rac & "A"
 				fi = Main_ShowOpen(fi2, fqapp, lg_mnu, "", SFich, "", False, True)
 				If fi > "" Then
-					NomApplic = UCase(fi)
+					NomApplic = fi
 					LireApplic()
 					AffiApplic(False)
 					allum(1)
@@ -688,13 +687,12 @@ Partial Friend Class G_APPLICATIONS
 						fi2 = ExtractPath(fi)
 						
 						' An icon stored in dirapplic keeps only its file name. An icon from
-						' anywhere else keeps its full path. Either way it is stored in upper
-						' case.
+						' anywhere else keeps its full path.
 						If fi2 = dirapplic Then
 							fi = NameFile(fi)
 						End If
 						
-						AppItm(NumMacro).icon = UCase(fi)
+						AppItm(NumMacro).icon = fi
 						modif = True
 						AffiApplic(False)
 						
@@ -741,7 +739,7 @@ Partial Friend Class G_APPLICATIONS
 					fi = .FileName
 				End With
 				If fi > "" Then
-					NomApplic = UCase(fi)
+					NomApplic = fi
 					TitApplic = ""
 					
 					' Clears every used slot before NMac drops to 0, so no old item survives in

@@ -211,8 +211,7 @@ Partial Module cmn_ml_jv
 
                     .OverwritePrompt = False
 
-                    .ShowDialog()
-                    r = UCase(.FileName)
+                    If .ShowDialog() = DialogResult.OK Then r = .FileName Else r = ""
                 End With
                 Call DiaMLA2_gosub(r)
                 Exit Sub

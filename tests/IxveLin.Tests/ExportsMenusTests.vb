@@ -20,7 +20,7 @@ Public Class ExportsMenusTests
     End Function
 
     ''' <summary>Runs act on the window, then closes it.</summary>
-    Private Shared Function Then_(ByVal act As Action(Of Form)) As Action(Of Form)
+    Private Shared Function AndClose(ByVal act As Action(Of Form)) As Action(Of Form)
         Return Sub(f As Form)
                    Try
                        act(f)
@@ -192,5 +192,81 @@ Public Class ExportsMenusTests
         Messages.Clear()
         Run("SENDTO")
         Assert.Contains(Messages, Function(m) m.Contains("messagerie"))
+    End Sub
+    ''' <summary>A list as sauvApplic writes it, with a line of a kind the reader does not know.</summary>
+    Private Const Tools As String = "'APPLICATION de MELODY pour WINDOWS" & vbCrLf & vbCrLf &
+        "TITRE Outils de l'étude" & vbCrLf & vbCrLf & "MODE_AFF 1" & vbCrLf &
+        "APP autres.BLA" & vbCrLf & "TITRE Autres outils" & vbCrLf & "NUL" & vbCrLf &
+        "LIEN nulle.part" & vbCrLf & "WWW www.example.org" & vbCrLf
+
+    Private Shared Function Nitems(ByVal f As Form) As Short
+        Return f.GetType().GetField("NMac", Hidden).GetValue(f)
+    End Function
+
+    <Fact>
+    Public Sub ApplicationsListOpensRunsAnItemChangesItsOptionsAndSaves()
+        InStudy(Sub(dir)
+                    File.WriteAllText(dir & "outils.BLA", Tools)
+                    File.WriteAllText(dir & "autres.BLA", "NUL" & vbCrLf)
+                    Dim oldDetail As String = GCfgStr("APPLIC", "DETAIL", "")
+                    Dim counts As New List(Of Short)
+                    Try
+                        Run("OUVRE.APPLIC", GetType(ML_OPEN), New Action(Of Form)(
+                            Sub(f)
+                                ' the user goes to the study folder and picks the list
+                                Field(Of Microsoft.VisualBasic.Compatibility.VB6.DirListBox)(f, "Dir1").Path = dir
+                                Dim files As Microsoft.VisualBasic.Compatibility.VB6.FileListBox = Field(Of Microsoft.VisualBasic.Compatibility.VB6.FileListBox)(f, "File1")
+                                files.SelectedIndex = files.Items.IndexOf("outils.BLA")
+                                f.GetType().GetMethod("valide", Hidden).Invoke(f, Nothing)
+                            End Sub),
+                            GetType(G_APPLICATIONS), AndClose(
+                            Sub(f)
+                                ' the unknown line is passed over: three items
+                                counts.Add(Nitems(f))
+                                f.GetType().GetMethod("mnuAffichage_Options_Click").Invoke(f, {Nothing, EventArgs.Empty})
+                                Xcmd(f, "ENREG")
+                                ' runs the list item: the other list opens in its place
+                                f.GetType().GetMethod("allum", Hidden).Invoke(f, {CShort(1)})
+                                Xcmd(f, "EXEC")
+                                counts.Add(Nitems(f))
+                            End Sub),
+                            GetType(Applic_options), New Action(Of Form)(
+                            Sub(f)
+                                Field(Of ComboBox)(f, "cmbARRANGE").SelectedIndex = 2
+                                f.GetType().GetMethod("Toolbar1_ButtonClick", Hidden).Invoke(f, {Nothing,
+                                    New ToolStripItemClickedEventArgs(Field(Of ToolStrip)(f, "Toolbar1").Items("VALIDER"))})
+                            End Sub))
+                        Assert.Equal({3S, 1S}, counts)
+                        Assert.StartsWith("2 ", GCfgStr("APPLIC", "DETAIL", ""))
+                        Dim saved As String() = File.ReadAllLines(dir & "outils.BLA").Select(Function(l) Trim(l)).ToArray()
+                        Assert.Contains("APP autres.BLA", saved)
+                        Assert.Contains("TITRE Autres outils", saved)
+                        Assert.DoesNotContain(saved, Function(l) l.StartsWith("LIEN"))
+                    Finally
+                        WCfgStr("APPLIC", "DETAIL", oldDetail)
+                        APPLIC_Arrange = 0
+                    End Try
+                End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub CreateAndOpenAStandardApplicationsList()
+        MainWindow()
+        Dim oldStd As String = dSTANDARD
+        Try
+            dSTANDARD = NewFolder("standards") & "\"
+            Dim made As String = dSTANDARD & "Nouvelle.BLA"
+            Dim counts As New List(Of Short)
+            Run("CREA.APPLIC", DialogForm, Typed(made), GetType(G_APPLICATIONS), AndClose(
+                Sub(f)
+                    Xcmd(f, "AJ.NUL")
+                    Xcmd(f, "ENREG")
+                End Sub))
+            Assert.Equal({"'APPLICATION de MELODY pour WINDOWS", "", "MODE_AFF 0", "NUL"}, File.ReadAllLines(made))
+            Run("OUVRE.APPLIC_STD", DialogForm, Typed(made), GetType(G_APPLICATIONS), AndClose(Sub(f) counts.Add(Nitems(f))))
+            Assert.Equal({1S}, counts)
+        Finally
+            dSTANDARD = oldStd
+        End Try
     End Sub
 End Class
