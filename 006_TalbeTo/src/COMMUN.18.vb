@@ -311,7 +311,7 @@ Partial Module COMMUN
         status = True
         Select Case c
             Case "DEL_ALL_RTF"
-                nomfic = disc + "*.rtf"
+                nomfic = disc + "*.RTF"
                 If FichiersExistent(nomfic) Then Kill(nomfic) Else affmsg(-307, disc, "RTF", "", "")
 
             Case "MELODY.INI_PRECEDENT"

@@ -57,13 +57,14 @@ Public Class ExportsMenusTests
     ''' Runs act and returns the command line of the program it started (a child of this process
     ''' whose command line holds name), which is then ended by its id; Nothing when none started.
     ''' </summary>
-    Private Shared Function Started(ByVal name As String, ByVal act As Action) As String
+    Friend Shared Function Started(ByVal name As String, ByVal act As Action) As String
         Dim found As String = Nothing
         Dim self As String = CStr(Diagnostics.Process.GetCurrentProcess().Id)
         Dim watcher As New Threading.Thread(
             Sub()
                 For tick As Integer = 1 To 300
                     For Each proc As String In Directory.GetDirectories("/proc")
+                        If Not Path.GetFileName(proc).All(AddressOf Char.IsDigit) Then Continue For
                         Try
                             Dim stat As String = File.ReadAllText(proc & "/stat")
                             Dim line As String = File.ReadAllText(proc & "/cmdline").Replace(ChrW(0), " ")
@@ -268,5 +269,74 @@ Public Class ExportsMenusTests
         Finally
             dSTANDARD = oldStd
         End Try
+    End Sub
+    ''' <summary>Notes what the file viewer (EDITION) shows, then closes it.</summary>
+    Private Shared Function Viewed(ByVal shown As List(Of String)) As Action(Of Form)
+        Return AndClose(Sub(f) shown.Add(NomFicEdit & " " & CType(f, EDITION).lstEd.Items.Count))
+    End Function
+
+    <Fact>
+    Public Sub ConsultShowsTheBoltFilesAndAnchorRodsAndStartsTalbeToForTheCatalogues()
+        Dim w = MainWindow()
+        Dim files As New List(Of String), shown As New List(Of String)
+        Run(Sub() w.mnuConsultFicBou.PerformClick(), GetType(Tab_Bou), AndClose(
+            Sub(f) files.AddRange(Field(Of ComboBox)(f, "cmbListFicBou").Items.Cast(Of Object).Select(Function(i) CStr(i)))))
+        Assert.Contains("ORDINAIR.BLB", files)
+        Run(Sub() w.mnuConsultTigesAncrage.PerformClick(), GetType(EDITION), Viewed(shown))
+        Assert.Single(shown)
+        Assert.StartsWith(dprg & "Tigeancr.blx ", shown(0))
+        Assert.NotEqual(dprg & "Tigeancr.blx 0", shown(0))
+        ' the catalogues: TalbeTo beside IxveLin, on the table asked for
+        For Each c As String() In {({"CONSULT_PROF", "/GAM"}), ({"CONSULT_MAT", "/MAT"}), ({"CONSULT_REV", "/REV"})}
+            Assert.EndsWith(dprg.Replace("\", "/") & "TalbeTo.exe " & c(1), Started("TalbeTo.exe", Sub() w.tag2cmd(c(0))).TrimEnd())
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub SupportShowsAndDeletesTheSessionHistoryDeletesTheRtfNotesAndShowsTheProtection()
+        InStudy(Sub(dir)
+                    Dim shown As New List(Of String)
+                    his("une ligne de la session", False, False)
+                    Run("HIS.SESSION_SUPPRIMER")
+                    Run("HIS.SESSION.BAK_EDIT", GetType(EDITION), Viewed(shown))
+                    Assert.Contains("une ligne de la session", File.ReadAllText(FicHisBak))
+                    Assert.Contains(FicHisPrg, Started("NOTEPAD", Sub() MainWindow().tag2cmd("HIS.SESSION_EDIT")))
+                    Run("HASP_INFO", GetType(EDITION), Viewed(shown))
+                    Assert.Equal(2, shown.Count)
+                    Assert.StartsWith(FicHisBak & " ", shown(0))
+                    Assert.Contains("PROTECTION", shown(1))
+                    ' the notes the program writes, in upper case
+                    File.WriteAllText(dir & "ML_ATT.RTF", "{\rtf1 }")
+                    Run("DEL_ALL_RTF")
+                    Assert.False(File.Exists(dir & "ML_ATT.RTF"))
+                End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TextEditorOpensTheFileOfEachJob()
+        Dim w = MainWindow()
+        Dim lines As New List(Of String)
+        ' support's settings file (Shell "NOTEPAD.EXE")
+        lines.Add(Started("NOTEPAD", Sub() w.tag2cmd("MELODY.INI_EDITER")))
+        ' a bolt file from the bolt files' window (Shell "notepad.exe")
+        Run(Sub() w.mnuConsultFicBou.PerformClick(), GetType(Tab_Bou), AndClose(
+            Sub(f)
+                Field(Of ComboBox)(f, "cmbListFicBou").Text = "HR.BLB"
+                lines.Add(Started("NOTEPAD", Sub() f.GetType().GetMethod("imgNOTEPAD_Click", Hidden).Invoke(f, {Nothing, EventArgs.Empty})))
+            End Sub))
+        ' the title block a joint type draws, from its display options (ExecCmd)
+        Dim oldTpl As String = BL_TPL_FileName(e_JType.Clip_AngleSimple, 0)
+        Dim tpl As String = Path.Combine(NewFolder("tpl"), "cartouche.BL_TPL03")
+        Try
+            File.WriteAllText(tpl, "")
+            BL_TPL_FileName(e_JType.Clip_AngleSimple, 0) = tpl
+            Run("ART_POUPOU", GetType(BL03), Shut)
+            lines.Add(Started("NOTEPAD", Sub() w.tag2cmd("AFFICHER_TPL.EDIT")))
+        Finally
+            BL_TPL_FileName(e_JType.Clip_AngleSimple, 0) = oldTpl
+        End Try
+        Assert.Contains(FicWinIni, lines(0))
+        Assert.Contains(dprg & "HR.BLB", lines(1))
+        Assert.Contains(tpl, lines(2))
     End Sub
 End Class

@@ -305,7 +305,8 @@ Public Class FileJobsTests
                     For Each name As String In {"a.BL2", "b.RCF", "c.BL3", "d.BLF", "e.BL6", "e.BLF06"}
                         File.WriteAllText(Path.Combine(dir, name), name)
                     Next
-                    Run("CHG_EXTENSIONS")
+                    ' the renaming log opens in the text editor, which the user closes
+                    Assert.Contains(FicHisPrg, ExportsMenusTests.Started("NOTEPAD", Sub() Run("CHG_EXTENSIONS")))
                     Assert.Equal({"a.BLF02", "b.BLF02", "c.BLF03", "d.BLF01", "e.BL6", "e.BLF06"},
                                  Directory.GetFiles(dir).Select(Function(f) Path.GetFileName(f)).OrderBy(Function(f) f, StringComparer.Ordinal))
                     Assert.Equal("e.BLF06", File.ReadAllText(Path.Combine(dir, "e.BLF06")))
