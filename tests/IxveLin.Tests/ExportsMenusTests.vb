@@ -6,19 +6,6 @@
 ''' found among this process's children and ended once seen, as a user closes them.
 ''' </summary>
 Public Class ExportsMenusTests
-    Private Shared ReadOnly Shut As New Action(Of Form)(AddressOf CloseDialog)
-    Private Shared ReadOnly DialogForm As Type = GetType(CommonDialog).GetNestedType("DialogForm", Reflection.BindingFlags.NonPublic)
-    Private Const Hidden As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
-
-    ''' <summary>What a user does in an open or save dialog: types the name, then Open or Save.</summary>
-    Private Shared Function Typed(ByVal name As String) As Action(Of Form)
-        Return Sub(f As Form)
-                   Dim dlg As Object = f.GetType().GetField("owner", Hidden).GetValue(f)
-                   CType(GetType(FileDialog).GetField("fileNameComboBox", Hidden).GetValue(dlg), ComboBox).Text = name
-                   CType(GetType(FileDialog).GetField("openSaveButton", Hidden).GetValue(dlg), Button).PerformClick()
-               End Sub
-    End Function
-
     ''' <summary>Runs act on the window, then closes it.</summary>
     Private Shared Function AndClose(ByVal act As Action(Of Form)) As Action(Of Form)
         Return Sub(f As Form)
@@ -30,23 +17,9 @@ Public Class ExportsMenusTests
                End Sub
     End Function
 
-    ''' <summary>Runs a user's action, answering the windows it opens (see Program.Answer).</summary>
-    Private Shared Sub Run(ByVal act As Action, ParamArray steps As Object())
-        Dim t As Timer = Answer(steps)
-        Try
-            act()
-        Finally
-            t.Stop()
-        End Try
-    End Sub
-
-    Private Shared Sub Run(ByVal c As String, ParamArray steps As Object())
-        Run(Sub() MainWindow().tag2cmd(c), steps)
-    End Sub
-
     ''' <summary>A form's own command dispatcher.</summary>
     Private Shared Sub Xcmd(ByVal f As Form, ByVal c As String)
-        f.GetType().GetMethod("xcmd", Hidden).Invoke(f, {c})
+        f.GetType().GetMethod("xcmd", FileJobsTests.Hidden).Invoke(f, {c})
     End Sub
 
     Private Shared Function Field(Of T)(ByVal f As Form, ByVal name As String) As T
@@ -110,9 +83,9 @@ Public Class ExportsMenusTests
     Public Sub DxfAndHpglExportsWriteTheJointOfEachFamily()
         InStudy(Sub(dir)
                     For Each j As Object() In Families
-                        Run(CStr(j(0)), j(1), Shut)
-                        Run("EXPORT.DXF", DialogForm, Typed(dir & "j.DXF"))
-                        Run("EXPORT.HGL", DialogForm, Typed(dir & "j.HGL"))
+                        FileJobsTests.Run(CStr(j(0)), j(1), FileJobsTests.Shut)
+                        FileJobsTests.Run("EXPORT.DXF", FileJobsTests.DialogForm, FileJobsTests.Typed(dir & "j.DXF"))
+                        FileJobsTests.Run("EXPORT.HGL", FileJobsTests.DialogForm, FileJobsTests.Typed(dir & "j.HGL"))
                         ' the joint's lines; the sheet's size (CACT-DXF.CFG) places the texts: no NaN
                         Dim dxf As String() = File.ReadAllLines(dir & "j.DXF")
                         Assert.True(dxf.Count(Function(l) l = "LINE" OrElse l = "VERTEX") > 10 AndAlso Not dxf.Contains("NaN"), j(0) & " DXF")
@@ -131,15 +104,15 @@ Public Class ExportsMenusTests
         InStudy(Sub(dir)
                     For Each j As Object() In {Families(0), Families(1), Families(3)}
                         Messages.Clear()
-                        Run(CStr(j(0)), j(1), Shut)
-                        Run("VISION")
+                        FileJobsTests.Run(CStr(j(0)), j(1), FileJobsTests.Shut)
+                        FileJobsTests.Run("VISION")
                         Assert.True(File.Exists(dir & "MEL_ATT" & CInt(ATT_typ).ToString("00") & "_VIS.DO4"), j(0) & " wrote no DO4")
                         Assert.Contains(Messages, Function(m) m.Contains("mef.exe"))
                     Next
                     ' a family the viewer does not take: its message, no file
                     Messages.Clear()
-                    Run("CREA_PIED.TUBR", GetType(BL12), Shut)
-                    Run("VISION")
+                    FileJobsTests.Run("CREA_PIED.TUBR", GetType(BL12), FileJobsTests.Shut)
+                    FileJobsTests.Run("VISION")
                     Assert.Contains(Messages, Function(m) m.Contains("VISION"))
                     Assert.False(File.Exists(dir & "MEL_ATT12_VIS.DO4"))
                 End Sub)
@@ -150,16 +123,16 @@ Public Class ExportsMenusTests
         Dim oldDir As String = GCfgStr(Prog, "DIR.XST", "")
         Try
             InStudy(Sub(dir)
-                        Run("NOUVEAU_PIED_ART", GetType(BL02), Shut)
-                        Run("SAVE_XST", DialogForm, Typed(dir & "base"))
+                        FileJobsTests.Run("NOUVEAU_PIED_ART", GetType(BL02), FileJobsTests.Shut)
+                        FileJobsTests.Run("SAVE_XST", FileJobsTests.DialogForm, FileJobsTests.Typed(dir & "base"))
                         ' the template's keys in its order, each with the joint's value
                         Dim lines As String() = File.ReadAllLines(dir & "base.J1004")
                         Assert.Equal(File.ReadAllLines(dprg & "1004.XST").Select(Function(l) l.Split(" "c)(0)), lines.Select(Function(l) l.Split(" "c)(0)))
                         Assert.Contains("joint.SAVEAS_FILE base", lines)
                         Assert.Contains("joint.E1 " & CStr(poto.h / 2), lines)
                         Messages.Clear()
-                        Run("ART_POUPOU", GetType(BL03), Shut)
-                        Run("SAVE_XST")
+                        FileJobsTests.Run("ART_POUPOU", GetType(BL03), FileJobsTests.Shut)
+                        FileJobsTests.Run("SAVE_XST")
                         Assert.Contains(Messages, Function(m) m.Contains("XSTEEL"))
                     End Sub)
         Finally
@@ -174,7 +147,7 @@ Public Class ExportsMenusTests
         Try
             WCfgStr("MELODY", "FIC_CVMAT_EXPORT_ADV", "", False)
             Dim listed As New List(Of String)
-            Run("OPT_EXPORT_CAD", GetType(OPT_EXPORT_CAD), New Action(Of Form)(
+            FileJobsTests.Run("OPT_EXPORT_CAD", GetType(OPT_EXPORT_CAD), AndClose(
                 Sub(f)
                     listed.AddRange(Field(Of ComboBox)(f, "cmbCVMAT_ADM").Items.Cast(Of Object).Select(Function(i) CStr(i)))
                     Xcmd(f, "VALIDER")
@@ -191,7 +164,7 @@ Public Class ExportsMenusTests
     Public Sub SendToSaysThereIsNoMailSystem()
         MainWindow()
         Messages.Clear()
-        Run("SENDTO")
+        FileJobsTests.Run("SENDTO")
         Assert.Contains(Messages, Function(m) m.Contains("messagerie"))
     End Sub
     ''' <summary>A list as sauvApplic writes it, with a line of a kind the reader does not know.</summary>
@@ -201,7 +174,7 @@ Public Class ExportsMenusTests
         "LIEN nulle.part" & vbCrLf & "WWW www.example.org" & vbCrLf
 
     Private Shared Function Nitems(ByVal f As Form) As Short
-        Return f.GetType().GetField("NMac", Hidden).GetValue(f)
+        Return f.GetType().GetField("NMac", FileJobsTests.Hidden).GetValue(f)
     End Function
 
     <Fact>
@@ -212,13 +185,13 @@ Public Class ExportsMenusTests
                     Dim oldDetail As String = GCfgStr("APPLIC", "DETAIL", "")
                     Dim counts As New List(Of Short)
                     Try
-                        Run("OUVRE.APPLIC", GetType(ML_OPEN), New Action(Of Form)(
+                        FileJobsTests.Run("OUVRE.APPLIC", GetType(ML_OPEN), AndClose(
                             Sub(f)
                                 ' the user goes to the study folder and picks the list
                                 Field(Of Microsoft.VisualBasic.Compatibility.VB6.DirListBox)(f, "Dir1").Path = dir
                                 Dim files As Microsoft.VisualBasic.Compatibility.VB6.FileListBox = Field(Of Microsoft.VisualBasic.Compatibility.VB6.FileListBox)(f, "File1")
                                 files.SelectedIndex = files.Items.IndexOf("outils.BLA")
-                                f.GetType().GetMethod("valide", Hidden).Invoke(f, Nothing)
+                                f.GetType().GetMethod("valide", FileJobsTests.Hidden).Invoke(f, Nothing)
                             End Sub),
                             GetType(G_APPLICATIONS), AndClose(
                             Sub(f)
@@ -227,14 +200,14 @@ Public Class ExportsMenusTests
                                 f.GetType().GetMethod("mnuAffichage_Options_Click").Invoke(f, {Nothing, EventArgs.Empty})
                                 Xcmd(f, "ENREG")
                                 ' runs the list item: the other list opens in its place
-                                f.GetType().GetMethod("allum", Hidden).Invoke(f, {CShort(1)})
+                                f.GetType().GetMethod("allum", FileJobsTests.Hidden).Invoke(f, {CShort(1)})
                                 Xcmd(f, "EXEC")
                                 counts.Add(Nitems(f))
                             End Sub),
-                            GetType(Applic_options), New Action(Of Form)(
+                            GetType(Applic_options), AndClose(
                             Sub(f)
                                 Field(Of ComboBox)(f, "cmbARRANGE").SelectedIndex = 2
-                                f.GetType().GetMethod("Toolbar1_ButtonClick", Hidden).Invoke(f, {Nothing,
+                                f.GetType().GetMethod("Toolbar1_ButtonClick", FileJobsTests.Hidden).Invoke(f, {Nothing,
                                     New ToolStripItemClickedEventArgs(Field(Of ToolStrip)(f, "Toolbar1").Items("VALIDER"))})
                             End Sub))
                         Assert.Equal({3S, 1S}, counts)
@@ -258,13 +231,13 @@ Public Class ExportsMenusTests
             dSTANDARD = NewFolder("standards") & "\"
             Dim made As String = dSTANDARD & "Nouvelle.BLA"
             Dim counts As New List(Of Short)
-            Run("CREA.APPLIC", DialogForm, Typed(made), GetType(G_APPLICATIONS), AndClose(
+            FileJobsTests.Run("CREA.APPLIC", FileJobsTests.DialogForm, FileJobsTests.Typed(made), GetType(G_APPLICATIONS), AndClose(
                 Sub(f)
                     Xcmd(f, "AJ.NUL")
                     Xcmd(f, "ENREG")
                 End Sub))
             Assert.Equal({"'APPLICATION de MELODY pour WINDOWS", "", "MODE_AFF 0", "NUL"}, File.ReadAllLines(made))
-            Run("OUVRE.APPLIC_STD", DialogForm, Typed(made), GetType(G_APPLICATIONS), AndClose(Sub(f) counts.Add(Nitems(f))))
+            FileJobsTests.Run("OUVRE.APPLIC_STD", FileJobsTests.DialogForm, FileJobsTests.Typed(made), GetType(G_APPLICATIONS), AndClose(Sub(f) counts.Add(Nitems(f))))
             Assert.Equal({1S}, counts)
         Finally
             dSTANDARD = oldStd
@@ -279,10 +252,10 @@ Public Class ExportsMenusTests
     Public Sub ConsultShowsTheBoltFilesAndAnchorRodsAndStartsTalbeToForTheCatalogues()
         Dim w = MainWindow()
         Dim files As New List(Of String), shown As New List(Of String)
-        Run(Sub() w.mnuConsultFicBou.PerformClick(), GetType(Tab_Bou), AndClose(
+        FileJobsTests.Run(Sub() w.mnuConsultFicBou.PerformClick(), GetType(Tab_Bou), AndClose(
             Sub(f) files.AddRange(Field(Of ComboBox)(f, "cmbListFicBou").Items.Cast(Of Object).Select(Function(i) CStr(i)))))
         Assert.Contains("ORDINAIR.BLB", files)
-        Run(Sub() w.mnuConsultTigesAncrage.PerformClick(), GetType(EDITION), Viewed(shown))
+        FileJobsTests.Run(Sub() w.mnuConsultTigesAncrage.PerformClick(), GetType(EDITION), Viewed(shown))
         Assert.Single(shown)
         Assert.StartsWith(dprg & "Tigeancr.blx ", shown(0))
         Assert.NotEqual(dprg & "Tigeancr.blx 0", shown(0))
@@ -297,17 +270,17 @@ Public Class ExportsMenusTests
         InStudy(Sub(dir)
                     Dim shown As New List(Of String)
                     his("une ligne de la session", False, False)
-                    Run("HIS.SESSION_SUPPRIMER")
-                    Run("HIS.SESSION.BAK_EDIT", GetType(EDITION), Viewed(shown))
+                    FileJobsTests.Run("HIS.SESSION_SUPPRIMER")
+                    FileJobsTests.Run("HIS.SESSION.BAK_EDIT", GetType(EDITION), Viewed(shown))
                     Assert.Contains("une ligne de la session", File.ReadAllText(FicHisBak))
                     Assert.Contains(FicHisPrg, Started("NOTEPAD", Sub() MainWindow().tag2cmd("HIS.SESSION_EDIT")))
-                    Run("HASP_INFO", GetType(EDITION), Viewed(shown))
+                    FileJobsTests.Run("HASP_INFO", GetType(EDITION), Viewed(shown))
                     Assert.Equal(2, shown.Count)
                     Assert.StartsWith(FicHisBak & " ", shown(0))
                     Assert.Contains("PROTECTION", shown(1))
                     ' the notes the program writes, in upper case
                     File.WriteAllText(dir & "ML_ATT.RTF", "{\rtf1 }")
-                    Run("DEL_ALL_RTF")
+                    FileJobsTests.Run("DEL_ALL_RTF")
                     Assert.False(File.Exists(dir & "ML_ATT.RTF"))
                 End Sub)
     End Sub
@@ -319,10 +292,10 @@ Public Class ExportsMenusTests
         ' support's settings file (Shell "NOTEPAD.EXE")
         lines.Add(Started("NOTEPAD", Sub() w.tag2cmd("MELODY.INI_EDITER")))
         ' a bolt file from the bolt files' window (Shell "notepad.exe")
-        Run(Sub() w.mnuConsultFicBou.PerformClick(), GetType(Tab_Bou), AndClose(
+        FileJobsTests.Run(Sub() w.mnuConsultFicBou.PerformClick(), GetType(Tab_Bou), AndClose(
             Sub(f)
                 Field(Of ComboBox)(f, "cmbListFicBou").Text = "HR.BLB"
-                lines.Add(Started("NOTEPAD", Sub() f.GetType().GetMethod("imgNOTEPAD_Click", Hidden).Invoke(f, {Nothing, EventArgs.Empty})))
+                lines.Add(Started("NOTEPAD", Sub() f.GetType().GetMethod("imgNOTEPAD_Click", FileJobsTests.Hidden).Invoke(f, {Nothing, EventArgs.Empty})))
             End Sub))
         ' the title block a joint type draws, from its display options (ExecCmd)
         Dim oldTpl As String = BL_TPL_FileName(e_JType.Clip_AngleSimple, 0)
@@ -330,7 +303,7 @@ Public Class ExportsMenusTests
         Try
             File.WriteAllText(tpl, "")
             BL_TPL_FileName(e_JType.Clip_AngleSimple, 0) = tpl
-            Run("ART_POUPOU", GetType(BL03), Shut)
+            FileJobsTests.Run("ART_POUPOU", GetType(BL03), FileJobsTests.Shut)
             lines.Add(Started("NOTEPAD", Sub() w.tag2cmd("AFFICHER_TPL.EDIT")))
         Finally
             BL_TPL_FileName(e_JType.Clip_AngleSimple, 0) = oldTpl

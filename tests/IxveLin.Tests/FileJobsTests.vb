@@ -5,10 +5,10 @@
 ''' works in a study folder of its own (disc) and puts back the folders it changed.
 ''' </summary>
 Public Class FileJobsTests
-    Private Shared ReadOnly Shut As New Action(Of Form)(AddressOf CloseDialog)
+    Friend Shared ReadOnly Shut As New Action(Of Form)(AddressOf CloseDialog)
     ''' <summary>The window behind the open, save and folder dialogs.</summary>
-    Private Shared ReadOnly DialogForm As Type = GetType(CommonDialog).GetNestedType("DialogForm", Reflection.BindingFlags.NonPublic)
-    Private Const Hidden As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+    Friend Shared ReadOnly DialogForm As Type = GetType(CommonDialog).GetNestedType("DialogForm", Reflection.BindingFlags.NonPublic)
+    Friend Const Hidden As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
 
     ''' <summary>A fixed beam-beam joint (IPE 240 both sides, a plate with four M20) as BL01_Save writes it.</summary>
     Private Const FixedJoint As String = """ML_ATT"",""2013.13_SP1""" & vbCrLf & vbCrLf &
@@ -19,7 +19,7 @@ Public Class FileJobsTests
         "TRA G" & vbCrLf & "  MAT S275" & vbCrLf & "  PRO IPE 240" & vbCrLf & "  ANG 0" & vbCrLf & "FIN" & vbCrLf
 
     ''' <summary>What a user does in an open or save dialog: types the name, then Open or Save.</summary>
-    Private Shared Function Typed(ByVal name As String) As Action(Of Form)
+    Friend Shared Function Typed(ByVal name As String) As Action(Of Form)
         Return Sub(f As Form)
                    Dim dlg As Object = f.GetType().GetField("owner", Hidden).GetValue(f)
                    CType(GetType(FileDialog).GetField("fileNameComboBox", Hidden).GetValue(dlg), ComboBox).Text = name
@@ -36,7 +36,7 @@ Public Class FileJobsTests
     End Function
 
     ''' <summary>Runs a user's action, answering the windows it opens (see Program.Answer).</summary>
-    Private Shared Sub Run(ByVal act As Action, ParamArray steps As Object())
+    Friend Shared Sub Run(ByVal act As Action, ParamArray steps As Object())
         Dim t As Timer = Answer(steps)
         Try
             act()
@@ -45,7 +45,7 @@ Public Class FileJobsTests
         End Try
     End Sub
 
-    Private Shared Sub Run(ByVal c As String, ParamArray steps As Object())
+    Friend Shared Sub Run(ByVal c As String, ParamArray steps As Object())
         Run(Sub() MainWindow().tag2cmd(c), steps)
     End Sub
 
