@@ -75,9 +75,15 @@ Public Class ExportsMenusTests
     Private Shared ReadOnly Families As Object()() = {
         New Object() {"NOUVEAU_PIED_ART", GetType(BL02)},
         New Object() {"ART_POUPOU", GetType(BL03)},
-        New Object() {"BL06.NOUVEAU.DEFAUT1", GetType(BL06)},
         New Object() {"BL07.NOUVEAU.DEFAUT", GetType(BL07)},
-        New Object() {"CREA_PIED.TUBR", GetType(BL12)}}
+        New Object() {"CREA_NOE_L_CVT", GetType(BL04)},
+        New Object() {"CREA_TUB_POT", GetType(BL05)},
+        New Object() {"BL06.NOUVEAU.DEFAUT1", GetType(BL06)},
+        New Object() {"BL09.NOUVEAU.DEFAUT", GetType(BL09)},
+        New Object() {"CREA_TUB_GOUSSET", GetType(BL10)},
+        New Object() {"CREA_NOE_TUB_R", GetType(BL11)},
+        New Object() {"CREA_PIED.TUBR", GetType(BL12)},
+        New Object() {"CREA_PIED.TUBCIRC.PLA", GetType(BL13)}}
 
     <Fact>
     Public Sub DxfAndHpglExportsWriteTheJointOfEachFamily()
@@ -102,7 +108,7 @@ Public Class ExportsMenusTests
     <Fact>
     Public Sub VisionWritesTheViewerFileThenStopsWithoutTheViewer()
         InStudy(Sub(dir)
-                    For Each j As Object() In {Families(0), Families(1), Families(3)}
+                    For Each j As Object() In Families.Take(3)
                         Messages.Clear()
                         FileJobsTests.Run(CStr(j(0)), j(1), FileJobsTests.Shut)
                         FileJobsTests.Run("VISION")
