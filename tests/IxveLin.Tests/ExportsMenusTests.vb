@@ -255,16 +255,18 @@ Public Class ExportsMenusTests
     End Function
 
     <Fact>
-    Public Sub ConsultShowsTheBoltFilesAndAnchorRodsAndStartsTalbeToForTheCatalogues()
+    Public Sub ConsultShowsTheBoltFilesAndTablesAndStartsTalbeToForTheCatalogues()
         Dim w = MainWindow()
         Dim files As New List(Of String), shown As New List(Of String)
         FileJobsTests.Run(Sub() w.mnuConsultFicBou.PerformClick(), GetType(Tab_Bou), AndClose(
             Sub(f) files.AddRange(Field(Of ComboBox)(f, "cmbListFicBou").Items.Cast(Of Object).Select(Function(i) CStr(i)))))
         Assert.Contains("ORDINAIR.BLB", files)
         FileJobsTests.Run(Sub() w.mnuConsultTigesAncrage.PerformClick(), GetType(EDITION), Viewed(shown))
-        Assert.Single(shown)
+        FileJobsTests.Run("CONSULT_TOLES", GetType(EDITION), Viewed(shown))
+        FileJobsTests.Run("CONSULT_TRUSQL", GetType(EDITION), Viewed(shown))
+        Assert.Equal(3, shown.Count)
         Assert.StartsWith(dprg & "Tigeancr.blx ", shown(0))
-        Assert.NotEqual(dprg & "Tigeancr.blx 0", shown(0))
+        Assert.DoesNotContain(shown, Function(l) l.EndsWith(" 0"))
         ' the catalogues: TalbeTo beside IxveLin, on the table asked for
         For Each c As String() In {({"CONSULT_PROF", "/GAM"}), ({"CONSULT_MAT", "/MAT"}), ({"CONSULT_REV", "/REV"})}
             Assert.EndsWith(dprg.Replace("\", "/") & "TalbeTo.exe " & c(1), Started("TalbeTo.exe", Sub() w.tag2cmd(c(0))).TrimEnd())
