@@ -416,7 +416,7 @@ Public Class ToolTests
     Public Sub SectionPropertiesGiveTheResistance()
         InStudy(
             Sub(dir)
-                Dim numat0 As Short = GCfgInt(Prog, "EC3.CAR.SEC_NUMAT", nuMatAcier), filter0 As Boolean = PRFftr_on
+                Dim numat0 As Short = GCfgInt(Prog, "EC3.CAR.SEC_NUMAT", nuMatAcier), filter0 As Boolean = PRFftr_on, mouse0 As CONSTANT.e_MouseButton = DerButtonMouse
                 Dim heights As New List(Of Single), note As String = "", chosen As Short
                 Try
                     Run(Nothing, "EC3.CAR.SEC", GetType(SECTION), Shown(Of SECTION)(
@@ -449,6 +449,7 @@ Public Class ToolTests
                     Assert.Equal(chosen, GCfgInt(Prog, "EC3.CAR.SEC_NUMAT", 0))
                 Finally
                     PRFftr_on = filter0
+                    DerButtonMouse = mouse0
                     PRFftr_on_wcfg()
                     wcfgInt(Prog, "EC3.CAR.SEC_NUMAT", numat0)
                 End Try
