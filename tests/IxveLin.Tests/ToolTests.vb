@@ -20,15 +20,6 @@ Public Class ToolTests
         Return f.GetType().GetField(name, Flags).GetValue(f)
     End Function
 
-    ''' <summary>Types a name in an open or save window and presses its Open or Save button.</summary>
-    Private Shared Function Typed(ByVal name As String) As Action(Of Form)
-        Return Sub(f As Form)
-                   Dim dlg As Object = f.GetType().GetField("owner", Flags).GetValue(f)
-                   CType(GetType(FileDialog).GetField("fileNameComboBox", Flags).GetValue(dlg), ComboBox).Text = name
-                   CType(GetType(FileDialog).GetField("openSaveButton", Flags).GetValue(dlg), Button).PerformClick()
-               End Sub
-    End Function
-
     ''' <summary>A failure inside a shown form, raised again once the form is closed.</summary>
     Private Shared thrown As Exception
 
@@ -121,7 +112,7 @@ Public Class ToolTests
                             ny = tool15.EFF_NY
                             Xcmd(b, "TRACER")
                             Run(b, "EDITER_EDIT.RTF", FileWindow, Shut)
-                            Run(b, "SAVE", FileWindow, Typed(saved))
+                            Run(b, "SAVE", FileWindow, FileJobsTests.Typed(saved))
                             b._txtNX_1.Text = "20"
                             b._txtNZ_1.Text = "6"
                             errors = tool15.nberr
@@ -135,7 +126,7 @@ Public Class ToolTests
                     Assert.Contains("contrainte maxi traction", NoteText(RTFoutputFILE))
                     tool15.EFF_NY = 0
                     Dim lx As String = ""
-                    Run(Nothing, "OUVRE.BLF15", FileWindow, Typed(saved), GetType(BL15), Shown(Of BL15)(Sub(b) lx = b.txtLX.Text))
+                    Run(Nothing, "OUVRE.BLF15", FileWindow, FileJobsTests.Typed(saved), GetType(BL15), Shown(Of BL15)(Sub(b) lx = b.txtLX.Text))
                     Assert.Equal(ny, tool15.EFF_NY)
                     Assert.Equal(valDIM(0.4, False, False), lx)
                 Finally
@@ -181,7 +172,7 @@ Public Class ToolTests
                             b._txtNX_3.Text = "1"
                             b._txtNZ_3.Text = "3"
                             nb = tool16.PlatD.Nb
-                            Run(b, "SAVE", FileWindow, Typed(saved))
+                            Run(b, "SAVE", FileWindow, FileJobsTests.Typed(saved))
                         End Sub))
                     Assert.True(tx > 0, "no shear read")
                     Assert.Equal(tx / 8, tMax, 3)
@@ -190,7 +181,7 @@ Public Class ToolTests
                     Assert.Contains("cisaillement maximum", NoteText(RTFoutputFILE))
                     Assert.True(nb > 8, "no bolt of groups 2 and 3")
                     tool16.GRP(3) = New t16_grp
-                    Run(Nothing, "OUVRE.BLF16", FileWindow, Typed(saved), GetType(BL16), Shown(Of BL16)(Sub(b) Return))
+                    Run(Nothing, "OUVRE.BLF16", FileWindow, FileJobsTests.Typed(saved), GetType(BL16), Shown(Of BL16)(Sub(b) Return))
                     Assert.Equal(nb, tool16.PlatD.Nb)
                 Finally
                     OptAffAtt(16).AutoVerif = auto0
@@ -225,10 +216,10 @@ Public Class ToolTests
                         below = CSng(Field(b, "yCDGinf"))
                         note = b.ED_rtf.Text
                         Assert.NotNull(b.imgSEC.Image)
-                        Run(b, "ENREG_SOUS", FileWindow, Typed(saved))
+                        Run(b, "ENREG_SOUS", FileWindow, FileJobsTests.Typed(saved))
                         Xcmd(b, "TOURNER")
                         turned = CSng(Field(b, "yCDGinf"))
-                        Run(b, "OUVRIR", FileWindow, Typed(saved))
+                        Run(b, "OUVRIR", FileWindow, FileJobsTests.Typed(saved))
                         bsup = b.txtBsup.Text
                     End Sub))
                 Assert.Equal(0.006!, tw)
@@ -291,12 +282,12 @@ Public Class ToolTests
                         one = CType(Field(b, "vbou"), mdl_verifBOU.t_verifBOU).tx
                         b.cmbNbPlanCIS.SelectedIndex = 1
                         two = CType(Field(b, "vbou"), mdl_verifBOU.t_verifBOU).tx
-                        Run(b, "ENREG_SOUS", FileWindow, Typed(saved))
+                        Run(b, "ENREG_SOUS", FileWindow, FileJobsTests.Typed(saved))
                         b.txtNUF.Text = "0"
                         noFriction = CType(Field(b, "vbou"), mdl_verifBOU.t_verifBOU).tx
                         errors = CType(Field(b, "vbou"), mdl_verifBOU.t_verifBOU).nberr
                         b.txtV.Text = valEFP(5, False)
-                        Run(b, "OUVRIR", FileWindow, Typed(saved))
+                        Run(b, "OUVRIR", FileWindow, FileJobsTests.Typed(saved))
                         v = b.txtV.Text
                         b.txtNUF.Text = "0.3"
                     End Sub))
@@ -326,6 +317,7 @@ Public Class ToolTests
                         b.txtA.Text = valDIM(0.5, False, False)
                         b.txtB.Text = valDIM(0.3, False, False)
                         b.txtT.Text = valDIM(0.01, False, False)
+                        b.txtPRS.Text = valPRS(10)
                         mMax = b.txtMmax.Text
                         pMax = b.txtPMAX.Text
                         fy = Materiau(CMB_ItemData(b.cmbMAT)).fy
