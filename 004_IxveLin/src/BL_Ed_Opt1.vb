@@ -12,7 +12,15 @@ Friend Class BL_Ed_Opt1
 
     Const nprg As String = "BL_ED_OPT1"
 
+    ''' <summary>The request of the note commands (BLimpr_Direct, set by xcmd_NOTE).</summary>
     Public Property DirectOpen As Boolean
+        Get
+            Return BLimpr_Direct
+        End Get
+        Set(ByVal v As Boolean)
+            BLimpr_Direct = v
+        End Set
+    End Property
 
     Private Function Chapitres() As CheckBox()
         Return New CheckBox() {chg_Gen, chg_Lieu, chg_BarSec, chg_BarSecMat, chg_CHAgen, chg_CHAeff1, chg_CHAeff2, _
@@ -91,8 +99,9 @@ Friend Class BL_Ed_Opt1
                 Next
                 Dim direct As Boolean = DirectOpen
                 DirectOpen = False
-                Me.Close()
+                ' The note is produced over the window, which closes after it.
                 If direct Then generNdcAss(RTF_module.e_periphRTF.editor)
+                Me.Close()
             Case "QUITTER"
                 DirectOpen = False
                 Me.Close()

@@ -1069,7 +1069,7 @@ suite:
                 generNdcAss(e_periphRTF.print)
             Case "PRIN.RTF"
                 uRTF = True
-                generNdcAss(e_periphRTF.editor)
+                generNdcAss(e_periphRTF.print)
             Case "OPT.TXT"
                 Cfg_Ed.ShowDialog()
             Case "OPT.RTF"

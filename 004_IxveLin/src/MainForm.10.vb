@@ -283,7 +283,7 @@ Partial Friend Class MainForm
                 TPL_FileName(n) = FIC
             Next
             Call TPL_Load(0)
-            pat = ""
+            pat = "BL" & CStr(ATT_typ) & "_"
             Call TPL_STD_SaveCfg(pat)
         End If
     End Sub

@@ -398,6 +398,8 @@ Testcmnd_End:
                 End Select
                 ' sys(20) is reset for every type, not just the two handled above.
                 sys(20) = 0
+            Case "REDESS" 'Redessine
+                redess()
             Case "TRACER" 'Tracer
                 MLgraph(Global.IxveLin.GRAPH.e_Periph_graph.impr, "")
             Case "OUVRE.EDITION.DER" 'ouvre le fichier temporaire du prochain chargement
@@ -574,6 +576,7 @@ Testcmnd_End:
                 trad.h = 0
                 redess()
             Case "OPT.AFF" 'Affiche La Form des OPTions d'AFFichage
+                OuvreOnglet = -1
                 OptAff_Don.ShowDialog(Me)
 
             Case "PRIM.GEO", "POT.PROF", "POT.DETAIL" 'Affiche la Form de la description de la Section du poteau

@@ -10,9 +10,9 @@ Partial Class MainForm
 		' A code that matches no case, such as 3 for two buttons, does nothing.
 		Select Case DerButtonMouse
 			Case e_MouseButton.RIGHT
-				cmd("WELVIDEX.AVANTAGES")
+				cmd("WWW.AVANTAGES")
 			Case e_MouseButton.MIDDLE
-				cmd("WELVIDEX.COM")
+				cmd("WWW.WELVIDEX")
 			Case e_MouseButton.LEFT
 				CHM_PrgSommaire()
 		End Select

@@ -1,0 +1,237 @@
+''' <summary>
+''' The notes, the drawing's print and copy, the display and note options, the title blocks, the
+''' preferences and the help, run as a user runs them: the menu commands and icons of the main
+''' window, the option windows filled and validated, then the note or drawing that reads them.
+''' The joints are those that calculate and draw today: the fixed beam-beam joint (type 07) for
+''' the notes, the pinned angle clip (type 03) for the drawings. Each test works in a study folder
+''' of its own and puts back the options it changed.
+''' </summary>
+Public Class NotesDisplayOptionsTests
+    Private Shared ReadOnly Shut As New Action(Of Form)(AddressOf CloseDialog)
+    ''' <summary>The window behind the open, save and folder dialogs.</summary>
+    Private Shared ReadOnly DialogForm As Type = GetType(CommonDialog).GetNestedType("DialogForm", Reflection.BindingFlags.NonPublic)
+    Private Const Hidden As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+
+    ''' <summary>Runs a user's action, answering the windows it opens (see Program.Answer).</summary>
+    Private Shared Sub Run(ByVal act As Action, ParamArray steps As Object())
+        Dim t As Timer = Answer(steps)
+        Try
+            act()
+        Finally
+            t.Stop()
+        End Try
+    End Sub
+
+    Private Shared Sub Run(ByVal c As String, ParamArray steps As Object())
+        Run(Sub() MainWindow().tag2cmd(c), steps)
+    End Sub
+
+    ''' <summary>Runs a window's own command routine, as its buttons do.</summary>
+    Private Shared Function Cmd(ByVal name As String, ByVal c As String) As Action(Of Form)
+        Return Sub(f) f.GetType().GetMethod(name, Hidden).Invoke(f, New Object() {c})
+    End Function
+
+    ''' <summary>What a user does in an open or save dialog: types the name, then Open or Save.</summary>
+    Private Shared Function Typed(ByVal name As String) As Action(Of Form)
+        Return Sub(f As Form)
+                   Dim dlg As Object = f.GetType().GetField("owner", Hidden).GetValue(f)
+                   CType(GetType(FileDialog).GetField("fileNameComboBox", Hidden).GetValue(dlg), ComboBox).Text = name
+                   CType(GetType(FileDialog).GetField("openSaveButton", Hidden).GetValue(dlg), Button).PerformClick()
+               End Sub
+    End Function
+
+    ''' <summary>Closes the window once shown, and keeps it in shown.</summary>
+    Private Shared Function Noted(ByVal shown As List(Of Form)) As Action(Of Form)
+        Return Sub(f As Form)
+                   shown.Add(f)
+                   CloseDialog(f)
+               End Sub
+    End Function
+
+    ''' <summary>The lines the text-note viewer shows, then closes it.</summary>
+    Private Shared Function Read(ByVal lines As List(Of String)) As Action(Of Form)
+        Return Sub(f As Form)
+                   lines.AddRange(CType(f, EDITION).lstEd.Items.Cast(Of Object).Select(Function(o) CStr(o)))
+                   CloseDialog(f)
+               End Sub
+    End Function
+
+    ''' <summary>Runs test with disc set to a new study folder (given without its "\"), then puts disc back.</summary>
+    Private Shared Sub InStudy(ByVal test As Action(Of String))
+        MainWindow()
+        Dim old As String = disc
+        Dim dir As String = NewFolder("study")
+        disc = dir & "\"
+        Try
+            test(dir)
+        Finally
+            disc = old
+        End Try
+    End Sub
+
+    ''' <summary>A new fixed beam-beam joint (type 07), saved as j.BLF07 in the study folder.</summary>
+    Private Shared Function Joint07(ByVal dir As String) As String
+        Run("BL07.NOUVEAU.DEFAUT", GetType(BL07), Shut)
+        Dim f As String = Path.Combine(dir, "j.BLF07")
+        SaveDATA(f)
+        Return f
+    End Function
+
+    ''' <summary>
+    ''' A program that stands for the word processor or the browser a user configures: it writes
+    ''' the arguments it is started with into args.txt beside it.
+    ''' </summary>
+    Private Shared Function Recorder(ByVal dir As String) As String
+        Dim f As String = Path.Combine(dir, "viewer.sh")
+        File.WriteAllText(f, "#!/bin/sh" & vbLf & "echo ""$@"" > """ & Path.Combine(dir, "args.txt") & """" & vbLf)
+        Diagnostics.Process.Start("chmod", "+x """ & f & """").WaitForExit()
+        Return f
+    End Function
+
+    ''' <summary>What the recorder was started with, once it has run.</summary>
+    Private Shared Function Recorded(ByVal dir As String) As String
+        Dim f As String = Path.Combine(dir, "args.txt")
+        For i As Integer = 1 To 50
+            If File.Exists(f) AndAlso File.ReadAllText(f) > "" Then Return File.ReadAllText(f).Trim()
+            Threading.Thread.Sleep(100)
+        Next
+        Return ""
+    End Function
+
+    ' Job 1: the calculation note of a joint, in RTF with its drawing and in text; the RTF print
+    ' goes to the printer, not to the word processor.
+    <Fact>
+    Public Sub NoteOfAJointInRtfAndInText()
+        InStudy(Sub(dir)
+                    Dim j As String = Joint07(dir)
+                    Messages.Clear()
+                    Run("EDITER_EDIT.RTF", "éditeur", Shut, DialogForm, Shut)
+                    Dim rtf As String = File.ReadAllText(j & ".RTF")
+                    Assert.Contains("{\pict\jpegblip", rtf)
+                    Assert.Contains("Norme NFP22-460", rtf)
+                    Assert.Contains("IPE 300", rtf)
+                    Dim lines As New List(Of String)
+                    Run("EDITER_EDIT.TXT", GetType(EDITION), Read(lines))
+                    Assert.Contains(lines, Function(l) l.StartsWith("Poutre IPE 300"))
+                    File.Delete(j & ".RTF")
+                    Run("EDITER_PRIN.RTF")
+                    Assert.True(File.Exists(j & ".RTF"))
+                    Assert.Empty(Messages)
+                End Sub)
+    End Sub
+
+    ' Job 2: the note options. A chapter unticked in the main note options of the joint is left
+    ' out of the note that follows them (the note command's options produce the note once
+    ' validated); the text note's options window opens.
+    <Fact>
+    Public Sub NoteOptionsSavedAreReadByTheNextNote()
+        InStudy(Sub(dir)
+                    Joint07(dir)
+                    Dim lines As New List(Of String)
+                    Try
+                        Run("EDITER_OPT1", GetType(BL_Ed_Opt1), New Action(Of Form)(
+                            Sub(f)
+                                CType(f, BL_Ed_Opt1).chg_Gen.CheckState = CheckState.Unchecked
+                                Cmd("cmd", "VALIDER")(f)
+                            End Sub), GetType(EDITION), Read(lines))
+                        Assert.NotEmpty(lines)
+                        Assert.DoesNotContain(lines, Function(l) l.Contains("NFP22-460"))
+                        ' kept in the settings for the next start
+                        AttOptED(e_JType.Enc_PouPou).Gen = True
+                        AttOptED_Gcfg(e_JType.Enc_PouPou)
+                        Assert.False(CBool(AttOptED(e_JType.Enc_PouPou).Gen))
+                    Finally
+                        AttOptED(e_JType.Enc_PouPou).Gen = True
+                        AttOptED_Wcfg(e_JType.Enc_PouPou)
+                    End Try
+                    Dim shown As New List(Of Form)
+                    Run("EDITER_OPT.TXT", GetType(Cfg_Ed), Noted(shown))
+                    Assert.Single(shown)
+                End Sub)
+    End Sub
+
+    ' Job 3: the last note. With no RTF note in the study the last RTF note is refused (a check of
+    ' the code); then the newest RTF note, an RTF note chosen, and the last text note reopen in
+    ' their viewers.
+    <Fact>
+    Public Sub LastNoteReopensInItsViewer()
+        Dim oldEditor As String = RTF_Editor
+        InStudy(Sub(dir)
+                    Try
+                        RTF_Editor = Recorder(dir)
+                        Dim refused As New List(Of Form)
+                        Run("CONSULT.DERNOTE.RTF", "aucun fichier RTF", Noted(refused))
+                        Assert.Single(refused)
+                        Dim j As String = Joint07(dir)
+                        Run("EDITER_EDIT.RTF")
+                        File.Delete(Path.Combine(dir, "args.txt"))
+                        Run("CONSULT.DERNOTE.RTF")
+                        Assert.EndsWith("j.BLF07.RTF", Recorded(dir))
+                        Dim other As String = Path.Combine(dir, "other.RTF")
+                        File.Copy(j & ".RTF", other)
+                        File.Delete(Path.Combine(dir, "args.txt"))
+                        Run("OUVRIR.RTF", DialogForm, Typed(other))
+                        Assert.Equal(other, Recorded(dir))
+                        Run("EDITER_EDIT.TXT", GetType(EDITION), Shut)
+                        For Each c As String In {"CONSULT.DERNOTE.TXT", "OUVRE.EDITION.DER"}
+                            Dim lines As New List(Of String)
+                            Run(c, GetType(EDITION), Read(lines))
+                            Assert.Contains(lines, Function(l) l.StartsWith("Poutre IPE 300"))
+                        Next
+                    Finally
+                        RTF_Editor = oldEditor
+                    End Try
+                End Sub)
+    End Sub
+
+    ' Job 4: the drawing printed (the printer is a device: its stand-in, which the drawing ends
+    ' with its page done) and copied to the clipboard.
+    <Fact>
+    Public Sub DrawingPrintedAndCopied()
+        Run("ART_POUPOU", GetType(BL03), Shut)
+        For Each c As String In {"TRACER", "GRA.IMPR"}
+            Printer.CurrentX = 100
+            Run(c)
+            Assert.Equal(0.0!, Printer.CurrentX)
+        Next
+        Clipboard.Clear()
+        Run("GRA.COPIER")
+        Assert.True(Clipboard.ContainsImage())
+    End Sub
+
+    ' Job 8: the zoom icon's right click redraws the joint; the help icon's right and middle clicks
+    ' open the product's pages in the browser a user configures.
+    <Fact>
+    Public Sub ZoomAndHelpIconClicks()
+        Dim w = MainWindow()
+        Dim oldBrowser As String = FullPathNavigator
+        InStudy(Sub(dir)
+                    Try
+                        Run("ART_POUPOU", GetType(BL03), Shut)
+                        Dim sheet As Drawing.Bitmap = w.GRAPH.BackgroundImage
+                        Using g = Drawing.Graphics.FromImage(sheet)
+                            g.Clear(Drawing.Color.Red)
+                        End Using
+                        Click(w, "imgRECADRE", MouseButtons.Right)
+                        Assert.NotEqual(Drawing.Color.Red.ToArgb(), CType(w.GRAPH.BackgroundImage, Drawing.Bitmap).GetPixel(5, 5).ToArgb())
+                        FullPathNavigator = Recorder(dir)
+                        Click(w, "imgAIDE", MouseButtons.Right)
+                        Assert.Contains("avantages", Recorded(dir))
+                        File.Delete(Path.Combine(dir, "args.txt"))
+                        Click(w, "imgAIDE", MouseButtons.Middle)
+                        Assert.Equal("http://www.vendor.example", Recorded(dir))
+                    Finally
+                        FullPathNavigator = oldBrowser
+                    End Try
+                End Sub)
+    End Sub
+
+    ''' <summary>A click on an icon of the main window with the given mouse button.</summary>
+    Private Shared Sub Click(ByVal w As Global.IxveLin.MainForm, ByVal icon As String, ByVal button As MouseButtons)
+        Dim pic As Control = w.GetType().GetProperty(icon).GetValue(w)
+        Run(Sub()
+                w.GetType().GetMethod(icon & "_MouseDown", Hidden).Invoke(w, {pic, New MouseEventArgs(button, 1, 1, 1, 0)})
+                w.GetType().GetMethod(icon & "_Click", Hidden).Invoke(w, {pic, EventArgs.Empty})
+            End Sub)
+    End Sub
+End Class
