@@ -73,6 +73,10 @@ Partial Module BL_GRAPH
                         OPTGRA_Load_PENtab()
                     Case "FNTTAB"
                         OPTGRA_Load_FNTtab()
+                    Case Else
+                        ' The common options of the joint type the file is for (.BLGnn, nn its
+                        ' type), as the types' own loaders read them.
+                        OPTGRA_Load_Cmn(Val(Right(f, 2)))
                 End Select
             End If
         End While

@@ -26,9 +26,16 @@ Public Class NotesDisplayOptionsTests
         Run(Sub() MainWindow().tag2cmd(c), steps)
     End Sub
 
-    ''' <summary>Runs a window's own command routine, as its buttons do.</summary>
+    ''' <summary>Runs a window's own command routine, as its buttons do; a window left open by a failure is closed.</summary>
     Private Shared Function Cmd(ByVal name As String, ByVal c As String) As Action(Of Form)
-        Return Sub(f) f.GetType().GetMethod(name, Hidden).Invoke(f, New Object() {c})
+        Return Sub(f)
+                   Try
+                       f.GetType().GetMethod(name, Hidden).Invoke(f, New Object() {c})
+                   Catch
+                       CloseDialog(f)
+                       Throw
+                   End Try
+               End Sub
     End Function
 
     ''' <summary>What a user does in an open or save dialog: types the name, then Open or Save.</summary>
@@ -88,14 +95,16 @@ Public Class NotesDisplayOptionsTests
         Return f
     End Function
 
-    ''' <summary>What the recorder was started with, once it has run.</summary>
+    ''' <summary>What the recorder was started with, once it has run (its record is then cleared).</summary>
     Private Shared Function Recorded(ByVal dir As String) As String
         Dim f As String = Path.Combine(dir, "args.txt")
         For i As Integer = 1 To 50
-            If File.Exists(f) AndAlso File.ReadAllText(f) > "" Then Return File.ReadAllText(f).Trim()
+            If File.Exists(f) AndAlso File.ReadAllText(f).EndsWith(vbLf) Then Exit For
             Threading.Thread.Sleep(100)
         Next
-        Return ""
+        Dim args As String = If(File.Exists(f), File.ReadAllText(f).Trim(), "")
+        File.Delete(f)
+        Return args
     End Function
 
     ' Job 1: the calculation note of a joint, in RTF with its drawing and in text; the RTF print
@@ -164,12 +173,11 @@ Public Class NotesDisplayOptionsTests
                         Assert.Single(refused)
                         Dim j As String = Joint07(dir)
                         Run("EDITER_EDIT.RTF")
-                        File.Delete(Path.Combine(dir, "args.txt"))
+                        Assert.EndsWith("j.BLF07.RTF", Recorded(dir))
                         Run("CONSULT.DERNOTE.RTF")
                         Assert.EndsWith("j.BLF07.RTF", Recorded(dir))
                         Dim other As String = Path.Combine(dir, "other.RTF")
                         File.Copy(j & ".RTF", other)
-                        File.Delete(Path.Combine(dir, "args.txt"))
                         Run("OUVRIR.RTF", DialogForm, Typed(other))
                         Assert.Equal(other, Recorded(dir))
                         Run("EDITER_EDIT.TXT", GetType(EDITION), Shut)
@@ -217,7 +225,6 @@ Public Class NotesDisplayOptionsTests
                         FullPathNavigator = Recorder(dir)
                         Click(w, "imgAIDE", MouseButtons.Right)
                         Assert.Contains("avantages", Recorded(dir))
-                        File.Delete(Path.Combine(dir, "args.txt"))
                         Click(w, "imgAIDE", MouseButtons.Middle)
                         Assert.Equal("http://www.vendor.example", Recorded(dir))
                     Finally
@@ -233,5 +240,196 @@ Public Class NotesDisplayOptionsTests
                 w.GetType().GetMethod(icon & "_MouseDown", Hidden).Invoke(w, {pic, New MouseEventArgs(button, 1, 1, 1, 0)})
                 w.GetType().GetMethod(icon & "_Click", Hidden).Invoke(w, {pic, EventArgs.Empty})
             End Sub)
+    End Sub
+
+    ''' <summary>The inked pixels of the drawing.</summary>
+    Private Shared Function Ink() As Integer
+        Dim sheet As Drawing.Bitmap = MainWindow().GRAPH.BackgroundImage
+        Dim n As Integer = 0
+        For x As Integer = 0 To sheet.Width - 1 Step 2
+            For y As Integer = 0 To sheet.Height - 1 Step 2
+                If sheet.GetPixel(x, y).ToArgb() <> Drawing.Color.White.ToArgb() Then n += 1
+            Next
+        Next
+        Return n
+    End Function
+
+    ' Job 5: the display options. The dimensions switched off in the main display options are
+    ' kept in the settings and leave the drawing; the dimensions' switch and the display file
+    ' saved then loaded bring them back; the joint data display options open on the joint's own
+    ' type even after another window was asked for another tab (the default files, tab 4).
+    <Fact>
+    Public Sub DisplayOptionsSavedAreReadByTheDrawing()
+        Const t As e_JType = e_JType.Clip_AngleSimple
+        InStudy(Sub(dir)
+                    Run("ART_POUPOU", GetType(BL03), Shut)
+                    Dim dimensioned As Integer = Ink()
+                    Try
+                        Run("AFFICHER_OPT1", GetType(PROP_TYJ), New Action(Of Form)(
+                            Sub(f)
+                                CType(f, PROP_TYJ).chg_AffCota.CheckState = CheckState.Unchecked
+                                Cmd("xcmd", "APPLIQUER")(f)
+                                Cmd("xcmd", "VALIDER")(f)
+                            End Sub))
+                        Assert.True(Ink() < dimensioned)
+                        OptAffAtt(t).AffCota = True
+                        OptAffAtt_Gcfg(t)
+                        Assert.False(OptAffAtt(t).AffCota)
+                        Run("AFFICHER_SAVE", DialogForm, Typed(Path.Combine(dir, "d.BLG03")))
+                        Run("AFFICHER_COT")
+                        Assert.Equal(dimensioned, Ink())
+                        Run("AFFICHER_LOAD", DialogForm, Typed(Path.Combine(dir, "d.BLG03")))
+                        Assert.False(OptAffAtt(t).AffCota)
+                        Assert.True(Ink() < dimensioned)
+                        Run("FICDEF", GetType(FIC_DEFAUT), Shut)
+                        Dim tab As Integer = -1
+                        Run("OPT.AFF", GetType(OptAff_Don), New Action(Of Form)(
+                            Sub(f)
+                                tab = CType(f, OptAff_Don).SSTab1.SelectedIndex
+                                CType(f, OptAff_Don).txtTitre.Text = "Essai"
+                                Cmd("xcmd", "VALIDER")(f)
+                            End Sub))
+                        Assert.Equal(CInt(t), tab)
+                        Assert.Equal("Essai", GCfgStr("ML_ATT03", "OptAff_TITRE", "", False))
+                    Finally
+                        OptAffAtt(t).AffCota = True
+                        OptAffAtt(t).TitreDessin = ""
+                        OptAffAtt_Wcfg(t)
+                        WCfgStr("ML_ATT03", "OptAff_TITRE", "*", True)
+                    End Try
+                End Sub)
+    End Sub
+
+    ' Job 6: colours, pens and fonts. The drawing's background colour chosen in the colours window
+    ' is applied, kept in the settings, and read back at the next start; the pen and font tables
+    ' open.
+    <Fact>
+    Public Sub ColourChosenIsDrawnAndKept()
+        Dim w = MainWindow()
+        Dim paper As Drawing.Color = Drawing.Color.FromArgb(255, 255, 224)
+        Run("ART_POUPOU", GetType(BL03), Shut)
+        Try
+            Run("AFFICHER_PEN", GetType(Cfg_Couleurs), New Action(Of Form)(
+                Sub(f)
+                    CType(f, Cfg_Couleurs).pic(10).BackColor = paper
+                    f.GetType().GetMethod("imgAPPLIQUER_Click", Hidden).Invoke(f, {Nothing, EventArgs.Empty})
+                    CloseDialog(f)
+                End Sub))
+            Assert.Equal(paper.ToArgb(), CType(w.GRAPH.BackgroundImage, Drawing.Bitmap).GetPixel(w.GRAPH.Width \ 2, 5).ToArgb())
+            w.GRAPH.BackColor = Drawing.Color.White
+            GRAPH.LecCfgColor()
+            Assert.Equal(paper.ToArgb(), w.GRAPH.BackColor.ToArgb())
+        Finally
+            WCfgStr("GraphicsColors", "BackColor", CStr(Drawing.ColorTranslator.ToOle(Drawing.Color.White)), False)
+            GRAPH.LecCfgColor()
+        End Try
+        Dim shown As New List(Of Form)
+        Run("TAB_PEN", GetType(MX_tab_Pen), Noted(shown))
+        Run("TAB_FNT", GetType(MX_tab_Fnt), Noted(shown))
+        Assert.Equal(2, shown.Count)
+    End Sub
+
+    ''' <summary>The pixels of a colour in the drawing.</summary>
+    Private Shared Function Count(ByVal c As Drawing.Color) As Integer
+        Dim sheet As Drawing.Bitmap = MainWindow().GRAPH.BackgroundImage
+        Dim n As Integer = 0
+        For x As Integer = 0 To sheet.Width - 1
+            For y As Integer = 0 To sheet.Height - 1
+                If sheet.GetPixel(x, y).ToArgb() = c.ToArgb() Then n += 1
+            Next
+        Next
+        Return n
+    End Function
+
+    ' Job 7: the title blocks. A new pinned joint is drawn in the shipped title block of its type;
+    ' a title block opened for the joint is kept under its type's settings and drawn at the next
+    ' redraw.
+    <Fact>
+    Public Sub TitleBlockDrawnWithTheJoint()
+        Const t As e_JType = e_JType.Clip_AngleSimple
+        Dim w = MainWindow()
+        Dim kept() As Object = {BL_Tpl(t, 0), BL_Tpl(t, 1), BL_TPL_FileName(t, 0), BL_TPL_FileName(t, 1)}
+        InStudy(Sub(dir)
+                    Try
+                        Run("ART_POUPOU", GetType(BL03), Shut)
+                        Assert.Equal(2S, BL_Tpl(t, 0))
+                        Assert.EndsWith("Articulations de poutres.BL_TPL03", TPL_FileName(0))
+                        ' the divider of the title block's lower row, at 80 % of the width
+                        Dim sheet As Drawing.Bitmap = w.GRAPH.BackgroundImage
+                        Dim inked As Integer = 0
+                        For y As Integer = sheet.Height * 95 \ 100 To sheet.Height * 99 \ 100
+                            For x As Integer = sheet.Width * 80 \ 100 - 6 To sheet.Width * 80 \ 100 + 6
+                                If sheet.GetPixel(x, y).ToArgb() <> Drawing.Color.White.ToArgb() Then inked += 1 : Exit For
+                            Next
+                        Next
+                        Assert.True(inked > sheet.Height * 3 \ 100, "no title block")
+                        Dim mine As String = Path.Combine(dir, "mine.BL_TPL03")
+                        File.WriteAllLines(mine, {"COULEUR MAGENTA", "RECT 1 1 99 99"})
+                        Run("OUVRE.TPL", DialogForm, Typed(mine))
+                        Click(w, "imgRECADRE", MouseButtons.Right)
+                        Assert.True(Count(Drawing.Color.Magenta) > w.GRAPH.Width)
+                        Assert.Equal(mine, GCfgStr(Prog, "BL3_TEMPLATE_NAME_0", "", False))
+                    Finally
+                        BL_Tpl(t, 0) = kept(0) : BL_Tpl(t, 1) = kept(1)
+                        BL_TPL_FileName(t, 0) = kept(2) : BL_TPL_FileName(t, 1) = kept(3)
+                        Aff_Tpl(0) = kept(0) : Aff_Tpl(1) = kept(1)
+                        TPL_FileName(0) = kept(2) : TPL_FileName(1) = kept(3)
+                        TPL_STD_SaveCfg("BL3_")
+                    End Try
+                End Sub)
+    End Sub
+
+    ' Job 9: the preferences. The note icon's left click set in the module preferences gives the
+    ' text note; the suite preference is kept for the next start; the default values are
+    ' validated with the default bolt class (10.9) in the ordinary bolts file chosen.
+    <Fact>
+    Public Sub PreferencesSavedAreReadByTheirJobs()
+        Dim w = MainWindow()
+        Dim icons As String = GCfgStr(Prog, "ICO_NOTE", "", False)
+        Dim bolts() As Object = {BL01_module.BL1_FicBou_Defaut, BL01_module.BL1_ClsBou_Defaut}
+        InStudy(Sub(dir)
+                    Try
+                        Joint07(dir)
+                        Run("ENVIRON", GetType(ENVIRONT), New Action(Of Form)(
+                            Sub(f)
+                                CType(f, ENVIRONT).cmbIcoNOTE_S1.SelectedIndex = BL_module_interface.e_icoNOTE.editTXT
+                                Cmd("cmd", "VALIDER")(f)
+                            End Sub))
+                        Dim pic As Control = w.imgNOTE
+                        Dim lines As New List(Of String)
+                        Run(Sub()
+                                w.GetType().GetMethod("imgNOTE_MouseDown", Hidden).Invoke(w, {pic, New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0)})
+                                w.GetType().GetMethod("imgNOTE_Click", Hidden).Invoke(w, {pic, EventArgs.Empty})
+                            End Sub, GetType(EDITION), Read(lines))
+                        Assert.Contains(lines, Function(l) l.StartsWith("Poutre IPE 300"))
+
+                        Run("OUVRE.XX_PREFER", GetType(XX_Preferences), New Action(Of Form)(
+                            Sub(f)
+                                CType(f, XX_Preferences).chk_CmbDetail_CondensEX.Checked = False
+                                Cmd("xcmd", "VALIDER")(f)
+                            End Sub))
+                        Assert.Equal(0S, GCfgInt("MELODY", "CMBdetail.CondensEX", -1))
+
+                        Run("ART_POUPOU", GetType(BL03), Shut)
+                        Dim chosen As String = ""
+                        Run("VALDEF", GetType(VAL_DEFAUT), New Action(Of Form)(
+                            Sub(f)
+                                chosen = CType(f, VAL_DEFAUT).cmbFICBOU.Text
+                                Cmd("cmd", "VALIDER")(f)
+                            End Sub))
+                        MainWindow()
+                        Assert.Equal("ORDINAIR", chosen)
+                        Assert.Equal(10.9!, BL01_module.BL1_ClsBou_Defaut)
+                        Assert.StartsWith("ORDINAIR 10", GCfgStr(Prog, "FIC.BOU", "", False))
+                    Finally
+                        WCfgStr(Prog, "ICO_NOTE", icons, False)
+                        ico_Gcfg()
+                        CmbDetail_CondensEX = True
+                        wcfgInt("MELODY", "CMBdetail.CondensEX", -1)
+                        WCfgStr(Prog, "FIC.BOU", "HR 10.9", False)
+                        BL01_module.BL1_FicBou_Defaut = bolts(0)
+                        BL01_module.BL1_ClsBou_Defaut = bolts(1)
+                    End Try
+                End Sub)
     End Sub
 End Class
