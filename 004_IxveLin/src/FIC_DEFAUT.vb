@@ -77,6 +77,8 @@ Friend Class FIC_DEFAUT
 					Call WCfgStr("MELODY_ATTACHES_TUBES", "DefaultFile_Name_" & CStr(n), BL05_module.O5_DefaultFileName(n), False)
 				Next n
 				
+				Call WCfgStr("MELODY_ATTACHES_TUBES", "Use_DefaultFile", texte, False)
+				
 				' The flags are joined space-separated with a leading space, e.g. checked then
 				' unchecked gives " -1 0".
 				texte = ""

@@ -2,8 +2,8 @@
 ''' The notes, the drawing's print and copy, the display and note options, the title blocks, the
 ''' preferences and the help, run as a user runs them: the menu commands and icons of the main
 ''' window, the option windows filled and validated, then the note or drawing that reads them.
-''' The joints are those that calculate and draw today: the fixed beam-beam joint (type 07) for
-''' the notes, the pinned angle clip (type 03) for the drawings. Each test works in a study folder
+''' The joints are the pinned angle clip (type 03), which calculates and draws, and the fixed
+''' beam-beam joint (type 07) for the note options. Each test works in a study folder
 ''' of its own and puts back the options it changed.
 ''' </summary>
 Public Class NotesDisplayOptionsTests
@@ -86,11 +86,11 @@ Public Class NotesDisplayOptionsTests
 
     ''' <summary>
     ''' A program that stands for the word processor or the browser a user configures: it writes
-    ''' the arguments it is started with into args.txt beside it.
+    ''' the arguments it is started with into args.txt beside it, a line each time.
     ''' </summary>
     Private Shared Function Recorder(ByVal dir As String) As String
         Dim f As String = Path.Combine(dir, "viewer.sh")
-        File.WriteAllText(f, "#!/bin/sh" & vbLf & "echo ""$@"" > """ & Path.Combine(dir, "args.txt") & """" & vbLf)
+        File.WriteAllText(f, "#!/bin/sh" & vbLf & "echo ""$@"" >> """ & Path.Combine(dir, "args.txt") & """" & vbLf)
         Diagnostics.Process.Start("chmod", "+x """ & f & """").WaitForExit()
         Return f
     End Function
@@ -107,25 +107,39 @@ Public Class NotesDisplayOptionsTests
         Return args
     End Function
 
-    ' Job 1: the calculation note of a joint, in RTF with its drawing and in text; the RTF print
-    ' goes to the printer, not to the word processor.
+    ' Job 1: the calculation note of a joint, in RTF with its drawing, opened in the word processor
+    ' a user configures, and in text; the RTF print goes to the printer, not to the word processor.
     <Fact>
     Public Sub NoteOfAJointInRtfAndInText()
+        Dim oldEditor As String = RTF_Editor
         InStudy(Sub(dir)
-                    Dim j As String = Joint07(dir)
-                    Messages.Clear()
-                    Run("EDITER_EDIT.RTF", "éditeur", Shut, DialogForm, Shut)
-                    Dim rtf As String = File.ReadAllText(j & ".RTF")
-                    Assert.Contains("{\pict\jpegblip", rtf)
-                    Assert.Contains("Norme NFP22-460", rtf)
-                    Assert.Contains("IPE 300", rtf)
-                    Dim lines As New List(Of String)
-                    Run("EDITER_EDIT.TXT", GetType(EDITION), Read(lines))
-                    Assert.Contains(lines, Function(l) l.StartsWith("Poutre IPE 300"))
-                    File.Delete(j & ".RTF")
-                    Run("EDITER_PRIN.RTF")
-                    Assert.True(File.Exists(j & ".RTF"))
-                    Assert.Empty(Messages)
+                    Try
+                        RTF_Editor = Recorder(dir)
+                        Run("ART_POUPOU", GetType(BL03), Shut)
+                        Dim j As String = Path.Combine(dir, "p.BLF03")
+                        SaveDATA(j)
+                        Run("EDITER_PRIN.RTF")
+                        Assert.True(File.Exists(j & ".RTF"))
+                        Run("EDITER_EDIT.RTF")
+                        Assert.Single(Recorded(dir).Split(CChar(vbLf)), Function(l) l.EndsWith("p.BLF03.RTF"))
+                        Dim rtf As String = File.ReadAllText(j & ".RTF")
+                        Assert.Contains("IPE 300", rtf)
+                        ' the drawing, a JPEG in hexadecimal, on its white sheet
+                        Dim hex As String = rtf.Substring(rtf.IndexOf(vbLf, rtf.IndexOf("{\pict\jpegblip")) + 1)
+                        hex = hex.Substring(0, hex.IndexOf("}")).Replace(vbCr, "").Replace(vbLf, "")
+                        Dim jpeg(hex.Length \ 2 - 1) As Byte
+                        For i As Integer = 0 To jpeg.Length - 1
+                            jpeg(i) = Convert.ToByte(hex.Substring(2 * i, 2), 16)
+                        Next
+                        Using img As New Drawing.Bitmap(New MemoryStream(jpeg))
+                            Assert.True(img.GetPixel(5, img.Height \ 2).GetBrightness() > 0.9)
+                        End Using
+                        Dim lines As New List(Of String)
+                        Run("EDITER_EDIT.TXT", GetType(EDITION), Read(lines))
+                        Assert.Contains(lines, Function(l) l.StartsWith("Profilé : IPE 300"))
+                    Finally
+                        RTF_Editor = oldEditor
+                    End Try
                 End Sub)
     End Sub
 
@@ -207,10 +221,11 @@ Public Class NotesDisplayOptionsTests
         Assert.True(Clipboard.ContainsImage())
     End Sub
 
-    ' Job 8: the zoom icon's right click redraws the joint; the help icon's right and middle clicks
-    ' open the product's pages in the browser a user configures.
+    ' Job 8: the zoom icon's right click redraws the joint; the turbo text switch redraws the texts
+    ' in the system's font; the help icon's right and middle clicks open the product's pages in
+    ' the browser a user configures.
     <Fact>
-    Public Sub ZoomAndHelpIconClicks()
+    Public Sub IconClicksAndTurboText()
         Dim w = MainWindow()
         Dim oldBrowser As String = FullPathNavigator
         InStudy(Sub(dir)
@@ -222,6 +237,13 @@ Public Class NotesDisplayOptionsTests
                         End Using
                         Click(w, "imgRECADRE", MouseButtons.Right)
                         Assert.NotEqual(Drawing.Color.Red.ToArgb(), CType(w.GRAPH.BackgroundImage, Drawing.Bitmap).GetPixel(5, 5).ToArgb())
+                        ' the texts drawn in the system's font (turbo), kept for the next start, then back
+                        Dim stroked As Integer = Ink()
+                        w.mnuOptAff_TextTurbo.PerformClick()
+                        Assert.Equal(-1S, GCfgInt(Prog, "TEXT_TURBO", 0))
+                        Assert.NotEqual(stroked, Ink())
+                        w.mnuOptAff_TextTurbo.PerformClick()
+                        Assert.Equal(stroked, Ink())
                         FullPathNavigator = Recorder(dir)
                         Click(w, "imgAIDE", MouseButtons.Right)
                         Assert.Contains("avantages", Recorded(dir))
@@ -233,13 +255,21 @@ Public Class NotesDisplayOptionsTests
                 End Sub)
     End Sub
 
-    ''' <summary>A click on an icon of the main window with the given mouse button.</summary>
-    Private Shared Sub Click(ByVal w As Global.IxveLin.MainForm, ByVal icon As String, ByVal button As MouseButtons)
+    ''' <summary>
+    ''' A click on an icon of the main window with the given mouse button, answering the windows it
+    ''' opens; the button the program keeps for the next click is put back.
+    ''' </summary>
+    Private Shared Sub Click(ByVal w As Global.IxveLin.MainForm, ByVal icon As String, ByVal button As MouseButtons, ParamArray steps As Object())
         Dim pic As Control = w.GetType().GetProperty(icon).GetValue(w)
-        Run(Sub()
-                w.GetType().GetMethod(icon & "_MouseDown", Hidden).Invoke(w, {pic, New MouseEventArgs(button, 1, 1, 1, 0)})
-                w.GetType().GetMethod(icon & "_Click", Hidden).Invoke(w, {pic, EventArgs.Empty})
-            End Sub)
+        Dim kept As CONSTANT.e_MouseButton = DerButtonMouse
+        Try
+            Run(Sub()
+                    w.GetType().GetMethod(icon & "_MouseDown", Hidden).Invoke(w, {pic, New MouseEventArgs(button, 1, 1, 1, 0)})
+                    w.GetType().GetMethod(icon & "_Click", Hidden).Invoke(w, {pic, EventArgs.Empty})
+                End Sub, steps)
+        Finally
+            DerButtonMouse = kept
+        End Try
     End Sub
 
     ''' <summary>The inked pixels of the drawing.</summary>
@@ -263,6 +293,8 @@ Public Class NotesDisplayOptionsTests
         Const t As e_JType = e_JType.Clip_AngleSimple
         InStudy(Sub(dir)
                     Run("ART_POUPOU", GetType(BL03), Shut)
+                    OptAffAtt(t).AffCota = True
+                    Run("REDESS")
                     Dim dimensioned As Integer = Ink()
                     Try
                         Run("AFFICHER_OPT1", GetType(PROP_TYJ), New Action(Of Form)(
@@ -381,7 +413,8 @@ Public Class NotesDisplayOptionsTests
 
     ' Job 9: the preferences. The note icon's left click set in the module preferences gives the
     ' text note; the suite preference is kept for the next start; the default values are
-    ' validated with the default bolt class (10.9) in the ordinary bolts file chosen.
+    ' validated with the default bolt class (10.9) in the ordinary bolts file chosen; a default
+    ' file chosen for the new column bases is the one a new base opens.
     <Fact>
     Public Sub PreferencesSavedAreReadByTheirJobs()
         Dim w = MainWindow()
@@ -395,12 +428,8 @@ Public Class NotesDisplayOptionsTests
                                 CType(f, ENVIRONT).cmbIcoNOTE_S1.SelectedIndex = BL_module_interface.e_icoNOTE.editTXT
                                 Cmd("cmd", "VALIDER")(f)
                             End Sub))
-                        Dim pic As Control = w.imgNOTE
                         Dim lines As New List(Of String)
-                        Run(Sub()
-                                w.GetType().GetMethod("imgNOTE_MouseDown", Hidden).Invoke(w, {pic, New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0)})
-                                w.GetType().GetMethod("imgNOTE_Click", Hidden).Invoke(w, {pic, EventArgs.Empty})
-                            End Sub, GetType(EDITION), Read(lines))
+                        Click(w, "imgNOTE", MouseButtons.Left, GetType(EDITION), Read(lines))
                         Assert.Contains(lines, Function(l) l.StartsWith("Poutre IPE 300"))
 
                         Run("OUVRE.XX_PREFER", GetType(XX_Preferences), New Action(Of Form)(
@@ -421,6 +450,25 @@ Public Class NotesDisplayOptionsTests
                         Assert.Equal("ORDINAIR", chosen)
                         Assert.Equal(10.9!, BL01_module.BL1_ClsBou_Defaut)
                         Assert.StartsWith("ORDINAIR 10", GCfgStr(Prog, "FIC.BOU", "", False))
+
+                        ' the default file of the new column bases, and of a tube joint
+                        Run("NOUVEAU_PIED_ENC", GetType(BL02), Shut)
+                        pgam = "HEA" : pref = 200
+                        METAL.profcar(pgam, pref, 0, New METAL.Tcar, poto, 0)
+                        SaveDATA(Path.Combine(dir, "base.BLF02"))
+                        Run("FICDEF", GetType(FIC_DEFAUT), New Action(Of Form)(
+                            Sub(f)
+                                With CType(f, FIC_DEFAUT)
+                                    .lblFilePied(0).Text = Path.Combine(dir, "base.BLF02")
+                                    .chkMenuPied(0).CheckState = CheckState.Checked
+                                    .lblFileTube(0).Text = Path.Combine(dir, "tube.BLF05")
+                                    .chkMenuTube(0).CheckState = CheckState.Checked
+                                End With
+                                Cmd("xcmd", "VALIDER")(f)
+                            End Sub))
+                        Run("NOUVEAU_PIED_ART", GetType(BL02), Shut)
+                        Assert.Equal("HEA", pgam)
+                        Assert.StartsWith("-1", GCfgStr("MELODY_ATTACHES_TUBES", "Use_DefaultFile", "", False))
                     Finally
                         WCfgStr(Prog, "ICO_NOTE", icons, False)
                         ico_Gcfg()
@@ -429,7 +477,20 @@ Public Class NotesDisplayOptionsTests
                         WCfgStr(Prog, "FIC.BOU", "HR 10.9", False)
                         BL01_module.BL1_FicBou_Defaut = bolts(0)
                         BL01_module.BL1_ClsBou_Defaut = bolts(1)
+                        BL02_module_PIEDS.O2_UseDefaultFile(0) = 0
+                        BL05_module.O5_UseDefaultFile(0) = 0
+                        WCfgStr("MELODY_ATTACHES_PIEDS", "Use_DefaultFile", " 0 0", False)
+                        WCfgStr("MELODY_ATTACHES_TUBES", "Use_DefaultFile", " 0 0 0 0 0 0 0", False)
                     End Try
                 End Sub)
+    End Sub
+
+    ' Job 10: the help. The keyboard shortcuts' list is a page of the program's help file, shown
+    ' by the help viewer (a host program); none ships, and the program says which file it looks for.
+    <Fact>
+    Public Sub ShortcutListLooksForTheHelpFile()
+        Dim missing As New List(Of Form)
+        Run("LST_SHORTS", "FRA_MEL_ATT.CHM", Noted(missing))
+        Assert.Single(missing)
     End Sub
 End Class
