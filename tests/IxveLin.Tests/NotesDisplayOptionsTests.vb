@@ -107,40 +107,47 @@ Public Class NotesDisplayOptionsTests
         Return args
     End Function
 
-    ' Job 1: the calculation note of a joint, in RTF with its drawing, opened in the word processor
-    ' a user configures, and in text; the RTF print goes to the printer, not to the word processor.
-    <Fact>
-    Public Sub NoteOfAJointInRtfAndInText()
+    ''' <summary>Runs test in a study folder (see InStudy) with the recorder as the word processor.</summary>
+    Private Shared Sub WithEditor(ByVal test As Action(Of String))
         Dim oldEditor As String = RTF_Editor
         InStudy(Sub(dir)
                     Try
                         RTF_Editor = Recorder(dir)
-                        Run("ART_POUPOU", GetType(BL03), Shut)
-                        Dim j As String = Path.Combine(dir, "p.BLF03")
-                        SaveDATA(j)
-                        Run("EDITER_PRIN.RTF")
-                        Assert.True(File.Exists(j & ".RTF"))
-                        Run("EDITER_EDIT.RTF")
-                        Assert.Single(Recorded(dir).Split(CChar(vbLf)), Function(l) l.EndsWith("p.BLF03.RTF"))
-                        Dim rtf As String = File.ReadAllText(j & ".RTF")
-                        Assert.Contains("IPE 300", rtf)
-                        ' the drawing, a JPEG in hexadecimal, on its white sheet
-                        Dim hex As String = rtf.Substring(rtf.IndexOf(vbLf, rtf.IndexOf("{\pict\jpegblip")) + 1)
-                        hex = hex.Substring(0, hex.IndexOf("}")).Replace(vbCr, "").Replace(vbLf, "")
-                        Dim jpeg(hex.Length \ 2 - 1) As Byte
-                        For i As Integer = 0 To jpeg.Length - 1
-                            jpeg(i) = Convert.ToByte(hex.Substring(2 * i, 2), 16)
-                        Next
-                        Using img As New Drawing.Bitmap(New MemoryStream(jpeg))
-                            Assert.True(img.GetPixel(5, img.Height \ 2).GetBrightness() > 0.9)
-                        End Using
-                        Dim lines As New List(Of String)
-                        Run("EDITER_EDIT.TXT", GetType(EDITION), Read(lines))
-                        Assert.Contains(lines, Function(l) l.StartsWith("Profilé : IPE 300"))
+                        test(dir)
                     Finally
                         RTF_Editor = oldEditor
                     End Try
                 End Sub)
+    End Sub
+
+    ' Job 1: the calculation note of a joint, in RTF with its drawing, opened in the word processor
+    ' a user configures, and in text; the RTF print goes to the printer, not to the word processor.
+    <Fact>
+    Public Sub NoteOfAJointInRtfAndInText()
+        WithEditor(Sub(dir)
+                       Run("ART_POUPOU", GetType(BL03), Shut)
+                       Dim j As String = Path.Combine(dir, "p.BLF03")
+                       SaveDATA(j)
+                       Run("EDITER_PRIN.RTF")
+                       Assert.True(File.Exists(j & ".RTF"))
+                       Run("EDITER_EDIT.RTF")
+                       Assert.Single(Recorded(dir).Split(CChar(vbLf)), Function(l) l.EndsWith("p.BLF03.RTF"))
+                       Dim rtf As String = File.ReadAllText(j & ".RTF")
+                       Assert.Contains("IPE 300", rtf)
+                       ' the drawing, a JPEG in hexadecimal, on its white sheet
+                       Dim hex As String = rtf.Substring(rtf.IndexOf(vbLf, rtf.IndexOf("{\pict\jpegblip")) + 1)
+                       hex = hex.Substring(0, hex.IndexOf("}")).Replace(vbCr, "").Replace(vbLf, "")
+                       Dim jpeg(hex.Length \ 2 - 1) As Byte
+                       For i As Integer = 0 To jpeg.Length - 1
+                           jpeg(i) = Convert.ToByte(hex.Substring(2 * i, 2), 16)
+                       Next
+                       Using img As New Drawing.Bitmap(New MemoryStream(jpeg))
+                           Assert.True(img.GetPixel(5, img.Height \ 2).GetBrightness() > 0.9)
+                       End Using
+                       Dim lines As New List(Of String)
+                       Run("EDITER_EDIT.TXT", GetType(EDITION), Read(lines))
+                       Assert.Contains(lines, Function(l) l.StartsWith("Profilé : IPE 300"))
+                   End Sub)
     End Sub
 
     ' Job 2: the note options. A chapter unticked in the main note options of the joint is left
@@ -178,32 +185,26 @@ Public Class NotesDisplayOptionsTests
     ' their viewers.
     <Fact>
     Public Sub LastNoteReopensInItsViewer()
-        Dim oldEditor As String = RTF_Editor
-        InStudy(Sub(dir)
-                    Try
-                        RTF_Editor = Recorder(dir)
-                        Dim refused As New List(Of Form)
-                        Run("CONSULT.DERNOTE.RTF", "aucun fichier RTF", Noted(refused))
-                        Assert.Single(refused)
-                        Dim j As String = Joint07(dir)
-                        Run("EDITER_EDIT.RTF")
-                        Assert.EndsWith("j.BLF07.RTF", Recorded(dir))
-                        Run("CONSULT.DERNOTE.RTF")
-                        Assert.EndsWith("j.BLF07.RTF", Recorded(dir))
-                        Dim other As String = Path.Combine(dir, "other.RTF")
-                        File.Copy(j & ".RTF", other)
-                        Run("OUVRIR.RTF", DialogForm, Typed(other))
-                        Assert.Equal(other, Recorded(dir))
-                        Run("EDITER_EDIT.TXT", GetType(EDITION), Shut)
-                        For Each c As String In {"CONSULT.DERNOTE.TXT", "OUVRE.EDITION.DER"}
-                            Dim lines As New List(Of String)
-                            Run(c, GetType(EDITION), Read(lines))
-                            Assert.Contains(lines, Function(l) l.StartsWith("Poutre IPE 300"))
-                        Next
-                    Finally
-                        RTF_Editor = oldEditor
-                    End Try
-                End Sub)
+        WithEditor(Sub(dir)
+                       Dim refused As New List(Of Form)
+                       Run("CONSULT.DERNOTE.RTF", "aucun fichier RTF", Noted(refused))
+                       Assert.Single(refused)
+                       Dim j As String = Joint07(dir)
+                       Run("EDITER_EDIT.RTF")
+                       Assert.EndsWith("j.BLF07.RTF", Recorded(dir))
+                       Run("CONSULT.DERNOTE.RTF")
+                       Assert.EndsWith("j.BLF07.RTF", Recorded(dir))
+                       Dim other As String = Path.Combine(dir, "other.RTF")
+                       File.Copy(j & ".RTF", other)
+                       Run("OUVRIR.RTF", DialogForm, Typed(other))
+                       Assert.Equal(other, Recorded(dir))
+                       Run("EDITER_EDIT.TXT", GetType(EDITION), Shut)
+                       For Each c As String In {"CONSULT.DERNOTE.TXT", "OUVRE.EDITION.DER"}
+                           Dim lines As New List(Of String)
+                           Run(c, GetType(EDITION), Read(lines))
+                           Assert.Contains(lines, Function(l) l.StartsWith("Poutre IPE 300"))
+                       Next
+                   End Sub)
     End Sub
 
     ' Job 4: the drawing printed (the printer is a device: its stand-in, which the drawing ends
