@@ -186,9 +186,9 @@ Public Class NotesDisplayOptionsTests
     <Fact>
     Public Sub LastNoteReopensInItsViewer()
         WithEditor(Sub(dir)
-                       Dim refused As New List(Of Form)
-                       Run("CONSULT.DERNOTE.RTF", "aucun fichier RTF", Noted(refused))
-                       Assert.Single(refused)
+                       Messages.Clear()
+                       Run("CONSULT.DERNOTE.RTF")
+                       Assert.Contains(Messages, Function(m) m.Contains("aucun fichier RTF"))
                        Dim j As String = Joint07(dir)
                        Run("EDITER_EDIT.RTF")
                        Assert.EndsWith("j.BLF07.RTF", Recorded(dir))
@@ -313,7 +313,10 @@ Public Class NotesDisplayOptionsTests
                         Assert.Equal(dimensioned, Ink())
                         Run("AFFICHER_LOAD", DialogForm, Typed(Path.Combine(dir, "d.BLG03")))
                         Assert.False(OptAffAtt(t).AffCota)
-                        Assert.True(Ink() < dimensioned)
+                        ' the file reframes the drawing: its dimensions, switched on again, add to it
+                        Dim loaded As Integer = Ink()
+                        Run("AFFICHER_COT")
+                        Assert.True(Ink() > loaded)
                         Run("FICDEF", GetType(FIC_DEFAUT), Shut)
                         Dim tab As Integer = -1
                         Run("OPT.AFF", GetType(OptAff_Don), New Action(Of Form)(
@@ -490,8 +493,8 @@ Public Class NotesDisplayOptionsTests
     ' by the help viewer (a host program); none ships, and the program says which file it looks for.
     <Fact>
     Public Sub ShortcutListLooksForTheHelpFile()
-        Dim missing As New List(Of Form)
-        Run("LST_SHORTS", "FRA_MEL_ATT.CHM", Noted(missing))
-        Assert.Single(missing)
+        Messages.Clear()
+        Run("LST_SHORTS")
+        Assert.Contains(Messages, Function(m) m.Contains("FRA_MEL_ATT.CHM"))
     End Sub
 End Class
