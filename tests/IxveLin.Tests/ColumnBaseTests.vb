@@ -11,9 +11,6 @@ Public Class ColumnBaseTests
         f.GetType().GetMethod("xcmd", Flags).Invoke(f, New Object() {c})
     End Sub
 
-    ''' <summary>The window the file windows of the program (Open, Save as) show.</summary>
-    Private Shared ReadOnly FileWindow As Type = GetType(CommonDialog).GetNestedType("DialogForm", Reflection.BindingFlags.NonPublic)
-
     ''' <summary>Types a file name in a file window and presses its Open or Save button.</summary>
     Private Shared Function TypeFileName(ByVal name As String) As Action(Of Form)
         Return Sub(f)
@@ -124,7 +121,7 @@ Public Class ColumnBaseTests
             Assert.True(File.Exists(saved), "no .BLF12 written")
             Assert.Equal({"PROP_TYJ", "BL_Ed_Opt1"}, Seen)
             ATT_info(1).eff(1, 1, 2) = 0
-            Run(w, "OUVRE.BLF12", FileWindow, TypeFileName(saved), GetType(BL12), New Action(Of Form)(
+            Run(w, "OUVRE.BLF12", DialogForm, TypeFileName(saved), GetType(BL12), New Action(Of Form)(
                 Sub(f)
                     Xcmd(f, "APPLIQUER")
                     f.Close()
@@ -149,7 +146,7 @@ Public Class ColumnBaseTests
                 Sub(f)
                     r = Ratios(f, Function() BL13_PiedCirc_PLA.PiedCirc_PLA.txtrv)
                     Within(f, "AFFICHER_OPT2", GetType(BL13_OptAff), New Action(Of Form)(AddressOf Shut))
-                    Within(f, "EDITER_EDIT.RTF", FileWindow, New Action(Of Form)(AddressOf Shut))
+                    Within(f, "EDITER_EDIT.RTF", DialogForm, New Action(Of Form)(AddressOf Shut))
                     f.Close()
                 End Sub))
             Assert.Equal(0.0!, r(0))
@@ -181,11 +178,11 @@ Public Class ColumnBaseTests
                     Dim t As TextBox = CType(f.Controls.Find(box, True)(0), TextBox)
                     t.Text = "1" : r1 = ratio(f)
                     t.Text = "2" : r2 = ratio(f)
-                    Within(f, "ENREG_SOUS", FileWindow, TypeFileName(file))
+                    Within(f, "ENREG_SOUS", DialogForm, TypeFileName(file))
                     t.Text = "0"
-                    Within(f, "OUVRIR", FileWindow, TypeFileName(file))
+                    Within(f, "OUVRIR", DialogForm, TypeFileName(file))
                     text = t.Text : r3 = ratio(f)
-                    Within(f, "EDITER", FileWindow, New Action(Of Form)(AddressOf Shut))
+                    Within(f, "EDITER", DialogForm, New Action(Of Form)(AddressOf Shut))
                     f.Close()
                 End Sub))
             Assert.InRange(r1, 0.01!, r2 - 0.01!)
@@ -221,7 +218,7 @@ Public Class ColumnBaseTests
             Dim saved As String = fic
             Assert.Contains("REA 2", File.ReadAllText(saved))
             ATT_info(1).eff(1, 1, 2) = 0 : ATT_info(1).eff(1, 2, 1) = 0
-            Run(w, "OUVRE.BLF14", FileWindow, TypeFileName(saved), "BL14", New Action(Of Form)(AddressOf Shut))
+            Run(w, "OUVRE.BLF14", DialogForm, TypeFileName(saved), "BL14", New Action(Of Form)(AddressOf Shut))
             Assert.Equal(-10.0, ATT_info(1).eff(1, 1, 2))
             Assert.Equal(-1.0, ATT_info(1).eff(1, 2, 1))
                           End Sub)
@@ -274,7 +271,7 @@ Public Class ColumnBaseTests
             Assert.Equal({"BL02_OptAff"}, Seen)
             Assert.Equal(300.0!, pref)
             sigbet = 0 : pref = 0
-            Run(w, "OUVRE.BLF02", FileWindow, TypeFileName(saved), GetType(BL02), New Action(Of Form)(
+            Run(w, "OUVRE.BLF02", DialogForm, TypeFileName(saved), GetType(BL02), New Action(Of Form)(
                 Sub(f)
                     con = f.Controls.Find("txtCON", True)(0).Text
                     f.Close()

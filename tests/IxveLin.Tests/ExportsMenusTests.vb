@@ -19,7 +19,7 @@ Public Class ExportsMenusTests
 
     ''' <summary>A form's own command dispatcher.</summary>
     Private Shared Sub Xcmd(ByVal f As Form, ByVal c As String)
-        f.GetType().GetMethod("xcmd", FileJobsTests.Hidden).Invoke(f, {c})
+        f.GetType().GetMethod("xcmd", Hidden).Invoke(f, {c})
     End Sub
 
     Private Shared Function Field(Of T)(ByVal f As Form, ByVal name As String) As T
@@ -59,18 +59,6 @@ Public Class ExportsMenusTests
         Return found
     End Function
 
-    ''' <summary>Runs test with disc set to a new study folder (given with its "\"), then puts disc back.</summary>
-    Private Shared Sub InStudy(ByVal test As Action(Of String))
-        MainWindow()
-        Dim old As String = disc
-        disc = NewFolder("study") & "\"
-        Try
-            test(disc)
-        Finally
-            disc = old
-        End Try
-    End Sub
-
     ''' <summary>The new joints of the families whose drawings are done, with their data forms.</summary>
     Private Shared ReadOnly Families As Object()() = {
         New Object() {"NOUVEAU_PIED_ART", GetType(BL02)},
@@ -89,18 +77,18 @@ Public Class ExportsMenusTests
     Public Sub DxfAndHpglExportsWriteTheJointOfEachFamily()
         InStudy(Sub(dir)
                     For Each j As Object() In Families
-                        FileJobsTests.Run(CStr(j(0)), j(1), FileJobsTests.Shut)
-                        FileJobsTests.Run("EXPORT.DXF", FileJobsTests.DialogForm, FileJobsTests.Typed(dir & "j.DXF"))
-                        FileJobsTests.Run("EXPORT.HGL", FileJobsTests.DialogForm, FileJobsTests.Typed(dir & "j.HGL"))
+                        Run(CStr(j(0)), j(1), Shut)
+                        Run("EXPORT.DXF", DialogForm, Typed(disc & "j.DXF"))
+                        Run("EXPORT.HGL", DialogForm, Typed(disc & "j.HGL"))
                         ' the joint's lines; the sheet's size (CACT-DXF.CFG) places the texts: no NaN
-                        Dim dxf As String() = File.ReadAllLines(dir & "j.DXF")
+                        Dim dxf As String() = File.ReadAllLines(disc & "j.DXF")
                         Assert.True(dxf.Count(Function(l) l = "LINE" OrElse l = "VERTEX") > 10 AndAlso Not dxf.Contains("NaN"), j(0) & " DXF")
                         ' the plotter draws (pen down) at coordinates with a decimal point
-                        Dim hpgl As String() = File.ReadAllText(dir & "j.HGL").Split({";"c, ControlChars.Cr, ControlChars.Lf}, StringSplitOptions.RemoveEmptyEntries)
+                        Dim hpgl As String() = File.ReadAllText(disc & "j.HGL").Split({";"c, ControlChars.Cr, ControlChars.Lf}, StringSplitOptions.RemoveEmptyEntries)
                         Assert.True(hpgl.Count(Function(l) l = "PD") > 10, j(0) & " HPGL draws nothing")
                         Assert.All(hpgl.Where(Function(l) l.StartsWith("PA")), Sub(l) Assert.Matches("^PA-?[0-9.E-]+,-?[0-9.E-]+$", l))
-                        File.Delete(dir & "j.DXF")
-                        File.Delete(dir & "j.HGL")
+                        File.Delete(disc & "j.DXF")
+                        File.Delete(disc & "j.HGL")
                     Next
                 End Sub)
     End Sub
@@ -110,17 +98,17 @@ Public Class ExportsMenusTests
         InStudy(Sub(dir)
                     For Each j As Object() In Families.Take(3)
                         Messages.Clear()
-                        FileJobsTests.Run(CStr(j(0)), j(1), FileJobsTests.Shut)
-                        FileJobsTests.Run("VISION")
-                        Assert.True(File.Exists(dir & "MEL_ATT" & CInt(ATT_typ).ToString("00") & "_VIS.DO4"), j(0) & " wrote no DO4")
+                        Run(CStr(j(0)), j(1), Shut)
+                        Run("VISION")
+                        Assert.True(File.Exists(disc & "MEL_ATT" & CInt(ATT_typ).ToString("00") & "_VIS.DO4"), j(0) & " wrote no DO4")
                         Assert.Contains(Messages, Function(m) m.Contains("mef.exe"))
                     Next
                     ' a family the viewer does not take: its message, no file
                     Messages.Clear()
-                    FileJobsTests.Run("CREA_PIED.TUBR", GetType(BL12), FileJobsTests.Shut)
-                    FileJobsTests.Run("VISION")
+                    Run("CREA_PIED.TUBR", GetType(BL12), Shut)
+                    Run("VISION")
                     Assert.Contains(Messages, Function(m) m.Contains("VISION"))
-                    Assert.False(File.Exists(dir & "MEL_ATT12_VIS.DO4"))
+                    Assert.False(File.Exists(disc & "MEL_ATT12_VIS.DO4"))
                 End Sub)
     End Sub
 
@@ -129,16 +117,16 @@ Public Class ExportsMenusTests
         Dim oldDir As String = GCfgStr(Prog, "DIR.XST", "")
         Try
             InStudy(Sub(dir)
-                        FileJobsTests.Run("NOUVEAU_PIED_ART", GetType(BL02), FileJobsTests.Shut)
-                        FileJobsTests.Run("SAVE_XST", FileJobsTests.DialogForm, FileJobsTests.Typed(dir & "base"))
+                        Run("NOUVEAU_PIED_ART", GetType(BL02), Shut)
+                        Run("SAVE_XST", DialogForm, Typed(disc & "base"))
                         ' the template's keys in its order, each with the joint's value
-                        Dim lines As String() = File.ReadAllLines(dir & "base.J1004")
+                        Dim lines As String() = File.ReadAllLines(disc & "base.J1004")
                         Assert.Equal(File.ReadAllLines(dprg & "1004.XST").Select(Function(l) l.Split(" "c)(0)), lines.Select(Function(l) l.Split(" "c)(0)))
                         Assert.Contains("joint.SAVEAS_FILE base", lines)
                         Assert.Contains("joint.E1 " & CStr(poto.h / 2), lines)
                         Messages.Clear()
-                        FileJobsTests.Run("ART_POUPOU", GetType(BL03), FileJobsTests.Shut)
-                        FileJobsTests.Run("SAVE_XST")
+                        Run("ART_POUPOU", GetType(BL03), Shut)
+                        Run("SAVE_XST")
                         Assert.Contains(Messages, Function(m) m.Contains("XSTEEL"))
                     End Sub)
         Finally
@@ -153,7 +141,7 @@ Public Class ExportsMenusTests
         Try
             WCfgStr("MELODY", "FIC_CVMAT_EXPORT_ADV", "", False)
             Dim listed As New List(Of String)
-            FileJobsTests.Run("OPT_EXPORT_CAD", GetType(OPT_EXPORT_CAD), AndClose(
+            Run("OPT_EXPORT_CAD", GetType(OPT_EXPORT_CAD), AndClose(
                 Sub(f)
                     listed.AddRange(Field(Of ComboBox)(f, "cmbCVMAT_ADM").Items.Cast(Of Object).Select(Function(i) CStr(i)))
                     Xcmd(f, "VALIDER")
@@ -170,7 +158,7 @@ Public Class ExportsMenusTests
     Public Sub SendToSaysThereIsNoMailSystem()
         MainWindow()
         Messages.Clear()
-        FileJobsTests.Run("SENDTO")
+        Run("SENDTO")
         Assert.Contains(Messages, Function(m) m.Contains("messagerie"))
     End Sub
     ''' <summary>A list as sauvApplic writes it, with a line of a kind the reader does not know.</summary>
@@ -180,24 +168,24 @@ Public Class ExportsMenusTests
         "LIEN nulle.part" & vbCrLf & "WWW www.example.org" & vbCrLf
 
     Private Shared Function Nitems(ByVal f As Form) As Short
-        Return f.GetType().GetField("NMac", FileJobsTests.Hidden).GetValue(f)
+        Return f.GetType().GetField("NMac", Hidden).GetValue(f)
     End Function
 
     <Fact>
     Public Sub ApplicationsListOpensRunsAnItemChangesItsOptionsAndSaves()
         InStudy(Sub(dir)
-                    File.WriteAllText(dir & "outils.BLA", Tools)
-                    File.WriteAllText(dir & "autres.BLA", "NUL" & vbCrLf)
+                    File.WriteAllText(disc & "outils.BLA", Tools)
+                    File.WriteAllText(disc & "autres.BLA", "NUL" & vbCrLf)
                     Dim oldDetail As String = GCfgStr("APPLIC", "DETAIL", "")
                     Dim counts As New List(Of Short)
                     Try
-                        FileJobsTests.Run("OUVRE.APPLIC", GetType(ML_OPEN), AndClose(
+                        Run("OUVRE.APPLIC", GetType(ML_OPEN), AndClose(
                             Sub(f)
                                 ' the user goes to the study folder and picks the list
-                                Field(Of Microsoft.VisualBasic.Compatibility.VB6.DirListBox)(f, "Dir1").Path = dir
+                                Field(Of Microsoft.VisualBasic.Compatibility.VB6.DirListBox)(f, "Dir1").Path = disc
                                 Dim files As Microsoft.VisualBasic.Compatibility.VB6.FileListBox = Field(Of Microsoft.VisualBasic.Compatibility.VB6.FileListBox)(f, "File1")
                                 files.SelectedIndex = files.Items.IndexOf("outils.BLA")
-                                f.GetType().GetMethod("valide", FileJobsTests.Hidden).Invoke(f, Nothing)
+                                f.GetType().GetMethod("valide", Hidden).Invoke(f, Nothing)
                             End Sub),
                             GetType(G_APPLICATIONS), AndClose(
                             Sub(f)
@@ -206,19 +194,19 @@ Public Class ExportsMenusTests
                                 f.GetType().GetMethod("mnuAffichage_Options_Click").Invoke(f, {Nothing, EventArgs.Empty})
                                 Xcmd(f, "ENREG")
                                 ' runs the list item: the other list opens in its place
-                                f.GetType().GetMethod("allum", FileJobsTests.Hidden).Invoke(f, {CShort(1)})
+                                f.GetType().GetMethod("allum", Hidden).Invoke(f, {CShort(1)})
                                 Xcmd(f, "EXEC")
                                 counts.Add(Nitems(f))
                             End Sub),
                             GetType(Applic_options), AndClose(
                             Sub(f)
                                 Field(Of ComboBox)(f, "cmbARRANGE").SelectedIndex = 2
-                                f.GetType().GetMethod("Toolbar1_ButtonClick", FileJobsTests.Hidden).Invoke(f, {Nothing,
+                                f.GetType().GetMethod("Toolbar1_ButtonClick", Hidden).Invoke(f, {Nothing,
                                     New ToolStripItemClickedEventArgs(Field(Of ToolStrip)(f, "Toolbar1").Items("VALIDER"))})
                             End Sub))
                         Assert.Equal({3S, 1S}, counts)
                         Assert.StartsWith("2 ", GCfgStr("APPLIC", "DETAIL", ""))
-                        Dim saved As String() = File.ReadAllLines(dir & "outils.BLA").Select(Function(l) Trim(l)).ToArray()
+                        Dim saved As String() = File.ReadAllLines(disc & "outils.BLA").Select(Function(l) Trim(l)).ToArray()
                         Assert.Contains("APP autres.BLA", saved)
                         Assert.Contains("TITRE Autres outils", saved)
                         Assert.DoesNotContain(saved, Function(l) l.StartsWith("LIEN"))
@@ -237,13 +225,13 @@ Public Class ExportsMenusTests
             dSTANDARD = NewFolder("standards") & "\"
             Dim made As String = dSTANDARD & "Nouvelle.BLA"
             Dim counts As New List(Of Short)
-            FileJobsTests.Run("CREA.APPLIC", FileJobsTests.DialogForm, FileJobsTests.Typed(made), GetType(G_APPLICATIONS), AndClose(
+            Run("CREA.APPLIC", DialogForm, Typed(made), GetType(G_APPLICATIONS), AndClose(
                 Sub(f)
                     Xcmd(f, "AJ.NUL")
                     Xcmd(f, "ENREG")
                 End Sub))
             Assert.Equal({"'APPLICATION de MELODY pour WINDOWS", "", "MODE_AFF 0", "NUL"}, File.ReadAllLines(made))
-            FileJobsTests.Run("OUVRE.APPLIC_STD", FileJobsTests.DialogForm, FileJobsTests.Typed(made), GetType(G_APPLICATIONS), AndClose(Sub(f) counts.Add(Nitems(f))))
+            Run("OUVRE.APPLIC_STD", DialogForm, Typed(made), GetType(G_APPLICATIONS), AndClose(Sub(f) counts.Add(Nitems(f))))
             Assert.Equal({1S}, counts)
         Finally
             dSTANDARD = oldStd
@@ -258,12 +246,12 @@ Public Class ExportsMenusTests
     Public Sub ConsultShowsTheBoltFilesAndTablesAndStartsTalbeToForTheCatalogues()
         Dim w = MainWindow()
         Dim files As New List(Of String), shown As New List(Of String)
-        FileJobsTests.Run(Sub() w.mnuConsultFicBou.PerformClick(), GetType(Tab_Bou), AndClose(
+        Run(Sub() w.mnuConsultFicBou.PerformClick(), GetType(Tab_Bou), AndClose(
             Sub(f) files.AddRange(Field(Of ComboBox)(f, "cmbListFicBou").Items.Cast(Of Object).Select(Function(i) CStr(i)))))
         Assert.Contains("ORDINAIR.BLB", files)
-        FileJobsTests.Run(Sub() w.mnuConsultTigesAncrage.PerformClick(), GetType(EDITION), Viewed(shown))
-        FileJobsTests.Run("CONSULT_TOLES", GetType(EDITION), Viewed(shown))
-        FileJobsTests.Run("CONSULT_TRUSQL", GetType(EDITION), Viewed(shown))
+        Run(Sub() w.mnuConsultTigesAncrage.PerformClick(), GetType(EDITION), Viewed(shown))
+        Run("CONSULT_TOLES", GetType(EDITION), Viewed(shown))
+        Run("CONSULT_TRUSQL", GetType(EDITION), Viewed(shown))
         Assert.Equal(3, shown.Count)
         Assert.StartsWith(dprg & "Tigeancr.blx ", shown(0))
         Assert.DoesNotContain(shown, Function(l) l.EndsWith(" 0"))
@@ -278,18 +266,18 @@ Public Class ExportsMenusTests
         InStudy(Sub(dir)
                     Dim shown As New List(Of String)
                     his("une ligne de la session", False, False)
-                    FileJobsTests.Run("HIS.SESSION_SUPPRIMER")
-                    FileJobsTests.Run("HIS.SESSION.BAK_EDIT", GetType(EDITION), Viewed(shown))
+                    Run("HIS.SESSION_SUPPRIMER")
+                    Run("HIS.SESSION.BAK_EDIT", GetType(EDITION), Viewed(shown))
                     Assert.Contains("une ligne de la session", File.ReadAllText(FicHisBak))
                     Assert.Contains(FicHisPrg, Started("NOTEPAD", Sub() MainWindow().tag2cmd("HIS.SESSION_EDIT")))
-                    FileJobsTests.Run("HASP_INFO", GetType(EDITION), Viewed(shown))
+                    Run("HASP_INFO", GetType(EDITION), Viewed(shown))
                     Assert.Equal(2, shown.Count)
                     Assert.StartsWith(FicHisBak & " ", shown(0))
                     Assert.Contains("PROTECTION", shown(1))
                     ' the notes the program writes, in upper case
-                    File.WriteAllText(dir & "ML_ATT.RTF", "{\rtf1 }")
-                    FileJobsTests.Run("DEL_ALL_RTF")
-                    Assert.False(File.Exists(dir & "ML_ATT.RTF"))
+                    File.WriteAllText(disc & "ML_ATT.RTF", "{\rtf1 }")
+                    Run("DEL_ALL_RTF")
+                    Assert.False(File.Exists(disc & "ML_ATT.RTF"))
                 End Sub)
     End Sub
 
@@ -300,10 +288,10 @@ Public Class ExportsMenusTests
         ' support's settings file (Shell "NOTEPAD.EXE")
         lines.Add(Started("NOTEPAD", Sub() w.tag2cmd("MELODY.INI_EDITER")))
         ' a bolt file from the bolt files' window (Shell "notepad.exe")
-        FileJobsTests.Run(Sub() w.mnuConsultFicBou.PerformClick(), GetType(Tab_Bou), AndClose(
+        Run(Sub() w.mnuConsultFicBou.PerformClick(), GetType(Tab_Bou), AndClose(
             Sub(f)
                 Field(Of ComboBox)(f, "cmbListFicBou").Text = "HR.BLB"
-                lines.Add(Started("NOTEPAD", Sub() f.GetType().GetMethod("imgNOTEPAD_Click", FileJobsTests.Hidden).Invoke(f, {Nothing, EventArgs.Empty})))
+                lines.Add(Started("NOTEPAD", Sub() f.GetType().GetMethod("imgNOTEPAD_Click", Hidden).Invoke(f, {Nothing, EventArgs.Empty})))
             End Sub))
         ' the title block a joint type draws, from its display options (ExecCmd)
         Dim oldTpl As String = BL_TPL_FileName(e_JType.Clip_AngleSimple, 0)
@@ -311,7 +299,7 @@ Public Class ExportsMenusTests
         Try
             File.WriteAllText(tpl, "")
             BL_TPL_FileName(e_JType.Clip_AngleSimple, 0) = tpl
-            FileJobsTests.Run("ART_POUPOU", GetType(BL03), FileJobsTests.Shut)
+            Run("ART_POUPOU", GetType(BL03), Shut)
             lines.Add(Started("NOTEPAD", Sub() w.tag2cmd("AFFICHER_TPL.EDIT")))
         Finally
             BL_TPL_FileName(e_JType.Clip_AngleSimple, 0) = oldTpl

@@ -5,11 +5,6 @@
 ''' works in a study folder of its own (disc) and puts back the folders it changed.
 ''' </summary>
 Public Class FileJobsTests
-    Friend Shared ReadOnly Shut As New Action(Of Form)(AddressOf CloseDialog)
-    ''' <summary>The window behind the open, save and folder dialogs.</summary>
-    Friend Shared ReadOnly DialogForm As Type = GetType(CommonDialog).GetNestedType("DialogForm", Reflection.BindingFlags.NonPublic)
-    Friend Const Hidden As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
-
     ''' <summary>A fixed beam-beam joint (IPE 240 both sides, a plate with four M20) as BL01_Save writes it.</summary>
     Private Const FixedJoint As String = """ML_ATT"",""2013.13_SP1""" & vbCrLf & vbCrLf &
         "GEN" & vbCrLf & "  BOU     1 0.3 HR" & vbCrLf & "FIN" & vbCrLf &
@@ -17,37 +12,6 @@ Public Class FileJobsTests
         "  PLA.E 20" & vbCrLf & "  PLA.B 200" & vbCrLf & "  PLA.H 400" & vbCrLf & "  PLA.Y 0" & vbCrLf &
         "  FIL 2 100 80" & vbCrLf & "  BOU.DIA 20" & vbCrLf & "  BOU.CLS 8.8" & vbCrLf & "FIN" & vbCrLf &
         "TRA G" & vbCrLf & "  MAT S275" & vbCrLf & "  PRO IPE 240" & vbCrLf & "  ANG 0" & vbCrLf & "FIN" & vbCrLf
-
-    ''' <summary>What a user does in an open or save dialog: types the name, then Open or Save.</summary>
-    Friend Shared Function Typed(ByVal name As String) As Action(Of Form)
-        Return Sub(f As Form)
-                   Dim dlg As Object = f.GetType().GetField("owner", Hidden).GetValue(f)
-                   CType(GetType(FileDialog).GetField("fileNameComboBox", Hidden).GetValue(dlg), ComboBox).Text = name
-                   CType(GetType(FileDialog).GetField("openSaveButton", Hidden).GetValue(dlg), Button).PerformClick()
-               End Sub
-    End Function
-
-    ''' <summary>Closes the window once shown, and notes it in shown.</summary>
-    Private Shared Function Noted(ByVal shown As List(Of Form)) As Action(Of Form)
-        Return Sub(f As Form)
-                   shown.Add(f)
-                   CloseDialog(f)
-               End Sub
-    End Function
-
-    ''' <summary>Runs a user's action, answering the windows it opens (see Program.Answer).</summary>
-    Friend Shared Sub Run(ByVal act As Action, ParamArray steps As Object())
-        Dim t As Timer = Answer(steps)
-        Try
-            act()
-        Finally
-            t.Stop()
-        End Try
-    End Sub
-
-    Friend Shared Sub Run(ByVal c As String, ParamArray steps As Object())
-        Run(Sub() MainWindow().tag2cmd(c), steps)
-    End Sub
 
     ''' <summary>A new joint of the given command, saved in the study folder under name.</summary>
     Private Shared Function Saved(ByVal newJoint As String, ByVal form As Type, ByVal name As String) As String
@@ -64,19 +28,6 @@ Public Class FileJobsTests
         ATT_typ = e_JType.Aucun
         Return f
     End Function
-
-    ''' <summary>Runs test with disc set to a new study folder (given without its "\"), then puts disc back.</summary>
-    Private Shared Sub InStudy(ByVal test As Action(Of String))
-        MainWindow()
-        Dim old As String = disc
-        Dim dir As String = NewFolder("study")
-        disc = dir & "\"
-        Try
-            test(dir)
-        Finally
-            disc = old
-        End Try
-    End Sub
 
     <Fact>
     Public Sub NewJointOpensItsDataFormWithTheDefaultsDrawn()

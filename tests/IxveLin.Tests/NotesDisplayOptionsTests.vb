@@ -7,25 +7,6 @@
 ''' of its own and puts back the options it changed.
 ''' </summary>
 Public Class NotesDisplayOptionsTests
-    Private Shared ReadOnly Shut As New Action(Of Form)(AddressOf CloseDialog)
-    ''' <summary>The window behind the open, save and folder dialogs.</summary>
-    Private Shared ReadOnly DialogForm As Type = GetType(CommonDialog).GetNestedType("DialogForm", Reflection.BindingFlags.NonPublic)
-    Private Const Hidden As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
-
-    ''' <summary>Runs a user's action, answering the windows it opens (see Program.Answer).</summary>
-    Private Shared Sub Run(ByVal act As Action, ParamArray steps As Object())
-        Dim t As Timer = Answer(steps)
-        Try
-            act()
-        Finally
-            t.Stop()
-        End Try
-    End Sub
-
-    Private Shared Sub Run(ByVal c As String, ParamArray steps As Object())
-        Run(Sub() MainWindow().tag2cmd(c), steps)
-    End Sub
-
     ''' <summary>Runs a window's own command routine, as its buttons do; a window left open by a failure is closed.</summary>
     Private Shared Function Cmd(ByVal name As String, ByVal c As String) As Action(Of Form)
         Return Sub(f)
@@ -38,23 +19,6 @@ Public Class NotesDisplayOptionsTests
                End Sub
     End Function
 
-    ''' <summary>What a user does in an open or save dialog: types the name, then Open or Save.</summary>
-    Private Shared Function Typed(ByVal name As String) As Action(Of Form)
-        Return Sub(f As Form)
-                   Dim dlg As Object = f.GetType().GetField("owner", Hidden).GetValue(f)
-                   CType(GetType(FileDialog).GetField("fileNameComboBox", Hidden).GetValue(dlg), ComboBox).Text = name
-                   CType(GetType(FileDialog).GetField("openSaveButton", Hidden).GetValue(dlg), Button).PerformClick()
-               End Sub
-    End Function
-
-    ''' <summary>Closes the window once shown, and keeps it in shown.</summary>
-    Private Shared Function Noted(ByVal shown As List(Of Form)) As Action(Of Form)
-        Return Sub(f As Form)
-                   shown.Add(f)
-                   CloseDialog(f)
-               End Sub
-    End Function
-
     ''' <summary>The lines the text-note viewer shows, then closes it.</summary>
     Private Shared Function Read(ByVal lines As List(Of String)) As Action(Of Form)
         Return Sub(f As Form)
@@ -62,19 +26,6 @@ Public Class NotesDisplayOptionsTests
                    CloseDialog(f)
                End Sub
     End Function
-
-    ''' <summary>Runs test with disc set to a new study folder (given without its "\"), then puts disc back.</summary>
-    Private Shared Sub InStudy(ByVal test As Action(Of String))
-        MainWindow()
-        Dim old As String = disc
-        Dim dir As String = NewFolder("study")
-        disc = dir & "\"
-        Try
-            test(dir)
-        Finally
-            disc = old
-        End Try
-    End Sub
 
     ''' <summary>A new fixed beam-beam joint (type 07), saved as j.BLF07 in the study folder.</summary>
     Private Shared Function Joint07(ByVal dir As String) As String

@@ -106,6 +106,57 @@ Friend Module Program
         f.Close()
     End Sub
 
+    ''' <summary>Closes a window: the answer of a step that only needs the window to have opened.</summary>
+    Public ReadOnly Shut As New Action(Of Form)(AddressOf CloseDialog)
+    ''' <summary>The window of Mono's open and save dialogs.</summary>
+    Public ReadOnly DialogForm As Type = GetType(CommonDialog).GetNestedType("DialogForm", Reflection.BindingFlags.NonPublic)
+    Public Const Hidden As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+
+    ''' <summary>What a user does in an open or save dialog: types the name, then Open or Save.</summary>
+    Public Function Typed(ByVal name As String) As Action(Of Form)
+        Return Sub(f As Form)
+                   Dim dlg As Object = f.GetType().GetField("owner", Hidden).GetValue(f)
+                   CType(GetType(FileDialog).GetField("fileNameComboBox", Hidden).GetValue(dlg), ComboBox).Text = name
+                   CType(GetType(FileDialog).GetField("openSaveButton", Hidden).GetValue(dlg), Button).PerformClick()
+               End Sub
+    End Function
+
+    ''' <summary>Closes the window once shown, and keeps it in shown.</summary>
+    Public Function Noted(ByVal shown As List(Of Form)) As Action(Of Form)
+        Return Sub(f As Form)
+                   shown.Add(f)
+                   CloseDialog(f)
+               End Sub
+    End Function
+
+    ''' <summary>Runs a user's action, answering the windows it opens (see Answer).</summary>
+    Public Sub Run(ByVal act As Action, ParamArray steps As Object())
+        Dim t As Timer = Answer(steps)
+        Try
+            act()
+        Finally
+            t.Stop()
+        End Try
+    End Sub
+
+    ''' <summary>Runs a main-window command as its menu item does, answering the windows it opens.</summary>
+    Public Sub Run(ByVal c As String, ParamArray steps As Object())
+        Run(Sub() MainWindow().tag2cmd(c), steps)
+    End Sub
+
+    ''' <summary>Runs test with disc set to a new study folder (given without its "\"), then puts disc back.</summary>
+    Public Sub InStudy(ByVal test As Action(Of String))
+        MainWindow()
+        Dim old As String = disc
+        Dim dir As String = NewFolder("study")
+        disc = dir & "\"
+        Try
+            test(dir)
+        Finally
+            disc = old
+        End Try
+    End Sub
+
     ''' <summary>A new empty folder under the temporary folder.</summary>
     Public Function NewFolder(ByVal name As String) As String
         Dim dir As String = Path.Combine(Path.GetTempPath(), name & "_" & Guid.NewGuid().ToString("N"))

@@ -7,10 +7,6 @@
 ''' </summary>
 Public Class ToolTests
     Private Const Flags As Reflection.BindingFlags = Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
-    Private Shared ReadOnly Shut As New Action(Of Form)(AddressOf CloseDialog)
-    ''' <summary>The window behind the open and save dialogs.</summary>
-    Private Shared ReadOnly FileWindow As Type = GetType(CommonDialog).GetNestedType("DialogForm", Reflection.BindingFlags.NonPublic)
-
     Private Shared Sub Xcmd(ByVal f As Object, ByVal c As String)
         f.GetType().GetMethod("xcmd", Flags).Invoke(f, New Object() {c})
     End Sub
@@ -111,8 +107,8 @@ Public Class ToolTests
                             stress = tool15.PlatR.MaxTraction
                             ny = tool15.EFF_NY
                             Xcmd(b, "TRACER")
-                            Run(b, "EDITER_EDIT.RTF", FileWindow, Shut)
-                            Run(b, "SAVE", FileWindow, FileJobsTests.Typed(saved))
+                            Run(b, "EDITER_EDIT.RTF", DialogForm, Shut)
+                            Run(b, "SAVE", DialogForm, Typed(saved))
                             b._txtNX_1.Text = "20"
                             b._txtNZ_1.Text = "6"
                             errors = tool15.nberr
@@ -126,7 +122,7 @@ Public Class ToolTests
                     Assert.Contains("contrainte maxi traction", NoteText(RTFoutputFILE))
                     tool15.EFF_NY = 0
                     Dim lx As String = ""
-                    Run(Nothing, "OUVRE.BLF15", FileWindow, FileJobsTests.Typed(saved), GetType(BL15), Shown(Of BL15)(Sub(b) lx = b.txtLX.Text))
+                    Run(Nothing, "OUVRE.BLF15", DialogForm, Typed(saved), GetType(BL15), Shown(Of BL15)(Sub(b) lx = b.txtLX.Text))
                     Assert.Equal(ny, tool15.EFF_NY)
                     Assert.Equal(valDIM(0.4, False, False), lx)
                 Finally
@@ -166,13 +162,13 @@ Public Class ToolTests
                             Run(b, "VERIF_BOU", GetType(BL93_VerifBOU), Shown(Of BL93_VerifBOU)(Sub(v) boltV = v.txtV.Text))
                             Run(b, "VERIF_TIG", GetType(BL95_VerifTIG), Shown(Of BL95_VerifTIG)(Sub(v) rodV = v.txtV.Text))
                             Xcmd(b, "TRACER")
-                            Run(b, "EDITER_EDIT.RTF", FileWindow, Shut)
+                            Run(b, "EDITER_EDIT.RTF", DialogForm, Shut)
                             b.cmbBOU_nbgrp.SelectedIndex = 2
                             b._txt_X_3.Text = valDIM(0.5, False, False)
                             b._txtNX_3.Text = "1"
                             b._txtNZ_3.Text = "3"
                             nb = tool16.PlatD.Nb
-                            Run(b, "SAVE", FileWindow, FileJobsTests.Typed(saved))
+                            Run(b, "SAVE", DialogForm, Typed(saved))
                         End Sub))
                     Assert.True(tx > 0, "no shear read")
                     Assert.Equal(tx / 8, tMax, 3)
@@ -181,7 +177,7 @@ Public Class ToolTests
                     Assert.Contains("cisaillement maximum", NoteText(RTFoutputFILE))
                     Assert.True(nb > 8, "no bolt of groups 2 and 3")
                     tool16.GRP(3) = New t16_grp
-                    Run(Nothing, "OUVRE.BLF16", FileWindow, FileJobsTests.Typed(saved), GetType(BL16), Shown(Of BL16)(Sub(b) Return))
+                    Run(Nothing, "OUVRE.BLF16", DialogForm, Typed(saved), GetType(BL16), Shown(Of BL16)(Sub(b) Return))
                     Assert.Equal(nb, tool16.PlatD.Nb)
                 Finally
                     OptAffAtt(16).AutoVerif = auto0
@@ -216,10 +212,10 @@ Public Class ToolTests
                         below = CSng(Field(b, "yCDGinf"))
                         note = b.ED_rtf.Text
                         Assert.NotNull(b.imgSEC.Image)
-                        Run(b, "ENREG_SOUS", FileWindow, FileJobsTests.Typed(saved))
+                        Run(b, "ENREG_SOUS", DialogForm, Typed(saved))
                         Xcmd(b, "TOURNER")
                         turned = CSng(Field(b, "yCDGinf"))
-                        Run(b, "OUVRIR", FileWindow, FileJobsTests.Typed(saved))
+                        Run(b, "OUVRIR", DialogForm, Typed(saved))
                         bsup = b.txtBsup.Text
                     End Sub))
                 Assert.Equal(0.006!, tw)
@@ -249,7 +245,7 @@ Public Class ToolTests
                         b.txtTP.Text = valDIM(0.012, False, False)
                         m = b.txtM.Text
                         fy = Materiau(CMB_ItemData(b.cmbMAT)).fy
-                        Run(b, "EDITER", FileWindow, Shut)
+                        Run(b, "EDITER", DialogForm, Shut)
                         b.txtC.Text = valDIM(0.3, False, False)
                         refused = b.msg.Text
                         cleared = b.txtM.Text
@@ -282,12 +278,12 @@ Public Class ToolTests
                         one = CType(Field(b, "vbou"), mdl_verifBOU.t_verifBOU).tx
                         b.cmbNbPlanCIS.SelectedIndex = 1
                         two = CType(Field(b, "vbou"), mdl_verifBOU.t_verifBOU).tx
-                        Run(b, "ENREG_SOUS", FileWindow, FileJobsTests.Typed(saved))
+                        Run(b, "ENREG_SOUS", DialogForm, Typed(saved))
                         b.txtNUF.Text = "0"
                         noFriction = CType(Field(b, "vbou"), mdl_verifBOU.t_verifBOU).tx
                         errors = CType(Field(b, "vbou"), mdl_verifBOU.t_verifBOU).nberr
                         b.txtV.Text = valEFP(5, False)
-                        Run(b, "OUVRIR", FileWindow, FileJobsTests.Typed(saved))
+                        Run(b, "OUVRIR", DialogForm, Typed(saved))
                         v = b.txtV.Text
                         b.txtNUF.Text = "0.3"
                     End Sub))
@@ -321,7 +317,7 @@ Public Class ToolTests
                         mMax = b.txtMmax.Text
                         pMax = b.txtPMAX.Text
                         fy = Materiau(CMB_ItemData(b.cmbMAT)).fy
-                        Run(b, "EDITER", FileWindow, Shut)
+                        Run(b, "EDITER", DialogForm, Shut)
                         b.cmbCALCUL.SelectedIndex = 1
                         b.txtT.Text = valDIM(0, False, False)
                         refused = b.msg.Visible AndAlso b.msg.Text.StartsWith("contrainte>")
