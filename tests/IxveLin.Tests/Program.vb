@@ -25,6 +25,8 @@ Friend Module Program
             rac3 = "ATT"
             ProgID = e_ProgID.Joints
             iniGammeMELODY()
+            ' each run starts from the settings of a new installation, as on a fresh clone
+            If File.Exists(FicWinIni) Then File.Delete(FicWinIni)
             GRAPH.initGlobalVariables()
             prog_name = "IxveLin"
             HASP_Module.Called = HASP_Module.e_Called.CalledBy_None
