@@ -46,6 +46,7 @@ Friend Class BL_LIEU
 		Dim iCrs As Short
 		
 		SetupFormRead(Me)
+		For iCrs = 0 To 40 : TmpAtt_info(iCrs) = New BOLERO1.t_ATT_InfoEff(0) : Next
 		
 		With ICO
 			barOutilsInit(imgQUITTER, .ImgQUITTER)

@@ -1236,9 +1236,8 @@ FINSUP:
     End Function
     ''' <summary>
     ''' nAtt is capped at MAX_PTQATT from the line count even when some lines are skipped. Each line
-    ''' goes to the slot numbered by nulin, and lines outside 1 to MAX_PTQATT are dropped. Att
-    ''' entries must already have lstbar allocated, because fields 10 to 13 are written into
-    ''' lstbar(1) to lstbar(4).
+    ''' goes to the slot numbered by nulin, and lines outside 1 to MAX_PTQATT are dropped. Fields
+    ''' 10 to 13 go to lstbar(1) to lstbar(4), sized on first use.
     ''' </summary>
     Public Sub PtqAtt_LoadUTI(ByRef nblin As Short, ByRef nAtt As Short, ByRef Att() As t_PtqAtt)
         nAtt = Math2d.mini(nblin, MAX_PTQATT)
@@ -1247,6 +1246,7 @@ FINSUP:
             Call COMMUN.UTILectLig()
             If 0 < nulin And nulin <= MAX_PTQATT Then
                 Dim p As Integer = nulin
+                If Att(p).lstbar Is Nothing Then Att(p) = New t_PtqAtt(0)
                 With Att(p)
                     .JType = xai(1)
                     .nbbar = xai(2)

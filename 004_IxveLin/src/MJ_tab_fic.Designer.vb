@@ -37,6 +37,8 @@ Partial Class MJ_tab_fic
     Public WithEvents mnuTOUT As System.Windows.Forms.ToolStripMenuItem
     Public WithEvents MainMenu1 As System.Windows.Forms.MenuStrip
     Public WithEvents cmdOPT_RTF As System.Windows.Forms.Button
+    Public WithEvents Cmb_StandardsList As System.Windows.Forms.ComboBox
+    Public WithEvents Cmb_FiltersList As System.Windows.Forms.ComboBox
     Public WithEvents chk_RTF As System.Windows.Forms.CheckBox
     Public WithEvents ListView1 As System.Windows.Forms.ListView
     Public WithEvents _StatusBar1_Panel1 As System.Windows.Forms.ToolStripStatusLabel
@@ -66,6 +68,8 @@ Partial Class MJ_tab_fic
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(MJ_tab_fic))
         Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
         Me.cmdOPT_RTF = New System.Windows.Forms.Button
+        Me.Cmb_StandardsList = New System.Windows.Forms.ComboBox
+        Me.Cmb_FiltersList = New System.Windows.Forms.ComboBox
         Me.imgPROP = New System.Windows.Forms.PictureBox
         Me.MainMenu1 = New System.Windows.Forms.MenuStrip
         Me.mnuFichier = New System.Windows.Forms.ToolStripMenuItem
@@ -586,6 +590,18 @@ Partial Class MJ_tab_fic
         Me.mnuALL_SendTo.Size = New System.Drawing.Size(319, 22)
         Me.mnuALL_SendTo.Text = "#-1006# #-1007#''EnvoyerVers''Destinataire"
         '
+        'Cmb_StandardsList
+        '
+        Me.Cmb_StandardsList.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.Cmb_StandardsList.Name = "Cmb_StandardsList"
+        Me.Cmb_StandardsList.Size = New System.Drawing.Size(116, 22)
+        '
+        'Cmb_FiltersList
+        '
+        Me.Cmb_FiltersList.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.Cmb_FiltersList.Name = "Cmb_FiltersList"
+        Me.Cmb_FiltersList.Size = New System.Drawing.Size(116, 22)
+        '
         'MJ_tab_fic
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 14.0!)
@@ -593,6 +609,8 @@ Partial Class MJ_tab_fic
         Me.BackColor = System.Drawing.SystemColors.Control
         Me.ClientSize = New System.Drawing.Size(546, 532)
         Me.Controls.Add(Me.imgOPEN)
+        Me.Controls.Add(Me.Cmb_StandardsList)
+        Me.Controls.Add(Me.Cmb_FiltersList)
         Me.Controls.Add(Me.cmdOPT_RTF)
         Me.Controls.Add(Me.chk_RTF)
         Me.Controls.Add(Me.ListView1)

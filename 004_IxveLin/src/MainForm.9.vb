@@ -319,12 +319,10 @@ Partial Friend Class MainForm
 	End Sub
 
 	''' <summary>
-	''' f is ByRef and upper-cased, so the caller also gets the upper-case name. A missing file
-	''' returns before any state changes.
+	''' A missing file returns before any state changes.
 	''' </summary>
 	Private Sub openUTI(ByRef f As String)
 		If FichierExiste(f, True) = False Then Exit Sub
-		f = UCase(f)
 		SetCurrentCursor(Cursors.WaitCursor)
 		saveder(f)
 		maincaption(f)
