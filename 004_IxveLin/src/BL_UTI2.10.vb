@@ -148,7 +148,7 @@ Partial Friend Class BL_UTI2
         xcmd("AFF.ATT_AUTO")
     End Sub
     Public Sub mnuAfficher_AttPERSO_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuAfficher_AttPERSO.Click
-        xcmd("AFF.ATT_PËRSO")
+        xcmd("AFF.ATT_PERSO")
     End Sub
     Public Sub mnuAfficher_Cal_no_OK_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuAfficher_Cal_no_OK.Click
         xcmd("AFF_CAL.NO_OK")

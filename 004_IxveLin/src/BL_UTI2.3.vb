@@ -112,6 +112,9 @@ Partial Friend Class BL_UTI2
                 ATP_AffTAB_Nom = ""
                 ATP_WCfgTab()
                 redess()
+            Case "EXEC", "OUVR"
+                ' The joint last clicked is already read (Extrait_Att); closing hands it to the main window.
+                If retourUTI > 0 Then Close() : Exit Sub
             Case "REDESS"
                 redess()
             Case "AFF_ATT.PREM"

@@ -55,7 +55,7 @@ Friend Class BL_UTI_FICDEF
 		' "<>" is saved as an empty name; the result is also written back into the variable passed
 		' as FileName.
 		If FileName = "<>" Then FileName = ""
-		WCfgStr(Prog, "UTI2_" & [key], FileName, False)
+		WCfgStr(Prog, [key], FileName, False)
 		
 	End Sub
 	

@@ -391,7 +391,7 @@ Testcmnd_End:
             Case "QUIT.CALCUL" 'Quitter le calcul
                 Select Case ATT_typ
                     Case e_JType.enc 'Encastrement
-                        Call Encas_Main_Form.Close()
+                        If Encas_Main_Form IsNot Nothing Then Encas_Main_Form.Close()
                     Case e_JType.Base_Isection
                         ' The UTI file is saved only when assUTI is set.
                         If assUTI > "" Then BL02_SaveUTI()

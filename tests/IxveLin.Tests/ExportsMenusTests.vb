@@ -60,7 +60,7 @@ Public Class ExportsMenusTests
     End Function
 
     ''' <summary>Runs test with disc set to a new study folder (given with its "\"), then puts disc back.</summary>
-    Private Shared Sub InStudy(ByVal test As Action(Of String))
+    Friend Shared Sub InStudy(ByVal test As Action(Of String))
         MainWindow()
         Dim old As String = disc
         disc = NewFolder("study") & "\"

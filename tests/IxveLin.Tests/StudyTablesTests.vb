@@ -1,0 +1,307 @@
+
+''' <summary>
+''' The portal-frame study, the tables, the load cases and combinations, the data dialogs and the
+''' calculation commands, run as a user runs them: the main window's commands through tag2cmd, the
+''' forms' own commands through their xcmd, the dialogs they open answered in turn.
+''' </summary>
+Public Class StudyTablesTests
+    Private Shared ReadOnly Shut As Action(Of Form) = FileJobsTests.Shut
+    Private Shared ReadOnly DialogForm As Type = FileJobsTests.DialogForm
+    Private Const Hidden As Reflection.BindingFlags = FileJobsTests.Hidden
+
+    ''' <summary>Runs a form's own command, as its buttons and menus do.</summary>
+    Private Shared Sub Xcmd(ByVal f As Form, ByVal c As String)
+        f.GetType().GetMethod("xcmd", Hidden Or Reflection.BindingFlags.Public).Invoke(f, {c})
+    End Sub
+
+    ''' <summary>Runs a form's OK button routine.</summary>
+    Private Shared Sub Valide(ByVal f As Form)
+        f.GetType().GetMethod("valide", Hidden).Invoke(f, Nothing)
+    End Sub
+
+    ''' <summary>The rows of a table window's list, each as its cells joined by "|", its row of units left out.</summary>
+    Private Shared Function Rows(ByVal f As Form) As List(Of String)
+        Dim lv As ListView = CType(f.GetType().GetProperty("ListView1").GetValue(f), ListView)
+        Return lv.Items.Cast(Of ListViewItem).Where(Function(i) i.Text <> "unités").Select(Function(i) String.Join("|", i.SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(s) s.Text.Trim()))).ToList()
+    End Function
+
+    ''' <summary>Keeps the rows a table window lists, then closes it.</summary>
+    Private Shared Function Listed(ByVal kept As List(Of String)) As Action(Of Form)
+        Return Sub(f As Form)
+                   kept.AddRange(Rows(f))
+                   Xcmd(f, "QUITTER")
+               End Sub
+    End Function
+
+    ''' <summary>What a user ticks in the new load cases dialog: a permanent case G and a snow case.</summary>
+    Private Shared ReadOnly TwoCases As New Action(Of Form)(Sub(f)
+                                                                Dim x = CType(f, XX_AJ_XCAS)
+                                                                x.chg_PERM1.Checked = True
+                                                                x.cmbPERM1_LSTNOM.Text = "G"
+                                                                x.chg_SNOW.Checked = True
+                                                                Xcmd(f, "VALIDER")
+                                                            End Sub)
+
+    ''' <summary>What a user types in the combination dialog: its name and a coefficient for each load case.</summary>
+    Private Shared Function Combination(ByVal name As String, ParamArray coefs As String()) As Action(Of Form)
+        Return Sub(f As Form)
+                   Dim p = CType(f, ML_PROP_CMB)
+                   p.txtNom.Text = name
+                   For i As Integer = 0 To coefs.Length - 1
+                       p.txtCOEF(i).Text = coefs(i)
+                   Next
+                   Xcmd(f, "VALIDER")
+               End Sub
+    End Function
+
+    ''' <summary>
+    ''' The portal-frame study of this folder (three joints: a ridge and a beam splice, both fixed
+    ''' beam-beam joints, and a pinned beam-column joint) copied into the study folder, less the
+    ''' blocks of the given name.
+    ''' </summary>
+    Private Shared Function Study(ByVal dir As String, Optional ByVal without As String = "") As String
+        Dim lines As New List(Of String)(File.ReadAllLines(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Portique.UTI")))
+        Dim i As Integer = lines.FindIndex(Function(l) l.StartsWith("""" & without & """,")) 
+        Do While without > "" AndAlso i >= 0
+            ' a block header's third field is its line count
+            lines.RemoveRange(i, 1 + CInt(lines(i).Split(","c)(2)))
+            i = lines.FindIndex(Function(l) l.StartsWith("""" & without & """,")) 
+        Loop
+        File.WriteAllLines(dir & "Portique.UTI", lines)
+        Return dir & "Portique.UTI"
+    End Function
+
+    ''' <summary>
+    ''' The study opened, its frame drawn, its joints and nodes listed; two joints calculated in turn
+    ''' (one chosen in the joints table, one clicked then the calculation icon), each saved back into
+    ''' the study, which reopens with its result; then the notes of the calculated joints printed in
+    ''' sequence.
+    ''' </summary>
+    <Fact>
+    Public Sub PortalFrameStudy()
+        ExportsMenusTests.InStudy(Sub(dir)
+                    Dim joints, nodes As New List(Of String)
+                    Dim drawn As Boolean
+                    FileJobsTests.Run("OUVRE.UTI", DialogForm, FileJobsTests.Typed(Study(dir)),
+                        GetType(BL_UTI2), New Action(Of Form)(Sub(f)
+                                                                 drawn = CType(f, BL_UTI2).Pic.BackgroundImage IsNot Nothing
+                                                                 Xcmd(f, "TAB_NOE")
+                                                                 Xcmd(f, "TAB_ATP")
+                                                             End Sub),
+                        GetType(BL_Tab_Noe), Listed(nodes),
+                        GetType(BL_Tab_AtP), New Action(Of Form)(Sub(f)
+                                                                    joints.AddRange(Rows(f))
+                                                                    Xcmd(f, "MODIFIER.1")
+                                                                End Sub),
+                        GetType(BL07), Shut)
+                    Assert.True(drawn)
+                    Assert.Equal(8, nodes.Count)
+                    Assert.Equal({"1|Encastrement poutre-poutre|3|3 4||AUTO||||", "2|Encastrement poutre-poutre|7|6 7||AUTO||||",
+                                  "3|Attache par cornière simple|6|1 6||AUTO||||"}, joints)
+                    Assert.Equal(e_JType.Enc_PouPou, ATT_typ)
+                    Dim ratios As New List(Of Single)
+                    FileJobsTests.Run("ENREG_UTI", GetType(BL_UTI2), New Action(Of Form)(Sub(f)
+                                                                              ratios.Add(If(PtqAtt(1).BLK_res, PtqAtt(1).txtrv, 0))
+                                                                              ' the joint under the mouse, clicked
+                                                                              f.GetType().GetField("S1_OBJnum", Hidden).SetValue(f, 2S)
+                                                                              CType(f, BL_UTI2).OBJATT_Afficher()
+                                                                              Xcmd(f, "EXEC")
+                                                                          End Sub),
+                        GetType(BL07), Shut)
+                    FileJobsTests.Run("ENREG_UTI", GetType(BL_UTI2), New Action(Of Form)(Sub(f)
+                                                                              ratios.Add(If(PtqAtt(2).BLK_res, PtqAtt(2).txtrv, 0))
+                                                                              Xcmd(f, "SEQNOTE")
+                                                                              Xcmd(f, "QUITTER")
+                                                                          End Sub),
+                        "aucun éditeur", Shut, DialogForm, Shut)
+                    Assert.Equal(2, ratios.Count)
+                    Assert.All(ratios, Sub(r) Assert.InRange(r, 0.5!, 2.0!))
+                    Assert.True(File.Exists(dir & "NOTES_JOINTS.RTF"))
+                End Sub)
+    End Sub
+
+    ''' <summary>The study's options: its title and bolt minimum changed in its general data (written into the .UTI), a standard file chosen as the default of the beam-beam joints (kept where the joints read it).</summary>
+    <Fact>
+    Public Sub StudyOptionDialogs()
+        ExportsMenusTests.InStudy(Sub(dir)
+                    Dim uti As String = Study(dir)
+                    Dim standard As String = dSTANDARD & "Ridge.BLF07"
+                    Dim chosen As String = GCfgStr(Prog, "UTI2_A07_FIC.AUTRES", "", False)
+                    Try
+                        FileJobsTests.Run("BL07.NOUVEAU.DEFAUT", GetType(BL07), Shut)
+                        SaveDATA(standard)
+                        FileJobsTests.Run("OUVRE.UTI", DialogForm, FileJobsTests.Typed(uti),
+                            GetType(BL_UTI2), New Action(Of Form)(Sub(f)
+                                                                     Xcmd(f, "HYP.GEN")
+                                                                     Xcmd(f, "BL_UTI_FICDEF")
+                                                                     Xcmd(f, "QUITTER")
+                                                                 End Sub),
+                            GetType(BL_UTI_GEN), New Action(Of Form)(Sub(f)
+                                                                        Dim g = CType(f, BL_UTI_GEN)
+                                                                        g.txtTITRE.Text = "Hall 3"
+                                                                        g.cmbNbBouMini.SelectedIndex = 0
+                                                                        g.xcmd("VALIDER")
+                                                                    End Sub),
+                            GetType(BL_UTI_FICDEF), New Action(Of Form)(Sub(f)
+                                                                           CType(f, BL_UTI_FICDEF).cmbUTI2_A07_Fic_Autres.SelectedItem = "Ridge"
+                                                                           Xcmd(f, "VALIDER")
+                                                                       End Sub))
+                        Dim lines As String() = File.ReadAllLines(uti)
+                        Assert.Equal("Hall 3", lines(1))
+                        Assert.Equal("1,,0,0,0,1", lines(Array.FindIndex(lines, Function(l) l.StartsWith("""OPT_CAL"",")) + 1))
+                        Assert.Equal("Ridge", GCfgStr(Prog, "UTI2_A07_FIC.AUTRES", "", False))
+                    Finally
+                        WCfgStr(Prog, "UTI2_A07_FIC.AUTRES", chosen, False)
+                        File.Delete(standard)
+                    End Try
+                End Sub)
+    End Sub
+
+    ''' <summary>A study saved before its frame was calculated (no EFF block) opens with the program's warning, its joints still listed.</summary>
+    <Fact>
+    Public Sub StudyWithoutForcesIsWarned()
+        ExportsMenusTests.InStudy(Sub(dir)
+                    Dim warning As String = ""
+                    FileJobsTests.Run("OUVRE.UTI", DialogForm, FileJobsTests.Typed(Study(dir, "EFF")),
+                        "APRES CALCUL", New Action(Of Form)(Sub(f)
+                                                               warning = MessageText(f)
+                                                               CloseDialog(f)
+                                                           End Sub),
+                        GetType(BL_UTI2), New Action(Of Form)(Sub(f) Xcmd(f, "QUITTER")))
+                    Assert.Contains("EFF", warning)
+                    Assert.Equal(3S, NbPtqAtt)
+                End Sub)
+    End Sub
+
+    ''' <summary>The joint types, the automatic combinations and the study's joint files listed; a file deleted and the notes of those left printed from the files table.</summary>
+    <Fact>
+    Public Sub TablesListTheirRows()
+        ExportsMenusTests.InStudy(Sub(dir)
+                    FileJobsTests.Run("BL07.NOUVEAU.DEFAUT", GetType(BL07), Shut)
+                    SaveDATA(dir & "a.BLF07")
+                    SaveDATA(dir & "b.BLF07")
+                    Dim types, autos, files, left As New List(Of String)
+                    FileJobsTests.Run("TAB_TYJ", GetType(BL_Tab_tyJ), Listed(types))
+                    FileJobsTests.Run("TAB_CBA", GetType(Tab_CmbAuto), Listed(autos))
+                    FileJobsTests.Run("TAB_FIC", GetType(MJ_tab_fic), New Action(Of Form)(Sub(f)
+                                                                               files.AddRange(Rows(f))
+                                                                               ' the second file clicked, deleted
+                                                                               f.GetType().GetField("der", Hidden).SetValue(f, 2S)
+                                                                               Xcmd(f, "SUPPRIMER")
+                                                                               left.AddRange(Rows(f))
+                                                                               Xcmd(f, "TOUT_NOTE")
+                                                                               Xcmd(f, "QUITTER")
+                                                                           End Sub),
+                        "b.BLF07", New Action(Of Form)(Sub(f)
+                                                           f.DialogResult = DialogResult.Yes
+                                                           f.Close()
+                                                       End Sub),
+                        "aucun éditeur", Shut, DialogForm, Shut)
+                    Assert.Contains(types, Function(r) r.StartsWith("7|Encastrement poutre-poutre|"))
+                    Assert.Equal(10, autos.Count)
+                    Assert.Equal("-2|CM66|CM66|1.33|1.50|", autos(1))
+                    Assert.Equal(2, files.Count)
+                    Assert.Equal(1, left.Count)
+                    Assert.Contains("a.BLF07|Encastrement poutre-poutre|", left(0))
+                    Assert.False(File.Exists(dir & "b.BLF07"))
+                    Assert.True(File.Exists(dir & "NOTES_JOINTS.RTF"))
+                End Sub)
+    End Sub
+
+    ''' <summary>Two load cases (a permanent one and snow) added through the load-case table, two combinations of them through the combination table, then a place given to the joint through the joints table.</summary>
+    <Fact>
+    Public Sub LoadCasesAndCombinations()
+        FileJobsTests.Run("BL07.NOUVEAU.DEFAUT", GetType(BL07), Shut)
+        Dim cases As Short = nbcas, cmbs As Short = nbcmb
+        Try
+            Dim listed, combos, places As New List(Of String)
+            FileJobsTests.Run("TAB_CHA", GetType(BL_Tab_cas), New Action(Of Form)(Sub(f)
+                                                                       Xcmd(f, "AJOUT_XCAS")
+                                                                       listed.AddRange(Rows(f))
+                                                                       Xcmd(f, "QUITTER")
+                                                                   End Sub),
+                GetType(XX_AJ_XCAS), TwoCases)
+            Assert.Equal({"1|G|Charges permanentes|PERM", "2|NN|Neige normale|NEIGE"}, listed)
+            FileJobsTests.Run("TAB_CMB", GetType(ML_Tab_cmb), New Action(Of Form)(Sub(f)
+                                                                       Xcmd(f, "AJ.CMB.RDM")
+                                                                       Xcmd(f, "AJ.CMB.RDM")
+                                                                       combos.AddRange(Rows(f))
+                                                                       Xcmd(f, "QUITTER")
+                                                                   End Sub),
+                GetType(ML_PROP_CMB), Combination("ELU", "1.35", "1.5"),
+                GetType(ML_PROP_CMB), Combination("ELS", "1", "1"))
+            Assert.Equal({"1|ELU|1.35*G+1.5*NN|1,35 1,50", "2|ELS|G+NN|1,00 1,00"}, combos)
+            FileJobsTests.Run("TAB_ATT", GetType(BL_Tab_Att), New Action(Of Form)(Sub(f)
+                                                                       Xcmd(f, "AJOUT_ATT")
+                                                                       places.AddRange(Rows(f))
+                                                                       Xcmd(f, "QUITTER")
+                                                                   End Sub),
+                GetType(BL_LIEU), New Action(Of Form)(Sub(f)
+                                                         CType(f, BL_LIEU).txtNOE_num.Text = "12"
+                                                         Xcmd(f, "VALIDER")
+                                                     End Sub))
+            Assert.StartsWith("1|PERSO|12|", places(0))
+        Finally
+            nbcas = cases : nbcmb = cmbs
+        End Try
+    End Sub
+
+    ''' <summary>The general data (the study's title), the loads of a beam-beam joint for two new load cases, its chord forces, and the 3-D reactions of a tube base, each entered in its dialog and kept on OK.</summary>
+    <Fact>
+    Public Sub DataDialogs()
+        ' a new beam-beam joint first: a tube base made after it has no combinations yet
+        FileJobsTests.Run("BL07.NOUVEAU.DEFAUT", GetType(BL07), Shut)
+        FileJobsTests.Run("CREA_PIED.TUBR", GetType(BL12), Shut)
+        FileJobsTests.Run("EFF", GetType(BL_REA3D), New Action(Of Form)(Sub(f)
+                                                             Dim r = CType(f, BL_REA3D)
+                                                             r.xcmd("AJOUT.XCAS")
+                                                             r.txtRY(2).Text = "7"
+                                                             Valide(f)
+                                                         End Sub),
+            GetType(XX_AJ_XCAS), TwoCases)
+        Assert.Equal(7.0!, ATT_info(1).eff(1, 2, 2))
+        FileJobsTests.Run("BL07.NOUVEAU.DEFAUT", GetType(BL07), Shut)
+        Dim title As String = Etude
+        Try
+            FileJobsTests.Run("DON.GEN", GetType(BL_GEN), New Action(Of Form)(Sub(f)
+                                                                   CType(f, BL_GEN).txtTITRE.Text = "Hall 2"
+                                                                   Valide(f)
+                                                               End Sub))
+            Assert.Equal("Hall 2", Etude)
+            FileJobsTests.Run("EFF", GetType(BL_CHA2), New Action(Of Form)(Sub(f)
+                                                                Dim c = CType(f, BL_CHA2)
+                                                                c.xcmd("AJOUT.XCAS")
+                                                                c.txtEFF1(2).Text = "-5"
+                                                                c.txtEFF3(2).Text = "12"
+                                                                Valide(f)
+                                                            End Sub),
+                GetType(XX_AJ_XCAS), TwoCases)
+            Assert.Equal(2S, nbcas)
+            Assert.Equal({-5.0!, 12.0!}, {ATT_info(1).eff(1, 2, 1), ATT_info(1).eff(1, 2, 3)})
+            FileJobsTests.Run("EFFORTS_MEMB", GetType(BL_CHA2), New Action(Of Form)(Sub(f)
+                                                                         CType(f, BL_CHA2).txtEFF2(1).Text = "4"
+                                                                         Valide(f)
+                                                                     End Sub))
+            Assert.Equal(4.0!, ATT_info(1).eff(1, 1, 2))
+        Finally
+            Etude = title
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Quitting the calculation of a fixed joint that was opened but never calculated (its
+    ''' calculation window never opened). The calculations themselves (CALCUL.G, CALCUL.D,
+    ''' CALCUL.PIED, CALCUL.ASS) re-test the licence first, which ends the program here.
+    ''' </summary>
+    <Fact>
+    Public Sub QuitCalculationOfAJointNeverCalculated()
+        ExportsMenusTests.InStudy(Sub(dir)
+                    File.WriteAllText(dir & "f.BLF01", """ML_ATT"",""2013.13_SP1""" & vbCrLf & vbCrLf & "TRA D" & vbCrLf & "  PRO IPE 240" & vbCrLf & "FIN" & vbCrLf)
+                    FileJobsTests.Run("OUVRE.BLF01", DialogForm, FileJobsTests.Typed(dir & "f.BLF01"))
+                    Assert.Equal(e_JType.enc, ATT_typ)
+                    sys(20) = 1
+                    FileJobsTests.Run("QUIT.CALCUL")
+                    Assert.Equal(0S, sys(20))
+                End Sub)
+    End Sub
+End Class
