@@ -73,9 +73,9 @@ Public Class StudyTablesTests
 
     ''' <summary>
     ''' The study opened, its frame drawn, its joints and nodes listed; two joints calculated in turn
-    ''' (one chosen in the joints table, one clicked then the calculation icon), each saved back into
-    ''' the study, which reopens with its result; then the notes of the calculated joints printed in
-    ''' sequence.
+    ''' (the ridge chosen in the joints table, the pinned beam clicked then the calculation icon),
+    ''' each saved back into the study, which reopens with its result; then the notes of the
+    ''' calculated joints printed in sequence.
     ''' </summary>
     <Fact>
     Public Sub PortalFrameStudy()
@@ -103,13 +103,13 @@ Public Class StudyTablesTests
                     FileJobsTests.Run("ENREG_UTI", GetType(BL_UTI2), New Action(Of Form)(Sub(f)
                                                                               ratios.Add(If(PtqAtt(1).BLK_res, PtqAtt(1).txtrv, 0))
                                                                               ' the joint under the mouse, clicked
-                                                                              f.GetType().GetField("S1_OBJnum", Hidden).SetValue(f, 2S)
+                                                                              f.GetType().GetField("S1_OBJnum", Hidden).SetValue(f, 3S)
                                                                               CType(f, BL_UTI2).OBJATT_Afficher()
                                                                               Xcmd(f, "EXEC")
                                                                           End Sub),
-                        GetType(BL07), Shut)
+                        GetType(BL03), Shut)
                     FileJobsTests.Run("ENREG_UTI", GetType(BL_UTI2), New Action(Of Form)(Sub(f)
-                                                                              ratios.Add(If(PtqAtt(2).BLK_res, PtqAtt(2).txtrv, 0))
+                                                                              ratios.Add(If(PtqAtt(3).BLK_res, PtqAtt(3).txtrv, 0))
                                                                               Xcmd(f, "SEQNOTE")
                                                                               Xcmd(f, "QUITTER")
                                                                           End Sub),
@@ -126,7 +126,8 @@ Public Class StudyTablesTests
         ExportsMenusTests.InStudy(Sub(dir)
                     Dim uti As String = Study(dir)
                     Dim standard As String = dSTANDARD & "Ridge.BLF07"
-                    Dim chosen As String = GCfgStr(Prog, "UTI2_A07_FIC.AUTRES", "", False)
+                    ' the settings as they were: the dialog writes the default file of every joint type
+                    Dim settings As Byte() = File.ReadAllBytes(FicWinIni)
                     Try
                         FileJobsTests.Run("BL07.NOUVEAU.DEFAUT", GetType(BL07), Shut)
                         SaveDATA(standard)
@@ -151,8 +152,9 @@ Public Class StudyTablesTests
                         Assert.Equal("1,,0,0,0,1", lines(Array.FindIndex(lines, Function(l) l.StartsWith("""OPT_CAL"",")) + 1))
                         Assert.Equal("Ridge", GCfgStr(Prog, "UTI2_A07_FIC.AUTRES", "", False))
                     Finally
-                        WCfgStr(Prog, "UTI2_A07_FIC.AUTRES", chosen, False)
+                        File.WriteAllBytes(FicWinIni, settings)
                         File.Delete(standard)
+                        File.Delete(Path.ChangeExtension(standard, "BLG07"))
                     End Try
                 End Sub)
     End Sub
