@@ -251,42 +251,46 @@ Public Class StudyTablesTests
     ''' <summary>The general data (the study's title), the loads of a beam-beam joint for two new load cases, its chord forces, and the 3-D reactions of a tube base, each entered in its dialog and kept on OK.</summary>
     <Fact>
     Public Sub DataDialogs()
-        ' a new beam-beam joint first: a tube base made after it has no combinations yet
-        FileJobsTests.Run("BL07.NOUVEAU.DEFAUT", GetType(BL07), Shut)
-        FileJobsTests.Run("CREA_PIED.TUBR", GetType(BL12), Shut)
-        FileJobsTests.Run("EFF", GetType(BL_REA3D), New Action(Of Form)(Sub(f)
-                                                             Dim r = CType(f, BL_REA3D)
-                                                             r.xcmd("AJOUT.XCAS")
-                                                             r.txtRY(2).Text = "7"
-                                                             Valide(f)
-                                                         End Sub),
-            GetType(XX_AJ_XCAS), TwoCases)
-        Assert.Equal(7.0!, ATT_info(1).eff(1, 2, 2))
-        FileJobsTests.Run("BL07.NOUVEAU.DEFAUT", GetType(BL07), Shut)
+        MainWindow()
         Dim title As String = Etude
+        Dim forces As Single(,,) = CType(ATT_info(1).eff.Clone(), Single(,,))
         Try
+            ' a new beam-beam joint first: a tube base made after it has no combinations yet
+            FileJobsTests.Run("BL07.NOUVEAU.DEFAUT", GetType(BL07), Shut)
+            FileJobsTests.Run("CREA_PIED.TUBR", GetType(BL12), Shut)
+            FileJobsTests.Run("EFF", GetType(BL_REA3D), New Action(Of Form)(Sub(f)
+                                                                               Dim r = CType(f, BL_REA3D)
+                                                                               r.xcmd("AJOUT.XCAS")
+                                                                               r.txtRY(2).Text = "7"
+                                                                               Valide(f)
+                                                                           End Sub),
+                GetType(XX_AJ_XCAS), TwoCases)
+            Assert.Equal(7.0!, ATT_info(1).eff(1, 2, 2))
+            FileJobsTests.Run("BL07.NOUVEAU.DEFAUT", GetType(BL07), Shut)
             FileJobsTests.Run("DON.GEN", GetType(BL_GEN), New Action(Of Form)(Sub(f)
-                                                                   CType(f, BL_GEN).txtTITRE.Text = "Hall 2"
-                                                                   Valide(f)
-                                                               End Sub))
+                                                                                 CType(f, BL_GEN).txtTITRE.Text = "Hall 2"
+                                                                                 Valide(f)
+                                                                             End Sub))
             Assert.Equal("Hall 2", Etude)
             FileJobsTests.Run("EFF", GetType(BL_CHA2), New Action(Of Form)(Sub(f)
-                                                                Dim c = CType(f, BL_CHA2)
-                                                                c.xcmd("AJOUT.XCAS")
-                                                                c.txtEFF1(2).Text = "-5"
-                                                                c.txtEFF3(2).Text = "12"
-                                                                Valide(f)
-                                                            End Sub),
+                                                                              Dim c = CType(f, BL_CHA2)
+                                                                              c.xcmd("AJOUT.XCAS")
+                                                                              c.txtEFF1(2).Text = "-5"
+                                                                              c.txtEFF3(2).Text = "12"
+                                                                              Valide(f)
+                                                                          End Sub),
                 GetType(XX_AJ_XCAS), TwoCases)
             Assert.Equal(2S, nbcas)
             Assert.Equal({-5.0!, 12.0!}, {ATT_info(1).eff(1, 2, 1), ATT_info(1).eff(1, 2, 3)})
             FileJobsTests.Run("EFFORTS_MEMB", GetType(BL_CHA2), New Action(Of Form)(Sub(f)
-                                                                         CType(f, BL_CHA2).txtEFF2(1).Text = "4"
-                                                                         Valide(f)
-                                                                     End Sub))
+                                                                                       CType(f, BL_CHA2).txtEFF2(1).Text = "4"
+                                                                                       Valide(f)
+                                                                                   End Sub))
             Assert.Equal(4.0!, ATT_info(1).eff(1, 1, 2))
         Finally
+            ' the first joint's forces as they were, which a new joint keeps
             Etude = title
+            ATT_info(1).eff = forces
         End Try
     End Sub
 
