@@ -163,16 +163,12 @@ Public Class StudyTablesTests
     <Fact>
     Public Sub StudyWithoutForcesIsWarned()
         ExportsMenusTests.InStudy(Sub(dir)
-                    Dim warning As String = ""
-                    FileJobsTests.Run("OUVRE.UTI", DialogForm, FileJobsTests.Typed(Study(dir, "EFF")),
-                        "APRES CALCUL", New Action(Of Form)(Sub(f)
-                                                               warning = MessageText(f)
-                                                               CloseDialog(f)
-                                                           End Sub),
-                        GetType(BL_UTI2), New Action(Of Form)(Sub(f) Xcmd(f, "QUITTER")))
-                    Assert.Contains("EFF", warning)
-                    Assert.Equal(3S, NbPtqAtt)
-                End Sub)
+                                      Dim seen As Integer = Messages.Count
+                                      FileJobsTests.Run("OUVRE.UTI", DialogForm, FileJobsTests.Typed(Study(dir, "EFF")),
+                                          GetType(BL_UTI2), New Action(Of Form)(Sub(f) Xcmd(f, "QUITTER")))
+                                      Assert.Contains(Messages.Skip(seen), Function(m) m.Contains("EFF") AndAlso m.Contains("APRES CALCUL"))
+                                      Assert.Equal(3S, NbPtqAtt)
+                                  End Sub)
     End Sub
 
     ''' <summary>The joint types, the automatic combinations and the study's joint files listed; a file deleted and the notes of those left printed from the files table.</summary>
