@@ -148,7 +148,7 @@ Partial Friend Class BL_UTI2
         xcmd("AFF.ATT_AUTO")
     End Sub
     Public Sub mnuAfficher_AttPERSO_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuAfficher_AttPERSO.Click
-        xcmd("AFF.ATT_PËRSO")
+        xcmd("AFF.ATT_PERSO")
     End Sub
     Public Sub mnuAfficher_Cal_no_OK_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuAfficher_Cal_no_OK.Click
         xcmd("AFF_CAL.NO_OK")
@@ -174,25 +174,24 @@ Partial Friend Class BL_UTI2
     End Sub
 
     Public Sub mnuAssEXE_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuAssEXE.Click
-        ' These popup entries only store a command in PopupMnuCMD. Nothing in these handlers runs
-        ' it.
-        PopupMnuCMD = "EXEC"
+        ' Each popup entry stores its command in PopupMnuCMD, then runs it on the clicked joint.
+        PopupMnuCMD = "EXEC" : xcmd(PopupMnuCMD)
     End Sub
     Public Sub mnuAssImp_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuAssImp.Click
-        PopupMnuCMD = "ASS.IMPR.NDC"
+        PopupMnuCMD = "ASS.IMPR.NDC" : xcmd(PopupMnuCMD)
     End Sub
     Public Sub mnuAssINI_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuAssINI.Click
-        PopupMnuCMD = "INI"
+        PopupMnuCMD = "INI" : xcmd(PopupMnuCMD)
     End Sub
     Public Sub mnuAssOPN_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuAssOPN.Click
-        PopupMnuCMD = "OUVR"
+        PopupMnuCMD = "OUVR" : xcmd(PopupMnuCMD)
 
     End Sub
     Public Sub mnuAssTracer_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuAssTracer.Click
-        PopupMnuCMD = "ASS.IMPR.GRAPH"
+        PopupMnuCMD = "ASS.IMPR.GRAPH" : xcmd(PopupMnuCMD)
     End Sub
     Public Sub mnuAssSEL_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuAssSEL.Click
-        PopupMnuCMD = "SELEC"
+        PopupMnuCMD = "SELEC" : xcmd(PopupMnuCMD)
     End Sub
     Public Sub mnuAtt_S1_IsolerGRP_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuAtt_S1_IsolerGRP.Click
         ' Each attachment command is sent as "S1_MODE." followed by its code, for example

@@ -7,10 +7,6 @@
 Public Class ColumnBaseTests
     Private Const Flags As Reflection.BindingFlags = Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
 
-    Private Shared Sub Xcmd(ByVal f As Form, ByVal c As String)
-        f.GetType().GetMethod("xcmd", Flags).Invoke(f, New Object() {c})
-    End Sub
-
     ''' <summary>Types a file name in a file window and presses its Open or Save button.</summary>
     Private Shared Function TypeFileName(ByVal name As String) As Action(Of Form)
         Return Sub(f)

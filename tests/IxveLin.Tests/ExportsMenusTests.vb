@@ -17,11 +17,6 @@ Public Class ExportsMenusTests
                End Sub
     End Function
 
-    ''' <summary>A form's own command dispatcher.</summary>
-    Private Shared Sub Xcmd(ByVal f As Form, ByVal c As String)
-        f.GetType().GetMethod("xcmd", Hidden).Invoke(f, {c})
-    End Sub
-
     Private Shared Function Field(Of T)(ByVal f As Form, ByVal name As String) As T
         Return CType(f.Controls.Find(name, True)(0), Object)
     End Function

@@ -6,7 +6,6 @@
 ''' plate window keeps each value within its bounds, and its file reopens.
 ''' </summary>
 Public Class FixedJointTests
-    Private fault As Exception
 
     ''' <summary>
     ''' A new end plate joint: two load cases give a ratio, the next right beam section and the
@@ -180,46 +179,6 @@ Public Class FixedJointTests
               End Sub, Sub() COMMUN.RTF_Editor = editor)
     End Sub
 
-    ''' <summary>Runs the job in a new study folder with no current file, then puts back what it changed.</summary>
-    Private Sub Study(ByVal job As Action(Of Global.IxveLin.MainForm), Optional ByVal restore As Action = Nothing)
-        Dim w As Global.IxveLin.MainForm = MainWindow()
-        Dim disc0 As String = COMMUN.disc, fic0 As String = COMMUN.fic
-        COMMUN.disc = NewFolder("fixed") & "\"
-        COMMUN.fic = ""
-        fault = Nothing
-        Try
-            job(w)
-            If fault IsNot Nothing Then Throw New Exception("The job failed: " & fault.Message, fault)
-        Finally
-            COMMUN.disc = disc0
-            COMMUN.fic = fic0
-            CMN_CM.nbcas = 0
-            If restore IsNot Nothing Then restore()
-        End Try
-    End Sub
-
-    ''' <summary>The saved joint opens again as the latest joint (DER.ATT) and check runs in its form.</summary>
-    Private Sub Reopen(ByVal w As Global.IxveLin.MainForm, ByVal form As Type, ByVal ext As String, ByVal check As Action(Of Form))
-        Dim saved As String = COMMUN.fic
-        Assert.True(saved.EndsWith(ext) AndAlso File.Exists(saved), "not saved as " & ext & ": " & saved)
-        COMMUN.fic = ""
-        Answer(form, Guarded(check))
-        w.tag2cmd("DER.ATT")
-    End Sub
-
-    ''' <summary>A step that closes its window whatever happens; Study raises the failure.</summary>
-    Private Function Guarded(ByVal act As Action(Of Form)) As Action(Of Form)
-        Return Sub(f)
-                   Try
-                       act(f)
-                   Catch ex As Exception
-                       If fault Is Nothing Then fault = If(ex.InnerException, ex)
-                   Finally
-                       If f.Visible Then f.Close()
-                   End Try
-               End Sub
-    End Function
-
     ''' <summary>The case window: a permanent and a live case.</summary>
     Private Sub PermanentAndLiveCases(ByVal f As Form)
         CType(f, XX_AJ_XCAS).chg_PERM1.Checked = True
@@ -243,8 +202,4 @@ Public Class FixedJointTests
         Return CType(f.Controls.Find(name, True)(0), T)
     End Function
 
-    Private Shared Sub Xcmd(ByVal f As Form, ByVal c As String, Optional ByVal method As String = "xcmd")
-        f.GetType().GetMethod(method, Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance) _
-            .Invoke(f, If(c Is Nothing, Nothing, New Object() {c}))
-    End Sub
 End Class

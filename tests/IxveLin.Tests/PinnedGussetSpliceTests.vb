@@ -83,58 +83,6 @@ Public Class PinnedGussetSpliceTests
         Assert.DoesNotContain("0,0003", note)
     End Sub
 
-    Private fault As Exception
-
-    ''' <summary>
-    ''' Runs a job in a new study folder, raises what failed in its windows, then puts back the
-    ''' folder, the load cases and the file name it changed.
-    ''' </summary>
-    Private Sub Study(ByVal job As Action(Of Global.IxveLin.MainForm), Optional ByVal restore As Action = Nothing)
-        Dim w As Global.IxveLin.MainForm = MainWindow()
-        Dim disc0 As String = COMMUN.disc
-        Dim fic0 As String = COMMUN.fic
-        COMMUN.disc = NewFolder("joint") & "\"
-        fault = Nothing
-        Try
-            job(w)
-            If fault IsNot Nothing Then Throw New Exception("The job failed: " & fault.Message, fault)
-        Finally
-            COMMUN.disc = disc0
-            COMMUN.fic = fic0
-            CMN_CM.nbcas = 0
-            If restore IsNot Nothing Then restore()
-        End Try
-    End Sub
-
-    ''' <summary>
-    ''' The joint was saved in the study folder with the given extension: the latest joint
-    ''' (DER.ATT) opens it in its form, check runs on it and the form is closed.
-    ''' </summary>
-    Private Sub Reopen(ByVal w As Global.IxveLin.MainForm, ByVal form As Type, ByVal ext As String, ByVal check As Action(Of Form))
-        Dim saved As String = COMMUN.fic
-        Assert.True(saved.EndsWith(ext) AndAlso File.Exists(saved), "not saved as " & ext & ": " & saved)
-        COMMUN.fic = ""
-        Answer(form, Guarded(check))
-        w.tag2cmd("DER.ATT")
-        Assert.Equal(saved.Replace("\\", "\"), COMMUN.fic.Replace("\\", "\"))
-    End Sub
-
-    ''' <summary>
-    ''' A step on a window that closes it whatever happens, so that a failing job fails its test
-    ''' instead of leaving a modal window open; Study raises the failure.
-    ''' </summary>
-    Private Function Guarded(ByVal act As Action(Of Form)) As Action(Of Form)
-        Return Sub(f)
-                   Try
-                       act(f)
-                   Catch ex As Exception
-                       If fault Is Nothing Then fault = ex
-                   Finally
-                       If f.Visible Then f.Close()
-                   End Try
-               End Sub
-    End Function
-
     Private Function Commands(ParamArray cmds As String()) As Action(Of Form)
         Return Guarded(Sub(f)
                            For Each c As String In cmds
@@ -157,7 +105,4 @@ Public Class PinnedGussetSpliceTests
                        End Sub)
     End Function
 
-    Private Sub Xcmd(ByVal f As Form, ByVal c As String)
-        f.GetType().GetMethod("xcmd", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {c})
-    End Sub
 End Class

@@ -1,6 +1,8 @@
 
 ' The tests share the program's global state and its windows: one at a time.
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+' each test ends with its answers stopped, the windows it left open closed and its load cases dropped
+<Assembly: Tidy>
 
 ''' <summary>
 ''' Starts IxveLin behind its licence check: the main window is created (constructor,
@@ -57,6 +59,7 @@ Friend Module Program
     Public Function Answer(ParamArray steps As Object()) As Timer
         Dim queue As New Queue(Of Object)(steps)
         Dim t As New Timer With {.Interval = 100}
+        Answering.Add(t)
         Dim ticks As Integer = 0
         AddHandler t.Tick, Sub()
                                ticks += 1
@@ -84,6 +87,9 @@ Friend Module Program
         t.Start()
         Return t
     End Function
+
+    ''' <summary>The timers Answer started, stopped when their test ends.</summary>
+    Public ReadOnly Answering As New List(Of Timer)
 
     ''' <summary>The texts of the message boxes Answer closed on its own.</summary>
     Public ReadOnly Messages As New List(Of String)
@@ -159,6 +165,64 @@ Friend Module Program
         End Try
     End Sub
 
+    ''' <summary>Runs a form's own command dispatcher, as its buttons and menus do (or the method named, with no argument when c is Nothing).</summary>
+    Public Sub Xcmd(ByVal f As Object, ByVal c As String, Optional ByVal method As String = "xcmd")
+        f.GetType().GetMethod(method, Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance) _
+            .Invoke(f, If(c Is Nothing, Nothing, New Object() {c}))
+    End Sub
+
+    Private fault As Exception
+
+    ''' <summary>
+    ''' Runs the job in a new study folder with no current file, then puts back the folder, the load
+    ''' cases and the file name it changed; a failure caught by Guarded fails the job.
+    ''' </summary>
+    Public Sub Study(ByVal job As Action(Of Global.IxveLin.MainForm), Optional ByVal restore As Action = Nothing)
+        Dim w As Global.IxveLin.MainForm = MainWindow()
+        Dim disc0 As String = COMMUN.disc, fic0 As String = COMMUN.fic
+        COMMUN.disc = NewFolder("joint") & "\"
+        COMMUN.fic = ""
+        fault = Nothing
+        Try
+            job(w)
+            If fault IsNot Nothing Then Throw New Exception("The job failed: " & fault.Message, fault)
+        Finally
+            COMMUN.disc = disc0
+            COMMUN.fic = fic0
+            CMN_CM.nbcas = 0
+            If restore IsNot Nothing Then restore()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The joint was saved in the study folder with the given extension: the latest joint
+    ''' (DER.ATT) opens it in its form, check runs on it and the form is closed.
+    ''' </summary>
+    Public Sub Reopen(ByVal w As Global.IxveLin.MainForm, ByVal form As Type, ByVal ext As String, ByVal check As Action(Of Form))
+        Dim saved As String = COMMUN.fic
+        Assert.True(saved.EndsWith(ext) AndAlso File.Exists(saved), "not saved as " & ext & ": " & saved)
+        COMMUN.fic = ""
+        Answer(form, Guarded(check))
+        w.tag2cmd("DER.ATT")
+        Assert.Equal(saved.Replace("\\", "\"), COMMUN.fic.Replace("\\", "\"))
+    End Sub
+
+    ''' <summary>
+    ''' A step on a window that closes it whatever happens, so that a failing job fails its test
+    ''' instead of leaving a modal window open; Study raises the failure.
+    ''' </summary>
+    Public Function Guarded(ByVal act As Action(Of Form)) As Action(Of Form)
+        Return Sub(f)
+                   Try
+                       act(f)
+                   Catch ex As Exception
+                       If fault Is Nothing Then fault = If(ex.InnerException, ex)
+                   Finally
+                       If f.Visible Then f.Close()
+                   End Try
+               End Sub
+    End Function
+
     ''' <summary>A new empty folder under the temporary folder.</summary>
     Public Function NewFolder(ByVal name As String) As String
         Dim dir As String = Path.Combine(Path.GetTempPath(), name & "_" & Guid.NewGuid().ToString("N"))
@@ -166,3 +230,28 @@ Friend Module Program
         Return dir
     End Function
 End Module
+
+''' <summary>After each test, stops the answers it left waiting, closes the windows it left open (a joint's modeless control windows, a form a failure left), all but the main window, and drops its load cases.</summary>
+Public Class TidyAttribute
+    Inherits Xunit.Sdk.BeforeAfterTestAttribute
+
+    Public Overrides Sub After(ByVal methodUnderTest As Reflection.MethodInfo)
+        ' a step left waiting would answer, or close, the next test's windows
+        Answering.ForEach(Sub(t) t.Stop())
+        Answering.Clear()
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
+            If TypeOf f IsNot Global.IxveLin.MainForm Then f.Close()
+        Next
+        ' and the hidden windows the program keeps for their next show are made anew, as at a start
+        Dim forms As Object = Global.IxveLin.My.MyProject.Forms
+        For Each fi As Reflection.FieldInfo In forms.GetType().GetFields(Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
+            Dim f As Form = TryCast(fi.GetValue(forms), Form)
+            If f IsNot Nothing AndAlso TypeOf f IsNot Global.IxveLin.MainForm AndAlso Not f.Visible Then
+                f.Dispose()
+                fi.SetValue(forms, Nothing)
+            End If
+        Next
+        ' and the load cases a joint entered, which the next new joint would keep
+        CMN_CM.nbcas = 0
+    End Sub
+End Class

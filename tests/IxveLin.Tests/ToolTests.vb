@@ -7,10 +7,6 @@
 ''' </summary>
 Public Class ToolTests
     Private Const Flags As Reflection.BindingFlags = Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
-    Private Shared Sub Xcmd(ByVal f As Object, ByVal c As String)
-        f.GetType().GetMethod("xcmd", Flags).Invoke(f, New Object() {c})
-    End Sub
-
     ''' <summary>A private field of a form.</summary>
     Private Shared Function Field(ByVal f As Object, ByVal name As String) As Object
         Return f.GetType().GetField(name, Flags).GetValue(f)

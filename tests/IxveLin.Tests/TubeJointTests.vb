@@ -5,12 +5,6 @@
 ''' program's load dialogs, computes on VALIDER, is saved and comes back the same from its file.
 ''' </summary>
 Public Class TubeJointTests
-    ''' <summary>Runs a form's command dispatcher (or the method named).</summary>
-    Private Shared Sub Xcmd(ByVal f As Form, ByVal c As String, Optional ByVal method As String = "xcmd")
-        f.GetType().GetMethod(method, Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance) _
-            .Invoke(f, If(c Is Nothing, Nothing, New Object() {c}))
-    End Sub
-
     ''' <summary>
     ''' Runs a main-window command whose data form runs the commands given; the load dialog that
     ''' one of them opens gets a permanent and a live case, the permanent one with the given forces
