@@ -3,6 +3,8 @@
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 ' each test ends with its answers stopped, the windows it left open closed and its load cases dropped
 <Assembly: Tidy>
+' the classes run in the order of their names, the same on every run
+<Assembly: TestCollectionOrderer("IxveLin.Tests.ByName", "IxveLin.Tests")>
 
 ''' <summary>
 ''' Starts IxveLin behind its licence check: the main window is created (constructor,
@@ -254,4 +256,13 @@ Public Class TidyAttribute
         ' and the load cases a joint entered, which the next new joint would keep
         CMN_CM.nbcas = 0
     End Sub
+End Class
+
+''' <summary>Orders the test classes by name.</summary>
+Public Class ByName
+    Implements ITestCollectionOrderer
+
+    Public Function OrderTestCollections(ByVal collections As IEnumerable(Of Xunit.Abstractions.ITestCollection)) As IEnumerable(Of Xunit.Abstractions.ITestCollection) Implements ITestCollectionOrderer.OrderTestCollections
+        Return collections.OrderBy(Function(c) c.DisplayName, StringComparer.Ordinal)
+    End Function
 End Class
