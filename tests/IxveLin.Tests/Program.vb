@@ -176,8 +176,8 @@ Friend Module Program
     Private fault As Exception
 
     ''' <summary>
-    ''' Runs the job in a new study folder with no current file, then puts back the folder, the load
-    ''' cases and the file name it changed; a failure caught by Guarded fails the job.
+    ''' Runs the job in a new study folder with no current file, then puts back the folder and the
+    ''' file name it changed (Tidy drops the load cases); a failure caught by Guarded fails the job.
     ''' </summary>
     Public Sub Study(ByVal job As Action(Of Global.IxveLin.MainForm), Optional ByVal restore As Action = Nothing)
         Dim w As Global.IxveLin.MainForm = MainWindow()
@@ -191,7 +191,6 @@ Friend Module Program
         Finally
             COMMUN.disc = disc0
             COMMUN.fic = fic0
-            CMN_CM.nbcas = 0
             If restore IsNot Nothing Then restore()
         End Try
     End Sub
