@@ -28,7 +28,8 @@ Partial Friend Class BL07_OptAff
 		COMMUN.iniLoadForm = True
 
 
-        BL07_Module_EncPouPou.A07_NoErrPouG = Not (va)
+        Check_All(Me, va)
+        chk_NoErrPouG.CheckState = 1 - va
 
         COMMUN.iniLoadForm = b_iniLoadForm
         ValideAuto()

@@ -1,6 +1,7 @@
 ﻿<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> Partial Class BL11_OptAff
     Inherits System.Windows.Forms.Form
     Private components As System.ComponentModel.IContainer
+    Public ToolTip1 As System.Windows.Forms.ToolTip
     Public WithEvents imgQUIT As System.Windows.Forms.PictureBox
     Public WithEvents imgVALIDER As System.Windows.Forms.PictureBox
     Public WithEvents imgAPPLIQUER As System.Windows.Forms.PictureBox
@@ -30,6 +31,7 @@
 
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container
+        Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
         Me.imgQUIT = New System.Windows.Forms.PictureBox
         Me.imgVALIDER = New System.Windows.Forms.PictureBox
         Me.imgAPPLIQUER = New System.Windows.Forms.PictureBox
@@ -100,12 +102,12 @@
         Me.chk_Notas.Name = "chk_Notas"
         Me.chk_Notas.Location = New System.Drawing.Point(8, 40)
         Me.chk_Notas.Size = New System.Drawing.Size(330, 20)
-        Me.chk_Notas.Text = "Notas"
+        Me.chk_Notas.Text = "#-854#''notas"
         Me.Controls.Add(Me.chk_Notas)
         Me.chk_AffCota.Name = "chk_AffCota"
         Me.chk_AffCota.Location = New System.Drawing.Point(8, 64)
         Me.chk_AffCota.Size = New System.Drawing.Size(330, 20)
-        Me.chk_AffCota.Text = "Cotations"
+        Me.chk_AffCota.Text = "#-447#''cotations"
         Me.Controls.Add(Me.chk_AffCota)
         Me.chk_Notas_ArtNorme.Name = "chk_Notas_ArtNorme"
         Me.chk_Notas_ArtNorme.Location = New System.Drawing.Point(8, 88)

@@ -118,6 +118,7 @@ Partial Module BL_GRAPH
                 Case e_JType.Base_RectTube : BL12_PiedRect.BL12_OPTGRA_Load(ATTFileName)
                 Case e_JType.Pied_TubeCirc_PLA : BL13_PiedCirc_PLA.BL13_OPTGRA_Load(ATTFileName)
                 Case e_JType.Pied_TubeCirc_BRD : BL14_PiedCirc_BRD.BL14_OPTGRA_Load(ATTFileName)
+                Case Else : OPTGRA_Load(ATTFileName, 999)
             End Select
             redess()
         End If

@@ -205,12 +205,7 @@ Testcmnd_End:
                 End If
 			Case "AFFICHER_LOAD" 
 				If ATT_typ = e_JType.Aucun Then Exit Sub 'AUCUN 'fic pas defini
-				prefix = "BLG" & VB6.Format(ATT_typ, "00")
-                nomficSav = Main_ShowOpen("#-501# (" & prefix & ")|*." & prefix, prefix, CStr(87), "", dSTANDARD, "", False, False)
-                If nomficSav > "" Then
-                    OPTGRA_Load(nomficSav, 999)
-                    redess()
-                End If
+                ATT_OPTGRA_Load(ATT_typ)
             Case "OUVRIR.RTF" 'OUVRE LE FICHIER RTF ASSOCIE.....
 				' In a macro run, the file name comes from the macro instead of a dialog, and it
 				' is passed to his as well.

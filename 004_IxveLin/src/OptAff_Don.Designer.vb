@@ -69,22 +69,22 @@ Partial Class OptAff_Don
         Me.chkAxe.Name = "chkAxe"
         Me.chkAxe.Location = New System.Drawing.Point(8, 10)
         Me.chkAxe.Size = New System.Drawing.Size(200, 20)
-        Me.chkAxe.Text = "Axes"
+        Me.chkAxe.Text = "#-125#''Axes"
         Me.pnlOpt.Controls.Add(Me.chkAxe)
         Me.chkWld.Name = "chkWld"
         Me.chkWld.Location = New System.Drawing.Point(8, 34)
         Me.chkWld.Size = New System.Drawing.Size(200, 20)
-        Me.chkWld.Text = "Soudures"
+        Me.chkWld.Text = "#-757#''soudures"
         Me.pnlOpt.Controls.Add(Me.chkWld)
         Me.chkNotas.Name = "chkNotas"
         Me.chkNotas.Location = New System.Drawing.Point(8, 58)
         Me.chkNotas.Size = New System.Drawing.Size(120, 20)
-        Me.chkNotas.Text = "Notas"
+        Me.chkNotas.Text = "#-854#''notas"
         Me.pnlOpt.Controls.Add(Me.chkNotas)
         Me.lblInterligne.Name = "lblInterligne"
         Me.lblInterligne.Location = New System.Drawing.Point(140, 60)
         Me.lblInterligne.Size = New System.Drawing.Size(80, 20)
-        Me.lblInterligne.Text = "Interligne"
+        Me.lblInterligne.Text = "Interlignes"
         Me.pnlOpt.Controls.Add(Me.lblInterligne)
         Me.txtInterligne.Name = "txtInterligne"
         Me.txtInterligne.Location = New System.Drawing.Point(230, 56)
@@ -93,7 +93,7 @@ Partial Class OptAff_Don
         Me.chkCota.Name = "chkCota"
         Me.chkCota.Location = New System.Drawing.Point(8, 82)
         Me.chkCota.Size = New System.Drawing.Size(120, 20)
-        Me.chkCota.Text = "Cotations"
+        Me.chkCota.Text = "#-447#''cotations"
         Me.pnlOpt.Controls.Add(Me.chkCota)
         Me.lblCotaCsize.Name = "lblCotaCsize"
         Me.lblCotaCsize.Location = New System.Drawing.Point(140, 84)
@@ -107,7 +107,7 @@ Partial Class OptAff_Don
         Me.lblCotaCourt.Name = "lblCotaCourt"
         Me.lblCotaCourt.Location = New System.Drawing.Point(140, 108)
         Me.lblCotaCourt.Size = New System.Drawing.Size(80, 20)
-        Me.lblCotaCourt.Text = "Cote courte"
+        Me.lblCotaCourt.Text = "Longueur mini"
         Me.pnlOpt.Controls.Add(Me.lblCotaCourt)
         Me.txtCotaCourt.Name = "txtCotaCourt"
         Me.txtCotaCourt.Location = New System.Drawing.Point(230, 104)

@@ -34,11 +34,11 @@ Friend Class OptAff_Don
             barOutilsInit(imgQUITTER, .ImgQUITTER, "", 1, 0)
             barOutilsAjout(imgVALIDER, .imgVALIDER, True, "")
         End With
-        ' One tab per joint type that has no display dialog of its own, page n for type n.
-        For t = 0 To 5
+        ' One tab per joint type, page n for type n, up to the open joint's type.
+        For t = 0 To Math.Max(CShort(ATT_typ), 5)
             SSTab1.TabPages.Add([Enum].GetName(GetType(e_JType), CInt(t)))
         Next
-        If OuvreOnglet < 0 Then OuvreOnglet = Math.Max(Math.Min(CShort(ATT_typ), 5), 0)
+        If OuvreOnglet < 0 Then OuvreOnglet = Math.Max(CShort(ATT_typ), 0)
         System_Renamed.SSTab_LastTab(Me, SSTab1, False, OuvreOnglet)
         Affiche(SSTab1.SelectedIndex)
         ' Restores the window's place and translates the captions.

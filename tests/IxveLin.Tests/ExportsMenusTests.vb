@@ -109,6 +109,7 @@ Public Class ExportsMenusTests
 
     <Fact>
     Public Sub XstExportFillsTheTemplateOfTheBase()
+        MainWindow()
         Dim oldDir As String = GCfgStr(Prog, "DIR.XST", "")
         Try
             InStudy(Sub(dir)
@@ -119,6 +120,14 @@ Public Class ExportsMenusTests
                         Assert.Equal(File.ReadAllLines(dprg & "1004.XST").Select(Function(l) l.Split(" "c)(0)), lines.Select(Function(l) l.Split(" "c)(0)))
                         Assert.Contains("joint.SAVEAS_FILE base", lines)
                         Assert.Contains("joint.E1 " & CStr(poto.h / 2), lines)
+                        ' the fixed joints: beam-beam (template 14), column-beam (39)
+                        For Each j As String() In {({"ENC_POUPOU", "14"}), ({"ENC_POTPOU", "39"})}
+                            Run(j(0))
+                            Run("SAVE_XST", DialogForm, Typed(disc & "enc"))
+                            lines = File.ReadAllLines(disc & "enc.J" & j(1))
+                            Assert.Equal(File.ReadAllLines(dprg & j(1) & ".XST").Select(Function(l) l.Split(" "c)(0)), lines.Select(Function(l) l.Split(" "c)(0)))
+                            Assert.Contains("joint.SAVEAS_FILE enc", lines)
+                        Next
                         Messages.Clear()
                         Run("ART_POUPOU", GetType(BL03), Shut)
                         Run("SAVE_XST")

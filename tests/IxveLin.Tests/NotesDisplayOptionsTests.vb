@@ -287,6 +287,63 @@ Public Class NotesDisplayOptionsTests
                 End Sub)
     End Sub
 
+    ' Job 5, the fixed beam-beam joint (07): MINI and MAXI of its display options clear and tick
+    ' their boxes; its hook points, saved in its display file, are read back by the load command;
+    ' the joint data display options open on its own page.
+    <Fact>
+    Public Sub FixedJointDisplayOptions()
+        Dim kept As Short = BL07_Module_EncPouPou.A07_AffPointAccroch
+        InStudy(Sub(dir)
+                    Try
+                        Joint07(dir)
+                        Dim states As New List(Of CheckState)
+                        Run("AFFICHER_OPT2", GetType(BL07_OptAff), New Action(Of Form)(
+                            Sub(f)
+                                With CType(f, BL07_OptAff)
+                                    For Each c As String In {"MINI", "MAXI"}
+                                        Xcmd(f, c)
+                                        states.Add(.chg_Elev_NomProf.CheckState) : states.Add(.chk_NoErrPouG.CheckState)
+                                    Next
+                                End With
+                                CloseDialog(f)
+                            End Sub))
+                        Assert.Equal("Unchecked Checked Checked Unchecked", String.Join(" ", states))
+                        BL07_Module_EncPouPou.A07_AffPointAccroch = 1
+                        Run("AFFICHER_SAVE", DialogForm, Typed(Path.Combine(dir, "d.BLG07")))
+                        BL07_Module_EncPouPou.A07_AffPointAccroch = 0
+                        Run("AFFICHER_LOAD", DialogForm, Typed(Path.Combine(dir, "d.BLG07")))
+                        Assert.Equal(1S, BL07_Module_EncPouPou.A07_AffPointAccroch)
+                        Dim tab As Integer = -1
+                        Run("OPT.AFF", GetType(OptAff_Don), New Action(Of Form)(
+                            Sub(f)
+                                tab = CType(f, OptAff_Don).SSTab1.SelectedIndex
+                                CloseDialog(f)
+                            End Sub))
+                        Assert.Equal(7, tab)
+                    Finally
+                        BL07_Module_EncPouPou.A07_AffPointAccroch = kept
+                    End Try
+                End Sub)
+    End Sub
+
+    ' Job 5, the welded tube joint (11): its display options open with their toolbar and their
+    ' captions read from the messages.
+    <Fact>
+    Public Sub WeldedTubesDisplayOptionsOpen()
+        Dim shown As New List(Of String)
+        Run("CREA_NOE_TUB_R", GetType(BL11), Shut)
+        Run("AFFICHER_OPT2", GetType(BL11_OptAff), New Action(Of Form)(
+            Sub(f)
+                With CType(f, BL11_OptAff)
+                    shown.Add(.chk_AffCota.Text)
+                    shown.Add(CStr(.imgQUIT.Image IsNot Nothing))
+                End With
+                CloseDialog(f)
+            End Sub))
+        MainWindow()
+        Assert.Equal({"cotations", "True"}, shown)
+    End Sub
+
     ' Job 6: colours, pens and fonts. The drawing's background colour chosen in the colours window
     ' is applied, kept in the settings, and read back at the next start; the pen and font tables
     ' open.
