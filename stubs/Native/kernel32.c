@@ -1,7 +1,7 @@
 /* Stand-in for kernel32.dll, the Windows base API, for the entry points the VB programs Declare
    and reach: the INI files (GetPrivateProfileStringA, WritePrivateProfileStringA), the exe's name
-   (GetModuleFileNameA), and starting a program and waiting for it (CreateProcessA,
-   WaitForSingleObject, GetExitCodeProcess, CloseHandle).
+   (GetModuleFileNameA), the Windows folder (GetWindowsDirectoryA), and starting a program and
+   waiting for it (CreateProcessA, WaitForSingleObject, GetExitCodeProcess, CloseHandle).
    Mono hands an Ansi Declare's strings over as UTF-8, and a ByVal String as a buffer that VB
    reads back after the call (VBByRefStr), so the INI readers write into it as on Windows. */
 #define _GNU_SOURCE
@@ -55,7 +55,30 @@ static int32_t copy_out(const char *s, char *buf, int32_t n)
     return len;
 }
 
+/* ---------------------------------------------------------------- the Windows folder */
+
+/* The root folder. Mono gives no system folder on Linux, so the program's GetWindowsDir, which
+   takes the system folder's parent, names the root (a lone backslash): this folder says the same. */
+#define WINDOWS_DIR "/"
+
+int32_t GetWindowsDirectoryA(char *lpBuffer, int32_t uSize)
+{
+    if (uSize <= (int32_t)strlen(WINDOWS_DIR)) return (int32_t)strlen(WINDOWS_DIR) + 1;
+    return copy_out(WINDOWS_DIR, lpBuffer, uSize);
+}
+
 /* ---------------------------------------------------------------- INI files */
+
+/* The file's path; a name without a folder is in the Windows folder, as on Windows. */
+static void ini_path(const char *file, char *path, size_t size)
+{
+    win_path(file, path, size);
+    if (!strchr(path, '/')) {
+        char name[PATH_MAX];
+        snprintf(name, sizeof name, "%s", path);
+        snprintf(path, size, "%s%s", WINDOWS_DIR, name);
+    }
+}
 
 typedef struct { char **line; int count; } ini_t;
 
@@ -74,7 +97,7 @@ static void ini_load(const char *file, ini_t *ini)
     FILE *f;
     ini->line = NULL;
     ini->count = 0;
-    win_path(file, path, sizeof path);
+    ini_path(file, path, sizeof path);
     if (!(f = fopen(path, "r"))) return;
     while (fgets(buf, sizeof buf, f)) {
         buf[strcspn(buf, "\r\n")] = 0;
@@ -89,7 +112,7 @@ static int ini_save(const char *file, ini_t *ini)
     char path[PATH_MAX];
     FILE *f;
     int i;
-    win_path(file, path, sizeof path);
+    ini_path(file, path, sizeof path);
     if (!(f = fopen(path, "w"))) return 0;
     for (i = 0; i < ini->count; i++) fprintf(f, "%s\r\n", ini->line[i]);
     return fclose(f) == 0;

@@ -84,28 +84,53 @@ Public Class MenuTests
         Assert.True(File.Exists(COMMUN.FicHisPrg))
     End Sub
 
-    ' Job 12: the consult menu's statistics write the table of starts and show it.
+    ' Job 11b: the settings file opened from the support menu, edited and saved in the text editor,
+    ' keeps its sections and its accents when the program reads it back.
     <Fact>
-    Public Sub ConsultMenu_Statistics_WritesTheTableAndShowsIt()
-        Dim w = MainWindow()
-        Dim cwd As String = Environment.CurrentDirectory
-        Dim shown As String = ""
-        ' the statistics INI has no folder: it lands in the current one
-        Environment.CurrentDirectory = NewFolder("stats")
+    Public Sub SupportMenu_EditIni_SavedInTheEditor_KeepsItsSections()
+        MainWindow()
+        Dim ini As String = COMMUN.FicWinIni
+        COMMUN.FicWinIni = Path.Combine(NewFolder("edit"), Product() & "2013.INI")
         Try
-            Answer(GetType(EDITION), New Action(Of Form)(
-                Sub(f)
-                    shown = String.Join(vbLf, CType(f, EDITION).lstEd.Items.Cast(Of Object))
-                    CloseDialog(f)
-                End Sub))
-            MenuItem(w.mnuConsulter, "CONSULT_STATS").PerformClick()
+            COMMUN.WCfgStr("ML_CAT", "Titre", "Détail")
+            Dim editor As Form = Activator.CreateInstance(Assembly.LoadFrom(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "NOTEPAD.EXE")).GetType("Notepad.Notepad"), COMMUN.FicWinIni)
+            editor.Show()
+            Dim box As TextBox = editor.Controls.OfType(Of TextBox).Single()
+            box.AppendText("Ajout=1" & vbCrLf)
+            CType(editor.MainMenuStrip.Items(0), ToolStripMenuItem).DropDownItems(0).PerformClick()
+            editor.Close()
+            Assert.Equal("Détail", COMMUN.GCfgStr("ML_CAT", "Titre"))
+            Assert.Equal(1S, COMMUN.GCfgInt("ML_CAT", "Ajout"))
         Finally
-            Environment.CurrentDirectory = cwd
+            COMMUN.FicWinIni = ini
         End Try
+    End Sub
+
+    ' Job 12: the consult menu's statistics write the table of starts and show it; deleting them
+    ' removes their file (kept, with no folder named, in the Windows folder) and they start again.
+    <Fact>
+    Public Sub ConsultMenu_Statistics_ShownThenDeleted_StartAgain()
+        Dim w = MainWindow()
+        Dim stats As String = System_Renamed.GetWindowsDir() & Product() & "_STATS.INI"
+        Dim shown As String = ""
+        Dim consult = Sub()
+                          Answer(GetType(EDITION), New Action(Of Form)(
+                              Sub(f)
+                                  shown = String.Join(vbLf, CType(f, EDITION).lstEd.Items.Cast(Of Object))
+                                  CloseDialog(f)
+                              End Sub))
+                          MenuItem(w.mnuConsulter, "CONSULT_STATS").PerformClick()
+                      End Sub
+        consult()
         Dim table As String = File.ReadAllText(COMMUN.dtrv & Product() & "_STATISTIQUES.TXT")
         Assert.Contains("Modules", table)
         Assert.Contains("total", table)
         Assert.Contains("total", shown)
+        Assert.True(File.Exists(stats), "no statistics file in the Windows folder")
+        MenuItem(w.mnuConsulter, "SUPPR_STATS").PerformClick()
+        Assert.False(File.Exists(stats), "the statistics are still there")
+        consult()
+        Assert.Contains("NB_START=1" & vbCrLf, File.ReadAllText(stats))
     End Sub
 
     ' Job 13: About's "Info" writes PROTECTION_REPORT.TXT; its licence lines say the licence refuses.
