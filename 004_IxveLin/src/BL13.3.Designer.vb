@@ -429,7 +429,7 @@
         Me.lblEPRE.Name = "lblEPRE"
         Me.lblEPRE.Location = New System.Drawing.Point(8, 117)
         Me.lblEPRE.Size = New System.Drawing.Size(138, 17)
-        Me.lblEPRE.Text = "Ep. plaque préscellée"
+        Me.lblEPRE.Text = "Epaisseur prédalle"
         Me._SSTab1_TabPage2.Controls.Add(Me.lblEPRE)
         Me.cmbEPRE.Name = "cmbEPRE"
         Me.cmbEPRE.Location = New System.Drawing.Point(150, 114)
@@ -438,7 +438,7 @@
         Me.lblEpPRE.Name = "lblEpPRE"
         Me.lblEpPRE.Location = New System.Drawing.Point(234, 117)
         Me.lblEpPRE.Size = New System.Drawing.Size(40, 17)
-        Me.lblEpPRE.Text = "%U_DIM%"
+        Me.lblEpPRE.Text = "m"
         Me._SSTab1_TabPage2.Controls.Add(Me.lblEpPRE)
         Me.lblECAL.Name = "lblECAL"
         Me.lblECAL.Location = New System.Drawing.Point(8, 143)
