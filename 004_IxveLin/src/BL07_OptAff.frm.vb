@@ -411,7 +411,7 @@ Partial Friend Class BL07_OptAff
 		BL07_Module_EncPouPou.A07_NoErrPouG = (Me.chk_NoErrPouG.CheckState = 1)
 		' CStr of a Boolean writes "True" or "False" here, unlike the 0/1 numbers used for the
 		' other keys. The reader of this key must accept that form.
-		Call COMMUN.WCfgStr(nprg, "AFF.NOERR_POUG", CStr(BL07_Module_EncPouPou.A07_NoErrPouG), False)
+		Call COMMUN.WCfgStr(nprg, "AFF.NOERR_POUG", CStr(CShort(BL07_Module_EncPouPou.A07_NoErrPouG)), False)
 		BL07_Recup_Elev()
 		BL07_Recup_Plat()
 		BL07_Recup_Divers()

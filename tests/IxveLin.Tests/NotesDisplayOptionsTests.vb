@@ -292,7 +292,7 @@ Public Class NotesDisplayOptionsTests
     ' the joint data display options open on its own page.
     <Fact>
     Public Sub FixedJointDisplayOptions()
-        Dim kept As Short = BL07_Module_EncPouPou.A07_AffPointAccroch
+        Dim kept As Short = BL07_Module_EncPouPou.A07_AffPointAccroch, keptErr As Boolean = BL07_Module_EncPouPou.A07_NoErrPouG
         InStudy(Sub(dir)
                     Try
                         Joint07(dir)
@@ -308,11 +308,12 @@ Public Class NotesDisplayOptionsTests
                                 CloseDialog(f)
                             End Sub))
                         Assert.Equal("Unchecked Checked Checked Unchecked", String.Join(" ", states))
-                        BL07_Module_EncPouPou.A07_AffPointAccroch = 1
+                        BL07_Module_EncPouPou.A07_AffPointAccroch = 1 : BL07_Module_EncPouPou.A07_NoErrPouG = True
                         Run("AFFICHER_SAVE", DialogForm, Typed(Path.Combine(dir, "d.BLG07")))
-                        BL07_Module_EncPouPou.A07_AffPointAccroch = 0
+                        BL07_Module_EncPouPou.A07_AffPointAccroch = 0 : BL07_Module_EncPouPou.A07_NoErrPouG = False
                         Run("AFFICHER_LOAD", DialogForm, Typed(Path.Combine(dir, "d.BLG07")))
                         Assert.Equal(1S, BL07_Module_EncPouPou.A07_AffPointAccroch)
+                        Assert.True(BL07_Module_EncPouPou.A07_NoErrPouG, "the hidden left-beam errors are lost")
                         Dim tab As Integer = -1
                         Run("OPT.AFF", GetType(OptAff_Don), New Action(Of Form)(
                             Sub(f)
@@ -321,7 +322,7 @@ Public Class NotesDisplayOptionsTests
                             End Sub))
                         Assert.Equal(7, tab)
                     Finally
-                        BL07_Module_EncPouPou.A07_AffPointAccroch = kept
+                        BL07_Module_EncPouPou.A07_AffPointAccroch = kept : BL07_Module_EncPouPou.A07_NoErrPouG = keptErr
                     End Try
                 End Sub)
     End Sub
