@@ -224,30 +224,48 @@ Public Class ToolTests
 
     ''' <summary>
     ''' BL92, a plate on three edges under a point load: the limit moment a user reads is
-    ''' 1.185 fy t² / 6 of the plate's steel and thickness; the note is written. A load farther
-    ''' than the plate is wide is refused.
+    ''' 1.185 fy t² / 6 of the plate's steel and thickness; P/m is read from the chart chosen in
+    ''' SYSTEM.BLX (a/c = 3, b/c = 2), larger with three fixed edges than with three simply supported
+    ''' ones, and the admissible load is P/m times m; the note is written. A plate narrower than the
+    ''' charts is out of their limits, and a load farther than the plate is wide is refused.
     ''' </summary>
     <Fact>
     Public Sub PlateOnThreeEdgesGivesItsLimitMoment()
         InStudy(
             Sub(dir)
                 Dim m As String = "", fy As Single, refused As String = "", cleared As String = "x"
+                Dim pm1 As String = "", fmax As String = "", pm4 As String = "", outside As String = ""
+                Messages.Clear()
                 Run(Nothing, "TOOL|PLAQ_EFP", GetType(BL92_PLAQ_EFP), Shown(Of BL92_PLAQ_EFP)(
                     Sub(b)
+                        b.cmbABAQ.SelectedIndex = 0
                         b.cmbCoefAdapt.SelectedIndex = 1
                         b.txt2A.Text = valDIM(0.6, False, False)
                         b.txtB.Text = valDIM(0.2, False, False)
                         b.txtC.Text = valDIM(0.1, False, False)
                         b.txtTP.Text = valDIM(0.012, False, False)
                         m = b.txtM.Text
+                        pm1 = b.txtPM.Text
+                        fmax = b.txtPMAX.Text
                         fy = Materiau(CMB_ItemData(b.cmbMAT)).fy
+                        b.cmbABAQ.SelectedIndex = 3
+                        pm4 = b.txtPM.Text
                         Run(b, "EDITER", DialogForm, Shut)
+                        b.txt2A.Text = valDIM(0.01, False, False)
+                        outside = b.msg.Text
                         b.txtC.Text = valDIM(0.3, False, False)
                         refused = b.msg.Text
                         cleared = b.txtM.Text
                     End Sub))
                 Assert.Equal(valEFP(1.185! * fy * 0.012! ^ 2 / 6, False), m)
-                Assert.Contains("Largueur plaque", NoteText(RTFoutputFILE))
+                Assert.Equal(7.087!, CSng(pm1), 2)
+                Assert.Equal(10.488!, CSng(pm4), 2)
+                Assert.InRange(Val(fmax) / (CSng(pm1) * Val(m)), 0.995, 1.005)
+                Assert.DoesNotContain(Messages, Function(t) t.Contains("introuvable"))
+                Dim note As String = NoteText(RTFoutputFILE)
+                Assert.Contains("Largueur plaque", note)
+                Assert.Contains(CStr(10.488!), note)
+                Assert.Equal("hors limite", outside)
                 Assert.Equal("d doit être > ou = à c", refused)
                 Assert.Equal("", cleared)
             End Sub)
