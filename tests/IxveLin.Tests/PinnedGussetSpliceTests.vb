@@ -81,6 +81,7 @@ Public Class PinnedGussetSpliceTests
         ' and the sections are given in metres (the IPE 300 is 0,3 high)
         Assert.Contains("Chargements", note)
         Assert.DoesNotContain("0,0003", note)
+        Assert.Matches("ATTACHE (IN)?CORRECTE", note)
     End Sub
 
     Private Function Commands(ParamArray cmds As String()) As Action(Of Form)
