@@ -540,7 +540,7 @@ Partial Module BOLERO1
             Case "BL5", "BLF05"
                 BL05_module.BL05_Load(f, True, False)
 
-            Case "BL6", "BLF06"
+            Case "BL6", "BLF06", "BLF23"
                 BL06_module_Eclissage.BL06_load(f, True, False, False)
 
             Case "BLF07"
