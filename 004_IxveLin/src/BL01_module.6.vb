@@ -9,9 +9,9 @@ Partial Module BL01_module
         Dim c As String
         Dim n As Short
 
-        ' The study title is read before the section loop. nl counts file lines for error
+        ' The joint's title is read before the section loop. nl counts file lines for error
         ' messages.
-        Input(nufic, Etude)
+        Input(nufic, TitreAttache)
 
         nl = nl + 1
         ' This is the default joint type when the file has no POT or ACR section.

@@ -206,7 +206,7 @@ Partial Module BL02_module_PIEDS
 			LecRCF_dos(nufic, nucas, ll, famille, npr, nupot, g)
 		Else
 			
-			Input(nufic, Etude)
+			Input(nufic, TitreAttache)
 			While Not EOF(nufic)
 				LectDecode(nufic, True, False)
 				

@@ -170,7 +170,7 @@ Partial Module BL05_module
         InputLine1(nufic, prog, dateVer, version)
         ' Files with no angle-mode entry are read with local diagonal angles.
         don5.mode_angle_diag = e_mode_angle.local
-        Input(nufic, Etude)
+        Input(nufic, TitreAttache)
         Do While Not EOF(nufic)
             LectDecode(nufic, True, False)
             Select Case xac(1)

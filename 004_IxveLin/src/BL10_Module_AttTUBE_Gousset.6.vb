@@ -226,14 +226,14 @@ Partial Module BL10_Module_AttTUBE_Gousset
 
         numfic = FreeFile()
         FileOpen(numfic, f, OpenMode.Input, OpenAccess.Default, OpenShare.Default, -1)
-        ' The first line carries the file version and the second the study comment; both must be
+        ' The first line carries the file version and the second the joint's title; both must be
         ' read before the keyword loop starts.
         InputLine1(numfic, lib1, lib2, version) 'lecture de la version du fichier
         Input(numfic, Nomfic)
 
         If Not Merge Then
             'sauvegarde d'une ligne de commentaire
-            Etude = Nomfic
+            TitreAttache = Nomfic
         End If
 
         Do While Not EOF(numfic)
