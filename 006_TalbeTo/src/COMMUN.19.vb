@@ -401,12 +401,13 @@ Partial Module COMMUN
         Dim fic As String
 
         FichierPlusRécent = ""
-        fic = VB.Dir(Path & "\" & Filter)
+        Dim d As String = Path & IIf(Right(Path, 1) = "\", "", "\")
+        fic = VB.Dir(d & Filter)
         Do While fic > ""
-            dd = FileDateTime(Path & "\" & fic)
+            dd = FileDateTime(d & fic)
             If (FichierPlusRécent = "" Or dd > DateFic) Then
                 DateFic = dd
-                FichierPlusRécent = Path & "\" & fic
+                FichierPlusRécent = d & fic
             End If
             fic = VB.Dir()
         Loop
