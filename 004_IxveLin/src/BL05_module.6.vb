@@ -625,7 +625,7 @@ Partial Module BL05_module
         If RTF_module.uRTF Then
             RTF_module.rtfSTL(rtf, 1)
             Calcul_Attaches_Planchers.RTFtab_TabSec_ini(rtf, "", 4, False)
-            Calcul_Attaches_Planchers.RTFtab_TabSec_lin(rtf, "Memb", don5.diag(a).section, don5.diag(a).numat, False)
+            Calcul_Attaches_Planchers.RTFtab_TabSec_lin(rtf, "Memb", cvSECTION_mm2m(don5.diag(a).section), don5.diag(a).numat, False)
         Else
             BOLERO1.ImprSec("Memb", don5.diag(a).section, True, False, don5.diag(a).numat, False, 1)
         End If
@@ -636,7 +636,7 @@ Partial Module BL05_module
                 With .diag(nudiag)
                     w = "Diag " & nudiag - 1
                     If RTF_module.uRTF Then
-                        Calcul_Attaches_Planchers.RTFtab_TabSec_lin(rtf, w, .section, .numat, False)
+                        Calcul_Attaches_Planchers.RTFtab_TabSec_lin(rtf, w, cvSECTION_mm2m(.section), .numat, False)
                     Else
                         BOLERO1.ImprSec(w, .section, nudiag = 1, False, .numat, False, 1)
                     End If

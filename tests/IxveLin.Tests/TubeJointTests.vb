@@ -66,6 +66,22 @@ Public Class TubeJointTests
                 End Sub)
     End Sub
 
+    ''' <summary>The note of tubes joined by end plates names each tube as its form does.</summary>
+    <Fact>
+    Public Sub TubesOnEndPlatesNoteNamesItsTubes()
+        Dim note As String = "", editor As String = COMMUN.RTF_Editor
+        InStudy(Sub()
+                    COMMUN.RTF_Editor = "/bin/true"
+                    Try
+                        Run("CREA_TUB_BRIDE", GetType(BL05), {"EDITER_EDIT.RTF", "VALIDER"})
+                        note = File.ReadAllText(RTF_module.RTFoutputFILE)
+                    Finally
+                        COMMUN.RTF_Editor = editor
+                    End Try
+                End Sub)
+        Assert.Contains("RON 76.1x4", note)
+    End Sub
+
     ''' <summary>
     ''' The plate window refuses 3 bolt rows on a column plate with the program's message, stays
     ''' open, and the joint keeps its rows.
