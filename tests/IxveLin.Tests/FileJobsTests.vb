@@ -161,7 +161,7 @@ Public Class FileJobsTests
                     ATT_typ = e_JType.Aucun
                     Run("DER.ATT", GetType(BL07), Shut)
                     Assert.Equal(e_JType.Enc_PouPou, ATT_typ)
-                    Assert.EndsWith("new.BLF07", fic)
+                    Assert.Equal(dir & "\new.BLF07", fic)
                 End Sub)
     End Sub
 
@@ -292,6 +292,32 @@ Public Class FileJobsTests
         Assert.Single(asked)
     End Sub
 
+    ''' <summary>A joint's title, saved as its file's second line, comes back when the file is opened, and the study keeps its own.</summary>
+    <Fact>
+    Public Sub OpenKeepsTheJointsTitle()
+        Dim study As String = Etude
+        InStudy(Sub(dir)
+                    Try
+                        For Each j As Object() In {
+                            New Object() {"ENC_POUPOT", GetType(BL07), "BLF01"},
+                            New Object() {"NOUVEAU_PIED_ART", GetType(BL02), "BLF02"},
+                            New Object() {"CREA_TUB_POT", GetType(BL05), "BLF05"},
+                            New Object() {"CREA_TUB_GOUSSET", GetType(BL10), "BLF10"}}
+                            Dim f As String = Path.Combine(dir, "t." & j(2))
+                            Run(CStr(j(0)), j(1), Shut)
+                            TitreAttache = "Joint " & j(2) : Etude = "Hall"
+                            SaveDATA(f)
+                            TitreAttache = ""
+                            Run("OUVRE." & j(2), DialogForm, Typed(f), j(1), Shut)
+                            Assert.Equal("Joint " & j(2), TitreAttache)
+                            Assert.Equal("Hall", Etude)
+                        Next
+                    Finally
+                        Etude = study
+                    End Try
+                End Sub)
+    End Sub
+
     <Fact>
     Public Sub ReadTheLatestDataReadsAFixedJoint()
         InStudy(Sub(dir)
@@ -299,6 +325,11 @@ Public Class FileJobsTests
                     Run("LIRE_DER.DON")
                     Assert.Equal(e_JType.enc, ATT_typ)
                     Assert.EndsWith("fixed.BLF01", fic)
+                    ' and a web-only splice, saved after it
+                    File.SetLastWriteTime(Saved("BL06.NOUVEAU.DEFAUT2", GetType(BL06), "splice.BLF23"), Now.AddMinutes(1))
+                    ATT_typ = e_JType.Aucun
+                    Run("LIRE_DER.DON")
+                    Assert.Equal(e_JType.Splice2, ATT_typ)
                 End Sub)
     End Sub
 End Class
