@@ -243,6 +243,47 @@ Public Class ColumnBaseTests
     End Sub
 
     ''' <summary>
+    ''' BL02's calculation (CALCUL.PIED), behind the licence re-check as after a check that passed:
+    ''' a fixed base under two load cases, computed again after the next column section is chosen in
+    ''' the form it shows, gives another steel ratio.
+    ''' </summary>
+    <Fact>
+    Public Sub IsectionBaseRatioFollowsItsColumnSection()
+        Dim w = MainWindow()
+        Dim ratios As New List(Of Single), columns As New List(Of Single)
+        InStudy("bl02c", Sub()
+            Run(w, "NOUVEAU_PIED_ENC", GetType(BL02), New Action(Of Form)(
+                Sub(f)
+                    Within(f, "EFFORTS", GetType(BL_CHA2), New Action(Of Form)(
+                        Sub(c)
+                            Within(c, "AJOUT.XCAS", GetType(XX_AJ_XCAS), New Action(Of Form)(
+                                Sub(x)
+                                    CType(x, XX_AJ_XCAS).chg_PERM1.Checked = True
+                                    CType(x, XX_AJ_XCAS).chg_EX1.Checked = True
+                                    Xcmd(x, "VALIDER")
+                                End Sub))
+                            With CType(c, BL_CHA2)
+                                .txtEFF1(1).Text = "-10" : .txtEFF2(1).Text = "2" : .txtEFF3(1).Text = "3"
+                            End With
+                            Xcmd(c, Nothing, "valide")
+                        End Sub))
+                    f.Close()
+                End Sub))
+            For Each choice As String In {"SECTION_POTEAU_SUIV", "QUITTER"}
+                HASP_Module.LastTime_testHASP = DateAndTime.Timer
+                Run(w, "CALCUL.PIED", GetType(BL02), New Action(Of Form)(Sub(f)
+                                                                          ratios.Add(txtrvACIER) : columns.Add(poto.h)
+                                                                          Xcmd(f, choice)
+                                                                          If f.Visible Then Xcmd(f, "VAL")
+                                                                      End Sub))
+            Next
+                         End Sub)
+        Assert.True(columns(1) > columns(0), "no deeper column: " & String.Join(" ", columns))
+        Assert.True(ratios(0) > 0 AndAlso ratios(1) > 0, "no ratio: " & String.Join(" ", ratios))
+        Assert.NotEqual(ratios(0), ratios(1))
+    End Sub
+
+    ''' <summary>
     ''' BL02, the I-section column base: File>New (pinned) opens its form with the IPE 300 column
     ''' drawn; the concrete stress typed in the form is saved by ENREG and read back by File>Open;
     ''' the display options open BL02's own window. (Its calculation, its note and its print

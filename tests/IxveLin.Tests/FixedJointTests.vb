@@ -179,6 +179,30 @@ Public Class FixedJointTests
               End Sub, Sub() COMMUN.RTF_Editor = editor)
     End Sub
 
+    ''' <summary>
+    ''' A beam-on-column joint computed by CALCUL.D, behind the licence re-check as after a check
+    ''' that passed: its ratio follows the loads of its right beam, twice the loads twice the ratio.
+    ''' </summary>
+    <Fact>
+    Public Sub BeamOnColumnRatioFollowsItsLoads()
+        Dim ratios As New List(Of Single)
+        Study(Sub(w)
+                  w.tag2cmd("ENC_POUPOT")
+                  For Each row As String() In {New String() {"-2", "3", "5"}, New String() {"-4", "6", "10"}}
+                      Run("DON.TRD.CHA", GetType(BL_CHA2), Guarded(Sub(f)
+                                                                     If CMN_CM.nbcas = 0 Then Xcmd(f, "AJOUT.XCAS")
+                                                                     Loads(row)(f)
+                                                                 End Sub),
+                          GetType(XX_AJ_XCAS), Guarded(AddressOf PermanentAndLiveCases))
+                      HASP_Module.LastTime_testHASP = DateAndTime.Timer
+                      w.tag2cmd("CALCUL.D")
+                      ratios.Add(BOLERO1.txtrvmax)
+                  Next
+              End Sub)
+        Assert.True(ratios(0) > 0, "the loads gave no ratio")
+        Assert.Equal(2 * ratios(0), ratios(1), 3)
+    End Sub
+
     ''' <summary>The case window: a permanent and a live case.</summary>
     Private Sub PermanentAndLiveCases(ByVal f As Form)
         CType(f, XX_AJ_XCAS).chg_PERM1.Checked = True
