@@ -286,8 +286,7 @@ Public Class ColumnBaseTests
     ''' <summary>
     ''' BL02, the I-section column base: File>New (pinned) opens its form with the IPE 300 column
     ''' drawn; the concrete stress typed in the form is saved by ENREG and read back by File>Open;
-    ''' the display options open BL02's own window. (Its calculation, its note and its print
-    ''' options start with the licence re-check of BLcalcul, which refuses here.)
+    ''' the display options open BL02's own window.
     ''' </summary>
     <Fact>
     Public Sub IsectionBaseOpensDrawnSavesAndReopens()

@@ -287,8 +287,7 @@ Public Class StudyTablesTests
 
     ''' <summary>
     ''' Quitting the calculation of a fixed joint that was opened but never calculated (its
-    ''' calculation window never opened). The calculations themselves (CALCUL.G, CALCUL.D,
-    ''' CALCUL.PIED, CALCUL.ASS) re-test the licence first, which ends the program here.
+    ''' calculation window never opened).
     ''' </summary>
     <Fact>
     Public Sub QuitCalculationOfAJointNeverCalculated()
