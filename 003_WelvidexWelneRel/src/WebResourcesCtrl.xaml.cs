@@ -77,8 +77,9 @@ namespace Welvidex.WelneRel
             // same legal meaning.
             disclaimer.Text = m_ParentPanel.GetString(( int )eStartPageStrings.kDisclaimer, "Autodesk Advance Steel and Autodesk Advance Concrete are registered trademarks of Autodesk, Inc.");
 
-            // On the left side the rows are pushed to the right edge so the content lines up
-            // against the centre of the start page; the right side keeps the XAML defaults.
+            // On the left side the parent panel mirrors its content (RightToLeft); the rows are set
+            // back to LeftToRight so they read in order, then pushed to the right edge so the content
+            // lines up against the centre of the start page. The right side keeps the XAML defaults.
             if( m_ParentPanel.IsOnLeftSide )
             {
                 spItems.FlowDirection = FlowDirection.LeftToRight;
