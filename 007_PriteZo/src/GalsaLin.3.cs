@@ -20,7 +20,7 @@ namespace PriteZo {
             add {
                 // Combining with a null field just yields the value, so the first subscriber needs
                 // no special case.
-                this.ahn = ((AddDocumentCompletedEventHandler)(System.Delegate.Combine(this.ahn, value)));
+                this.AddDocumentCompletedEvent = ((AddDocumentCompletedEventHandler)(System.Delegate.Combine(this.AddDocumentCompletedEvent, value)));
             }
             // The remove accessor takes the same instance lock as add, so a removal cannot
             // overwrite a subscription made at the same moment.
@@ -29,7 +29,7 @@ namespace PriteZo {
                 // Delegate.Remove returns null once the last handler is gone, which the raise
                 // method below treats as "no subscribers". Removing a handler that was never added
                 // leaves the list unchanged.
-                this.ahn = ((AddDocumentCompletedEventHandler)(System.Delegate.Remove(this.ahn, value)));
+                this.AddDocumentCompletedEvent = ((AddDocumentCompletedEventHandler)(System.Delegate.Remove(this.AddDocumentCompletedEvent, value)));
             }
         }
         
@@ -41,7 +41,7 @@ namespace PriteZo {
             // Copying the field to a local first means a concurrent remove cannot set it to null
             // between the check and the call. The handlers called are the ones subscribed at the
             // moment of this read.
-            AddDocumentCompletedEventHandler handler = this.ahn;
+            AddDocumentCompletedEventHandler handler = this.AddDocumentCompletedEvent;
             if ((handler != null)) {
                 // An exception thrown by one handler goes to the caller, and any handlers after it
                 // in the list are not run.
@@ -53,18 +53,18 @@ namespace PriteZo {
         public event DeleteDocCompletedEventHandler DeleteDocCompleted {
             [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
             add {
-                this.aho = ((DeleteDocCompletedEventHandler)(System.Delegate.Combine(this.aho, value)));
+                this.DeleteDocCompletedEvent = ((DeleteDocCompletedEventHandler)(System.Delegate.Combine(this.DeleteDocCompletedEvent, value)));
             }
             [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
             remove {
-                this.aho = ((DeleteDocCompletedEventHandler)(System.Delegate.Remove(this.aho, value)));
+                this.DeleteDocCompletedEvent = ((DeleteDocCompletedEventHandler)(System.Delegate.Remove(this.DeleteDocCompletedEvent, value)));
             }
         }
         
         protected void raise_DeleteDocCompleted(object sender, DeleteDocCompletedEventArgs e) {
             // Same snapshot-then-check pattern as raise_AddDocumentCompleted. It keeps the call
             // safe against a handler being removed on another thread.
-            DeleteDocCompletedEventHandler handler = this.aho;
+            DeleteDocCompletedEventHandler handler = this.DeleteDocCompletedEvent;
             if ((handler != null)) {
                 handler(sender, e);
             }
@@ -74,18 +74,18 @@ namespace PriteZo {
         public event LoadTRUCompletedEventHandler LoadTRUCompleted {
             [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
             add {
-                this.ahp = ((LoadTRUCompletedEventHandler)(System.Delegate.Combine(this.ahp, value)));
+                this.LoadTRUCompletedEvent = ((LoadTRUCompletedEventHandler)(System.Delegate.Combine(this.LoadTRUCompletedEvent, value)));
             }
             [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
             remove {
-                this.ahp = ((LoadTRUCompletedEventHandler)(System.Delegate.Remove(this.ahp, value)));
+                this.LoadTRUCompletedEvent = ((LoadTRUCompletedEventHandler)(System.Delegate.Remove(this.LoadTRUCompletedEvent, value)));
             }
         }
         
         protected void raise_LoadTRUCompleted(object sender, LoadTRUCompletedEventArgs e) {
             // Same snapshot pattern as the other raise methods: read the field once, then test and
             // call only the local copy.
-            LoadTRUCompletedEventHandler handler = this.ahp;
+            LoadTRUCompletedEventHandler handler = this.LoadTRUCompletedEvent;
             if ((handler != null)) {
                 handler(sender, e);
             }
@@ -95,18 +95,18 @@ namespace PriteZo {
         public event GetUpdatedDocInfoCompletedEventHandler GetUpdatedDocInfoCompleted {
             [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
             add {
-                this.ahq = ((GetUpdatedDocInfoCompletedEventHandler)(System.Delegate.Combine(this.ahq, value)));
+                this.GetUpdatedDocInfoCompletedEvent = ((GetUpdatedDocInfoCompletedEventHandler)(System.Delegate.Combine(this.GetUpdatedDocInfoCompletedEvent, value)));
             }
             [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
             remove {
-                this.ahq = ((GetUpdatedDocInfoCompletedEventHandler)(System.Delegate.Remove(this.ahq, value)));
+                this.GetUpdatedDocInfoCompletedEvent = ((GetUpdatedDocInfoCompletedEventHandler)(System.Delegate.Remove(this.GetUpdatedDocInfoCompletedEvent, value)));
             }
         }
         
         protected void raise_GetUpdatedDocInfoCompleted(object sender, GetUpdatedDocInfoCompletedEventArgs e) {
-            // Same snapshot pattern. Checking this.ahq directly and then calling it could throw if
+            // Same snapshot pattern. Checking this.GetUpdatedDocInfoCompletedEvent directly and then calling it could throw if
             // the last handler is removed in between.
-            GetUpdatedDocInfoCompletedEventHandler handler = this.ahq;
+            GetUpdatedDocInfoCompletedEventHandler handler = this.GetUpdatedDocInfoCompletedEvent;
             if ((handler != null)) {
                 handler(sender, e);
             }
@@ -116,17 +116,17 @@ namespace PriteZo {
         public event GetUpdatedDocPackCompletedEventHandler GetUpdatedDocPackCompleted {
             [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
             add {
-                this.ahr = ((GetUpdatedDocPackCompletedEventHandler)(System.Delegate.Combine(this.ahr, value)));
+                this.GetUpdatedDocPackCompletedEvent = ((GetUpdatedDocPackCompletedEventHandler)(System.Delegate.Combine(this.GetUpdatedDocPackCompletedEvent, value)));
             }
             [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
             remove {
-                this.ahr = ((GetUpdatedDocPackCompletedEventHandler)(System.Delegate.Remove(this.ahr, value)));
+                this.GetUpdatedDocPackCompletedEvent = ((GetUpdatedDocPackCompletedEventHandler)(System.Delegate.Remove(this.GetUpdatedDocPackCompletedEvent, value)));
             }
         }
         
         protected void raise_GetUpdatedDocPackCompleted(object sender, GetUpdatedDocPackCompletedEventArgs e) {
             // Same snapshot-then-invoke pattern as the other raise methods.
-            GetUpdatedDocPackCompletedEventHandler handler = this.ahr;
+            GetUpdatedDocPackCompletedEventHandler handler = this.GetUpdatedDocPackCompletedEvent;
             if ((handler != null)) {
                 handler(sender, e);
             }
@@ -136,17 +136,17 @@ namespace PriteZo {
         public event DownloadDocCompletedEventHandler DownloadDocCompleted {
             [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
             add {
-                this.ahs = ((DownloadDocCompletedEventHandler)(System.Delegate.Combine(this.ahs, value)));
+                this.DownloadDocCompletedEvent = ((DownloadDocCompletedEventHandler)(System.Delegate.Combine(this.DownloadDocCompletedEvent, value)));
             }
             [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
             remove {
-                this.ahs = ((DownloadDocCompletedEventHandler)(System.Delegate.Remove(this.ahs, value)));
+                this.DownloadDocCompletedEvent = ((DownloadDocCompletedEventHandler)(System.Delegate.Remove(this.DownloadDocCompletedEvent, value)));
             }
         }
         
         protected void raise_DownloadDocCompleted(object sender, DownloadDocCompletedEventArgs e) {
             // Same snapshot-then-invoke pattern as the other raise methods.
-            DownloadDocCompletedEventHandler handler = this.ahs;
+            DownloadDocCompletedEventHandler handler = this.DownloadDocCompletedEvent;
             if ((handler != null)) {
                 handler(sender, e);
             }
@@ -156,17 +156,17 @@ namespace PriteZo {
         public event PreviewDocCompletedEventHandler PreviewDocCompleted {
             [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
             add {
-                this.aht = ((PreviewDocCompletedEventHandler)(System.Delegate.Combine(this.aht, value)));
+                this.PreviewDocCompletedEvent = ((PreviewDocCompletedEventHandler)(System.Delegate.Combine(this.PreviewDocCompletedEvent, value)));
             }
             [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
             remove {
-                this.aht = ((PreviewDocCompletedEventHandler)(System.Delegate.Remove(this.aht, value)));
+                this.PreviewDocCompletedEvent = ((PreviewDocCompletedEventHandler)(System.Delegate.Remove(this.PreviewDocCompletedEvent, value)));
             }
         }
         
         protected void raise_PreviewDocCompleted(object sender, PreviewDocCompletedEventArgs e) {
             // Same snapshot-then-invoke pattern as the other raise methods.
-            PreviewDocCompletedEventHandler handler = this.aht;
+            PreviewDocCompletedEventHandler handler = this.PreviewDocCompletedEvent;
             if ((handler != null)) {
                 handler(sender, e);
             }
@@ -176,17 +176,17 @@ namespace PriteZo {
         public event GetDocStringsToTraslateCompletedEventHandler GetDocStringsToTraslateCompleted {
             [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
             add {
-                this.ahu = ((GetDocStringsToTraslateCompletedEventHandler)(System.Delegate.Combine(this.ahu, value)));
+                this.GetDocStringsToTraslateCompletedEvent = ((GetDocStringsToTraslateCompletedEventHandler)(System.Delegate.Combine(this.GetDocStringsToTraslateCompletedEvent, value)));
             }
             [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
             remove {
-                this.ahu = ((GetDocStringsToTraslateCompletedEventHandler)(System.Delegate.Remove(this.ahu, value)));
+                this.GetDocStringsToTraslateCompletedEvent = ((GetDocStringsToTraslateCompletedEventHandler)(System.Delegate.Remove(this.GetDocStringsToTraslateCompletedEvent, value)));
             }
         }
         
         protected void raise_GetDocStringsToTraslateCompleted(object sender, GetDocStringsToTraslateCompletedEventArgs e) {
             // Same snapshot-then-invoke pattern as the other raise methods.
-            GetDocStringsToTraslateCompletedEventHandler handler = this.ahu;
+            GetDocStringsToTraslateCompletedEventHandler handler = this.GetDocStringsToTraslateCompletedEvent;
             if ((handler != null)) {
                 handler(sender, e);
             }
@@ -196,17 +196,17 @@ namespace PriteZo {
         public event AddDocTRQCompletedEventHandler AddDocTRQCompleted {
             [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
             add {
-                this.ahv = ((AddDocTRQCompletedEventHandler)(System.Delegate.Combine(this.ahv, value)));
+                this.AddDocTRQCompletedEvent = ((AddDocTRQCompletedEventHandler)(System.Delegate.Combine(this.AddDocTRQCompletedEvent, value)));
             }
             [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
             remove {
-                this.ahv = ((AddDocTRQCompletedEventHandler)(System.Delegate.Remove(this.ahv, value)));
+                this.AddDocTRQCompletedEvent = ((AddDocTRQCompletedEventHandler)(System.Delegate.Remove(this.AddDocTRQCompletedEvent, value)));
             }
         }
         
         protected void raise_AddDocTRQCompleted(object sender, AddDocTRQCompletedEventArgs e) {
             // Same snapshot-then-invoke pattern as the other raise methods.
-            AddDocTRQCompletedEventHandler handler = this.ahv;
+            AddDocTRQCompletedEventHandler handler = this.AddDocTRQCompletedEvent;
             if ((handler != null)) {
                 handler(sender, e);
             }
@@ -216,17 +216,17 @@ namespace PriteZo {
         public event GetDocTRQListCompletedEventHandler GetDocTRQListCompleted {
             [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
             add {
-                this.ahw = ((GetDocTRQListCompletedEventHandler)(System.Delegate.Combine(this.ahw, value)));
+                this.GetDocTRQListCompletedEvent = ((GetDocTRQListCompletedEventHandler)(System.Delegate.Combine(this.GetDocTRQListCompletedEvent, value)));
             }
             [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
             remove {
-                this.ahw = ((GetDocTRQListCompletedEventHandler)(System.Delegate.Remove(this.ahw, value)));
+                this.GetDocTRQListCompletedEvent = ((GetDocTRQListCompletedEventHandler)(System.Delegate.Remove(this.GetDocTRQListCompletedEvent, value)));
             }
         }
         
         protected void raise_GetDocTRQListCompleted(object sender, GetDocTRQListCompletedEventArgs e) {
             // Same snapshot-then-invoke pattern as the other raise methods.
-            GetDocTRQListCompletedEventHandler handler = this.ahw;
+            GetDocTRQListCompletedEventHandler handler = this.GetDocTRQListCompletedEvent;
             if ((handler != null)) {
                 handler(sender, e);
             }
@@ -236,17 +236,17 @@ namespace PriteZo {
         public event ApproveDocTRQCompletedEventHandler ApproveDocTRQCompleted {
             [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
             add {
-                this.ahx = ((ApproveDocTRQCompletedEventHandler)(System.Delegate.Combine(this.ahx, value)));
+                this.ApproveDocTRQCompletedEvent = ((ApproveDocTRQCompletedEventHandler)(System.Delegate.Combine(this.ApproveDocTRQCompletedEvent, value)));
             }
             [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
             remove {
-                this.ahx = ((ApproveDocTRQCompletedEventHandler)(System.Delegate.Remove(this.ahx, value)));
+                this.ApproveDocTRQCompletedEvent = ((ApproveDocTRQCompletedEventHandler)(System.Delegate.Remove(this.ApproveDocTRQCompletedEvent, value)));
             }
         }
         
         protected void raise_ApproveDocTRQCompleted(object sender, ApproveDocTRQCompletedEventArgs e) {
             // Same snapshot-then-invoke pattern as the other raise methods.
-            ApproveDocTRQCompletedEventHandler handler = this.ahx;
+            ApproveDocTRQCompletedEventHandler handler = this.ApproveDocTRQCompletedEvent;
             if ((handler != null)) {
                 handler(sender, e);
             }
@@ -256,17 +256,17 @@ namespace PriteZo {
         public event DeleteDocTRQCompletedEventHandler DeleteDocTRQCompleted {
             [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
             add {
-                this.ahy = ((DeleteDocTRQCompletedEventHandler)(System.Delegate.Combine(this.ahy, value)));
+                this.DeleteDocTRQCompletedEvent = ((DeleteDocTRQCompletedEventHandler)(System.Delegate.Combine(this.DeleteDocTRQCompletedEvent, value)));
             }
             [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
             remove {
-                this.ahy = ((DeleteDocTRQCompletedEventHandler)(System.Delegate.Remove(this.ahy, value)));
+                this.DeleteDocTRQCompletedEvent = ((DeleteDocTRQCompletedEventHandler)(System.Delegate.Remove(this.DeleteDocTRQCompletedEvent, value)));
             }
         }
         
         protected void raise_DeleteDocTRQCompleted(object sender, DeleteDocTRQCompletedEventArgs e) {
             // Same snapshot-then-invoke pattern as the other raise methods.
-            DeleteDocTRQCompletedEventHandler handler = this.ahy;
+            DeleteDocTRQCompletedEventHandler handler = this.DeleteDocTRQCompletedEvent;
             if ((handler != null)) {
                 handler(sender, e);
             }
@@ -276,17 +276,17 @@ namespace PriteZo {
         public event EditDocTRQCompletedEventHandler EditDocTRQCompleted {
             [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
             add {
-                this.ahz = ((EditDocTRQCompletedEventHandler)(System.Delegate.Combine(this.ahz, value)));
+                this.EditDocTRQCompletedEvent = ((EditDocTRQCompletedEventHandler)(System.Delegate.Combine(this.EditDocTRQCompletedEvent, value)));
             }
             [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
             remove {
-                this.ahz = ((EditDocTRQCompletedEventHandler)(System.Delegate.Remove(this.ahz, value)));
+                this.EditDocTRQCompletedEvent = ((EditDocTRQCompletedEventHandler)(System.Delegate.Remove(this.EditDocTRQCompletedEvent, value)));
             }
         }
         
         protected void raise_EditDocTRQCompleted(object sender, EditDocTRQCompletedEventArgs e) {
             // Same snapshot-then-invoke pattern as the other raise methods.
-            EditDocTRQCompletedEventHandler handler = this.ahz;
+            EditDocTRQCompletedEventHandler handler = this.EditDocTRQCompletedEvent;
             if ((handler != null)) {
                 handler(sender, e);
             }
@@ -296,17 +296,17 @@ namespace PriteZo {
         public event ReuseTranslationsCompletedEventHandler ReuseTranslationsCompleted {
             [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
             add {
-                this.aia = ((ReuseTranslationsCompletedEventHandler)(System.Delegate.Combine(this.aia, value)));
+                this.ReuseTranslationsCompletedEvent = ((ReuseTranslationsCompletedEventHandler)(System.Delegate.Combine(this.ReuseTranslationsCompletedEvent, value)));
             }
             [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
             remove {
-                this.aia = ((ReuseTranslationsCompletedEventHandler)(System.Delegate.Remove(this.aia, value)));
+                this.ReuseTranslationsCompletedEvent = ((ReuseTranslationsCompletedEventHandler)(System.Delegate.Remove(this.ReuseTranslationsCompletedEvent, value)));
             }
         }
         
         protected void raise_ReuseTranslationsCompleted(object sender, ReuseTranslationsCompletedEventArgs e) {
             // Same snapshot-then-invoke pattern as the other raise methods.
-            ReuseTranslationsCompletedEventHandler handler = this.aia;
+            ReuseTranslationsCompletedEventHandler handler = this.ReuseTranslationsCompletedEvent;
             if ((handler != null)) {
                 handler(sender, e);
             }
@@ -316,17 +316,17 @@ namespace PriteZo {
         public event FindDocStringCompletedEventHandler FindDocStringCompleted {
             [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
             add {
-                this.aib = ((FindDocStringCompletedEventHandler)(System.Delegate.Combine(this.aib, value)));
+                this.FindDocStringCompletedEvent = ((FindDocStringCompletedEventHandler)(System.Delegate.Combine(this.FindDocStringCompletedEvent, value)));
             }
             [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
             remove {
-                this.aib = ((FindDocStringCompletedEventHandler)(System.Delegate.Remove(this.aib, value)));
+                this.FindDocStringCompletedEvent = ((FindDocStringCompletedEventHandler)(System.Delegate.Remove(this.FindDocStringCompletedEvent, value)));
             }
         }
         
         protected void raise_FindDocStringCompleted(object sender, FindDocStringCompletedEventArgs e) {
             // Same snapshot-then-invoke pattern as the other raise methods.
-            FindDocStringCompletedEventHandler handler = this.aib;
+            FindDocStringCompletedEventHandler handler = this.FindDocStringCompletedEvent;
             if ((handler != null)) {
                 handler(sender, e);
             }
@@ -336,17 +336,17 @@ namespace PriteZo {
         public event ChangeDocRecordsCompletedEventHandler ChangeDocRecordsCompleted {
             [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
             add {
-                this.aic = ((ChangeDocRecordsCompletedEventHandler)(System.Delegate.Combine(this.aic, value)));
+                this.ChangeDocRecordsCompletedEvent = ((ChangeDocRecordsCompletedEventHandler)(System.Delegate.Combine(this.ChangeDocRecordsCompletedEvent, value)));
             }
             [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
             remove {
-                this.aic = ((ChangeDocRecordsCompletedEventHandler)(System.Delegate.Remove(this.aic, value)));
+                this.ChangeDocRecordsCompletedEvent = ((ChangeDocRecordsCompletedEventHandler)(System.Delegate.Remove(this.ChangeDocRecordsCompletedEvent, value)));
             }
         }
         
         protected void raise_ChangeDocRecordsCompleted(object sender, ChangeDocRecordsCompletedEventArgs e) {
             // Same snapshot-then-invoke pattern as the other raise methods.
-            ChangeDocRecordsCompletedEventHandler handler = this.aic;
+            ChangeDocRecordsCompletedEventHandler handler = this.ChangeDocRecordsCompletedEvent;
             if ((handler != null)) {
                 handler(sender, e);
             }
@@ -356,17 +356,17 @@ namespace PriteZo {
         public event AddDocumentByPathCompletedEventHandler AddDocumentByPathCompleted {
             [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
             add {
-                this.aid = ((AddDocumentByPathCompletedEventHandler)(System.Delegate.Combine(this.aid, value)));
+                this.AddDocumentByPathCompletedEvent = ((AddDocumentByPathCompletedEventHandler)(System.Delegate.Combine(this.AddDocumentByPathCompletedEvent, value)));
             }
             [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
             remove {
-                this.aid = ((AddDocumentByPathCompletedEventHandler)(System.Delegate.Remove(this.aid, value)));
+                this.AddDocumentByPathCompletedEvent = ((AddDocumentByPathCompletedEventHandler)(System.Delegate.Remove(this.AddDocumentByPathCompletedEvent, value)));
             }
         }
         
         protected void raise_AddDocumentByPathCompleted(object sender, AddDocumentByPathCompletedEventArgs e) {
             // Same snapshot-then-invoke pattern as the other raise methods.
-            AddDocumentByPathCompletedEventHandler handler = this.aid;
+            AddDocumentByPathCompletedEventHandler handler = this.AddDocumentByPathCompletedEvent;
             if ((handler != null)) {
                 handler(sender, e);
             }
@@ -376,17 +376,17 @@ namespace PriteZo {
         public event GetBingAcessTokenCompletedEventHandler GetBingAcessTokenCompleted {
             [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
             add {
-                this.aie = ((GetBingAcessTokenCompletedEventHandler)(System.Delegate.Combine(this.aie, value)));
+                this.GetBingAcessTokenCompletedEvent = ((GetBingAcessTokenCompletedEventHandler)(System.Delegate.Combine(this.GetBingAcessTokenCompletedEvent, value)));
             }
             [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
             remove {
-                this.aie = ((GetBingAcessTokenCompletedEventHandler)(System.Delegate.Remove(this.aie, value)));
+                this.GetBingAcessTokenCompletedEvent = ((GetBingAcessTokenCompletedEventHandler)(System.Delegate.Remove(this.GetBingAcessTokenCompletedEvent, value)));
             }
         }
         
         protected void raise_GetBingAcessTokenCompleted(object sender, GetBingAcessTokenCompletedEventArgs e) {
             // Same snapshot-then-invoke pattern as the other raise methods.
-            GetBingAcessTokenCompletedEventHandler handler = this.aie;
+            GetBingAcessTokenCompletedEventHandler handler = this.GetBingAcessTokenCompletedEvent;
             if ((handler != null)) {
                 handler(sender, e);
             }
@@ -396,17 +396,17 @@ namespace PriteZo {
         public event CalculateSHA1HashCompletedEventHandler CalculateSHA1HashCompleted {
             [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
             add {
-                this.aif = ((CalculateSHA1HashCompletedEventHandler)(System.Delegate.Combine(this.aif, value)));
+                this.CalculateSHA1HashCompletedEvent = ((CalculateSHA1HashCompletedEventHandler)(System.Delegate.Combine(this.CalculateSHA1HashCompletedEvent, value)));
             }
             [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
             remove {
-                this.aif = ((CalculateSHA1HashCompletedEventHandler)(System.Delegate.Remove(this.aif, value)));
+                this.CalculateSHA1HashCompletedEvent = ((CalculateSHA1HashCompletedEventHandler)(System.Delegate.Remove(this.CalculateSHA1HashCompletedEvent, value)));
             }
         }
         
         protected void raise_CalculateSHA1HashCompleted(object sender, CalculateSHA1HashCompletedEventArgs e) {
             // Same snapshot-then-invoke pattern as the other raise methods.
-            CalculateSHA1HashCompletedEventHandler handler = this.aif;
+            CalculateSHA1HashCompletedEventHandler handler = this.CalculateSHA1HashCompletedEvent;
             if ((handler != null)) {
                 handler(sender, e);
             }
