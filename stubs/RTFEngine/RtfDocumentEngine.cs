@@ -78,11 +78,11 @@ namespace RTFEngine
 
 		static string AlignWord(GrRtfEngineAlignTypeConstants a)
 		{
-			switch ((int)a)
+			switch (a)
 			{
-				case 2: return "\\qr";
-				case 3: return "\\qc";
-				case 4: return "\\qj";
+				case GrRtfEngineAlignTypeConstants.greatcAlignType_Right: return "\\qr";
+				case GrRtfEngineAlignTypeConstants.greatcAlignType_Center: return "\\qc";
+				case GrRtfEngineAlignTypeConstants.greatcAlignType_Justify: return "\\qj";
 				default: return "\\ql";
 			}
 		}
@@ -279,8 +279,8 @@ namespace RTFEngine
 
 		public object SetSpecialHeader(GrRtfEnginePredefinedHeaderConstants Header, GrRtfEngineHeaderLocationConstants HeaderLocation, string LeftAlignedStr, string CenterAlignedStr = "0", string RightAlignedStr = "0")
 		{
-			if ((int)Header == 2) return SetSpecialHeader_ProductTypeTable(HeaderLocation, LeftAlignedStr, CenterAlignedStr, RightAlignedStr, "0");
-			headerGroup = SpecialGroup(LocationWord("header", (int)HeaderLocation), ThreePartPara(LeftAlignedStr, CenterAlignedStr, RightAlignedStr, (int)Header == 1 ? RuleBelow : ""));
+			if (Header == GrRtfEnginePredefinedHeaderConstants.grephcHeader_Product) return SetSpecialHeader_ProductTypeTable(HeaderLocation, LeftAlignedStr, CenterAlignedStr, RightAlignedStr, "0");
+			headerGroup = SpecialGroup(LocationWord("header", (int)HeaderLocation), ThreePartPara(LeftAlignedStr, CenterAlignedStr, RightAlignedStr, Header == GrRtfEnginePredefinedHeaderConstants.grephcHeader_Border ? RuleBelow : ""));
 			return null;
 		}
 
@@ -310,7 +310,7 @@ namespace RTFEngine
 
 		public object SetSpecialFooter(GrRtfEnginePredefinedFooterConstants Footer, GrRtfEngineFooterLocationConstants FooterLocation, string LeftAlignedStr, string CenterAlignedStr = "0", string RightAlignedStr = "0")
 		{
-			footerGroup = SpecialGroup(LocationWord("footer", (int)FooterLocation), ThreePartPara(LeftAlignedStr, CenterAlignedStr, RightAlignedStr, (int)Footer == 1 || (int)Footer == 2 ? RuleAbove : ""));
+			footerGroup = SpecialGroup(LocationWord("footer", (int)FooterLocation), ThreePartPara(LeftAlignedStr, CenterAlignedStr, RightAlignedStr, Footer == GrRtfEnginePredefinedFooterConstants.grepfcFooter_Border || Footer == GrRtfEnginePredefinedFooterConstants.grepfcFooter_Table ? RuleAbove : ""));
 			return null;
 		}
 
@@ -437,38 +437,38 @@ namespace RTFEngine
 			return System.Convert.ToInt32(Item(a, i));
 		}
 
-		static string BorderWord(int style)
+		static string BorderWord(GrRtfEngineBorderStyleConstants style)
 		{
 			switch (style)
 			{
-				case 0: return null;
-				case 3: return "\\brdrsh";
-				case 4: return "\\brdrdb";
-				case 5: return "\\brdrdot";
-				case 6: return "\\brdrdash";
-				case 7: return "\\brdrhair";
-				case 8: return "\\brdrdashsm";
-				case 9: return "\\brdrdashd";
-				case 10: return "\\brdrdashdd";
-				case 11: return "\\brdrtriple";
-				case 21: return "\\brdrwavy";
-				case 22: return "\\brdrwavydb";
-				case 24: return "\\brdremboss";
-				case 25: return "\\brdrengrave";
+				case GrRtfEngineBorderStyleConstants.grebscBorderStyle_None: return null;
+				case GrRtfEngineBorderStyleConstants.grebscBorderStyle_Shadowed: return "\\brdrsh";
+				case GrRtfEngineBorderStyleConstants.grebscBorderStyle_Double: return "\\brdrdb";
+				case GrRtfEngineBorderStyleConstants.grebscBorderStyle_Dot: return "\\brdrdot";
+				case GrRtfEngineBorderStyleConstants.grebscBorderStyle_Dashed: return "\\brdrdash";
+				case GrRtfEngineBorderStyleConstants.grebscBorderStyle_Hairline: return "\\brdrhair";
+				case GrRtfEngineBorderStyleConstants.grebscBorderStyle_DashSmall: return "\\brdrdashsm";
+				case GrRtfEngineBorderStyleConstants.grebscBorderStyle_DotDash: return "\\brdrdashd";
+				case GrRtfEngineBorderStyleConstants.grebscBorderStyle_DotDotDash: return "\\brdrdashdd";
+				case GrRtfEngineBorderStyleConstants.grebscBorderStyle_Triple: return "\\brdrtriple";
+				case GrRtfEngineBorderStyleConstants.grebscBorderStyle_Wavy: return "\\brdrwavy";
+				case GrRtfEngineBorderStyleConstants.grebscBorderStyle_DoubleWavy: return "\\brdrwavydb";
+				case GrRtfEngineBorderStyleConstants.grebscBorderStyle_Emboss3D: return "\\brdremboss";
+				case GrRtfEngineBorderStyleConstants.grebscBorderStyle_Engrave: return "\\brdrengrave";
 				default: return "\\brdrs";
 			}
 		}
 
-		// Borders is a set of flags: left 1, right 2, top 4, bottom 8 (all -1).
-		static string CellBorders(int style, int borders)
+		// Borders is a set of flags (left, right, top, bottom), or all of them (-1).
+		static string CellBorders(GrRtfEngineBorderStyleConstants style, GrRtfEngineBorderTypeConstants borders)
 		{
 			string word = BorderWord(style);
-			if (word == null || borders == 0) return "";
+			if (word == null || borders == GrRtfEngineBorderTypeConstants.grebtcBorderType_None) return "";
 			var sb = new StringBuilder();
-			if ((borders & 4) != 0) sb.Append("\\clbrdrt").Append(word).Append("\\brdrw10");
-			if ((borders & 1) != 0) sb.Append("\\clbrdrl").Append(word).Append("\\brdrw10");
-			if ((borders & 8) != 0) sb.Append("\\clbrdrb").Append(word).Append("\\brdrw10");
-			if ((borders & 2) != 0) sb.Append("\\clbrdrr").Append(word).Append("\\brdrw10");
+			if ((borders & GrRtfEngineBorderTypeConstants.grebtcBorderType_Top) != 0) sb.Append("\\clbrdrt").Append(word).Append("\\brdrw10");
+			if ((borders & GrRtfEngineBorderTypeConstants.grebtcBorderType_Left) != 0) sb.Append("\\clbrdrl").Append(word).Append("\\brdrw10");
+			if ((borders & GrRtfEngineBorderTypeConstants.grebtcBorderType_Bottom) != 0) sb.Append("\\clbrdrb").Append(word).Append("\\brdrw10");
+			if ((borders & GrRtfEngineBorderTypeConstants.grebtcBorderType_Right) != 0) sb.Append("\\clbrdrr").Append(word).Append("\\brdrw10");
 			return sb.ToString();
 		}
 
@@ -505,7 +505,7 @@ namespace RTFEngine
 					cells.Append("\\pard\\plain\\intbl\\cell");
 				}
 				done = end;
-				body.Append(CellBorders(1, -1)).Append("\\clvertalc\\cellx").Append(cellRight[end]);
+				body.Append(CellBorders(GrRtfEngineBorderStyleConstants.grebscBorderStyle_Single, GrRtfEngineBorderTypeConstants.grebtcBorderType_All)).Append("\\clvertalc\\cellx").Append(cellRight[end]);
 				cells.Append("\\pard\\plain\\intbl\\s1\\qc{").Append(CharFormat(true, italic, underline, fontSize)).Append(Convert(StrItem(Titles, i))).Append("}\\cell");
 			}
 			body.Append(cells);
@@ -519,15 +519,15 @@ namespace RTFEngine
 			var cells = new StringBuilder();
 			for (int i = 0; i < cellRight.Length; i++)
 			{
-				body.Append(CellBorders(IntItem(BorderStyles, i), IntItem(Borders, i)));
+				body.Append(CellBorders((GrRtfEngineBorderStyleConstants)IntItem(BorderStyles, i), (GrRtfEngineBorderTypeConstants)IntItem(Borders, i)));
 				var t = Item(TextureInfo, i) is tagGrRTFEngineTextureInfo tex ? tex : new tagGrRTFEngineTextureInfo();
 				// an all-zero texture (black with no pattern or shading) is no background
 				if (t.BackColor != 0 || t.TexturePattern != 0 || t.ShadingPercent != 0)
 					body.Append("\\clcbpat").Append(ColorIndex(t.BackColor)).Append(t.ShadingPercent > 0 ? "\\clshdng" + (t.ShadingPercent * 100) : "");
 				body.Append("\\cellx").Append(cellRight[i]);
-				int a = IntItem(FontAttributes, i);
+				var a = (GrRtfEngineFontAttributesConstants)IntItem(FontAttributes, i);
 				cells.Append("\\pard\\plain\\intbl").Append(AlignWord((GrRtfEngineAlignTypeConstants)IntItem(AlignStyle, i)))
-					.Append('{').Append(CharFormat((a & 1) != 0, (a & 2) != 0, (a & 4) != 0, fontSize)).Append(Convert(StrItem(Cells, i))).Append("}\\cell");
+					.Append('{').Append(CharFormat((a & GrRtfEngineFontAttributesConstants.grefacFontAttributes_Bold) != 0, (a & GrRtfEngineFontAttributesConstants.grefacFontAttributes_Italic) != 0, (a & GrRtfEngineFontAttributesConstants.grefacFontAttributes_Underline) != 0, fontSize)).Append(Convert(StrItem(Cells, i))).Append("}\\cell");
 			}
 			body.Append(cells);
 			EndRow();
