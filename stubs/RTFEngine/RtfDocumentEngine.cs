@@ -475,7 +475,7 @@ namespace RTFEngine
 		void BeginRow(bool header)
 		{
 			EndOpenPara();
-			if (cellRight.Length == 0) { var none = (Array)new double[0]; StartTable(1, GrRtfEngineWidthConstants.grewcWidth_CM, ref none); }
+			if (cellRight.Length == 0) { Array none = new double[0]; StartTable(1, GrRtfEngineWidthConstants.grewcWidth_CM, ref none); }
 			body.Append("\\trowd\\trgaph70\\trleft0").Append(header ? "\\trhdr" : "");
 		}
 
