@@ -176,7 +176,7 @@ Partial Module COMMUN
 
     ' Missing value in a text field (Affi_DIMdef/Recu_DIMdef): the same marker as the tables'
     ' unset statistics.
-    Public Const VAL_ERR_LOG As Single = -2147484.0F
+    Public Const VAL_ERR_LOG As Single = gVALINVAL
 
     ' VB6 key codes used by the keyboard handlers.
     Public Const vbKeyA As Short = Keys.A
