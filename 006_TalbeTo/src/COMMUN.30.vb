@@ -36,7 +36,7 @@ Partial Module COMMUN
     End Sub
 
     Public Sub WCfgLstBln(ByVal a As String, ByVal key As String, ByVal v1 As Boolean, Optional ByVal v2 As Boolean = False, Optional ByVal v3 As Boolean = False, Optional ByVal v4 As Boolean = False, Optional ByVal v5 As Boolean = False, Optional ByVal v6 As Boolean = False, Optional ByVal v7 As Boolean = False, Optional ByVal v8 As Boolean = False, Optional ByVal v9 As Boolean = False, Optional ByVal v10 As Boolean = False, Optional ByVal v11 As Boolean = False)
-        WCfgLstSng(a, key, CShort(v1), CShort(v2), CShort(v3), CShort(v4), CShort(v5), CShort(v6), CShort(v7), CShort(v8), CShort(v9), CShort(v10), CShort(v11))
+        WCfgLstSng(a, key, v1, v2, v3, v4, v5, v6, v7, v8, v9, v10, v11)
     End Sub
 
     Public Sub WCfgLstInt(ByVal a As String, ByVal key As String, ByVal v1 As Short, Optional ByVal v2 As Short = 0, Optional ByVal v3 As Short = 0, Optional ByVal v4 As Short = 0, Optional ByVal v5 As Short = 0, Optional ByVal v6 As Short = 0, Optional ByVal v7 As Short = 0, Optional ByVal v8 As Short = 0, Optional ByVal v9 As Short = 0)
