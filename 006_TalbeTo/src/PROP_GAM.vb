@@ -9,23 +9,19 @@ Option Explicit On
 ''' </summary>
 Friend Class PROP_GAM
     Private IsInitializing As Boolean
-    Private ExitSub As Boolean
     Private NbSelec As Short
     Private nugam As Short ' the first selected range
 
     Private Sub xcmd(ByRef c As String)
         hisActivControl(Me)
         his("CMD " & c, False, False)
-        ExitSub = False
         Select Case c
             Case "QUITTER"
                 ML_retour = 0
-                ExitSub = True
                 Me.Close()
             Case "VALIDER"
                 Lire_gosub()
                 ML_retour = -1
-                ExitSub = True
                 Me.Close()
             Case Else
                 affmsg(-37, "CMD " & c, CStr(Me.Tag), "", "")
