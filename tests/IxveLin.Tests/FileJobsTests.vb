@@ -32,8 +32,8 @@ Public Class FileJobsTests
     <Fact>
     Public Sub NewJointOpensItsDataFormWithTheDefaultsDrawn()
         Dim w = MainWindow()
-        ' (command, data form, type, drawn): the drawings of types 06, 07, 09, 12 and 13 belong to
-        ' the issues of those types (19 to 22), not drawn yet
+        ' (command, data form, type, drawn): drawn says whether the test looks for the joint's
+        ' drawing in the middle of the sheet
         For Each c As Object() In {
             New Object() {"NOUVEAU_PIED_ART", GetType(BL02), e_JType.Base_Isection, True},
             New Object() {"NOUVEAU_PIED_ENC", GetType(BL02), e_JType.Base_Isection, True},

@@ -71,7 +71,7 @@ Public Class NotesDisplayOptionsTests
                 End Sub)
     End Sub
 
-    ' Job 1: the calculation note of a joint, in RTF with its drawing, opened in the word processor
+    ' The calculation note of a joint, in RTF with its drawing, opened in the word processor
     ' a user configures, and in text; the RTF print goes to the printer, not to the word processor.
     <Fact>
     Public Sub NoteOfAJointInRtfAndInText()
@@ -101,7 +101,7 @@ Public Class NotesDisplayOptionsTests
                    End Sub)
     End Sub
 
-    ' Job 2: the note options. A chapter unticked in the main note options of the joint is left
+    ' The note options. A chapter unticked in the main note options of the joint is left
     ' out of the note that follows them (the note command's options produce the note once
     ' validated); the text note's options window opens.
     <Fact>
@@ -131,7 +131,7 @@ Public Class NotesDisplayOptionsTests
                 End Sub)
     End Sub
 
-    ' Job 3: the last note. With no RTF note in the study the last RTF note is refused (a check of
+    ' The last note. With no RTF note in the study the last RTF note is refused (a check of
     ' the code); then the newest RTF note, an RTF note chosen, and the last text note reopen in
     ' their viewers.
     <Fact>
@@ -158,7 +158,7 @@ Public Class NotesDisplayOptionsTests
                    End Sub)
     End Sub
 
-    ' Job 4: the drawing printed (the printer is a device: its stand-in, which the drawing ends
+    ' The drawing printed (the printer is a device: its stand-in, which the drawing ends
     ' with its page done) and copied to the clipboard.
     <Fact>
     Public Sub DrawingPrintedAndCopied()
@@ -173,7 +173,7 @@ Public Class NotesDisplayOptionsTests
         Assert.True(Clipboard.ContainsImage())
     End Sub
 
-    ' Job 8: the zoom icon's right click redraws the joint; the turbo text switch redraws the texts
+    ' The zoom icon's right click redraws the joint; the turbo text switch redraws the texts
     ' in the system's font; the help icon's right and middle clicks open the product's pages in
     ' the browser a user configures.
     <Fact>
@@ -236,7 +236,7 @@ Public Class NotesDisplayOptionsTests
         Return n
     End Function
 
-    ' Job 5: the display options. The dimensions switched off in the main display options are
+    ' The display options. The dimensions switched off in the main display options are
     ' kept in the settings and leave the drawing; the dimensions' switch and the display file
     ' saved then loaded bring them back; the joint data display options open on the joint's own
     ' type even after another window was asked for another tab (the default files, tab 4).
@@ -287,7 +287,7 @@ Public Class NotesDisplayOptionsTests
                 End Sub)
     End Sub
 
-    ' Job 5, the fixed beam-beam joint (07): MINI and MAXI of its display options clear and tick
+    ' The fixed beam-beam joint (07): MINI and MAXI of its display options clear and tick
     ' their boxes; its hook points, saved in its display file, are read back by the load command;
     ' the joint data display options open on its own page.
     <Fact>
@@ -327,7 +327,7 @@ Public Class NotesDisplayOptionsTests
                 End Sub)
     End Sub
 
-    ' Job 5, the welded tube joint (11): its display options open with their toolbar and their
+    ' The welded tube joint (11): its display options open with their toolbar and their
     ' captions read from the messages.
     <Fact>
     Public Sub WeldedTubesDisplayOptionsOpen()
@@ -345,7 +345,7 @@ Public Class NotesDisplayOptionsTests
         Assert.Equal({"cotations", "True"}, shown)
     End Sub
 
-    ' Job 6: colours, pens and fonts. The drawing's background colour chosen in the colours window
+    ' Colours, pens and fonts. The drawing's background colour chosen in the colours window
     ' is applied, kept in the settings, and read back at the next start; the pen and font tables
     ' open.
     <Fact>
@@ -386,7 +386,7 @@ Public Class NotesDisplayOptionsTests
         Return n
     End Function
 
-    ' Job 7: the title blocks. A new pinned joint is drawn in the shipped title block of its type;
+    ' The title blocks. A new pinned joint is drawn in the shipped title block of its type;
     ' a title block opened for the joint is kept under its type's settings and drawn at the next
     ' redraw.
     <Fact>
@@ -424,7 +424,7 @@ Public Class NotesDisplayOptionsTests
                 End Sub)
     End Sub
 
-    ' Job 9: the preferences. The note icon's left click set in the module preferences gives the
+    ' The preferences. The note icon's left click set in the module preferences gives the
     ' text note; the suite preference is kept for the next start; the default values are
     ' validated with the default bolt class (10.9) in the ordinary bolts file chosen; a default
     ' file chosen for the new column bases is the one a new base opens.
@@ -498,7 +498,7 @@ Public Class NotesDisplayOptionsTests
                 End Sub)
     End Sub
 
-    ' Job 10: the help. The keyboard shortcuts' list is a page of the program's help file, shown
+    ' The help. The keyboard shortcuts' list is a page of the program's help file, shown
     ' by the help viewer (a host program); none ships, and the program says which file it looks for.
     <Fact>
     Public Sub ShortcutListLooksForTheHelpFile()

@@ -44,7 +44,7 @@ Public Class CatalogueTests
         Return Function() text
     End Function
 
-    ' Job 4: a new material entered in PROP_MAT is saved in USER_MAT3.MLX, read back by the
+    ' A new material entered in PROP_MAT is saved in USER_MAT3.MLX, read back by the
     ' program's loader, its export name written to the .cv_mat map, and listed in the RTF listing.
     <Fact>
     Public Sub Materials_NewMaterial_SavedReadBackExportedAndListed()
@@ -114,7 +114,7 @@ Public Class CatalogueTests
             RestoreFolders()
         End Try
     End Sub
-    ' Job 5: a new coating, prefilled from the second one in PROP_REV, is saved in USER_REV.MLX,
+    ' A new coating, prefilled from the second one in PROP_REV, is saved in USER_REV.MLX,
     ' read back by the program's loader and listed in Tab_Rev.
     <Fact>
     Public Sub Coatings_NewCoating_SavedReadBackAndListed()
@@ -145,7 +145,7 @@ Public Class CatalogueTests
         End Try
     End Sub
 
-    ' Job 6: a rail edited in PROP_RAIL is saved in U_Rails.rlx in the working folder, read back by
+    ' A rail edited in PROP_RAIL is saved in U_Rails.rlx in the working folder, read back by
     ' the program's loader (the format with price, colour and name) and listed in MX_Tab_Rails.
     <Fact>
     Public Sub Rails_EditedRail_SavedReadBackAndListed()

@@ -49,7 +49,7 @@ Public Class MenuTests
         Throw New Exception("no menu entry " & command)
     End Function
 
-    ' Job 10: "Préférences gamme" reaches the common dispatcher, which opens the preferences; VALIDER
+    ' "Préférences gamme" reaches the common dispatcher, which opens the preferences; VALIDER
     ' writes the choice into the INI file.
     <Fact>
     Public Sub PreferencesGamme_OpensThePreferences_AndValiderWritesTheIniKey()
@@ -71,7 +71,7 @@ Public Class MenuTests
         End Try
     End Sub
 
-    ' Job 11: the support menu's "delete the session history" keeps the session so far as the
+    ' The support menu's "delete the session history" keeps the session so far as the
     ' previous session and starts a new history.
     <Fact>
     Public Sub SupportMenu_DeleteSessionHistory_KeepsItAsThePreviousSession()
@@ -84,7 +84,7 @@ Public Class MenuTests
         Assert.True(File.Exists(COMMUN.FicHisPrg))
     End Sub
 
-    ' Job 11b: the settings file opened from the support menu, edited and saved in the text editor,
+    ' The settings file opened from the support menu, edited and saved in the text editor,
     ' keeps its sections and its accents when the program reads it back.
     <Fact>
     Public Sub SupportMenu_EditIni_SavedInTheEditor_KeepsItsSections()
@@ -106,7 +106,7 @@ Public Class MenuTests
         End Try
     End Sub
 
-    ' Job 12: the consult menu's statistics write the table of starts and show it; deleting them
+    ' The consult menu's statistics write the table of starts and show it; deleting them
     ' removes their file (kept, with no folder named, in the Windows folder) and they start again.
     <Fact>
     Public Sub ConsultMenu_Statistics_ShownThenDeleted_StartAgain()
@@ -133,7 +133,7 @@ Public Class MenuTests
         Assert.Contains("NB_START=1" & vbCrLf, File.ReadAllText(stats))
     End Sub
 
-    ' Job 13: About's "Info" writes PROTECTION_REPORT.TXT; its licence lines say the licence refuses.
+    ' About's "Info" writes PROTECTION_REPORT.TXT; its licence lines say the licence refuses.
     <Fact>
     Public Sub About_Info_WritesTheProtectionReport_WithTheLicenceRefused()
         Dim w = MainWindow()
@@ -153,7 +153,7 @@ Public Class MenuTests
         End Try
     End Sub
 
-    ' Job 14: what the main window's closing saves (its place and size in the INI file) puts it
+    ' What the main window's closing saves (its place and size in the INI file) puts it
     ' back where it was when read at the next start.
     <Fact>
     Public Sub MainWindow_LayoutSavedOnClose_IsReadBack()
@@ -177,7 +177,7 @@ Public Class MenuTests
         End Try
     End Sub
 
-    ' Jobs 15 and 14: TalbeTo started with /CMD:QUITTER and more switches after it runs QUITTER at
+    ' TalbeTo started with /CMD:QUITTER and more switches after it runs QUITTER at
     ' start: it ends, and its session history, in the temporary folder, holds the command.
     <Fact>
     Public Sub StartCommand_RunsTheCommandAtStart_AndQuitKeepsTheHistory()

@@ -38,7 +38,7 @@ Public Class ProfileTests
         Application.DoEvents()
     End Sub
 
-    ' Job 1: the ranges of profil2.mlx are listed; a CSV range is appended and listed; a colour
+    ' The ranges of profil2.mlx are listed; a CSV range is appended and listed; a colour
     ' is saved in GAMM_COL.MLT and read back; the RTF listing holds the ranges.
     <Fact>
     Public Sub Ranges_ImportACsvRangeColourItAndListThem()
@@ -78,7 +78,7 @@ Public Class ProfileTests
         End Try
     End Sub
 
-    ' Job 2: a reference of the IPE range gets a price (PRX_PRF.MLT and the supplier's price file)
+    ' A reference of the IPE range gets a price (PRX_PRF.MLT and the supplier's price file)
     ' and is hidden (PRO_OBSO.MLX) through PROP_REF; the references' listing holds it.
     <Fact>
     Public Sub References_PriceAndVisibilityOfOneReference()
@@ -121,7 +121,7 @@ Public Class ProfileTests
         End Try
     End Sub
 
-    ' Job 3: /NUGAM=2\\1 opens range 2 in PROP_GAM on its second tab; its default price and unit
+    ' /NUGAM=2\\1 opens range 2 in PROP_GAM on its second tab; its default price and unit
     ' are saved in the supplier's price file and read back as the next start reads them.
     <Fact>
     Public Sub OneRange_OpensOnTheTabAskedAndSavesItsPrice()

@@ -25,7 +25,7 @@ Public Class ReportOptionsTests
         End Try
     End Sub
 
-    ' Job 7: the options validated on tab 0 are what RTF_LoadCfg reads at the next start.
+    ' The options validated on tab 0 are what RTF_LoadCfg reads at the next start.
     <Fact>
     Public Sub ReportOptions_Validate_KeysAreReadBackByRtfLoadCfg()
         InScratch(Sub(dir)
@@ -61,7 +61,7 @@ Public Class ReportOptionsTests
                   End Sub)
     End Sub
 
-    ' Job 8: a unit chosen on tab 2 goes into DEFAULT.MLU (auto-save) and the INI; the file, put
+    ' A unit chosen on tab 2 goes into DEFAULT.MLU (auto-save) and the INI; the file, put
     ' in the standards folder, is offered by the unit-file list and loads the unit back.
     <Fact>
     Public Sub Units_Validate_DefaultMluLoadsTheChosenUnitsBack()
@@ -93,7 +93,7 @@ Public Class ReportOptionsTests
                   End Sub)
     End Sub
 
-    ' Job 9: the CLIENT, EDITION, TITLE and TEXTE sections Cfg_Ed writes are read at the next start.
+    ' The CLIENT, EDITION, TITLE and TEXTE sections Cfg_Ed writes are read at the next start.
     <Fact>
     Public Sub PrintSettings_Validate_SectionsAreReadBackAtStart()
         InScratch(Sub(dir)
