@@ -216,7 +216,7 @@ Public Class ExportsMenusTests
                         Assert.DoesNotContain(saved, Function(l) l.StartsWith("LIEN"))
                     Finally
                         WCfgStr("APPLIC", "DETAIL", oldDetail)
-                        APPLIC_Arrange = 0
+                        APPLIC_Arrange = e_arrange.none
                     End Try
                 End Sub)
     End Sub

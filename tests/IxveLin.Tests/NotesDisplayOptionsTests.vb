@@ -320,7 +320,7 @@ Public Class NotesDisplayOptionsTests
                                 tab = CType(f, OptAff_Don).SSTab1.SelectedIndex
                                 CloseDialog(f)
                             End Sub))
-                        Assert.Equal(7, tab)
+                        Assert.Equal(CInt(e_JType.Enc_PouPou), tab)
                     Finally
                         BL07_Module_EncPouPou.A07_AffPointAccroch = kept : BL07_Module_EncPouPou.A07_NoErrPouG = keptErr
                     End Try

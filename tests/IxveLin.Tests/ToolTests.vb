@@ -88,13 +88,13 @@ Public Class ToolTests
     ''' </summary>
     <Fact>
     Public Sub PlateUnderNMyMzGivesTheBoltStress()
-        Dim auto0 As Boolean = OptAffAtt(15).AutoVerif
+        Dim auto0 As Boolean = OptAffAtt(e_JType.Tool_PlaqNyMxMy).AutoVerif
         InStudy(
             Sub(dir)
                 Dim stress As Single, ny As Single, errors As Short = -1
                 Dim saved As String = Path.Combine(dir, "plaque.BLF15")
                 Try
-                    OptAffAtt(15).AutoVerif = True
+                    OptAffAtt(e_JType.Tool_PlaqNyMxMy).AutoVerif = True
                     Run(Nothing, "TOOL|PLAQ_NMM", GetType(BL15), Shown(Of BL15)(
                         Sub(b)
                             b.txtLX.Text = valDIM(0.4, False, False)
@@ -122,7 +122,7 @@ Public Class ToolTests
                     Assert.Equal(ny, tool15.EFF_NY)
                     Assert.Equal(valDIM(0.4, False, False), lx)
                 Finally
-                    OptAffAtt(15).AutoVerif = auto0
+                    OptAffAtt(e_JType.Tool_PlaqNyMxMy).AutoVerif = auto0
                 End Try
             End Sub)
     End Sub
@@ -134,13 +134,13 @@ Public Class ToolTests
     ''' </summary>
     <Fact>
     Public Sub BoltGroupsInShearShareTheForce()
-        Dim auto0 As Boolean = OptAffAtt(16).AutoVerif
+        Dim auto0 As Boolean = OptAffAtt(e_JType.Tool_GrpBou_Cis).AutoVerif
         InStudy(
             Sub(dir)
                 Dim tMax As Single, tx As Single, boltV As String = "", rodV As String = "", nb As Short
                 Dim saved As String = Path.Combine(dir, "groupes.BLF16")
                 Try
-                    OptAffAtt(16).AutoVerif = True
+                    OptAffAtt(e_JType.Tool_GrpBou_Cis).AutoVerif = True
                     Run(Nothing, "TOOL|GRPBOU_CIS", GetType(BL16), Shown(Of BL16)(
                         Sub(b)
                             b.cmbBOU_nbgrp.SelectedIndex = 0
@@ -176,7 +176,7 @@ Public Class ToolTests
                     Run(Nothing, "OUVRE.BLF16", DialogForm, Typed(saved), GetType(BL16), Shown(Of BL16)(Sub(b) Return))
                     Assert.Equal(nb, tool16.PlatD.Nb)
                 Finally
-                    OptAffAtt(16).AutoVerif = auto0
+                    OptAffAtt(e_JType.Tool_GrpBou_Cis).AutoVerif = auto0
                 End Try
             End Sub)
     End Sub
