@@ -82,7 +82,7 @@ Public Class NotesDisplayOptionsTests
                        Run("EDITER_PRIN.RTF")
                        Assert.True(File.Exists(j & ".RTF"))
                        Run("EDITER_EDIT.RTF")
-                       Assert.Single(Recorded(dir).Split(CChar(vbLf)), Function(l) l.EndsWith("p.BLF03.RTF"))
+                       Assert.Single(Recorded(dir).Split(ControlChars.Lf), Function(l) l.EndsWith("p.BLF03.RTF"))
                        Dim rtf As String = File.ReadAllText(j & ".RTF")
                        Assert.Contains("IPE 300", rtf)
                        ' the drawing, a JPEG in hexadecimal, on its white sheet
@@ -120,7 +120,7 @@ Public Class NotesDisplayOptionsTests
                         ' kept in the settings for the next start
                         AttOptED(e_JType.Enc_PouPou).Gen = True
                         AttOptED_Gcfg(e_JType.Enc_PouPou)
-                        Assert.False(CBool(AttOptED(e_JType.Enc_PouPou).Gen))
+                        Assert.False(AttOptED(e_JType.Enc_PouPou).Gen)
                     Finally
                         AttOptED(e_JType.Enc_PouPou).Gen = True
                         AttOptED_Wcfg(e_JType.Enc_PouPou)
