@@ -233,8 +233,7 @@ Public Class ColumnBaseTests
         Messages.Clear()
         Run(w, "EFF", GetType(BL_REA3D), New Action(Of Form)(
             Sub(r)
-                Dim enter = EnterReactions({"1G", 2, -10, 1, 0.5, 0.3, 0.2})
-                enter(r)
+                EnterReactions({"1G", 2, -10, 1, 0.5, 0.3, 0.2})(r)
                 stillOpen = r.Visible
                 r.Close()
             End Sub))
