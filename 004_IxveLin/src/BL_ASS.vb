@@ -63,7 +63,7 @@ Friend Class BL_ASS
 
     Private Sub txt_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles txtA4S.KeyPress, txtA4i.KeyPress, txtA61PL.KeyPress, txtA62PL.KeyPress, txtA8PL.KeyPress, txtBPL.KeyPress, txtHPL.KeyPress, txtHRiPL.KeyPress, txtHRsPL.KeyPress, txtS21PL.KeyPress, txtS22PL.KeyPress, txtSPL.KeyPress, txtSPPL.KeyPress
         ' Enter validates the value typed.
-        If Asc(eventArgs.KeyChar) = 13 Then Lire() : eventArgs.Handled = True
+        If Asc(eventArgs.KeyChar) = System.Windows.Forms.Keys.Return Then Lire() : eventArgs.Handled = True
     End Sub
 
     Private Sub cmb_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbEPL.SelectedIndexChanged, cmbERS.SelectedIndexChanged, cmbERSPL.SelectedIndexChanged, cmbERiPL.SelectedIndexChanged, cmbNB1PL.SelectedIndexChanged, cmbNB2PL.SelectedIndexChanged, cmbNFPL.SelectedIndexChanged

@@ -19,7 +19,7 @@ Friend Class BL_TRA
 
     Private Sub BL_TRA_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         ' Escape closes without saving anything.
-        If Asc(eventArgs.KeyChar) = 27 Then cmd("QUITTER") : eventArgs.Handled = True
+        If Asc(eventArgs.KeyChar) = System.Windows.Forms.Keys.Escape Then cmd("QUITTER") : eventArgs.Handled = True
     End Sub
 
     Private Sub BL_TRA_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load

@@ -95,8 +95,8 @@ Friend Class OptAff_Don
 
     Private Sub OptAff_Don_KeyPress(ByVal eventSender As Object, ByVal eventArgs As KeyPressEventArgs) Handles Me.KeyPress
         Select Case Asc(eventArgs.KeyChar)
-            Case 27 : xcmd("QUITTER")
-            Case 13 : xcmd("VALIDER")
+            Case System.Windows.Forms.Keys.Escape : xcmd("QUITTER")
+            Case System.Windows.Forms.Keys.Return : xcmd("VALIDER")
         End Select
     End Sub
 
