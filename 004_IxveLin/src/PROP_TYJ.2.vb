@@ -194,10 +194,10 @@ Partial Friend Class PROP_TYJ
         ' COMMUN.Selec. It is skipped when typ1 is Aucun.
         If typ1 <> COMMUN.e_JType.Aucun Then OptAffAtt(typ1).TitreDessin = cmb_DrawTitle.Text
 
-        For Typ = COMMUN.e_JType.enc To 30
-            ' The loop applies the options to every connection type from enc to 30 (the last slot
-            ' of OptAffAtt, as in the Load) that exists and is selected. And does not
-            ' short-circuit, so COMMUN.Selec(Typ) is evaluated even for types that do not exist.
+        For Typ = COMMUN.e_JType.enc To COMMUN.e_JType.LimiteEntreAttEnc
+            ' The loop applies the options to every connection type from enc to LimiteEntreAttEnc
+            ' (30, the last slot of OptAffAtt, as in the Load) that exists and is selected. And does
+            ' not short-circuit, so COMMUN.Selec(Typ) is evaluated even for types that do not exist.
             If OptAffAtt(Typ).exist And COMMUN.Selec(Typ) Then
                 GetBLN(chg_AffCota, OptAffAtt(Typ).AffCota)
                 GetBLN(chg_AffNota, OptAffAtt(Typ).notas)
