@@ -6,8 +6,6 @@ Friend Class BL_TRA
     ' Traverse (beam) of the moment joint, on the side tra ("G" left, "D" right): its profile,
     ' material, slope, level offset and haunch.
 
-    Private IsInitializing As Boolean
-
     Private Sub cmd(ByRef c As String)
         Select Case c
             Case "VAL"
@@ -27,7 +25,6 @@ Friend Class BL_TRA
         Call barOutilsInit(imgQUIT, ICO.ImgQUITTER, "", 1, 0)
         Call barOutilsAjout(imgVAL, ICO.imgVALIDER, True, "")
 
-        IsInitializing = True
         If tra = "G" Then
             Me.Text = "Traverse gauche"
             affiche(tggam, tgref, angg, dyG, Reng, tg_numat)
@@ -35,7 +32,6 @@ Friend Class BL_TRA
             Me.Text = "Traverse droite"
             affiche(tdgam, tdref, angD, dyd, Rend, td_numat)
         End If
-        IsInitializing = False
     End Sub
 
     Private Sub affiche(ByVal gam As String, ByVal ref As Single, ByVal ang As Single, ByVal dy As Single, ByRef ren As TRen, ByVal numat As Short)
