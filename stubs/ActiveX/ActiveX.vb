@@ -2,7 +2,6 @@
 ' MSComctlLib.ComboItem), which is not on Linux and has no COM here: written from the forms that
 ' use them. The controls do their work in Windows Forms. Their saved state (OcxState) is not read:
 ' a form's .resx entry for it may be missing (Nothing); an image list then starts with no pictures.
-Imports System.ComponentModel
 
 Namespace MSComctlLib
 

@@ -1,8 +1,6 @@
 ' Stand-in for Microsoft.VisualBasic.PowerPacks (the line and shape controls), which is not on
 ' Linux: written from the designers that use them. A ShapeContainer draws its shapes on the form
 ' (or frame) that holds it; LineShapeArray is the VB6 line control array of the upgraded designers.
-Imports System.ComponentModel
-Imports System.Drawing.Drawing2D
 
 Namespace Microsoft.VisualBasic.PowerPacks
 

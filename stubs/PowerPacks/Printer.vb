@@ -3,7 +3,6 @@
 ' It keeps the printer's state (position, scale, pen, font, page number) and measures text, so the
 ' program's page layout runs, but it puts nothing on paper. The page is an A4 sheet; Printers lists
 ' the printers the system reports.
-Imports System.Drawing.Printing
 
 Namespace Microsoft.VisualBasic.PowerPacks.Printing.Compatibility.VB6
 

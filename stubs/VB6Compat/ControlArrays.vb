@@ -3,7 +3,6 @@
 ' keeps its elements by index, gives an element's index back (GetIndex(sender) in the shared
 ' handlers), raises the element events the forms handle with the element as sender, and Load(i)
 ' makes a new element like the lowest one, on the same parent and hidden, as in VB6.
-Imports System.ComponentModel
 
 Namespace Microsoft.VisualBasic.Compatibility.VB6
 

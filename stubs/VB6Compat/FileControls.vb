@@ -1,7 +1,6 @@
 ' Stand-in for the VB6 file-system controls of Microsoft.VisualBasic.Compatibility.VB6 (the VB6
 ' compatibility library, which is not on Linux): DriveListBox, DirListBox and FileListBox, as the
 ' file-open form uses them. Patterns match file names without regard to case, as on Windows.
-Imports System.IO
 
 Namespace Microsoft.VisualBasic.Compatibility.VB6
 

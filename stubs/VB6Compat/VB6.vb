@@ -1,7 +1,6 @@
 ' Stand-in for Microsoft.VisualBasic.Compatibility (the VB6 compatibility library), which is not on
 ' Linux: the Support functions the forms and modules call, the constants they name, and
 ' FixedLengthString. Written from their callers.
-Imports System.Runtime.CompilerServices
 
 Namespace Microsoft.VisualBasic.Compatibility.VB6
 

@@ -3,7 +3,6 @@
 ' Win32_NetworkAdapterConfiguration, one instance per network adapter of this machine (the loopback aside), read from
 ' System.Net.NetworkInformation, with the properties the code reads (MACAddress, Caption,
 ' Description, IPAddress, IPEnabled). Any other class has no instances.
-Imports System.Net.NetworkInformation
 
 Namespace System.Management
 

@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>
 ''' The main window's other jobs: preferences, support, consult, help and About, the window layout,
 ''' and the start command. Each goes through the menu item or command the user takes.

@@ -1,6 +1,3 @@
-Imports System.Reflection
-Imports TalbeTo
-
 ''' <summary>
 ''' The profile jobs: ranges (Tab_Prf_Gam), references (Tab_Prf_Ref, PROP_REF) and one range
 ''' (PROP_GAM). They write beside the program (dprg), in the work folder (dtrv), the study folder

@@ -1,5 +1,3 @@
-Imports System.Runtime.CompilerServices
-
 ' The tests share the program's global state and its windows: one at a time.
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 

@@ -1,5 +1,3 @@
-Imports RTFENGINECOMLib
-
 Public Class RtfNoteTests
     ' A note as RTF_module writes one: open, title, table, text, page break, close.
     <Fact>
