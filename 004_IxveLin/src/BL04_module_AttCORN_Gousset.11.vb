@@ -2,7 +2,7 @@ Partial Module BL04_module_AttCORN_Gousset
 
     ' Index of this joint type in the print options (AttOptED) and display options.
     Public Enum e_typeAtt
-        de04 = 4
+        de04 = e_JType.AngleGusset
     End Enum
 
     ' Section kinds the gusset checks single out (pro.typ).

@@ -15,7 +15,7 @@ Partial Module BL06_module_Eclissage
     ''' Slot of OptAffAtt that holds the splice's display options (attTYP).
     ''' </summary>
     Public Enum e_Att_Eff As Short
-        Eclisse = 6
+        Eclisse = e_JType.Splice1
     End Enum
 
 #Region "INIT"

@@ -17,7 +17,7 @@ Partial Class BL07
     ''' VerifAuto.
     ''' </summary>
     Private Enum e_OptAff_Att
-        BOU = 7
+        BOU = e_JType.Enc_PouPou
     End Enum
 
     'chargement boulons: affectations cotes de la ligne nuGRPBOUselec

@@ -178,7 +178,7 @@ Partial Module BL10_Module_AttTUBE_Gousset
             ATT_Métré_LstBou_SaveUTI(iatt)
             ATT_Métré_LstSec_SaveUTI(iatt)
 
-            If OptAffAtt(10).AutoSave Then
+            If OptAffAtt(e_JType.TubeGusset).AutoSave Then
                 ' OptAffAtt_SaveUTI writes 23 lines.
                 DecBlocUTI(savUTI_nufic, "AFF_ATT", 23, 10, 2, iatt)
                 savUTI_nulin = 0

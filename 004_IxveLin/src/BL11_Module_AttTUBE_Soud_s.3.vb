@@ -208,7 +208,7 @@ Partial Module BL11_Module_AttTUBE_Soudés
                     savDisc("")
                 End If
             End If
-            If OptAffAtt(11).AutoLoad Then
+            If OptAffAtt(e_JType.TubeSoudure).AutoLoad Then
                 Nomfic = StrDelRight(f, 5) & "BLG11"
                 If FichierExiste(Nomfic, False) Then BL11_OPTGRA_Load(Nomfic)
             End If
@@ -336,7 +336,7 @@ Partial Module BL11_Module_AttTUBE_Soudés
             savUTI_nulin = 0
             BL_Liaison_UTI.savUTI_WLin("CAL1", "", CShort(Att11.SBAR_NoVerif), Att11.exc_ini, Att11.exc, Att11.Regle, CShort(Att11.AngleJusqà20deg))
             BL_Liaison_UTI.savUTIRES(e_JType.TubeSoudure, iatt, Att11.txtrv, Att11.nberr = 0, Att11.nberr)
-            If OptAffAtt(11).AutoSave Then
+            If OptAffAtt(e_JType.TubeSoudure).AutoSave Then
                 savUTI_NbColN = 10
                 ' One NOTA line and the 25 lines of OptAffAtt_SaveUTI.
                 DecBlocUTI(savUTI_nufic, "AFF_ATT", 26, savUTI_NbColN, 2, iatt)

@@ -360,7 +360,7 @@ Partial Module BL11_Module_AttTUBE_Soudés
 
     Public Sub BL11_Graph_LstErr()
         ' Draws the first error messages of the joint, as many as its display options allow.
-        BL_GRAPH.BL_Graph_LstErr(Att11.nberr, Att11.lsterr, CMN_PTQ_ATT.OptAffAtt(11).Aff_NbErr)
+        BL_GRAPH.BL_Graph_LstErr(Att11.nberr, Att11.lsterr, CMN_PTQ_ATT.OptAffAtt(e_JType.TubeSoudure).Aff_NbErr)
     End Sub
 
     Private Sub BL11_AjErr(ByRef lieu As String, ByVal msgerr As String, Optional ByRef ArtNorme As String = "")

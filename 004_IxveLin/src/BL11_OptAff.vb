@@ -10,7 +10,7 @@ Option Explicit On
 Partial Friend Class BL11_OptAff
     Inherits System.Windows.Forms.Form
 
-    Const attTYP As Short = 11
+    Const attTYP As Short = e_JType.TubeSoudure
     Const nprg As String = "ML_ATT11"
     Private IsInitializing As Boolean
 

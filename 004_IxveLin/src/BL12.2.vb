@@ -8,7 +8,7 @@ Option Explicit On
 Partial Friend Class BL12
     Inherits System.Windows.Forms.Form
 
-    Const attTYP As Short = 12
+    Const attTYP As Short = e_JType.Base_RectTube
     Const nprg As String = "ML_ATT12"
     Dim iniSS As Boolean
 

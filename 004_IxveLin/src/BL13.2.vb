@@ -8,7 +8,7 @@ Option Explicit On
 Partial Friend Class BL13
     Inherits System.Windows.Forms.Form
 
-    Const attTYP As Short = 13
+    Const attTYP As Short = e_JType.Pied_TubeCirc_PLA
     Const nprg As String = "ML_ATT13"
     Dim iniSS As Boolean
 

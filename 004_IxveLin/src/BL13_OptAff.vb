@@ -10,7 +10,7 @@ Option Explicit On
 Partial Friend Class BL13_OptAff
     Inherits System.Windows.Forms.Form
 
-    Const attTYP As Short = 13
+    Const attTYP As Short = e_JType.Pied_TubeCirc_PLA
     Const nprg As String = "ML_ATT13"
     Private IsInitializing As Boolean
     ' Values of OptAffAtt(13).VPLA_Pos in the order of the cmbVPLA_Pos items.

@@ -8,7 +8,7 @@ Option Explicit On
 ''' drawing options and the OE17_* flags the note options of the BL17 form.
 ''' </summary>
 Module BL17_Module
-    Private Const attTYP As Short = 17
+    Private Const attTYP As Short = e_JType.Tool_CarSec_PRS
     Const nprg As String = "ML_ATT17"
 
     Public Structure t_tool17
