@@ -442,9 +442,9 @@ Partial Module BL01_module
         Ginit(qtyp, qfic)
         If qtyp = e_Periph_graph.ecran Then Gclear()
         Select Case Aff_Tpl(nutpl)
-            Case 2 : TPL_draw(qtyp)
-            Case 1 : MLcartouche(qtyp)
-            Case 0 : Aff_Titre_Graphique(qtyp)
+            Case e_tpl_type.BA_Norm : TPL_draw(qtyp)
+            Case e_tpl_type.ML_Norm : MLcartouche(qtyp)
+            Case e_tpl_type.Auc : Aff_Titre_Graphique(qtyp)
         End Select
         Gshow(-lb, lb, -e - lc, poto.h + lp)
         Gtrait(BarTrait)

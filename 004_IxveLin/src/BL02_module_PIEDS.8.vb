@@ -510,11 +510,11 @@ Partial Module BL02_module_PIEDS
       MsgAssOK(Math.Round(maxis(pied.Tige_TxMax, beche_txtrv, pied.ENC_RAIDL_txtrv, pied.ENC_RAIDT_txtrv, don2.R_Art.txtrv, -939393, -939393) * 100), (pied.nberr = 0))
       If Math.Abs(qtyp) <> 9 Then
          Select Case template.Aff_Tpl(template.nutpl)
-            Case 2 : template.TPL_draw(qtyp)
-            Case 1 : BL_GRAPH.MLcartouche(qtyp)
-            Case 0 : Aff_Titre_Graphique(qtyp)
+            Case e_tpl_type.BA_Norm : template.TPL_draw(qtyp)
+            Case e_tpl_type.ML_Norm : BL_GRAPH.MLcartouche(qtyp)
+            Case e_tpl_type.Auc : Aff_Titre_Graphique(qtyp)
          End Select
-         If template.Aff_Tpl(template.nutpl) <> 2 Then
+         If template.Aff_Tpl(template.nutpl) <> e_tpl_type.BA_Norm Then
             GRAPH.Gpoint(0, 99)
             GRAPH.glorg(e_lorg.sup_gauche)
             GRAPH.FNT_set(fntNOTA)

@@ -410,11 +410,11 @@ Partial Module BL06_module_Eclissage
         If Math.Abs(CInt(qtyp)) <> 9 Then
             MsgAssOK(Math.Round(Eclisse.txtrv * 100), Eclisse.nberr = 0, "")
             Select Case template.Aff_Tpl(CInt(template.nutpl))
-                Case 2 : TPL_draw(qtyp)
-                Case 1 : MLcartouche(qtyp)
-                Case 0 : Aff_Titre_Graphique(qtyp)
+                Case e_tpl_type.BA_Norm : TPL_draw(qtyp)
+                Case e_tpl_type.ML_Norm : MLcartouche(qtyp)
+                Case e_tpl_type.Auc : Aff_Titre_Graphique(qtyp)
             End Select
-            If (template.Aff_Tpl(CInt(template.nutpl)) <> 2) And OptAffAtt(attTYP).Aff_NbErr > 0 And Eclisse.nberr > 0 Then
+            If (template.Aff_Tpl(CInt(template.nutpl)) <> e_tpl_type.BA_Norm) And OptAffAtt(attTYP).Aff_NbErr > 0 And Eclisse.nberr > 0 Then
                 Gpoint(0, 90)
                 glorg(CONSTANT.e_lorg.sup_gauche)
                 Gtrait(GRAPH.TPLtxt)

@@ -14,7 +14,7 @@ Partial Friend Class BL13_OptAff
     Const nprg As String = "ML_ATT13"
     Private IsInitializing As Boolean
     ' Values of OptAffAtt(13).VPLA_Pos in the order of the cmbVPLA_Pos items.
-    Private ReadOnly VPLA_Positions() As Short = {0, 2, -2, 1, -1}
+    Private ReadOnly VPLA_Positions() As Short = {e_PosPlan.aucun, e_PosPlan.en_haut, e_PosPlan.en_bas, e_PosPlan.a_droite, e_PosPlan.a_gauche}
 
     Private Sub BL13_OptAff_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         With ICO

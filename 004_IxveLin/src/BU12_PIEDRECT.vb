@@ -489,11 +489,11 @@ Module BL12_PiedRect
         G_Gzon = False
         If Math.Abs(qtyp) <> 9 Then
             Select Case template.Aff_Tpl(template.nutpl)
-                Case 2 : template.TPL_draw(qtyp)
-                Case 1 : BL_GRAPH.MLcartouche(qtyp)
-                Case 0 : Aff_Titre_Graphique(qtyp)
+                Case e_tpl_type.BA_Norm : template.TPL_draw(qtyp)
+                Case e_tpl_type.ML_Norm : BL_GRAPH.MLcartouche(qtyp)
+                Case e_tpl_type.Auc : Aff_Titre_Graphique(qtyp)
             End Select
-            If template.Aff_Tpl(template.nutpl) <> 2 Then
+            If template.Aff_Tpl(template.nutpl) <> e_tpl_type.BA_Norm Then
                 GRAPH.Gpoint(0, 99)
                 GRAPH.glorg(e_lorg.sup_gauche)
                 GRAPH.FNT_set(fntNOTA)
