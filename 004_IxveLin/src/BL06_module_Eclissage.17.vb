@@ -39,13 +39,11 @@ Partial Module BL06_module_Eclissage
     ''' calculation (0), bolts from the "BOU" setting.
     ''' </summary>
     Public Sub BL06_Data_Def()
-        Dim gam As String = "IPE"
-        Dim ref As Single = 300
         Dim h As Single
 
         Eclisse = New t_eclisse(0)
         With Eclisse
-            profcar_metre(gam, ref, .POU_sec.nuprf, .POU_sec.car, .POU_sec.pro, 0)
+            profcar_metre("IPE", 300, .POU_sec.nuprf, .POU_sec.car, .POU_sec.pro, 0)
             .POU_numat = numat_S235
             .POU_nurev = 0
             .jeu = 0.01
@@ -407,14 +405,14 @@ Partial Module BL06_module_Eclissage
         BL06_Init_graph()
         GRAPH.Gdegre()
 
-        If Math.Abs(CInt(qtyp)) <> 9 Then
+        If Math.Abs(qtyp) <> 9 Then
             MsgAssOK(Math.Round(Eclisse.txtrv * 100), Eclisse.nberr = 0, "")
-            Select Case template.Aff_Tpl(CInt(template.nutpl))
+            Select Case template.Aff_Tpl(template.nutpl)
                 Case e_tpl_type.BA_Norm : TPL_draw(qtyp)
                 Case e_tpl_type.ML_Norm : MLcartouche(qtyp)
                 Case e_tpl_type.Auc : Aff_Titre_Graphique(qtyp)
             End Select
-            If (template.Aff_Tpl(CInt(template.nutpl)) <> e_tpl_type.BA_Norm) And OptAffAtt(attTYP).Aff_NbErr > 0 And Eclisse.nberr > 0 Then
+            If (template.Aff_Tpl(template.nutpl) <> e_tpl_type.BA_Norm) And OptAffAtt(attTYP).Aff_NbErr > 0 And Eclisse.nberr > 0 Then
                 Gpoint(0, 90)
                 glorg(CONSTANT.e_lorg.sup_gauche)
                 Gtrait(GRAPH.TPLtxt)
@@ -570,12 +568,12 @@ Partial Module BL06_module_Eclissage
         BOLERO1.ATT_Métré_LstBou_ini()
         With Eclisse
             lng = (.POU_sec.pro.tw + nbPLa * .PLa_sec.pro.tw) * 1000
-            BOLERO1.ATT_Métré_LstBou_add(METAL.libbou, CShort(.BouAme_Nb * 2), .BouAme_Dia, .BouCls, lng)
+            BOLERO1.ATT_Métré_LstBou_add(METAL.libbou, .BouAme_Nb * 2, .BouAme_Dia, .BouCls, lng)
             If .POU_sec.pro.typ = e_SectionForm.I And (.PLe Or .PLi) Then
                 lng = .POU_sec.pro.tf
                 If .PLe Then lng = lng + .PLe_sec.pro.tw
                 If .PLi Then lng = lng + .PLi_sec.pro.tw
-                BOLERO1.ATT_Métré_LstBou_add(METAL.libbou, CShort(.BouAil_Nb * 4), .BouAil_Dia, .BouCls, lng * 1000)
+                BOLERO1.ATT_Métré_LstBou_add(METAL.libbou, .BouAil_Nb * 4, .BouAil_Dia, .BouCls, lng * 1000)
             End If
         End With
     End Sub

@@ -338,7 +338,7 @@ Partial Module BL10_Module_AttTUBE_Gousset
             Maxmin(CSng(lng_bar(diag) * Math.Sin(ang_diag_global(diag))), Ymax, Ymin, True)
         Next
 
-        If OA.Elev_Eclatée Then ecart = CSng(maxi(OA.Elev_Eclatée_DistP, OA.Elev_Eclatée_DistS))
+        If OA.Elev_Eclatée Then ecart = maxi(OA.Elev_Eclatée_DistP, OA.Elev_Eclatée_DistS)
         If ecart = 0 Then ecart = 0.05F
         Xmin = Xmin - ecart : Xmax = Xmax + ecart
         Ymin = Ymin - ecart : Ymax = Ymax + ecart

@@ -155,7 +155,7 @@ Partial Module BL10_Module_AttTUBE_Gousset
             delBlocUTI(ficlia, "???_ATT", BOLERO1.ATT_info(iatt).att_num)
         Next iatt
 
-        savUTI_nufic = CShort(FreeFile())
+        savUTI_nufic = FreeFile()
         FileOpen(savUTI_nufic, ficlia, OpenMode.Append)
         savUTI_NbColN = 10
 

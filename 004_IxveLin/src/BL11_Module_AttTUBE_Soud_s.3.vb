@@ -327,7 +327,7 @@ Partial Module BL11_Module_AttTUBE_Soudés
         For iatt = 1 To nbAtt
             DelBlocUTI(ficlia, "???_ATT", ATT_info(iatt).att_num)
         Next iatt
-        savUTI_nufic = CShort(FreeFile())
+        savUTI_nufic = FreeFile()
         FileOpen(savUTI_nufic, ficlia, OpenMode.Append)
         For iell = 1 To nbAtt
             iatt = ATT_info(iell).att_num

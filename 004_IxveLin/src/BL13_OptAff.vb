@@ -51,7 +51,7 @@ Partial Friend Class BL13_OptAff
             iniCHK(chk_Notas, .notas)
             iniCHK(chk_AffCota, .AffCota)
             cmbModeDessin.SelectedIndex = IIf(.ModeDessin = 1, 1, 0)
-            cmbVPLA_Pos.SelectedIndex = Math.Max(0, Array.IndexOf(VPLA_Positions, CShort(.VPLA_Pos)))
+            cmbVPLA_Pos.SelectedIndex = Math.Max(0, Array.IndexOf(VPLA_Positions, .VPLA_Pos))
         End With
         iniCHK(chk_AffPlaquettes, OA13_AffPlaquettes)
         iniCHK(chk_Elev_Cot_BCH, OA13_Elev_Cot_BCH)
