@@ -162,8 +162,6 @@ Partial Module BL05_module
         ' as ATT_typ and uLong_Renamed.
         don5 = donVide
         ATT_typ = e_JType.Tube
-        ' f is ByRef, so the caller's string is upper-cased too; the extension tests below compare
-        ' against upper-case suffixes.
         SetCurrentCursor(Cursors.WaitCursor)
         nufic = FreeFile()
         FileOpen(nufic, f, OpenMode.Input, OpenAccess.Default, OpenShare.Default, -1)

@@ -243,8 +243,6 @@ Partial Module BL07_Module_EncPouPou
 		PrintLine(nu, "NOTA.G_BOU " & CStr(CShort(BL07_NotasBOU_G_MzSup)) & " " & CStr(CShort(BL07_NotasBOU_G_Mzinf)) & " " & CStr(CShort(BL07_NotasBOU_G_nx)))
 		
 		PrintLine(nu, "GEN AFFPA " & CStr(A07_AffPointAccroch))
-		' CStr of a Boolean writes the words True or False, while the other flags are written as
-		' CShort, which gives -1 or 0.
 		PrintLine(nu, "NOERR_POUG " & CStr(CShort(A07_NoErrPouG)))
 		
 		' Index 0 is the elevation, 1 the plate and 2 the perspective view, so A07_AffPA needs at

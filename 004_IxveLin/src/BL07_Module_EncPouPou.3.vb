@@ -266,8 +266,6 @@ Partial Module BL07_Module_EncPouPou
 		If BOLERO1.nbAtt = 0 Then BOLERO1.nbAtt = 1
 
 		FicL = f
-		' f is ByRef, so the caller's string also becomes upper case. FicL keeps the original case
-		' for the caption, the recent-file list and fic.
 
 		Call SetCurrentCursor(Cursors.WaitCursor)
 

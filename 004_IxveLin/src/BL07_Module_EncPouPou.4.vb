@@ -159,9 +159,6 @@ Partial Module BL07_Module_EncPouPou
         End While
     End Sub
     ''' <summary>
-    ''' Fills one view's anchor-point display flags from the keys A07_OptAff_&lt;key&gt;.PA_*.
-    ''' </summary>
-    ''' <summary>
     ''' Reads back what BL07_Recu_PA writes for the view key (section nprg, keys OptAff_key.PA_*).
     ''' </summary>
     Private Sub BL07_Load_Cfg_AffPA(ByRef key As String, ByRef affPA As t07_AffPA)

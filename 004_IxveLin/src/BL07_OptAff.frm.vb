@@ -409,8 +409,6 @@ Partial Friend Class BL07_OptAff
 		BL07_Module_EncPouPou.A07_AffPointAccroch = -CShort(Me.chkAffPointAccroch.CheckState = System.Windows.Forms.CheckState.Checked)
 		Call COMMUN.WCfgStr(nprg, "AFF.PA", CStr(CInt(BL07_Module_EncPouPou.A07_AffPointAccroch)), False)
 		BL07_Module_EncPouPou.A07_NoErrPouG = (Me.chk_NoErrPouG.CheckState = 1)
-		' CStr of a Boolean writes "True" or "False" here, unlike the 0/1 numbers used for the
-		' other keys. The reader of this key must accept that form.
 		Call COMMUN.WCfgStr(nprg, "AFF.NOERR_POUG", CStr(CShort(BL07_Module_EncPouPou.A07_NoErrPouG)), False)
 		BL07_Recup_Elev()
 		BL07_Recup_Plat()

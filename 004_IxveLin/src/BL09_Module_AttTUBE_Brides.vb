@@ -154,7 +154,6 @@ Partial Module BL09_Module_AttTUBE_Brides
 		BOLERO1.ATT_nbbar = 1
 		
 		
-		' f is ByRef, so the caller's string is also changed to upper case.
 		COMMUN.SetCurrentCursor(Cursors.WaitCursor)
 		
 		'lecture fichier

@@ -349,9 +349,6 @@ Partial Module BL11_Module_AttTUBE_Soudés
 #End Region
 
     ''' <summary>
-    ''' Errors accumulate in Att11.nberr and Att11.lsterr.
-    ''' </summary>
-    ''' <summary>
     ''' Error texts of the compatibility checks of BL11_calcul, added to the list by BL11_AjErr.
     ''' </summary>
     Friend NotInheritable Class Err_No
@@ -363,6 +360,9 @@ Partial Module BL11_Module_AttTUBE_Soudés
         BL_GRAPH.BL_Graph_LstErr(Att11.nberr, Att11.lsterr, CMN_PTQ_ATT.OptAffAtt(e_JType.TubeSoudure).Aff_NbErr)
     End Sub
 
+    ''' <summary>
+    ''' Errors accumulate in Att11.nberr and Att11.lsterr.
+    ''' </summary>
     Private Sub BL11_AjErr(ByRef lieu As String, ByVal msgerr As String, Optional ByRef ArtNorme As String = "")
         'DESCRIPTION : Ajoute l'erreur dans la pile d'erreur du module ATT11
         '
