@@ -167,7 +167,6 @@ Module BL12_PiedRect
         Dim PlatR As BL15_PlaqBou_NyMxMz.t_PiedPlat_Results
         Dim GrpBou As New BL16_GrpBou_Cis.t_GrpBou_Cis_Results(0)
         Dim TIGmax As New t_PiedTige(0)
-        Const errL1 As String = "#-896#"
 
         With PiedR
             .txtrv = 0 : .nberr = 0
@@ -207,7 +206,7 @@ Module BL12_PiedRect
             g = Math.Sqrt(gx * gx + gz * gz)
             .Tig_a = g
             If g < 1.5 * dtr - 0.0001 Then
-                BL12_AjErr(errL1, "#-740# #-645#=" & Format_DIM(g) & "<1.5*dtr=" & Format_DIM(1.5 * dtr))
+                BL12_AjErr("#-896#", "#-740# #-645#=" & Format_DIM(g) & "<1.5*dtr=" & Format_DIM(1.5 * dtr))
             End If
             If hp < hpot Or bp < bpot Then
                 BL12_AjErr("#-656#", "#-715#=" & Format_DIM(hp) & "x" & Format_DIM(bp) & " < #-645#=" & Format_DIM(hpot) & "x" & Format_DIM(bpot))
@@ -419,8 +418,7 @@ Module BL12_PiedRect
     Public Sub A12_Métré_LstSec()
         ' The plate, as for the circular base.
         ATT_Métré_LstSec_ini()
-        Dim s As METAL.t_section = BL_Liaison_UTI.UTI_pl2sec(PiedR.PLA_e, PiedR.PLA_b)
-        ATT_Métré_LstSec_add(s, PiedR.PLA_numat, PiedR.PLA_nurev, PiedR.PLA_h, 1, 0.001)
+        ATT_Métré_LstSec_add(BL_Liaison_UTI.UTI_pl2sec(PiedR.PLA_e, PiedR.PLA_b), PiedR.PLA_numat, PiedR.PLA_nurev, PiedR.PLA_h, 1, 0.001)
     End Sub
 #End Region
 
