@@ -92,7 +92,7 @@ Partial Friend Class BL13
     End Sub
 
 
-    Private Sub txtPLA_E_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbPLA_E.TextChanged
+    Private Sub cmbPLA_E_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbPLA_E.TextChanged
         If IsInitializing Then Exit Sub
         Call VerifAuto()
 
