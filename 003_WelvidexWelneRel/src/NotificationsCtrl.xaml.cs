@@ -336,7 +336,7 @@ namespace Welvidex.WelneRel
                             bool bAccidental = false;
                             // A missing or unreadable Accidental value leaves bAccidental false,
                             // so the event is reported as planned.
-                            bool.TryParse(fnoEvent.Element("Accidental").Value, out bAccidental);
+                            bool.TryParse((string)fnoEvent.Element("Accidental"), out bAccidental);
                             if (bInTheFuture)
                             {
                                 //Planned license maintenance from {0} till {1}.
