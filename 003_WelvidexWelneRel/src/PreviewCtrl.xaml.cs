@@ -6,6 +6,7 @@ using System.Windows.Input;
 using System.Windows.Media;
 using System.Windows.Media.Imaging;
 using System.IO;
+using System.Runtime.InteropServices;
 
 namespace Welvidex.WelneRel
 {
@@ -18,6 +19,10 @@ namespace Welvidex.WelneRel
         private string m_strPath = "";
         private string m_strImagePath = "";
         private string m_strTitle = "title";
+
+        [DllImport("gdi32.dll")]
+        private static extern bool DeleteObject(IntPtr hObject);
+
         public PreviewCtrl(string strPath, PanelCtrl panelCtrl)
         {
             InitializeComponent();
@@ -31,7 +36,25 @@ namespace Welvidex.WelneRel
                 try
                 {
                     IntPtr pptr = (IntPtr)(panelCtrl.MainWindow.StartPageManager.GetDWGPreviewBitmap(strPath, 100, 100));
-                    imgBmp = System.Windows.Interop.Imaging.CreateBitmapSourceFromHBitmap(System.Drawing.Image.FromHbitmap(pptr).GetHbitmap(), IntPtr.Zero, Int32Rect.Empty, BitmapSizeOptions.FromEmptyOptions());
+                    try
+                    {
+                        using (System.Drawing.Bitmap bmp = System.Drawing.Image.FromHbitmap(pptr))
+                        {
+                            IntPtr hBmp = bmp.GetHbitmap();
+                            try
+                            {
+                                imgBmp = System.Windows.Interop.Imaging.CreateBitmapSourceFromHBitmap(hBmp, IntPtr.Zero, Int32Rect.Empty, BitmapSizeOptions.FromEmptyOptions());
+                            }
+                            finally
+                            {
+                                DeleteObject(hBmp);
+                            }
+                        }
+                    }
+                    finally
+                    {
+                        DeleteObject(pptr);
+                    }
                 }
                 catch (System.Exception)
                 {
@@ -71,12 +94,19 @@ namespace Welvidex.WelneRel
 
             if (File.Exists(strImagePath))
             {
-                BitmapImage bi3 = new BitmapImage();
-                bi3.BeginInit();
-                bi3.CacheOption = BitmapCacheOption.OnLoad;
-                bi3.UriSource = new Uri(strImagePath, UriKind.Absolute);
-                bi3.EndInit();
-                imgPreview.Source = bi3;
+                try
+                {
+                    BitmapImage bi3 = new BitmapImage();
+                    bi3.BeginInit();
+                    bi3.CacheOption = BitmapCacheOption.OnLoad;
+                    bi3.UriSource = new Uri(strImagePath, UriKind.Absolute);
+                    bi3.EndInit();
+                    imgPreview.Source = bi3;
+                }
+                catch (System.Exception)
+                {
+                    imgPreview.Source = BitmapUtils.GetImageFromAppResources("Preview.png");
+                }
             }
             else
             {
