@@ -170,6 +170,10 @@ Partial Module Assistants
         xaX = 1000
         saisieDon(False)
         If xai(1) <> 0 And xi > 0 Then
+            If NbNivmac = MAXNIVMAC Then
+                affmsg(-88, "", "", "", "")
+                Exit Sub
+            End If
             Dim ii As Short, iiP As Short
             For ii = 3 To xi
                 ' Arguments go to the block of the level about to open. With no script running,
