@@ -148,7 +148,7 @@ Partial Module BL01_module
                 End Select
             End If
             If COMMUN.ficlia > "" And BOLERO1.gpoto > 0 Then
-                COMMUN.PrintLine(BOLERO1.nusav, "  LIA" & CStr(BOLERO1.gpoto) & " " & CStr(BOLERO1.bpoto))
+                COMMUN.PrintLine(BOLERO1.nusav, "  LIA " & CStr(BOLERO1.gpoto) & " " & CStr(BOLERO1.bpoto))
             End If
             If EpRaidAme > 0 Then
                 Select Case ENC_RaidAme_Type
@@ -430,7 +430,7 @@ Partial Module BL01_module
         ' The four-bolt resistance is added to the value already stored for this bolt, so calling
         ' this twice counts it twice.
         nzz(nu) = nzz(nu) + eff
-        BouC(nu).nuFormul4Maxi = 0
+        BouC(nu).nuFormul4Maxi = nuMaxi
         BL1_nNi4 = 0
     End Sub
 
