@@ -270,7 +270,7 @@ Partial Module BL01_module
             If plx.rxi.b = 0 Then
                 BL1_hPLmin = BL1_hPLmin + BL1_a4i + dBordMini : BL1_hPLmax = BL1_hPLmax + BL1_a4i + dBordMaxi
             Else
-                BL1_hPLmin = BL1_hPLmin + plx.rxi.b : BL1_hPLmax = BL1_hPLmax + maxi(BL1_hRXSmax, plx.rxi.b)
+                BL1_hPLmin = BL1_hPLmin + plx.rxi.b : BL1_hPLmax = BL1_hPLmax + maxi(BL1_hRXImax, plx.rxi.b)
             End If
         Else
             ' In a single-line If every colon-separated statement belongs to the If, so both
@@ -427,7 +427,7 @@ Partial Module BL01_module
             ' 300 gives nb1max = Int(250 / 70) + 1 = 4. It gives nb1min = 150 / 70 + 1.5 = 3.64,
             ' stored as 4, so rows sit at 50, 120, 190, 260.
             BL1_nb1min = (Ymin - yb1) / s1Test + 1.5
-            If BL1_nb1min < 0 Then BL1_nb1min = 1
+            If BL1_nb1min < 1 Then BL1_nb1min = 1
         End If
     End Sub
 
