@@ -197,7 +197,7 @@ Partial Module BL01_module
                     ' the empty range is left for the caller to handle.
                     If typ_enc1 = e_typ_enc1.POUPOT And BL1_Smin > BL1_Smax And ELM < 2 * BL1_db And ELM < poto.tf Then
                         GoTo suivant
-                    ElseIf BL1_Smin > BL1_Smax And ELM <= 2 * BL1_db Then
+                    ElseIf typ_enc1 <> e_typ_enc1.POUPOT And BL1_Smin > BL1_Smax And ELM < 2 * BL1_db Then
                         GoTo suivant
                     Else : Exit Sub
                     End If
