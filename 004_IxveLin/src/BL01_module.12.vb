@@ -296,6 +296,7 @@ Partial Module BL01_module
         fpince = -1
 
         If nn > 0 Then
+            q1 = EfTraMax / nn
             ' The result is stored in a Short, so it is rounded to a whole number. With no bolts,
             ' the fixed minimum is used.
             dBordMiniQ = q1 * 0.8 / (BL1_emini * BL1_SigAdmPou)
