@@ -160,8 +160,6 @@ Partial Module BL01_module
 
                 ElseIf Math.Abs(d(i, 1) - d(i - 1, 1)) > dBoulMaxi Then
                     f = " trop grande"
-                    conseil = conseil & cr & "Distance entre les boulons" & Trim(BouC(i - 1).nom) _
-                    & " et " & Trim(BouC(i).nom)
                 End If
                 ' A string comparison with "" is true only when f is non-empty, that is, a spacing
                 ' fault was found.
