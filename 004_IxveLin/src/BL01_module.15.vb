@@ -417,11 +417,11 @@ Partial Module BL01_module
             ' YpotInf starts at y0, so it is never above the node level; it reaches down past the
             ' haunch and lower extended stiffener.
             YpotInf = mini(YpotInf, YpotSup - trdb.h - Rend.sec.h - Pld.rxi.b)
-            YracMax = mini(YracMax, YpotSup + trdb.h)
+            YracMax = maxi(YracMax, YpotSup + trdb.h)
         End If
         If trag.h > 0 Then
             YpotInf = mini(YpotInf, yass - trgb.h - Reng.sec.h - plg.rxi.b)
-            YracMax = mini(YracMax, yass + trgb.h)
+            YracMax = maxi(YracMax, yass + trgb.h)
         End If
 
         Select Case typ_enc1
@@ -446,7 +446,7 @@ Partial Module BL01_module
                 End If
             Case e_typ_enc1.POTPOU
                 Ymax = Ymax + poto.h
-                Ymin = Ymin - (Ymin - 3 * Pld.b)
+                Ymin = Ymin - 3 * Pld.b
             Case Else
                 Ymax = CSng(maxi(Ymax, YpotSup + Pld.b / 2))
         End Select
