@@ -222,7 +222,7 @@ Partial Module BL01_module
         Gtrait(BarTrait)
         ' Inner flange lines end on the sloped top, lowered by tf times the slope.
         GLine(X(1) - poto.tf, Y(1), X(2) - poto.tf, Y(2) - poto.tf * Tan(angp))
-        GLine(X(3) + poto.tf, Y(3), X(4) + poto.tf, Y(4) + poto.tf * Tan(angp))
+        GLine(X(3) + poto.tf, Y(3) + poto.tf * Tan(angp), X(4) + poto.tf, Y(4))
 
         'encastrement par raidisseur
         If EpRaidAme > 0 Then
