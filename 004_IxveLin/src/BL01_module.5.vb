@@ -421,7 +421,7 @@ Partial Module BL01_module
                 Case Else
                     ' An unknown key is reported with the file and line count nl, and reading
                     ' continues.
-                    MsgBatch_Add(msgout(-62, fic, CStr(nl), xac(1)))
+                    MsgBatch_Add(msgout(-62, ficLecture, CStr(nl), xac(1)))
             End Select
         End While
     End Sub
@@ -448,7 +448,7 @@ Partial Module BL01_module
                 Case ""
                 Case "FIN" : Exit While
                 Case Else
-                    MsgBatch_Add(msgout(-62, fic, CStr(nl), xac(1)))
+                    MsgBatch_Add(msgout(-62, ficLecture, CStr(nl), xac(1)))
             End Select
         End While
     End Sub

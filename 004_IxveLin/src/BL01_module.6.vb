@@ -2,6 +2,9 @@ Imports Microsoft.VisualBasic.Compatibility
 
 Partial Module BL01_module
 
+    ' Name of the data file being read, used in load messages.
+    Private ficLecture As String = ""
+
     Private Sub LecNewformat(ByRef nufic As Short, ByRef nl As Short, ByRef npr As Short, ByRef erro As Short, ByRef car As Tcar, ByRef NbCmb_ignorées As Short)
         '===================================================================
         'Lecture fichier nouveau format
@@ -94,7 +97,7 @@ Partial Module BL01_module
             Else
                 ' An unknown key is reported with file and line number, and reading continues.
                 n = -62
-                MsgBatch_Add(msgout(n, fic, nl, xac(1)))
+                MsgBatch_Add(msgout(n, ficLecture, nl, xac(1)))
             End If
 
         Loop
@@ -142,14 +145,23 @@ Partial Module BL01_module
         'OUVERTURE FICHIER
         nufic = FreeFile()
         FileOpen(nufic, f, OpenMode.Input)
+        ficLecture = f
 
-        'DATE ET VERSION
-        InputLine1(nufic, titre, DateSauve, ver)
+        Try
+            'DATE ET VERSION
+            InputLine1(nufic, titre, DateSauve, ver)
 
-        nl = 1
-        ATT_typ = e_JType.enc
+            nl = 1
+            ATT_typ = e_JType.enc
 
-        LecNewformat(nufic, nl, npr, erro, car, NbCmb_ignorées)
+            LecNewformat(nufic, nl, npr, erro, car, NbCmb_ignorées)
+        Catch
+            FileClose(nufic)
+            If Not BL_Liaison_ADM.ModeBatch Then
+                SetCurrentCursor(Cursors.Default)
+            End If
+            Throw
+        End Try
         FileClose(nufic)
 
         If Not BL_Liaison_ADM.ModeBatch Then
