@@ -198,7 +198,7 @@ Partial Module BL01_module
 
     Sub BL1_BouExt_Cal(ByRef nu As Short, ByVal e As Single, ByVal a1 As Single, ByVal a2 As Single, ByVal a1p As Single, ByVal a2p As Single, ByVal esp As Single, ByVal eap As Single, ByVal sp As Single)
         Dim i As Short
-        Dim s1, s2, erx, erpu, arp, est, asp, a4 As Short
+        Dim s1, s2, erx, erpu, arp, est, asp, a4 As Single
         Dim d4p, a3, a3p As Single
 
         i = nu
