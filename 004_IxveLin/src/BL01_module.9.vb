@@ -378,8 +378,8 @@ finr:
             For iclas = 1 To nclas
                 If Clas(iclas).ClasBou = BL1_ClsBou_Defaut Then pla.cla = Clas(iclas) : Exit Sub
             Next iclas
-            ' Only ClasBou is copied from the last entry; the other fields of pla.cla stay.
-            pla.cla.ClasBou = Clas(nclas).ClasBou
+            ' The whole last entry is copied, so the name and the stresses stay consistent.
+            pla.cla = Clas(nclas)
         End If
 
     End Sub
