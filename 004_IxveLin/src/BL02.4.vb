@@ -334,8 +334,8 @@ Partial Friend Class BL02
         ' A nonzero Single converts to True, so the height label and box show only at 90 degrees.
         lblRaidARTHaut.Visible = a
         txtRaidARTHaut.Visible = a
-        lblEpRaidHoriz.Visible = Not a
-        cmbEpRaidHoriz.Visible = Not a
+        lblEpRaidHoriz.Visible = Not CBool(a)
+        cmbEpRaidHoriz.Visible = Not CBool(a)
         VerifAuto()
     End Sub
 
