@@ -229,7 +229,7 @@ w13502:
                 dtbou = potCM.b / 2 + qp
             End If
         Else
-            dtbou = lpla / 2 - q1 * 2 / 3
+            dtbou = (lpla / 2 - q1) * 2 / 3
         End If
 
         If dtbou < 2 * xbou Then GoTo w13508
@@ -243,7 +243,7 @@ w13508:
         If q2 >= potCM.b Then
             dtmin = (lpla / 2 - q2 / 2) / 2
             If dxmin < dtmin Then dtmin = dxmin
-        ElseIf (lpla - potCM.b) / 7 <= (potCM.b - q2) / 8 Then
+        ElseIf (lpla - potCM.b) / 7 >= (potCM.b - q2) / 8 Then
             dtmin = 1.5 / 7 * (lpla - potCM.b)
             If dxmin < dtmin Then dtmin = dxmin
         Else
