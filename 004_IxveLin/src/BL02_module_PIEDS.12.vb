@@ -286,7 +286,7 @@ LCLEXO1:
 
         If qval(2, 18) = 0 Then
         Else
-            If Not Vimpose(11) Or Not Vimpose(2) Then
+            If Not Vimpose(21) Or Not Vimpose(2) Then
             Else
                 If qval(2, 2) < 2 * qval(2, 21) Then
                     BL02_AjErr(COMMUN.msgout(78, "", "", ""))
@@ -797,12 +797,12 @@ LBL_Diametres:
         effT2 = aireTigeNec / 2 : effT3 = aireTigeNec / 3 : effT4 = aireTigeNec / 4
         dia2Brut = Math.Sqrt(4 * effT2 / 3.14159265358979) / 0.88 * 10
         If dia2Brut < 10 Then dia2Brut = 10
-        If dia3Brut < 10 Then dia3Brut = 10
-        If dia4Brut < 10 Then dia4Brut = 10
         dia2 = dia2Brut / (1 + (dia2Brut - 20) / 0.88 * 0.05 / 60)
         dia3Brut = Math.Sqrt(4 * effT3 / 3.14159265358979) / 0.88 * 10
+        If dia3Brut < 10 Then dia3Brut = 10
         dia3 = dia3Brut / (1 + (dia3Brut - 20) / 0.88 * 0.05 / 60)
         dia4Brut = Math.Sqrt(4 * effT4 / 3.14159265358979) / 0.88 * 10
+        If dia4Brut < 10 Then dia4Brut = 10
         dia4 = dia4Brut / (1 + (dia4Brut - 20) / 0.88 * 0.05 / 60)
 
         ' Only rods without welds or stiffener attachments choose their count. Order: 2 under
@@ -927,7 +927,8 @@ LBL_DiaImpo:
                 GoTo LBL_DiaTrouve
             End If
         Next
-        GoTo LBL_TigesChoisies
+        msgTige = "Le Diamètre " & diaTige & " n'existe pas"
+        GoTo LBL_ErrClasse
 
 LBL_DiaTrouve:
         trouTige = mdl_pieds.tigbou(iDiaTige).DiaTrou
@@ -1067,9 +1068,9 @@ LBL_Elastique:
             GoTo LBL_Cumul
 
 LBL_Partielle:
-            ' While Ry·(h − 2·enrob) still reaches 6·Mz the rods stay inactive and triangular
+            ' While Ry·(h + 2·enrob) still reaches 6·Mz the rods stay inactive and triangular
             ' bearing is used.
-            If (hPla - 2 * enrob) * Ry < 6 * Mz Then
+            If (hPla + 2 * enrob) * Ry < 6 * Mz Then
             Else
                 lgComp = 3 * (hPla / 2 - Mz / Ry)
                 sigMax = 2 * Ry / lgComp / bPla
