@@ -249,6 +249,7 @@ Partial Module BL02_module_PIEDS
                 ' (factor sqrt(3)), plus d_enc.
                 hmin = RxMaxAbs / 2 / poto.tw / Plats_sigmaAdm * Math.Sqrt(3) + 1 + d_enc
                 If don2.R_Art.haut_cal = 0 Then don2.R_Art.haut_cal = hmin
+                don2.R_Art.cis_Ame = RxMaxAbs / 2 / (don2.R_Art.haut_cal - d_enc) / poto.tw * Math.Sqrt(3)
                 If don2.R_Art.haut_cal < hmin Then
                     BL02_AjErr("Raidisseurs articulés : hauteur < mini=" & valDIM(hmin / 1000, False, True))
                     ' Flag value 2 marks a stiffener that is too short: it skips the stress-ratio
@@ -258,7 +259,6 @@ Partial Module BL02_module_PIEDS
                     sig4 = don2.R_Art.cis_Ame / pied.Poto_SigAdm
                     If sig4 > 1 Then BL02_AjErr("Raidisseurs articulés : taux cisaill. long ame poteau > 1")
                 End If
-                don2.R_Art.cis_Ame = RxMaxAbs / 2 / (don2.R_Art.haut_cal - d_enc) / poto.tw * Math.Sqrt(3)
 
                 sig6 = don2.R_Art.sig_Robliq / Plats_sigmaAdm
                 If sig4 <> 2 And sig6 > 1 Then BL02_AjErr("Raidisseurs articulés : taux de travail > 1")
