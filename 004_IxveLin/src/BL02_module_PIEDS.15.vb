@@ -470,12 +470,13 @@ Partial Module BL02_module_PIEDS
         End If
 
         Dim iDo As Short = 0
+        Dim iBar0 As Short = 300
 
         ' iDo is ByRef and keeps counting across the three calls. Rod numbers therefore follow the
         ' order 100, 500, D used for n500, and reordering these calls renumbers the rods.
-        BL02_saveDo4_tige(Tge_100, 2000, iDo, False, 8, 300, Lgt, 400, dimEtyPla, bx_ETY_Plaquet, 500, Tig_Dmax)
-        BL02_saveDo4_tige(Tge_500, 2000, iDo, False, 8, 300, Lgt, 400, dimEtyPla, bx_ETY_Plaquet, 500, Tig_Dmax)
-        BL02_saveDo4_tige(Tge_D, 2000, iDo, True, 8, 300, Lgt, 400, dimEtyPla, bx_ETY_Plaquet, 500, Tig_Dmax)
+        BL02_saveDo4_tige(Tge_100, 2000, iDo, False, 8, iBar0, Lgt, 400, dimEtyPla, bx_ETY_Plaquet, 500, Tig_Dmax)
+        BL02_saveDo4_tige(Tge_500, 2000, iDo, False, 8, iBar0, Lgt, 400, dimEtyPla, bx_ETY_Plaquet, 500, Tig_Dmax)
+        BL02_saveDo4_tige(Tge_D, 2000, iDo, True, 8, iBar0, Lgt, 400, dimEtyPla, bx_ETY_Plaquet, 500, Tig_Dmax)
 
         If DO4_Export.DO4_nbsec > 0 Then DO4_Export.DO4_Write_LstForme2D()
         DO4_Export.DO4_Close()
@@ -589,19 +590,20 @@ Partial Module BL02_module_PIEDS
                         DO4_Export.DO4_Write_Segment3D(TG_nuelt00 + 100 * iTG + iy, Pt(0).X, Pt(0).Z, Pt(0).Y, Pt(1).X, Pt(1).Z, Pt(1).Y)
 
                     Case Is = e_TypeTige.plaque
-                        ip300nb += 1
+                        ip300nb = iTG
                         For iseg = 1 To nP
-                            Pt(iseg).X = Pt(iseg).X + Plaque_Ep * COS(dA * iseg)
-                            Pt(iseg).Y = Pt(iseg).Y + Plaque_Ep * SIN(dA * iseg)
+                            Pt(iseg).X = itX_Yc + Plaque_Ep * COS(dA * iseg)
+                            Pt(iseg).Y = Tige_PosX + Plaque_Ep * SIN(dA * iseg)
                             Pt(iseg).Z = Plaque_Z
                         Next
                         DO4_Export.DO4_Write_PGone3D_LstP3D(PLQ_nuelt0 + ip300nb, nP, Pt)
                 End Select
 
                 ' Square washer of side PLQT_b, centred on the rod axis at height PLQT_z. It is
-                ' skipped when PLQT_b is zero or negative.
-                If PLQT_b > 0 Then
-                    i500nb += 1
+                ' skipped when PLQT_b or the washer thickness is zero or negative, as the caller
+                ' then declares no washer.
+                If PLQT_b > 0 And pied.Plaquette_Ep > 0 Then
+                    i500nb = iTG
                     g3d.LstP3D_RECTxy_z(PLQT_z, itX_Yc - r_Plq, Tige_PosX - r_Plq, itX_Yc + r_Plq, Tige_PosX + r_Plq, Pt, i500)
 
                     DO4_Export.DO4_Write_PGone3D_LstP3D(PLQT_nuelt0 + i500nb, i500, Pt)
@@ -627,6 +629,7 @@ Partial Module BL02_module_PIEDS
             DO4_Export.DO4_Write_Segment3D(BAR_nuelt0 + iTigeY, PA.X, PA.Z, PA.Y, PB.X, PB.Z, PB.Y)
 suiv_tige:
         Next
+        BAR_nuelt0 += iTigeY
 
     End Sub
     Private Sub DessinPlatElev(ByRef x0 As Single, ByRef y0 As Single,
