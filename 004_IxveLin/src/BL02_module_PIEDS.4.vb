@@ -377,13 +377,13 @@ Partial Module BL02_module_PIEDS
             rtfPtitre(rtf, 270)
             RTFTab_LineStart(rtf, "", True, False, 4, 2, txtTP, 7)
             txt = valPRSba(BETON_Platine_SigmaAdm * 1000!) & Unit_PRSba()
-            RTFTab_LinePRSba(rtf, 271, qval(2, 4) * 10, IIf(qval(2, 4) > sigbet, "> " & txt & " !!!!!", "< " & txt))
+            RTFTab_LinePRSba(rtf, 271, qval(2, 4) * 10, IIf(qval(2, 4) * 10 > BETON_Platine_SigmaAdm * 1000!, "> " & txt & " !!!!!", "< " & txt))
 
             txt = valPRSba(BETON_SigmaAdm * 1000!) & Unit_PRSba()
             ' Horizontal pressure is shown only when horizontal loads are considered and
             ' qval(2,33) is positive.
             If Not BL2_NoEffHoriz AndAlso qval(2, 33) > 0 Then
-                RTFTab_LinePRSba(rtf, 272, qval(2, 37) * 1000!, IIf(qval(2, 37) > sigbet, "> " & txt & " !!!!!", "< " & txt))
+                RTFTab_LinePRSba(rtf, 272, qval(2, 37) * 1000!, IIf(qval(2, 37) > BETON_SigmaAdm, "> " & txt & " !!!!!", "< " & txt))
             End If
             RTFtab_end(rtf)
 
