@@ -197,6 +197,7 @@ Partial Module BL02_module_PIEDS
 		SetCurrentCursor(Cursors.WaitCursor)
 		nufic = FreeFile
 		FileOpen(nufic, f, OpenMode.Input, OpenAccess.Default, OpenShare.Default, -1)
+		Try
 		
 		InputLine1(nufic, ty, cmt, ref)
 		revu = Val(cmt)
@@ -257,7 +258,10 @@ Partial Module BL02_module_PIEDS
 				End If
 			End If
 		End If
-		SetCurrentCursor(Cursors.Default)
+		Finally
+			FileClose(nufic)
+			SetCurrentCursor(Cursors.Default)
+		End Try
 		
 	End Sub
 	
