@@ -324,8 +324,8 @@ Partial Module BL02_module_PIEDS
             End Select
         End If
         If cDIM > 0 Then
-            FileInt.Lsup = FileInt.Lsup * cDIM
-            FileInt.dtr = FileInt.dtr * cDIM
+            FileInt.Lsup = (FileInt.d * 2 + epcal + entr + pied.Plaquette_Ep / 1000) * cDIM
+            FileInt.dtr = pied.Platine_DiaTrou_ValCal * 1000 * cDIM
             For i = 1 To FileInt.n
                 FileInt.zg(i) = FileInt.zg(i) * cDIM
             Next i
@@ -563,13 +563,13 @@ Partial Module BL02_module_PIEDS
             If rtra = 1 And htra > haut Then haut = htra 'htra = traverses
             'semelle
             For i = -1 To 1 Step 2
-                xx = xv + i * X(1)
+                xx = xv + i * (X(1) - xv)
                 GRAPH.gmove(xx, yv + YPotoInf + haut)
                 GRAPH.gdraw(xx, Y(1))
             Next
             'ame
             For i = -1 To 1 Step 2
-                xx = xv + i * (X(1) + poto.tf)
+                xx = xv + i * (X(1) - xv + poto.tf)
                 GRAPH.gmove(xx, yv + YPotoInf + haut)
                 GRAPH.gdraw(xx, Y(1))
             Next
