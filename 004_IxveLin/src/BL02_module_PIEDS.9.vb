@@ -273,6 +273,7 @@ Partial Module BL02_module_PIEDS
                 ycot = pied.PRE_e + dg / 2
                 xp(1) = -dext / 2
                 xp(2) = -xp(1)
+                BL_GRAPH.GcotH(1, ycot, xp, 0, 1)
             End If
         Else
             For side = -1 To 1 Step 2
