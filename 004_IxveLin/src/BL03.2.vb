@@ -286,9 +286,9 @@ Partial Friend Class BL03
 	
 	
 	Private Function Litbou(ByRef i As Short) As Calcul_Attaches_Planchers.t_bou_att
-		' Val reads the leading number of the selected item's text and gives 0 if the text does
+		' Val reads the leading number of the combo box's text and gives 0 if the text does
 		' not start with a digit. For example, an item "20" gives dia = 20.
-		Litbou.dia = CType(Val(Microsoft.VisualBasic.Compatibility.VB6.GetItemString(cmbDiaBou(i), cmbDiaBou(i).SelectedIndex)), Short)
+		Litbou.dia = CType(Val(cmbDiaBou(i).Text), Short)
 		' Index 0 reads _txtNbrBou_0. Any other index reads _txtNbrBou_1.
 		If 0 = i Then
 			Litbou.nbre = _txtNbrBou_0.Value
