@@ -202,9 +202,8 @@ Partial Friend Class BL03
                             ML_val(2) = 999
                     End Select
                     ML_val(3) = -1
-                    ' CSng raises an exception when the gap text is empty or not numeric, and
-                    ' SECTION is then never shown.
-                    ML_val(4) = CSng(.txtJEU_POU_AME.Text)
+                    ' When the gap text is empty or not numeric, a gap of 0 is passed to SECTION.
+                    ML_val(4) = DBLval(.txtJEU_POU_AME.Text)
                     ML_val(5) = eTypElt
                     ML_val(6) = .cmb_Connec_PosElt2.SelectedIndex
 
