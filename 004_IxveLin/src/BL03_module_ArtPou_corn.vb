@@ -756,6 +756,7 @@ Module BL03_module_ArtPou_corn
 
 
         FileOpen(nufic, f, OpenMode.Input, OpenAccess.Default, OpenShare.Default, -1)
+        Try
 
         InputLine1(nufic, cle, avers, averd)
         ' Files whose version is below 2006.07 are treated as old. For them every notch is read
@@ -820,7 +821,12 @@ Module BL03_module_ArtPou_corn
             NeigeCoefExtrem = 1.66
         End If
         If ires > 0 Then affmsg(-300, ires, "", "", "")
-        FileClose(nufic)
+        Catch
+            SetCurrentCursor(Cursors.Default)
+            Throw
+        Finally
+            FileClose(nufic)
+        End Try
 
         'on sauve le nom du fichier dans les fichiers dernier ----------------------------
         If StrRight(f, ".BLF03", False) And Not Merge Then
@@ -1069,7 +1075,6 @@ Module BL03_module_ArtPou_corn
 
         savUTI_nufic = FreeFile()
         FileOpen(savUTI_nufic, ficlia, OpenMode.Append, OpenAccess.Default, OpenShare.Default, -1)
-        savUTI_NbColN = 7
 
         A03_Métré_LstBou()
         A03_Métré_LstSec()
@@ -1082,7 +1087,7 @@ Module BL03_module_ArtPou_corn
             av_nlg = 4 + 4 * inumbarre + 6 + 6 + 3
             av_nlg = av_nlg + 1
             savUTI_nulin = 0
-
+            savUTI_NbColN = 7
             DecBlocUTI(savUTI_nufic, "DON_ATT", av_nlg, savUTI_NbColN, 2, attNUM)
 
             savUTI_WLin("CAL1", NomMateriau(At3_don.C_numat), CInt(At3_don.DeformationGenante), At3_don.C_dz_sup, At3_don.C_lng, At3_don.C_lng_ini, _
@@ -1119,8 +1124,8 @@ Module BL03_module_ArtPou_corn
             savUTI_WLin("TXTRV/OBJ", At3_res.txtrv_P, At3_res.txtrv_S, At3_res.txtrv_C, 0, 0, 0, 0, 0, 0, 0, 0)
 
             ' The pass flag needs no errors, no edge-distance problem, no collision, and txtrv at
-            ' or under 100.
-            savUTIRES(e_JType.Clip_AngleSimple, attNUM, At3_don.txtrv, At3_don.nberr = 0 And At3_don.pb_colli = False And At3_don.pb_pince = False And At3_don.txtrv <= 100, At3_don.nberr)
+            ' or under 1.
+            savUTIRES(e_JType.Clip_AngleSimple, attNUM, At3_don.txtrv, At3_don.nberr = 0 And At3_don.pb_colli = False And At3_don.pb_pince = False And At3_don.txtrv <= 1, At3_don.nberr)
             ATT_Métré_LstBou_SaveUTI(attNUM)
             ATT_Métré_LstSec_SaveUTI(attNUM)
 
@@ -1616,7 +1621,7 @@ Module BL03_module_ArtPou_corn
             Case "NV" : s = bou.nbre_cal
             Case "NV_INI" : s = bou.nbre
             Case "PB_COLLI" : s = Abs(bou.pb_colli * -1)
-            Case "TQ" : s = valDIM(bou.trusq, False, False)
+            Case "TQ" : s = valDIM(bou.trusq_cal, False, False)
             Case "TQ_INI" : s = valDIM(bou.trusq, True, False)
 
             Case "DH_INI" : s = valDIM(bou.Dist_H, True, False)
@@ -1712,6 +1717,7 @@ Module BL03_module_ArtPou_corn
         ' ne passe pas par modif_AD et la la maj en auto des combo et relvant n'est pas fait
 
         At3_don.C_lng_ini = L0
+        BL03_calcul()
 
         affmsg(-838, "", "", "", "")
 
