@@ -43,7 +43,7 @@ Partial Module BL04_module_AttCORN_Gousset
                     .ecart = xad(5)
                     .pince2 = xad(6)
                     .diabou = xai(7)             '9/02/2001
-                    .NuQual = METAL.BouCls2nuCLS(xas(2))
+                    .NuQual = METAL.BouCls2nuCLS(xas(8))
                     .trusq = xad(9)
             End Select
         End With
@@ -155,6 +155,15 @@ Partial Module BL04_module_AttCORN_Gousset
             LxE(i) = (Ly(i) - d_EclatEP * sgn_yl)
         Next
 
+        ' drot is the exploded shift as a vector normal to the chord axis. Example: prim_angle
+        ' 0, d_EclatEP 0.1, sgn_yl 1 gives drot = (0, -0.1). drot is set whether or not the chord
+        ' bar is shown, since the bolts below always add it.
+        angRAD = D2R(Att04.prim_angle)
+        s = Sin(angRAD)
+        c = Cos(angRAD)
+        drot.x = d_EclatEP * sgn_yl * s
+        drot.y = -d_EclatEP * sgn_yl * c
+
         If Not OA.Elev_mskBAR_P Then
             Dessin_Ligne(l_axe.Deb, l_axe.fin, ndeb, LxE1, False, False, 0, 0, False, 0, False, 0)
 
@@ -168,15 +177,6 @@ Partial Module BL04_module_AttCORN_Gousset
                 Next
                 GDrawStyle(COMMUN.e_drawstyle.plein)
             End If
-
-            ' drot is the exploded shift as a vector normal to the chord axis. Example: prim_angle
-            ' 0, d_EclatEP 0.1, sgn_yl 1 gives drot = (0, -0.1). drot is only set when the chord
-            ' bar is shown, yet the bolts below always add it.
-            angRAD = D2R(Att04.prim_angle)
-            s = Sin(angRAD)
-            c = Cos(angRAD)
-            drot.x = d_EclatEP * sgn_yl * s
-            drot.y = -d_EclatEP * sgn_yl * c
 
             ' ca is fixed at 0.1, so only the first Case branch runs. d is -(0.1 + b/2); for b =
             ' 0.2 that is -0.2.
