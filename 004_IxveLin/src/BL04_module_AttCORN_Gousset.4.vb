@@ -28,18 +28,6 @@ Partial Module BL04_module_AttCORN_Gousset
         Dim ipr As Short
         Dim section As METAL.Tprof = BL04_PSEC_pro(BL04_PSEC_rot())
 
-        Select Case prim_type
-            Case e04_prim_type.membrure
-                yl_bord_gousset = -yl_mat
-                lg_bord_gousset = section.h * sgn_yl
-            Case e04_prim_type.poteau
-                yl_bord_gousset = yl_mat
-                lg_bord_gousset = 0
-        End Select
-        ' Only the direction of this line matters; intersections extend it.
-        L_bord_gousset.Deb = Math2d.pt_trv2xyg(Math2d.xy2p(-1, yl_bord_gousset), True, True)
-        L_bord_gousset.fin = Math2d.pt_trv2xyg(Math2d.xy2p(1, yl_bord_gousset), True, True)
-
         For ni = 1 To Att04.nbre_diag
             angl = Att04.diag(ni).angle
             lng = Att04.diag(ni).LNG_epure
@@ -54,6 +42,18 @@ Partial Module BL04_module_AttCORN_Gousset
         ' yl_mat = -50.
         sgn_yl = Sign(LD_axe_trv(1).fin.y)
         yl_mat = Larg_Prim * sgn_yl / 2
+
+        Select Case prim_type
+            Case e04_prim_type.membrure
+                yl_bord_gousset = -yl_mat
+                lg_bord_gousset = section.h * sgn_yl
+            Case e04_prim_type.poteau
+                yl_bord_gousset = yl_mat
+                lg_bord_gousset = 0
+        End Select
+        ' Only the direction of this line matters; intersections extend it.
+        L_bord_gousset.Deb = Math2d.pt_trv2xyg(Math2d.xy2p(-1, yl_bord_gousset), True, True)
+        L_bord_gousset.fin = Math2d.pt_trv2xyg(Math2d.xy2p(1, yl_bord_gousset), True, True)
         LP_mat.Deb.x = -lng_prim
         LP_mat.Deb.y = yl_mat
         LP_mat.fin.x = lng_prim
