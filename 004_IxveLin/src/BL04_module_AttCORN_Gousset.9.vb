@@ -208,7 +208,7 @@ Partial Module BL04_module_AttCORN_Gousset
                     Dim w As Single = effd(cas, j)
                     cy_cz(cas) += w * ang(j)
                     fty(cas) += w * csc_v(j)
-                    Msz(cas) = fty(cas) * dfx(j)
+                    Msz(cas) += w * csc_v(j) * dfx(j)
                 Next j
             Next cas
 
