@@ -259,7 +259,7 @@ Partial Module BL04_module_AttCORN_Gousset
         If OA.Elev_NomSec_P Then
             llab = LibelléSection(Att04.prim_section, False, 1, 1000, False, -1)
             Select Case Att04.prim_section.pro.typ
-                Case e_SectionForm.U, e_SectionForm.L
+                Case e_SectionForm.C, e_SectionForm.L
                     ' Channels and angles are drawn as a pair, hence the leading 2.
                     llab = "2" & llab
             End Select
