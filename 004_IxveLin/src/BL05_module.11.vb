@@ -28,9 +28,8 @@ Partial Module BL05_module
         ' A nonzero option skips mode 0, the section checks, as BL05_CalTxMax does.
         NbEltexamen = IIf(BL5_OptCal_NoVerifElément, 1S, 0S)
         For iruine = NbEltexamen To 16    '  boucle iRuine
-            alemenPrint = False
-            ' The heading depends only on the diagonals' flags; a mode flagged only on the chord
-            ' prints nothing here.
+            alemenPrint = (res5.ResRuineMemb.fRuine(iruine) <> t_fRuine.fr_nul)
+            ' The heading is printed when the chord or any diagonal is flagged in this mode.
             For iElt = 1 To NbEltDiag
                 If res5.ResRuineBarre(iElt).fRuine(iruine) <> t_fRuine.fr_nul Then
                     alemenPrint = True
@@ -117,9 +116,11 @@ Partial Module BL05_module
             Case 0  '-- pas d'anomalie
             Case -1   '--Elt non vérifié 
                 rtfPimag(rtf, 376, True, 0, 0, 0)
+                If uRTF Then rtf.SetBold(False)
                 Exit Sub
             Case -2   '--longueur flambement de barre non définie 
                 rtfPimag(rtf, 377, True, 0, 0, 0)
+                If uRTF Then rtf.SetBold(False)
                 Exit Sub
             Case Else
                 rtfPRINT(rtf, "  type de retour inconnu ???", True, False, False)
@@ -158,7 +159,7 @@ Partial Module BL05_module
             ' Codes -10 to -19 and -20 to -29 name a part of diagonal 1 or 2; integer division of
             ' the magnitude by 10 gives that diagonal, e.g. -17 gives 1.
             ibar = CShort(Math.Abs(res5.NuEltRuineMaxi) \ 10)       'indice barre
-            Select Case CShort(Math.Abs(res5.NuEltRuineMaxi) Mod 10 * Math.Sign(res5.NuEltRuineMaxi))
+            Select Case CShort((Math.Abs(res5.NuEltRuineMaxi) Mod 10) * Math.Sign(res5.NuEltRuineMaxi))
                 Case -8
                     rtfPRINT(rtf, "chape ", False, False, False)
                 Case -7
