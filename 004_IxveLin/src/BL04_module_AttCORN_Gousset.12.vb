@@ -90,6 +90,7 @@ Partial Module BL04_module_AttCORN_Gousset
         SetCurrentCursor(Cursors.WaitCursor)
         nufic = FreeFile()
         FileOpen(nufic, f, OpenMode.Input, OpenAccess.Default, OpenShare.Default, -1)
+        Try
         InputLine1(nufic, cle, avers, averd)
         Input(nufic, TitreAttache)
         Do While Not EOF(nufic)
@@ -107,7 +108,12 @@ Partial Module BL04_module_AttCORN_Gousset
                 Case ""
             End Select
         Loop
+        Catch
+            SetCurrentCursor(Cursors.Default)
+            Throw
+        Finally
         FileClose(nufic)
+        End Try
         If nbAtt = 0 Then nbAtt = 1
         If ires > 0 Then affmsg(-300, CStr(ires), "", "", "")
         ATT_nbbar = Att04.nbre_diag + 1

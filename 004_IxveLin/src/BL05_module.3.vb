@@ -163,8 +163,10 @@ Partial Module BL05_module
         don5 = donVide
         ATT_typ = e_JType.Tube
         SetCurrentCursor(Cursors.WaitCursor)
+        Try
         nufic = FreeFile()
         FileOpen(nufic, f, OpenMode.Input, OpenAccess.Default, OpenShare.Default, -1)
+        Try
         InputLine1(nufic, prog, dateVer, version)
         ' Files with no angle-mode entry are read with local diagonal angles.
         don5.mode_angle_diag = e_mode_angle.local
@@ -209,7 +211,9 @@ Partial Module BL05_module
         If nErrCmb > 0 Then
             affmsg(-300, CStr(nErrCmb), "", "", "")
         End If
-        FileClose(nufic)
+        Finally
+            FileClose(nufic)
+        End Try
 
         ' Only the program's own extensions make this the current file and update the recent-file
         ' list and working folder.
@@ -230,7 +234,9 @@ Partial Module BL05_module
         If Not NoLoadAll Then
             BL05_calcul(Nothing)
         End If
-        SetCurrentCursor(Cursors.Default)
+        Finally
+            SetCurrentCursor(Cursors.Default)
+        End Try
     End Sub
 
     ''' <summary>

@@ -115,6 +115,7 @@ Partial Module BL11_Module_AttTUBE_Soudés
 
         numfic = FreeFile()
         FileOpen(numfic, f, OpenMode.Input, OpenAccess.Default, OpenShare.Default, -1)
+        Try
         InputLine1(numfic, lib1, lib2, version)
         Input(numfic, Nomfic)
         If Not Merge Then TitreAttache = Nomfic
@@ -193,7 +194,12 @@ Partial Module BL11_Module_AttTUBE_Soudés
                     If Not NoLoad_All Then CmbAuto_InputFile(numfic) Else PasserLignes_JusquA(numfic, "FIN")
             End Select
         Loop
+        Catch
+            SetCurrentCursor(Cursors.Default)
+            Throw
+        Finally
         FileClose(numfic)
+        End Try
         If nuprim > 0 Then affmsg(-300, CStr(nuprim), "", "", "")
         ATT_nbbar = Att11.nbdiag
 
