@@ -159,8 +159,9 @@ Partial Module BL05_module
             Else
                 COMMUN.xac(j) = "1 Gousset    :"
             End If
-            COMMUN.xac(j) = COMMUN.xac(j) & CShort(don5.Plat_H) & "x" & CShort(don5.gous_e) & "x" & CShort(don5.gous_b) & " " & VB6.Format(don5.gous_sigma / don5.Plat_SigmaAdm, "0%")
-            COMMUN.xai(j) = don5.gous_sigma > don5.Plat_SigmaAdm
+            COMMUN.xac(j) = COMMUN.xac(j) & CShort(don5.Plat_H) & "x" & CShort(don5.gous_e) & "x" & CShort(don5.gous_b)
+            If (don5.Plat_SigmaAdm > 0) Then COMMUN.xac(j) = COMMUN.xac(j) & " " & VB6.Format(don5.gous_sigma / don5.Plat_SigmaAdm, "0%")
+            COMMUN.xai(j) = (don5.Plat_SigmaAdm > 0) And (don5.gous_sigma > don5.Plat_SigmaAdm)
         End If
 
         ' Each stiffener type is counted as inbr*2 pieces, e.g. 4 for a ridge joint.
@@ -306,7 +307,7 @@ Partial Module BL05_module
 
     Private Sub Gousset(ByRef c As t_contour, ByRef H2 As Single)
         'Construction et dessin du premier gousset (ou seulement gousset d'une manière générale)
-        If don5.Plat_SigmaAdm > 0 Then TraitTx(don5.gous_sigma / don5.Plat_SigmaAdm * 100, BL_GRAPH.PlaTrait, False)
+        If don5.Plat_SigmaAdm > 0 Then TraitTx(don5.gous_sigma / don5.Plat_SigmaAdm, BL_GRAPH.PlaTrait, False)
         c = formR2Contour(don5.Plat_H, don5.gous_b, 0, 0)
         ' On the negative side the corner indices are swapped so each chamfer stays on the same
         ' edge. Chamfer sizes are clipped to the overhang and the gusset width.
