@@ -103,7 +103,7 @@ Partial Module BL05_module
                 Case Is < -1000
                     RTFtab_val(1, -.Base - 1000, 0)
                 Case Is < 0
-                    RTFtab_val(1, .Base, 0)
+                    RTFtab_val(1, -.Base, 0)
                 Case 0
                 Case Is > 0
                     RTFtab_text(1) = "auto"
@@ -398,8 +398,10 @@ Partial Module BL05_module
 
                     .barre(nudiag).LARGEUR = LargeurProfil(don5.diag(i).section, don5.diag(i).tourne)
                     .barre(nudiag).hauteur = HauteurProfil(don5.diag(i).section, don5.diag(i).tourne)
-                    .barre(nudiag).Fe = Materiau(don5.diag(i).numat).fy / 1000!
-                    .barre(nudiag).e = Materiau(don5.diag(i).numat).e / 1000!
+                    numat = don5.diag(i).numat
+                    If numat = 0 Then numat = nuMatAcier
+                    .barre(nudiag).Fe = Materiau(numat).fy / 1000!
+                    .barre(nudiag).e = Materiau(numat).e / 1000!
                     .barre(nudiag).TypeProfil = don5.diag(i).section.pro.Typ
                     .barre(nudiag).epaisseur = don5.diag(i).section.pro.tw
                     If don5.diag(i).section.pro.Typ = METAL.e_SectionForm.O Then
