@@ -224,7 +224,7 @@ Partial Module BL05_module
 				RTFtab_text(2) = RTF_module.FormatPRS(SigNTinf * 1000)
 				RTFtab_set_bold(SigNTinf > don5.bou_SigmaAdm, 2, 2)
 				RTFtab_text(3) = RTF_module.FormatPRS(SigNTsup * 1000)
-				RTFtab_set_bold(SigNTsup > don5.bou_SigmaAdm, 2, 2)
+				RTFtab_set_bold(SigNTsup > don5.bou_SigmaAdm, 3, 3)
 				RTFtab_text(dv) = RTF_module.Unit_PRS()
 				RTFtab_text(dg) = RTF_module.FormatPRS(don5.bou_SigmaAdm * 1000)
 				RTFtab_set_bold(s(5) > "", do_Renamed, 0)
@@ -590,7 +590,7 @@ Partial Module BL05_module
 				Case Is > 0
 					Call Cmb.GetCoef(CoefsFinal)
 				Case Is < -1000
-					Indice_array = (-Cmb.base) + 1000
+					Indice_array = (-Cmb.base) - 1000
 					Call CBU_Module.CBU_Get_CoefsMat(Indice_array, CoefsFinal)
 				Case Is < 0
 					nu2 = (-Cmb.base)
@@ -678,6 +678,7 @@ Suite:
 		N1restePlatInf2 = 0
 		N1platSup2 = 0
 		N1restePlatSup2 = 0
+		EntraxeFiles = don5.Bou_dy / 3
 		If don5.gous_e = 0 Then
 			'F1
 			If BrasInf < 0 Then
