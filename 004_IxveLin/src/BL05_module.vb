@@ -114,7 +114,7 @@ Partial Module BL05_module
                 BL05_Save_Raid(Nufic, "RAID_PLA_SUP", don5.RaidPlaSup)
                 BL05_Save_Raid(Nufic, "RAID_PLA_INF", don5.RaidPlaInf)
                 BL05_Save_Raid(Nufic, "RAID_PLA_BOU_CENTR", don5.RaidPlaBouCent)
-                BL05_Save_Raid(Nufic, "RAID_POT_BOU_CENTR", don5.RaidPlaBouCent)
+                BL05_Save_Raid(Nufic, "RAID_POT_BOU_CENTR", don5.RaidPotBouCent)
 
                 ' The five values go in the order plate lower, plate upper, column lower, column
                 ' upper, then NRaidPot.
