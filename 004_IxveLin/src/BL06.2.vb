@@ -275,7 +275,10 @@ Partial Friend Class BL06
                 ' When the previous class is not in the new file, the first class is selected. The
                 ' file must list at least one class, because index 0 on an empty list throws
                 ' ArgumentOutOfRangeException.
-                If .SelectedIndex = -1 Then .SelectedIndex = 0
+                If .SelectedIndex = -1 Then
+                    .SelectedIndex = 0
+                    ToolTip1.SetToolTip(cmbBouCls, valPRS(tClas(1).sig * 1000) & Unit_PRS())
+                End If
             End With
             ' The diameter lists are refilled after the file is read, starting from the initial
             ' web and flange diameters.
@@ -391,6 +394,7 @@ Partial Friend Class BL06
             lblBouAil_nuGrp(i).Enabled = ok
             cmbBouAil_PosP0(i).Enabled = ok
             txtBouAil_Dx(i).Enabled = ok
+            txtBouAil_Dy(i).Enabled = ok
             If i = 0 Then _TXTBouAil_nx_0.Enabled = ok
             If i = 1 Then _TXTBouAil_nx_1.Enabled = ok
             txtBouAil_ex(i).Enabled = ok
