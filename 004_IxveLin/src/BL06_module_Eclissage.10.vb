@@ -144,7 +144,7 @@ Partial Module BL06_module_Eclissage
                     If (DeltaMyAme(yi)) Then
                         If (Eclisse.BouAil_Lst(yi).X = lisx(x)) Then
                             NbBouSec += 1
-                            lisTri(NbBouSec) = lis(yi)
+                            lisTri(NbBouSec) = yi
                             lisbou(NbBouSec) = Eclisse.BouAil_Lst(yi).Y
                         End If
                     End If
@@ -419,7 +419,7 @@ Partial Module BL06_module_Eclissage
                 For yi = 1 To Eclisse.BouAil_Nb
                     If (Eclisse.BouAil_Lst(yi).X = lisx(x)) Then
                         NbBouSec += 1
-                        lisTri(NbBouSec) = lis(yi)
+                        lisTri(NbBouSec) = yi
                         lisbou(NbBouSec) = Eclisse.BouAil_Lst(yi).Y
                     End If
                 Next yi
@@ -639,10 +639,10 @@ Partial Module BL06_module_Eclissage
             '------------TAUX dans les PLa-----normales et en main----------------------------------------
             '-----------------------------------------------------------------------------------------------------
             'Taux normal et en main dans la plaque
-            If FlexX <> 0 Then
+            If FlexX <> 0 Or NxPLi <> 0 Or TyPLi <> 0 Then
 
-                ' This is only reached for a non-zero FlexX, so a load case with zero axial force
-                ' adds nothing to PLA_tx even if it carries shear or moment.
+                ' This is skipped only for a load case with no axial force, shear or moment,
+                ' which adds nothing to PLA_tx.
                 SigX = Math.Abs(FlexX) / Ansto
                 SigY = Math.Abs(NxPLi) / VsteeleMax
                 SigZ = Math.Abs(MzPLi) / Wzpl
