@@ -24,7 +24,6 @@ Partial Module BL06_module_Eclissage
     savUTI_nufic = FreeFile()
     FileOpen(savUTI_nufic, ficlia, OpenMode.Append, , , -1) ' si pb --> err redim 
     savUTI_NbColNBase = 3
-    savUTI_NbColN = 7
     For i = 1 To nbAtt
       nAtt = ATT_info(i).att_num
       ' The 16 is the count of fixed lines written below, CAL1 through BOU_AIL_CDG, plus one line
@@ -32,6 +31,7 @@ Partial Module BL06_module_Eclissage
       ' 12 flange bolts this gives 16+2+8+2+12+12 = 52. A new fixed line means raising the 16.
       NbColNATT = 16 + Eclisse.BouAme_NbGrp + Eclisse.BouAme_Nb + _
         Eclisse.BouAil_NbGrp + Eclisse.BouAil_Nb + 4 * savUTI_NbColNBase
+      savUTI_NbColN = 7
       DecBlocUTI(savUTI_nufic, "DON_ATT", NbColNATT, savUTI_NbColN, 2, nAtt) ' ... println fait dans S/ prog
       savUTI_nulin = 0
 
@@ -394,6 +394,7 @@ Partial Module BL06_module_Eclissage
     Next
 
     Eclisse.BouAme_Dia = nlRef
+    BL06_calcul()
 
   End Sub
 
@@ -416,6 +417,7 @@ Partial Module BL06_module_Eclissage
     Next
 
     Eclisse.BouAil_Dia = nlRef
+    BL06_calcul()
 
   End Sub
 
