@@ -8,7 +8,7 @@ Partial Module BL06_module_Eclissage
         ' Only one side is ever dimensioned: the right side whenever it is not masked, the left
         ' side only when the right is masked and the left is not.
         If BL06_OptAff_Elev.msk_PouD And BL06_OptAff_Elev.msk_PouG Then Exit Sub
-        ycot = yv + plasec.pro.h / 2 + 0.01
+        ycot = yv + pousec.pro.h / 2 + 0.01
         If BL06_OptAff_Elev.msk_PouD = False Then
             ' Pcota is filled from index 1; this chain needs nxBa + 1 slots, the web plate chain 2
             ' * nxBa + 2, the flange and web bolt chains nzBs + 2 and nyBa + 2.
