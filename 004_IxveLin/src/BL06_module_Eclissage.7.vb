@@ -107,10 +107,10 @@ Partial Module BL06_module_Eclissage
         ' values below are compared with.
         RTFTab_Line(rtf, "section", LibelléSection(Eclisse.PLi_sec, False, 1, 1000, False, -1), "", "", 0, "")
         ' hPou is the distance between flange centroids used as h in Mz/h.
-        hPou = Eclisse.POU_sec.pro.h / 1000
+        hPou = Eclisse.POU_sec.pro.h
         ' Half the plate height, the reference for the centroid offset below.
-        hPLI = Eclisse.PLi_sec.pro.h / 2 / 1000
-        RTFTab_LineDIM(rtf, "épaisseur", Eclisse.PLi_sec.pro.tw / 1000, "", 0)
+        hPLI = Eclisse.PLi_sec.pro.h / 2
+        RTFTab_LineDIM(rtf, "épaisseur", Eclisse.PLi_sec.pro.tw, "", 0)
         RTFTab_LineDIM(rtf, "diamètre trous", Dtrou, "", 0)
         RTFTab_LineSEC(rtf, "- section brute", Eclisse.PLi_sec.car.a, "", 0)
         RTFTab_LineDIM4(rtf, "- inertie brute", Eclisse.PLi_sec.car.iy, "", 0)
