@@ -66,6 +66,7 @@ Partial Module BL06_module_Eclissage
         nufic = FreeFile()
 
         COMMUN.FileOpen(nufic, f, OpenMode.Input, OpenAccess.Default, OpenShare.Default, -1)
+        Try
         InputLine1(nufic, Version_BLF, VERSION_date, VERSION)
 
         coefDim = 1
@@ -161,8 +162,13 @@ Partial Module BL06_module_Eclissage
             affmsg(-300, CStr(Err_ScrapNum), "", "", "")
         End If
 
+        Catch
+            COMMUN.SetCurrentCursor(Cursors.Default)
+            Throw
+        Finally
         ' The file is closed before the graphics file is opened.
         FileClose(nufic)
+        End Try
         If StrRight(f, ".BLF06", False) Or StrRight(f, ".BLF23", False) Then
             fic = f
             DecompNomFic(f, ext, lettre, ficref, nomficref)
