@@ -426,7 +426,7 @@ Partial Module BL06_module_Eclissage
             'Cette parenthèse est parcourue deux fois
             Do
                 LongEclAil = 0
-                If Eclisse.PLi Then LongEclAil = Eclisse.PLi_long_cal
+                If Eclisse.PLi Then LongEclAil = IIf(Eclisse.PLi_long_ini = 0 Or Eclisse.PLi_long_ini = -2147484.0F, IIf(Eclisse.PLe, Eclisse.PLe_long_cal, 2.0#), Eclisse.PLi_long_ini)
                 If Eclisse.PLe Then LongEclAil = Math2d.MiniNonNul(LongEclAil, Eclisse.PLe_long_cal, 0, 0)
 
                 '---------------------------------
@@ -536,6 +536,20 @@ Partial Module BL06_module_Eclissage
                 Call BL06_VerifPince(COMMUN.e_sens.y, -kl, kl, Eclisse.BouAil_Nb, Eclisse.BouAil_Lst, "AILES", "POUTRE", PmincY)
 
 
+                'Mise a jour des coordonnees X des plisses
+                For nuBOU = 1 To Eclisse.BouAil_Nb
+                    If Eclisse.BouAil_Lst(nuBOU).Y > 0 Then
+                        SommeY += Eclisse.BouAil_Lst(nuBOU).Y
+                        SommeX_NBre = SommeX_NBre + 1
+                    End If
+                Next nuBOU
+
+                If SommeX_NBre > 0 Then
+                    Eclisse.PLI_x = SommeY / SommeX_NBre
+                Else
+                    Eclisse.PLI_x = 0
+                End If
+
                 'Collision
 
                 Y1 = pousec.pro.tw / 2 + pousec.pro.r
@@ -550,21 +564,6 @@ Partial Module BL06_module_Eclissage
                     Eclisse.POU_pb_colli = True
                     BL06_AjErr(PlisseListeAil, "Collision avec Poutre")
 
-                End If
-
-
-                'Mise a jour des coordonnees X des plisses
-                For nuBOU = 1 To Eclisse.BouAil_Nb
-                    If Eclisse.BouAil_Lst(nuBOU).Y > 0 Then
-                        SommeY += Eclisse.BouAil_Lst(nuBOU).Y
-                        SommeX_NBre = SommeX_NBre + 1
-                    End If
-                Next nuBOU
-
-                If SommeX_NBre > 0 Then
-                    Eclisse.PLI_x = SommeY / SommeX_NBre
-                Else
-                    Eclisse.PLI_x = 0
                 End If
 
                 '---------------------------------------------------------------------------------------------
@@ -790,7 +789,7 @@ Partial Module BL06_module_Eclissage
                 Next b
 
                 BOLERO1.calculCMB(Eff, EffoCmbAuto, nuMaxMzCDG, nuMinMzCDG, MaxNoeudPrinc, nuMaxMzCDG3, nuMinMzCDG3)
-                Tx_tmp = EffoCmbAuto(5, 1)
+                Tx_tmp = EffoCmbAuto(1, 1)
                 If EffoCmbAuto(5, 3) < Tx_tmp Then
                     nuMinMzCDG = nuMinMzCDG3
                     Tx_tmp = EffoCmbAuto(5, 3)
@@ -945,7 +944,7 @@ Partial Module BL06_module_Eclissage
         Eclisse.BouAme_Cal.Txmax_numax = Txmax_numax
         ' Unlike the per-bolt tx, this ratio is not rounded.
         Eclisse.BouAme_Cal.txMAX = VMaxi / Vadm
-        Eclisse.BouAme_Cal.Sec_cis = Eclisse.BouAme_Cal.Sec_cis * 0.000001
+        Eclisse.BouAme_Cal.Sec_cis = Sec_cis * 0.000001
 
         BL06_Calcul_PLA_SectionBrute()
         BL06_Calcul_PLA_SectionNette()
@@ -1083,18 +1082,18 @@ Partial Module BL06_module_Eclissage
 
         ' When both flange plates exist, each plate end check takes a 0.5 share.
         If AvecAiles And (METAL.kPVs = 0 Or Eclisse.ClasseAttHR = e_ClasseAtt.Courante) Then
-            BL06_VerifPinceXmin_Q1(ame_tf / 1000, ame_fy, Eclisse.BouAil_Nb, Eclisse.BouAil_Lst, Eclisse.jeu / 2, "BOULONS_AILES", "POUTRE", 1, 1)
+            BL06_VerifPinceXmin_Q1(ame_tf, ame_fy, Eclisse.BouAil_Nb, Eclisse.BouAil_Lst, Eclisse.jeu / 2, "BOULONS_AILES", "POUTRE", 1, 1)
             If Eclisse.PLe Then
-                BL06_VerifPinceXmin_Q1(ri_eae / 1000, ri_ame, Eclisse.BouAil_Nb, Eclisse.BouAil_Lst, Eclisse.PLe_long_cal / 2, "BOULONS_AILES", BoulonsListeAil, -1, IIf(Eclisse.PLi, 0.5, 1))
+                BL06_VerifPinceXmin_Q1(ri_eae, ri_ame, Eclisse.BouAil_Nb, Eclisse.BouAil_Lst, Eclisse.PLe_long_cal / 2, "BOULONS_AILES", BoulonsListeAil, -1, IIf(Eclisse.PLi, 0.5, 1))
             End If
             If Eclisse.PLi Then
-                BL06_VerifPinceXmin_Q1(ri_eai / 1000, ri_ail, Eclisse.BouAil_Nb, Eclisse.BouAil_Lst, Eclisse.PLi_long_cal / 2, "BOULONS_AILES", PlisseListeAil, -1, IIf(Eclisse.PLe, 0.5, 1))
+                BL06_VerifPinceXmin_Q1(ri_eai, ri_ail, Eclisse.BouAil_Nb, Eclisse.BouAil_Lst, Eclisse.PLi_long_cal / 2, "BOULONS_AILES", PlisseListeAil, -1, IIf(Eclisse.PLe, 0.5, 1))
             End If
         End If
 
         ' The overall ratio is the largest of the bolt shear ratios and the bearing ratios for the
-        ' beam and the flange plates.
-        Eclisse.txtrv = Math2d.maxis(Eclisse.POUame_tx, Eclisse.POUail_tx, Eclisse.BouAme_Cal.txMAX, Eclisse.BouAil_cal.txMAX, Eclisse.PLE_tx, Eclisse.PLI_tx, -939393)
+        ' beam, the web plate and the flange plates.
+        Eclisse.txtrv = Math2d.maxi(Eclisse.PLA_tx, Math2d.maxis(Eclisse.POUame_tx, Eclisse.POUail_tx, Eclisse.BouAme_Cal.txMAX, Eclisse.BouAil_cal.txMAX, Eclisse.PLE_tx, Eclisse.PLI_tx, -939393))
 
     End Sub
 
