@@ -533,7 +533,7 @@ Partial Class BL07
         'imgBOU_Valider
         '
         Me.imgBOU_Valider.Cursor = System.Windows.Forms.Cursors.Default
-        Me.imgBOU_Valider.Location = New System.Drawing.Point(90, 123)
+        Me.imgBOU_Valider.Location = New System.Drawing.Point(81, 123)
         Me.imgBOU_Valider.Name = "imgBOU_Valider"
         Me.imgBOU_Valider.Size = New System.Drawing.Size(25, 25)
         Me.imgBOU_Valider.TabIndex = 40
