@@ -248,7 +248,7 @@ Partial Friend Class BL07
 		For i = 1 To xi
 			' Each token has the form N*D (or NxD) or a plain D. For example "3*70" gives N=3,
 			' D=70; "80" gives N=1, D=80; "0*40" gives N=1; "-2*50" gives N=2, D=-50.
-			xac(i) = Replace(xac(i), "x", "*")
+			xac(i) = Replace(xac(i), "X", "*")
 			np = InStr(xac(i), "*")
 			If np > 0 Then
 				xNP = Val(VB.Left(xac(i), np - 1))
