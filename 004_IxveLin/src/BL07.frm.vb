@@ -99,7 +99,7 @@ Partial Friend Class BL07
 		Dim Index As Short = cmbPouTyp.GetIndex(eventSender)
 		Dim ll As Boolean
 
-		If Index = 0 And cmbSecPos(1).Items.Count > 0 Then
+		If Index = 0 And cmbPouTyp(1).Items.Count > 0 Then
 			POUCopieCmb01(cmbPouTyp(0), cmbPouTyp(1))
 		End If
 
@@ -464,7 +464,7 @@ Partial Friend Class BL07
 		' caller's plate.
 		If pla.WLD_numat = 0 Then pla.WLD_numat = S235.nu
 		CmbMat_InitTyp(cmbWLDmat(nupla), pla.WLD_numat, e_MaterialType.steel, "", 0, "", 0)
-		txtWLDw_a(nupla).Text = RTF_module.valDIM(pla.WLDf_a, True, False)
+		txtWLDw_a(nupla).Text = RTF_module.valDIM(pla.WLDw_a, True, False)
 
 	End Sub
 	'=======================================================================================
