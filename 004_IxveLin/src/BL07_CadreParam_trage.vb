@@ -307,7 +307,10 @@ Partial Friend Class BL07
                     End If
                 Next K
                 ' When no class in the new file matches, the first class is selected.
-                If .SelectedIndex = -1 Then .SelectedIndex = 0
+                If .SelectedIndex = -1 Then
+                    .SelectedIndex = 0
+                    ToolTip1.SetToolTip(cmbBouCls, valPRS(vBlsET(1).sig * 1000) & Unit_PRS())
+                End If
             End With
             BOLERO1.Ini_CmbBou(cmbBouDia, BouDia_ini)
             ' Minimum and Maximum are set before Value because NumericUpDown throws when Value

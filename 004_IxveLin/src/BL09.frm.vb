@@ -84,7 +84,10 @@ Partial Friend Class BL09
                 Next k
                 ' If the wanted class is not in this file, the first class is taken so a class is
                 ' always selected.
-                If .SelectedIndex = -1 Then .SelectedIndex = 0
+                If .SelectedIndex = -1 Then
+                    .SelectedIndex = 0
+                    ToolTip1.SetToolTip(cmbBouCls, valPRS(tcls(1).sig * 1000) & Unit_PRS())
+                End If
             End With
             Ini_CmbBou(cmbBouDia, BouDia_ini)
         End If
