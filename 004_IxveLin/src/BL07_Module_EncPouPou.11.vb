@@ -60,7 +60,7 @@ Partial Module BL07_Module_EncPouPou
 				End If
 			Next 
 		End If
-		If CMN_PTQ_ATT.OptAffAtt(7).Plat_WldP Then
+		If CMN_PTQ_ATT.OptAffAtt(7).Pers_WldP Then
 			nLIst_WLD1 = CMN_PTQ_ATT.OptAffAtt(7).Pers_WLD1TXT
 			For i = 1 To pla.nWldF
 				pt0 = pla.WldF(i).p0
@@ -342,7 +342,7 @@ Partial Module BL07_Module_EncPouPou
 			Select Case VB.UCase(VB.Left(ErrLgn, 4))
 				Case "POUG"
 					nbterrP0 = nbterrP0 + 1
-					' Error lines starting with "POUG" are hidden when A07_NoErrPouG is set.
+					' Error lines starting with "POUG" are held back here when A07_NoErrPouG is set.
 					AffErr = Not A07_NoErrPouG
 				Case "POUD"
 					OkAffPouD = OkAffPouD + 1
@@ -359,7 +359,7 @@ Partial Module BL07_Module_EncPouPou
 			End If
 		Next 
 		
-		If A07_NoErrPouG = False And OkAffPouD = 0 And nbterrP0 > 0 Then
+		If A07_NoErrPouG = True And OkAffPouD = 0 And nbterrP0 > 0 Then
 			For ii = 1 To a07_VAL.nberr
 				ErrLgn = RTF_module.RTF_replaceSYM(a07_VAL.lsterr(ii))
 				AffErr = True
@@ -455,7 +455,7 @@ Partial Module BL07_Module_EncPouPou
 		X1 = a07_BAR.PouD.PIVsup.X
 		'----- Moment>0
 		Call BL07_LstBou_Tri(iPA0, iTabFS, TmpVal, -1)
-		If BL07_NotasBOU_D_MzSup Then
+		If BL07_NotasBOU_D_MzSup And nlin + 2 < 100 Then
 			' Skipping two lines leaves a blank row above each title.
 			nlin = nlin + 2
 			Lin(nlin) = "Poutre à droite - Moment>0"
