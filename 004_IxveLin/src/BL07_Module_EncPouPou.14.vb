@@ -317,9 +317,9 @@ Partial Module BL07_Module_EncPouPou
                     BL07_ed_ResRecap_PIV(a07_BAR.PouG.PIVinf, wpou, "supérieurs", "inférieure", rtf)
                 End If
             End If
-        End If
-        If uRTF Then
-            RTFtab_end(rtf, False)
+            If uRTF Then
+                RTFtab_end(rtf, False)
+            End If
         End If
     End Sub
 
