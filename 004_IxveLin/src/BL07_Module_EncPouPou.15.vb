@@ -223,7 +223,7 @@ Partial Module BL07_Module_EncPouPou
             Else
                 PrintLine(Nued, msgout(-807, "", "", "") & " somme traction:")
                 PrintLine(Nued, "- avant réduction=" & Format_EFP(PIV.somN1ini, False, e_ZeroMode.formated))
-                PrintLine(Nued, "- aprés réduction", Format_EFP(PIV.somN1cal, False, e_ZeroMode.formated))
+                PrintLine(Nued, "- aprés réduction=" & Format_EFP(PIV.somN1cal, False, e_ZeroMode.formated))
             End If
             PrintLine(Nued, "Moment résistant=" & Format_MOM(PIV.MzRES, False, e_ZeroMode.formated))
         End If
@@ -298,7 +298,7 @@ Partial Module BL07_Module_EncPouPou
             End If
 
             If pou.JarretSup.typ <> e07_TypJarret.JarretAucun Then
-                rtfTab_TabSec_lin(rtf, "#-798# #-663#", pou.JarretSup.sec, pou.numat, False, 0.001, pou.JarretSup.lng)
+                rtfTab_TabSec_lin(rtf, "#-798# #-663#", pou.JarretSup.sec, pou.numat, False, 1, pou.JarretSup.lng)
             End If
 
             If pou.RenAileSup.e > 0 Then
@@ -345,7 +345,7 @@ Partial Module BL07_Module_EncPouPou
         End If
 
         ''saisie materiaux 
-        Selmat(a07_BAR.PouD.numat) = 1 : Selmat(pla.numat) = 1
+        Selmat(pou.numat) = 1 : Selmat(pla.numat) = 1
 
 
         '---------------------------------------------------------
