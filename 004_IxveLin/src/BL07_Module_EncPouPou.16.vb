@@ -106,13 +106,13 @@ Partial Module BL07_Module_EncPouPou
                 RTFtab_text(1) = stt
                 ' valeurs
                 RTFtab_val(iC2, a07_VAL.PLaD.WldW(jmax).a_cal, 0, False, e_ZeroMode.formated)      ' epaisseurs
-                RTFtab_val(iC31, a07_VAL.PLaD.WldW(jmax).alpha, 0, False, e_ZeroMode.formated)  ' angle
+                If (iC31 <> 0) Then RTFtab_val(iC31, a07_VAL.PLaD.WldW(jmax).alpha, 0, False, e_ZeroMode.formated)  ' angle
                 RTFtab_val(iC5, a07_VAL.PLaD.WldW(jmax).lng, 0, False, e_ZeroMode.formated) ' longueurs
                 RTFtab_val(iC61, a07_VAL.PLaD.WldW(jmax).p0.x, 0, False, e_ZeroMode.formated)  ' X0
                 RTFtab_val(iC71, a07_VAL.PLaD.WldW(jmax).p0.y, 0, False, e_ZeroMode.formated)  ' Y0
                 RTFtab_val(iC62, a07_VAL.PLaD.WldW(jmax).p1.x, 0, False, e_ZeroMode.formated)  ' X1
                 RTFtab_val(iC72, a07_VAL.PLaD.WldW(jmax).p1.y, 0, False, e_ZeroMode.formated)  ' Y1
-                RTFtab_val(iC12, a07_VAL.PLaD.WldW(jmax).txtrv, 0, False, e_ZeroMode.formated) ' taux de travail
+                If (iC12 <> 0) Then RTFtab_val(iC12, a07_VAL.PLaD.WldW(jmax).txtrv, 0, False, e_ZeroMode.formated) ' taux de travail
 
                 ' validation de la ligne
                 RTFtab_WriteLine(rtf, False, False, False, 0, False)
