@@ -341,7 +341,7 @@ Partial Module BL07_Module_EncPouPou
                     PrintLine(Nued, "Boulons;Groupe;Y_pivot_sup;type;  N1min;  N1'")
                     Ycalc = "   ##  ;\    \;   ####    ;\  \;###.###;###.###;&"
                 Case 3
-                    PrintLine(Nued, "Boulons;Groupe;Y_pivot_sup;type;  N1min;  N1'")
+                    PrintLine(Nued, "Boulons;Groupe;Y_pivot_inf;type;  N1min;  N1'")
                     Ycalc = "   ##  ;\    \;   ####    ;\  \;###.###;###.###;&"
             End Select
 
