@@ -309,10 +309,10 @@ Partial Module BL07_Module_EncPouPou
                 tauPerp = CSng(sigma / Math.Sqrt(2))
                 sigVM = COMMUN.VonMises(sigPerp, tauPerp, tauPar)
                 taux = pla.WldW(iw).matk * sigVM / pla.WldW(iw).matfy
-                pla.WldW(iw).txtrv = CSng(Math2d.maxi(pla.WldW(iw).txtrv, taux))
-                If pla.WldW(iw).txtrv > 1 Then
+                If taux > 1 AndAlso pla.WldW(iw).txtrv <= 1 Then
                     nbHorsTx += 1
                 End If
+                pla.WldW(iw).txtrv = CSng(Math2d.maxi(pla.WldW(iw).txtrv, taux))
                 If pla.WldW(iw).txtrv > txMax Then
                     txMax = pla.WldW(iw).txtrv
                     Select Case pla.WldW(iw).nuobj
@@ -342,10 +342,10 @@ Partial Module BL07_Module_EncPouPou
                 tauPerp = CSng(sigma / Math.Sqrt(2))
                 sigVM = COMMUN.VonMises(sigPerp, tauPerp, 0)
                 taux = pla.WldF(iw).matk * sigVM / pla.WldF(iw).matfy
-                pla.WldF(iw).txtrv = CSng(Math2d.maxi(pla.WldF(iw).txtrv, taux))
-                If pla.WldF(iw).txtrv > 1 Then
+                If taux > 1 AndAlso pla.WldF(iw).txtrv <= 1 Then
                     nbHorsTx += 1
                 End If
+                pla.WldF(iw).txtrv = CSng(Math2d.maxi(pla.WldF(iw).txtrv, taux))
                 If pla.WldF(iw).txtrv > txMax Then
                     txMax = pla.WldF(iw).txtrv
                     nomObj = "Aile" & CStr(pla.WldF(iw).nuobj)
