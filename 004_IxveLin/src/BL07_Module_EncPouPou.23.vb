@@ -141,6 +141,11 @@ Partial Module BL07_Module_EncPouPou
                         Ni0 = 0
                     End If
                     Qadm = b.coefClasseAtt * BOLERO1.nuf * (PvS - Ni0) 'QadmS
+                    If Qadm < 0 Then
+                        Call BL07_AjErr("#-879# ", _
+                            "#-746#=" & valEFP(Ni0) & " > Pv=" & Format_EFP(PvS))
+                        Qadm = 0
+                    End If
                     Qadm0max = Qadm * Nb 'Qadm total
             End Select
 
