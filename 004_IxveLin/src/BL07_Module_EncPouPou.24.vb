@@ -366,7 +366,8 @@ Partial Module BL07_Module_EncPouPou
                         c = d - eSoud
                         ' Spacing to the next bolt in the list, with the same sign rule as the top
                         ' pass.
-                        se = bouba(nu_1) - bouba(nu_1 + 1)
+                        se = 0
+                        If nu_1 < nbbou Then se = bouba(nu_1) - bouba(nu_1 + 1)
                         h0 = pou.Ame(nuCAL - 1).fy
                         Call NiEff_BouCen(c, d, se, h0, p0, e, dy)
 
@@ -529,7 +530,7 @@ Partial Module BL07_Module_EncPouPou
 
         pou.NcAdm = MZtotal
 
-        emax = pou.Aile(pou.PIVsup.nuAILE).Xsup - pou.AileCAL(pou.PIVinf.nuAILE).Xinf
+        emax = pou.AileCAL(pou.PIVsup.nuAILE).Xsup - pou.AileCAL(pou.PIVinf.nuAILE).Xinf
 
         ' With no bolts, the area and NcAdm are still set, but nothing after this runs.
         If nbbou = 0 Then Exit Sub   ' dans le cas ou il n'y a pas de BOU
