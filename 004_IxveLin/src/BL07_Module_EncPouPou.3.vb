@@ -268,6 +268,7 @@ Partial Module BL07_Module_EncPouPou
 		FicL = f
 
 		Call SetCurrentCursor(Cursors.WaitCursor)
+		Try
 
         If Not Merge Then BL07_Data_Def()
 
@@ -276,6 +277,7 @@ Partial Module BL07_Module_EncPouPou
 
 		nufi2 = FreeFile()
 		FileOpen(nufi2, f, OpenMode.Input, OpenAccess.Default, OpenShare.Default, -1)
+		Try
 
 		InputLine1(nufi2, "", "", nda)
 		If Merge Then
@@ -321,9 +323,9 @@ Partial Module BL07_Module_EncPouPou
 					' This is a string range compared as text, not a numeric range.
 					Case "GRPBOU1" To "GRPBOU9" 'attention modif 16/02/2002
 						nugrpBOU = CShort(Val(VB.Right(xac(1), 1)))
-						' Only GRPBOU1 to GRPBOU8 are read. Other numbers skip their block up to
+						' Only GRPBOU1 to GRPBOU9 are read. Other numbers skip their block up to
 						' FIN. The numbered form fills a fixed slot and never changes NbGrpBou.
-						If nugrpBOU < 9 Then
+						If nugrpBOU <= 9 Then
 							LectGrpBou(nugrpBOU, nufi2, ligne, nume, nlf, im)
 						Else
 							If IMPOSSIBLE = False Then
@@ -388,7 +390,9 @@ Partial Module BL07_Module_EncPouPou
 		End If
 
 
-		FileClose(nufi2)
+		Finally
+			FileClose(nufi2)
+		End Try
 
 		If StrRight(f, ".BLF07", False) And Not Merge Then
 			fic = FicL
@@ -414,7 +418,9 @@ Partial Module BL07_Module_EncPouPou
 
 		End If
 
-		Call SetCurrentCursor(Cursors.Default)
+		Finally
+			Call SetCurrentCursor(Cursors.Default)
+		End Try
 
 
 	End Sub
