@@ -610,8 +610,8 @@ Partial Module BL07_Module_EncPouPou
         ' Example: a 20 mm bolt gives dBou 0.02 and a maximum plate thickness of 0.04.
         a07_VAL.wEMAXI = "2d"
 
-        If eMin > a07_VAL.eMAXI Then
-            Call BL07_AjErr("#-613#", "Epaisseur platine " & Format_DIM(eMin, False, e_ZeroMode.formated) & " > " & a07_VAL.wEMAXI & "=" & Format_DIM(a07_VAL.eMAXI, False, e_ZeroMode.formated))
+        If eMax > a07_VAL.eMAXI Then
+            Call BL07_AjErr("#-613#", "Epaisseur platine " & Format_DIM(eMax, False, e_ZeroMode.formated) & " > " & a07_VAL.wEMAXI & "=" & Format_DIM(a07_VAL.eMAXI, False, e_ZeroMode.formated))
         End If
 
         '-----------------------------------------------------------------
