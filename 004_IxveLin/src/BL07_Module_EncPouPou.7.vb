@@ -138,7 +138,7 @@ Partial Module BL07_Module_EncPouPou
             GNewCotation(cota, CK - 0.02, 0.01, -1, OptAffAtt(CONSTANT.e_GR_Att_ProductionDetaillee.PLA_mp_bou_ep1_num).LngCotaCourt, 2)
         End If
         '''''''''''Cotation de la largeur de plat
-        XC = 0
+        XC = A07_XVuePlat - x0Plat
         If OA.VPLA_pla_CotV Then
             XC = A07_XVuePlat - x0Plat - CK
             nbPcota = 2
