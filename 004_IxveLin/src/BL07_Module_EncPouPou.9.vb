@@ -179,8 +179,8 @@ Partial Module BL07_Module_EncPouPou
     End Sub
 
     ''' <summary>
-    ''' Writes one stud as a straight segment at constant depth zbou. The other two coordinates swap
-    ''' the plan point: the plan y gives the first one and the plan x the second. Each is shifted by
+    ''' Writes one stud as a straight segment at constant depth zbou. The other two coordinates take
+    ''' the plan point: the plan x gives the first one and the plan y the second. Each is shifted by
     ''' the matching component of the left or right offset vector.
     ''' </summary>
     Sub Pers_Bou04(ByRef zbou As Single, ByRef pbou As Math2d.point2D, ByRef dVG As Math2d.point2D, ByRef dVD As Math2d.point2D, ByRef n As Short)
@@ -190,12 +190,12 @@ Partial Module BL07_Module_EncPouPou
         d1 = zbou
         d2 = zbou
 
-        x1 = pbou.y + dVG.x
-        x2 = pbou.y + dVD.x
+        x1 = pbou.x + dVG.x
+        x2 = pbou.x + dVD.x
 
         Dim y1, y2 As Single
-        y1 = pbou.x + dVG.y
-        y2 = pbou.x + dVD.y
+        y1 = pbou.y + dVG.y
+        y2 = pbou.y + dVD.y
 
         DO4_Export.DO4_Write_Segment3D(n, d1, x1, y1, d2, x2, y2)
     End Sub
