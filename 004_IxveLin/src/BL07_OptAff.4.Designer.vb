@@ -537,7 +537,7 @@ Partial Class BL07_OptAff
         Me.SSTab1.ItemSize = New System.Drawing.Size(42, 18)
         Me.SSTab1.Location = New System.Drawing.Point(0, 40)
         Me.SSTab1.Name = "SSTab1"
-        Me.SSTab1.SelectedIndex = 5
+        Me.SSTab1.SelectedIndex = 4
         Me.SSTab1.Size = New System.Drawing.Size(475, 304)
         Me.SSTab1.TabIndex = 0
         '
