@@ -73,6 +73,7 @@ Partial Class BL07
                                 NbGrpBou = 0
                             End If
                             NbGrpBou = NbGrpBou + 1
+                            If nuGRPBOUselec > NbGrpBou Then nuGRPBOUselec = NbGrpBou
                             GrpBou(NbGrpBou).setFrom(BL07_BoltWizard.tmpGrp)
                             IsInitializing = True
                             iniLoadForm = True
