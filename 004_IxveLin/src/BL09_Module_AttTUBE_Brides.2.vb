@@ -234,6 +234,7 @@ Partial Module BL09_Module_AttTUBE_Brides
             iatt = BOLERO1.ATT_info(iell).att_num
 
             'Att Entete des numéros de lignes
+            savUTI_NbColN = 5
             Call DecBlocUTI(savUTI_nufic, "DON_ATT", 6, savUTI_NbColN, 2, _
                             iatt)
             ' Line numbering restarts for each block.
