@@ -211,7 +211,7 @@ Partial Module BL09_Module_AttTUBE_Brides
                         If AfCot Then
                             'Cota à ajouter vertical
 
-                            If OA.VPLA_pla_CotV Then
+                            If OA.VPLA_bou_cotV Then
                                 Dim pts2d(100) As Math2d.point2D, nb As Short
                                 Dim ligneCota As Math2d.t_line2d
                                 Dim p1, p2 As Short
@@ -244,7 +244,7 @@ Partial Module BL09_Module_AttTUBE_Brides
                             End If
 
                             If OA.VPLA_bou_CotH Then
-                                CotH_BouV(TUBh, BRDh, BRDb, decalageCota, ycot, xv, yv)
+                                CotH_BouV(TUBb, BRDh, BRDb, decalageCota, ycot, xv, yv)
                             End If
 
                             VueCoté_Cot_BrdR(BRDh, BRDb, decalageCota, ycot, xv, yv, xcot)
