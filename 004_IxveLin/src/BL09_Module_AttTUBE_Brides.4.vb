@@ -99,7 +99,7 @@ Partial Module BL09_Module_AttTUBE_Brides
                 RTFTab_LineEFP(rtf, 10400, fo, "=Pf*effet_levier", 0)
                 ' ss1 > "" is True exactly when the plate check is flagged.
                 RTFTab_LineEFP(rtf, 10453, gv, ss1, ss1 > "")
-                RTFTab_LineTX(rtf, 10413, fo / gv, ss1, True)
+                RTFTab_LineTX(rtf, 10413, fo / gv, ss1, ss1 > "")
                 RTFtab_end(rtf, True)
             Else
                 Pimag(444, True)
