@@ -198,6 +198,10 @@ Private Sub BL09_Calcul_BridCirc_Bou(Optional ByRef rtf As RTFENGINECOMLib.GrRtf
     hd = 1 - 1 / fr + 1 / (fr * Log(gf / fs)) 'EFFET LEVIER
 
     nbBouCalc = hi * hd * fq / (0.67 * gs)    'Pour accepter l'effort de traction
+    If Single.IsInfinity(nbBouCalc) Then
+        BL09_AjErr("#-613#", "effet levier ou résistance des boulons non calculable")
+        nbBouCalc = 0
+    End If
     ' The minimum count is never below 4, and it steps by 1 whatever the parity setting.
     Att09.BrdC_Bou_NbMin = 4 'accepter l'effort minimum de traction
     Do While Att09.BrdC_Bou_NbMin < nbBouCalc
