@@ -97,7 +97,7 @@ Partial Module BL09_Module_AttTUBE_Brides
         Call DO4_Write_LstGrp()
         Call DO4_Write_LstMat()
         ' The same string is passed as the material name of every bolt element below.
-        gtmp = "Q" + ChgComma(CStr(Eclisse.BouCls), "", "", "", "", "", "")
+        gtmp = "Q" + ChgComma(CStr(Att09.BouClasse.ClasBou), "", "", "", "", "", "")
         Call DO4_Write_LinMatBOU(gtmp)
 
         Call DO4_Write_LstSec()
@@ -540,7 +540,7 @@ Partial Module BL09_Module_AttTUBE_Brides
                 Call WLD_coef_alpha(Att09.WLD_a, "", Note)
                 Call RTFTab_Line(rtf, "coef réduction (\symbol a)", CStr(Att09.WLD_alpha), "", Note, 0, "")
             End If
-            Call RTFTab_LinePRS(rtf, "\symbol s" & RTFindice("w"), Att09.WLD_fy, "F/(0.85*L*a*\symbol a)", 0)
+            Call RTFTab_LinePRS(rtf, "\symbol s" & RTFindice("w"), Att09.WLD_sigma, "F/(0.85*L*a*\symbol a)", 0)
             Call RTFTab_LineTX(rtf, "taux de travail", Att09.WLD_txtrv, "", 0)
 
             Call RTFtab_end(rtf, True)
@@ -553,7 +553,7 @@ Partial Module BL09_Module_AttTUBE_Brides
             Call PrintLine(Nued, "   contrainte admissible =" & FormatPRS(Att09.WLD_fy))
             Call PrintLine(Nued, "   effort traction maximum (F)=", FormatEFP(Att09.MaxFx, e_ZeroMode.formated))
             If Att09.WLD_alpha <> 1 Then Call PrintLine(Nued, "   coef réduction (alpha)=", Att09.WLD_alpha)
-            Call PrintLine(Nued, "   contrainte =" & valPRS(Att09.WLD_fy))
+            Call PrintLine(Nued, "   contrainte =" & valPRS(Att09.WLD_sigma))
             ' txtrv is a ratio. Example: 0.85 prints 85%.
             Call PrintLine(Nued, "   taux de travail =", CStr(Att09.WLD_txtrv * 100) & "%")
             Call PrintLine(Nued, "")
@@ -569,7 +569,7 @@ Partial Module BL09_Module_AttTUBE_Brides
         ' Output mode replaces any existing file.
         Call FileOpen(fno, f, OpenMode.Output, OpenAccess.Default, OpenShare.Default, -1)
         ' CShort(True) writes -1. On loading, any non-zero column reads back as True.
-        Call PrintLine(fno, "RES         " & CShort(ED09_détails) & " " & CShort(ED09_Soudure))
+        Call PrintLine(fno, "RES         " & CShort(ED09_détails) & " " & CShort(ED09_Soudure) & " " & CShort(ED09_ValInterm))
         Call AttOptED_SaveNote(fno, e_JType.TubeBride)
         ' Page layout is appended only when EdSavMisePage is set.
         If EdSavMisePage Then Call SaveMisePage(fno)
