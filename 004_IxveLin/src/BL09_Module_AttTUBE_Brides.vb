@@ -160,6 +160,7 @@ Partial Module BL09_Module_AttTUBE_Brides
 		
 		nufic = COMMUN.FreeFile()
 		COMMUN.FileOpen(nufic, f, OpenMode.Input)
+		Try
 		
 		BOLERO1.InputLine1(nufic, ext, fst, v)
 
@@ -250,7 +251,12 @@ Partial Module BL09_Module_AttTUBE_Brides
             affmsg(-300, nuBOU & "")
         End If
 
-		COMMUN.FileClose(nufic)
+		Catch
+			SetCurrentCursor(Cursors.Default)
+			Throw
+		Finally
+			COMMUN.FileClose(nufic)
+		End Try
 
 		
 		';Mise à jour du nom de fichier utilisateur une fois toutes les erreurs
@@ -399,6 +405,7 @@ Partial Module BL09_Module_AttTUBE_Brides
                 'commentaire
             ElseIf NoLoad_All = True Then
                 'rien
+                If xac(1) = "FIN" Then Exit While
             Else
                 x = xac(1)
                 Select Case x
