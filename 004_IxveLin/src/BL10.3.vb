@@ -335,8 +335,8 @@ Partial Friend Class BL10
 		
 		Call ini_plus_moins(imgPSEC_PLUS, imgPSEC_Moins)
 		Dim I As Short
-		' Plus/minus buttons are set for diagonal section controls 0 and 1 only.
-		For I = 1 To 2
+		' Plus/minus buttons are set for diagonal section controls 0 to 2.
+		For I = 1 To 3
 			Call ini_plus_moins(imgDSEC_Plus.Item(I - 1), imgDSEC_Moins.Item(I - 1))
 		Next I
 		
