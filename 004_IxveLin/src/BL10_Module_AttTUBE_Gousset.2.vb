@@ -11,6 +11,9 @@ Partial Module BL10_Module_AttTUBE_Gousset
         Static Sou_GT(3) As Single 'soudure gousset/tube
         Static Sou_T(3) As Single 'cisaillement tube
         Static epgou(3) As Single 'epaisseur mini du gousset
+        Static SectNet(3) As Single 'section nette du gousset secondaire
+        Static SouGC(3) As Single 'soudure gousset/chape
+        Static SouCT(3) As Single 'soudure chape/tube
         Static Sect_Nette As Single 'section nette du gousset secondaire
         Static fy_Soudure As Single 'limite elastique des soudures
         Static Sou_GC As Single 'soudure gousset/chape
@@ -52,6 +55,9 @@ Partial Module BL10_Module_AttTUBE_Gousset
             AntDim = "      \                    \ ###0.00 mm     !   ##0.00 (#0.00%) &"
             AntupF2 = "      \                    \ ###0.00 kg/cm2 !   ##0.00 (#0.00%) &"
             AntupF1 = "      \                    \ ###0.00 kg/cm2 ! #*##0.00 (#0.00%) &"
+            nBolCadre = 3
+            nbdJudas = 4
+            nBolTaux = 5
 
             'Affichage Pour le cadre compose.
             If att10.FiletageNoCis Then
@@ -123,14 +129,14 @@ Partial Module BL10_Module_AttTUBE_Gousset
                         RTFtab_text(nBolTaux) = "=" & valDIM(att10.diag(iD).gchp.GOU_H, False, False) & "x" & valDIM(att10.diag(iD).gchp.GOU_e, False, False)
                         Call RTFtab_WriteLine(rtf, False, False, False, 0, False)
                         RTFtab_text(1) = "Section nette"
-                        RTFtab_text(2) = FormatSEC(Sect_Nette)
+                        RTFtab_text(2) = FormatSEC(SectNet(i))
                         RTFtab_text(nbdJudas) = Unit_SEC()
                         RTFtab_text(nBolTaux) = "=(" & valDIM(att10.diag(iD).gchp.GOU_H, False, False) & "-dtr)x" & valDIM(att10.diag(iD).gchp.GOU_e, False, False)
                         Call RTFtab_WriteLine(rtf, False, False, False, 0, False)
                     Else
                         PrintLine(Nued, "   Calcul gousset de tube")
                         PrintLine(Nued, "      Section brute=" & valDIM(att10.diag(iD).gchp.GOU_H, False, False) & "x" & valDIM(att10.diag(iD).gchp.GOU_e, False, False))
-                        PrintLine(Nued, "      Section nette=" & CStr(Sect_Nette) & "mm2")
+                        PrintLine(Nued, "      Section nette=" & CStr(SectNet(i)) & "mm2")
                     End If
                     If att10.diag(iD).gchp.GOU_e <> 0 Then
                         s(1) = "Epaisseur"
@@ -175,11 +181,11 @@ Partial Module BL10_Module_AttTUBE_Gousset
                         Call Prn_imDIMmin(rtf, AntDim, nBolCadre, nbdJudas, nBolTaux)
 
                         s(1) = "Soudure Gousset/Chape"
-                        v(2) = Sou_GC
+                        v(2) = SouGC(i)
                         v(4) = fy_Soudure
                         Call Prn_imSigm(rtf, AntupF2, nBolCadre, nbdJudas, nBolTaux)
                         s(1) = "Soudure Chape/Tube"
-                        v(2) = Sou_CT
+                        v(2) = SouCT(i)
                         v(4) = fy_Soudure
                         Call Prn_imSigm(rtf, AntupF2, nBolCadre, nbdJudas, nBolTaux)
                     End If
@@ -373,6 +379,7 @@ ReCal:
             'Section boulonnee
 
             Sect_Nette = (att10.diag(id).gchp.GOU_H - att10.diag(id).gchp.BouDia.DiaTrou * att10.diag(id).gchp.Bou_NY) * att10.diag(id).gchp.GOU_e
+            SectNet(i) = Sect_Nette
             ' cs is bolt diameter times bolt count, the bearing length per unit of plate
             ' thickness. This is why Bou_NX and Bou_NY are forced to at least 1 above.
             cs = att10.diag(id).gchp.BouDia.diabou / 1000 * att10.diag(id).gchp.Bou_NX * att10.diag(id).gchp.Bou_NY
@@ -479,6 +486,8 @@ ReCal:
                     Sou_GC = FDmax / (att10.diag(id).gchp.GOU_H * 2 * att10.diag(id).gchp.Gou_Asoud)
                 End If
 
+                SouGC(i) = Sou_GC
+                SouCT(i) = Sou_CT
                 att10.diag(id).gchp.W_TubChp_txtrv = Sou_CT / fy_Soudure
                 att10.diag(id).gchp.W_ChpGou_txtrv = Sou_GC / fy_Soudure
             End If
@@ -510,14 +519,14 @@ ReCal:
             AB_r = att10.diag(id).gchp.dx_local + att10.diag(id).gchp.Bou_Pince1
             ' creation des boulons du gousset
             For k = 1 To att10.diag(id).gchp.Bou_NX 'boucle suivant x
-                ' Bou_dy is treated here as the total spread across the plate. Rows are centred on
-                ' the axis. For example, NY = 3 and dy = 0.1 give offsets -0.05, 0 and 0.05. With
+                ' Bou_dy is the spacing between rows across the plate. Rows are centred on
+                ' the axis. For example, NY = 3 and dy = 0.05 give offsets -0.05, 0 and 0.05. With
                 ' one row the bolt sits on the axis, and t is never needed.
                 If att10.diag(id).gchp.Bou_NY < 2 Then
                     AB_t = 0
                 Else
-                    AB_t = -att10.diag(id).gchp.Bou_dy / 2
-                    t = att10.diag(id).gchp.Bou_dy / (att10.diag(id).gchp.Bou_NY - 1)
+                    AB_t = -att10.diag(id).gchp.Bou_dy * (att10.diag(id).gchp.Bou_NY - 1) / 2
+                    t = att10.diag(id).gchp.Bou_dy
                 End If
                 For j = 1 To att10.diag(id).gchp.Bou_NY 'boucle suivant y
                     ' This rotates the local position (AB_r along the diagonal, AB_t across it) by
