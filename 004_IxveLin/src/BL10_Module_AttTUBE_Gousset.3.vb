@@ -71,7 +71,7 @@ Partial Module BL10_Module_AttTUBE_Gousset
             RTFtab_text(nucolU) = Unit_PRS()
             If adm <> 0 Then
                 RTFtab_text(nucolA) = valPRS(adm)
-                RTFtab_text(nucolR) = Math.Round(v(6)) & "%" & s(6)
+                RTFtab_text(nucolR) = Math.Round(v(6)) & "%" & s(7)
             Else
                 RTFtab_text(nucolA) = ""
                 RTFtab_text(nucolR) = ""
@@ -108,7 +108,7 @@ Partial Module BL10_Module_AttTUBE_Gousset
                 RTFtab_text(nucolA) = ""
                 RTFtab_text(nucolR) = ""
             End If
-            RTFtab_WriteLine(rtf, False, False, False, v(2) > v(4) And v(4) > 0, False)
+            RTFtab_WriteLine(rtf, False, False, False, v(2) < v(4) And v(4) > 0, False)
         Else
             PrintLine(Nued, usin(imLong))
         End If
@@ -364,8 +364,8 @@ Partial Module BL10_Module_AttTUBE_Gousset
             For ncalc = 1 To nbcas
                 ' WLD_cal reads column 1 as N, column 2 as T and column 3 as M, so this column
                 ' order sets which force is treated as axial.
-                eff(ncalc, 1) = ieffT(ncalc)
-                eff(ncalc, 2) = ieffZ(ncalc)
+                eff(ncalc, 1) = ieffZ(ncalc)
+                eff(ncalc, 2) = ieffT(ncalc)
                 eff(ncalc, 3) = ieffR(ncalc)
 
                 For n1 = 1 To 3
