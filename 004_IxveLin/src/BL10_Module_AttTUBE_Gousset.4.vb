@@ -25,12 +25,12 @@ Partial Module BL10_Module_AttTUBE_Gousset
             MaxF(ss).nom = "MaxFx" & ss
             MinF(ss).nom = "MinFx" & ss
         Next
+        att10.nberr = 0
         BL10_ini_sec() 'initialisations
         ini_OA()
         CmbG = New t_NewNuCmb 'BL03 : efforts modifies par presence des barres obliques
         CmbD = New t_NewNuCmb
         CmbM = New t_NewNuCmb
-        att10.nberr = 0
         ' This coefficient is 2 when the deformation is a problem and 3 otherwise.
         att10.coefPdia = IIf(att10.DeformationGenante, 2, 3)
         att10.Bou_MaxTXTRV = 0
@@ -552,9 +552,9 @@ Partial Module BL10_Module_AttTUBE_Gousset
         'section rabattue
         If OA.Elev_AffSec_P And A10_D_SecMemb <> 0 Then
             Dim d As Single
-            ' The folded section is offset by the distance plus half the chord width; for example,
+            ' The folded section is offset by the size of the distance plus half the chord width; for example,
             ' D=100 and b=200 give d=-200. The sign of D picks the end of the chord.
-            d = -(A10_D_SecMemb + att10.sec.pro.b / 2)
+            d = -(Abs(A10_D_SecMemb) + att10.sec.pro.b / 2)
             Select Case A10_D_SecMemb
                 Case Is > 0
                     xyLok = Point_axelocal_2pt(lcent.fin, l_axe.Deb, d, 0)
