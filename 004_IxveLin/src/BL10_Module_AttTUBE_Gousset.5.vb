@@ -369,7 +369,7 @@ Partial Module BL10_Module_AttTUBE_Gousset
             chkruine = False
             ' This guard avoids dividing by a zero bolt-class stress.
             If .BouClasse.sig > 0 Then
-                PEN_set(penBOU, (.diag(ndiag).gchp.Bou_Sigma / .BouClasse.sig * 100) > 1, False)
+                PEN_set(penBOU, (.diag(ndiag).gchp.Bou_Sigma / .BouClasse.sig * 100) > 100, False)
             End If
             '-Position du trou par rapport a la semelle poteau ou le gousset
             GouBou_Diam_trou = .diag(ndiag).gchp.BouDia.DiaTrou
@@ -401,11 +401,11 @@ Partial Module BL10_Module_AttTUBE_Gousset
                     If .diag(ndiag).gchp.Bou_NY < 2 Then
                         depl3 = 0
                     Else
-                        ' Rows are spread evenly over Bou_dy, centred on the axis. With dy = 0.1
+                        ' Rows are Bou_dy apart, centred on the axis. With dy = 0.05
                         ' and NY = 3 they sit at −0.05, 0 and 0.05. This is reset for each column
                         ' because depl3 is advanced per row.
-                        depl3 = -.diag(ndiag).gchp.Bou_dy / 2
-                        Decalg = .diag(ndiag).gchp.Bou_dy / (.diag(ndiag).gchp.Bou_NY - 1)
+                        depl3 = -.diag(ndiag).gchp.Bou_dy * (.diag(ndiag).gchp.Bou_NY - 1) / 2
+                        Decalg = .diag(ndiag).gchp.Bou_dy
                     End If
                     For cNY = 1 To .diag(ndiag).gchp.Bou_NY
 
@@ -516,8 +516,8 @@ Partial Module BL10_Module_AttTUBE_Gousset
                         If .diag(ndiag).gchp.Bou_NY < 2 Then
                             depl3 = 0
                         Else
-                            depl3 = -.diag(ndiag).gchp.Bou_dy / 2
-                            Decalg = .diag(ndiag).gchp.Bou_dy / (.diag(ndiag).gchp.Bou_NY - 1)
+                            depl3 = -.diag(ndiag).gchp.Bou_dy * (.diag(ndiag).gchp.Bou_NY - 1) / 2
+                            Decalg = .diag(ndiag).gchp.Bou_dy
                         End If
 
                         For cNY = 1 To .diag(ndiag).gchp.Bou_NY
@@ -753,7 +753,7 @@ Partial Module BL10_Module_AttTUBE_Gousset
                             'et si elle existe.
                             '---------------------------------------------------------
                             If Not chkruine Then PEN_set(penWLD, False, False)
-                            GouSec_ptssp = .diag(ndiag).gchp.Gou_Asoud
+                            GouSec_ptssp = .diag(ndiag).gchp.Gou_Asoud / 0.7
                             GconSec_c.Nsegments = 0
                             GconSec_c.Polygones(1).setFrom( _
                                 PolygoneR(.diag(ndiag).gchp.GOU_e + 2 * GouSec_ptssp,
@@ -800,9 +800,8 @@ Partial Module BL10_Module_AttTUBE_Gousset
                 If .diag(ndiag).gchp.Bou_NY < 2 Then
                     depl3 = 0
                 Else
-                    depl3 = -.diag(ndiag).gchp.Bou_dy / 2
-                    Decalg = .diag(ndiag).gchp.Bou_dy / _
-                        (.diag(ndiag).gchp.Bou_NY - 1)
+                    depl3 = -.diag(ndiag).gchp.Bou_dy * (.diag(ndiag).gchp.Bou_NY - 1) / 2
+                    Decalg = .diag(ndiag).gchp.Bou_dy
                 End If
                 ' Each hole row gets two lines at ± the hole radius across the gusset's full
                 ' width. No polygons are drawn, and the segment count ends at 2 × Bou_NY.
