@@ -226,6 +226,7 @@ Partial Module BL10_Module_AttTUBE_Gousset
 
         numfic = FreeFile()
         FileOpen(numfic, f, OpenMode.Input, OpenAccess.Default, OpenShare.Default, -1)
+        Try
         ' The first line carries the file version and the second the joint's title; both must be
         ' read before the keyword loop starts.
         InputLine1(numfic, lib1, lib2, version) 'lecture de la version du fichier
@@ -273,7 +274,12 @@ Partial Module BL10_Module_AttTUBE_Gousset
         If nuprim > 0 Then
             affmsg(-300, CStr(nuprim), "", "", "")
         End If
-        FileClose(numfic)
+        Catch
+            SetCurrentCursor(Cursors.Default)
+            Throw
+        Finally
+            FileClose(numfic)
+        End Try
 
 
         ' Only a .BLF10 file becomes the current file, updates the last-file entry and folder, and
