@@ -100,8 +100,8 @@ Partial Module BL10_Module_AttTUBE_Gousset
         ' The fields are read by position. With the default string this gives EChp_mini 0.01,
         ' EGou_Def 0, GOU_PEN 0, Lng_PEN 0.100, bolt diameter 12 and 1 bolt in X.
         DecompCfgStr("BL10_DEFAUT_GCHP", ".01 0 0 0.100  12 1", False, "")
-        O5_GChp_EChp_mini = xai(1)
-        O5_GChp_EGou_Def = xai(2)
+        O5_GChp_EChp_mini = xad(1)
+        O5_GChp_EGou_Def = xas(2)
         O5_Gchp_GOU_PEN = xai(3)
         O5_Gchp_Lng_PEN = xas(4)
         O5_Gchp_Bou_Dia = xai(5)
