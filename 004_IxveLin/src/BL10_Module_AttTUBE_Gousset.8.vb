@@ -710,8 +710,8 @@ Partial Module BL10_Module_AttTUBE_Gousset
                     ElseIf xac(ss_item) = "SCOT" Then
                         A10_Elev_SBOU_cotX = (xai(3) <> 0)
                         A10_Elev_SGOU_cotX = (xai(4) <> 0)
-                        A10_Elev_SBOU_cotY = (xai(3) <> 0)
-                        A10_Elev_SGOU_cotY = (xai(4) <> 0)
+                        A10_Elev_SBOU_cotY = (xai(5) <> 0)
+                        A10_Elev_SGOU_cotY = (xai(6) <> 0)
 
                     ElseIf xac(ss_item) = "SBOU" Then
                         ' Same order as the "ELEV SBOU" line written by BL10_OPTGRA_save: axis
