@@ -320,7 +320,7 @@ Partial Module BL10_Module_AttTUBE_Gousset
                 Case "MAT"
                     BL10_TplCodes = NomMateriau(att10.PGOU_numat)
                 Case "MAT.FY"
-                    BL10_TplCodes = NomMateriau(CInt(att10.PGOU_fy))
+                    BL10_TplCodes = valPRS(att10.PGOU_fy)
                 Case "TXTRV"
                     BL10_TplCodes = FormatTX(att10.PGOU_txtrv)
                 Case "DEBORD1" To "DEBORD3"
