@@ -228,8 +228,8 @@ Partial Module BL11_Module_AttTUBE_Soudés
 
         '***************************************************************************************************************************
         w = 3
-        ' Angle is the chord angle here, not the brace angle.
-        Angle = Att11.memb.AngleMembrure
+        ' Angle is the brace angle.
+        Angle = Att11.barre(nudiag).AngleMembrure
 
         '*****************************************************************************
 
@@ -346,11 +346,11 @@ Partial Module BL11_Module_AttTUBE_Soudés
                 End If
 
                 '
-                If n1 < 0 And n2 > 0 Then
+                If Att11.barre(1).EffortNormal(i) < 0 And Att11.barre(2).EffortNormal(i) > 0 Then
                     alpha_r = alpha
                     b = b1
                 End If
-                If n2 < 0 And n1 > 0 Then
+                If Att11.barre(2).EffortNormal(i) < 0 And Att11.barre(1).EffortNormal(i) > 0 Then
                     alpha_r = beta
                     b = b2
                 End If
@@ -605,7 +605,7 @@ Partial Module BL11_Module_AttTUBE_Soudés
         barre.setFrom(Att11.barre(nudiag))
         Angle = barre.AngleMembrure
 
-        Att11.NuArticle(w) = 64413
+        Att11.NuArticle(w) = 64113
 
         With barre
             '65.3.2
@@ -879,9 +879,6 @@ Partial Module BL11_Module_AttTUBE_Soudés
                         '-------------------------------------------------------------------------------------------
                         N_barre = Att11.barre(nudiag).EffortNormal(j)
 
-                        ' This is written for every scanned load case. The stored resistance is
-                        ' therefore Qu*C1 of the last scanned case, not of the governing one.
-                        .ResRuineBarre.ValMaxRuine(w) = Qu * C1
                         ' C1 is capped at 1. A negative C1 flags fr_AssBug for that case, and that
                         ' case is not compared.
                         If C1 < 0 Then
@@ -892,6 +889,7 @@ Partial Module BL11_Module_AttTUBE_Soudés
                             If P > F Then
                                 F = P
                                 .ResRuineBarre.ValRuine(w) = N_barre       'Vy
+                                .ResRuineBarre.ValMaxRuine(w) = Qu * C1
 
                                 .ResRuineBarre.CasRuine(w) = j
                             End If
@@ -1130,7 +1128,7 @@ Partial Module BL11_Module_AttTUBE_Soudés
             For j = 1 To Att11.MaxNb
                 If Att11.VerifK(j) = t_type_assemblage.Y Then
                     V = Att11.barre(nudiag).EffortNormal(j)
-                    If Nmax < Math.Abs(V) Then
+                    If Math.Abs(Nmax) < Math.Abs(V) Then
                         cas = j
                         Nmax = V
 
