@@ -85,8 +85,8 @@ Partial Module BL11_Module_AttTUBE_Soudés
 					' The first scan only decides whether this effort type has any non-zero value.
 					' The second writes one EFF0 line per case, and all-zero cases are skipped.
 					If Not effnul Then
-						effnul = True
 						For nocas = 1 To CMN_CM.nbcas
+							effnul = True
 							For i = 1 To 3
 								If ATT_info(deplac).eff0(ieff, nocas, i) <> 0 Then
 									effnul = False : Exit For
