@@ -419,7 +419,7 @@ FinVerif:
 
         IniResRuine(Att11.ResRuineMemb)
 
-        nuMat = Att11.P_numat
+        nuMat = Att11.P_numat : If nuMat = 0 Then nuMat = Att11.diag(1).numat : If nuMat = 0 Then nuMat = nuMatAcier
         fe0 = Materiau(nuMat).fy
         ee0 = Materiau(nuMat).e
         e0 = Att11.P_SEC.pro.tf
@@ -463,6 +463,7 @@ FinVerif:
         ' Only braces 1 and 2 are compared. For example, 5 mm × 235 = 1175 and 4 mm × 355 = 1420
         ' give 1175.
         Att11.FerTr = mini(Att11.barre(1).epaisseur * Att11.barre(1).Fe, Att11.barre(2).epaisseur * Att11.barre(2).Fe)
+        If Att11.nbdiag < 2 Then Att11.FerTr = Att11.barre(1).epaisseur * Att11.barre(1).Fe
 
         ' The chord section type selects the NF P22 part and its validity check. A joint type not
         ' listed leaves the norm set but runs no joint check.
