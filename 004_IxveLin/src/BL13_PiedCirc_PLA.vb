@@ -391,6 +391,7 @@ Module BL13_PiedCirc_PLA
             '
             'position de la tige 1
             PiedCirc_PLA.Tig_s1 = (b - PiedCirc_PLA.Tig_Dis) / 2
+            RposTige = PiedCirc_PLA.Tig_Dis / 2
             'controles parametres
             ' pince correcte
             '
@@ -770,7 +771,7 @@ p_ERR:
 
             'calcul du moment sur section AB
             .lineAB_MOMmax = pied.NjMax * a2
-            .lineAB_MOMadm = (.PLA_fy * .PLA_e ^ 2 / 2 * 2 * (bp / Math.Sqrt(2) - pied.POT.sec.pro.h / 2))
+            .lineAB_MOMadm = (.PLA_fy * .PLA_e ^ 2 / 6 * 2 * (bp / Math.Sqrt(2) - pied.POT.sec.pro.h / 2))
             .lineAB_tx = .lineAB_MOMmax / .lineAB_MOMadm
             .PLA_tx = Maxi(.PLA_tx, .lineAB_tx)
             .lineAB_tpmin = Math.Sqrt(3 * pied.NjMax * a2 / (pied.PLA_fy * (bp / Math.Sqrt(2) - pied.POT.sec.pro.h / 2)))
@@ -847,6 +848,7 @@ p_ERR:
         nu = 1
         nufichi = FreeFile()
         FileOpen(nufichi, f, OpenMode.Input, OpenAccess.Default, OpenShare.Default, -1)
+        Try
         ' The first line and the title are read before the loop; nbl counts them so later line
         ' counts match the file.
         InputLine1(nufichi, xc, ficdon, DemAuCalcul)
@@ -905,8 +907,13 @@ p_ERR:
             If dcp > 0 Then affmsg(-300, CStr(dcp))
         End If
         '
+        Catch
+            SetCurrentCursor(Windows.Forms.Cursors.Default)
+            Throw
+        Finally
         ' fermeture fichier
         FileClose(nufichi)
+        End Try
         '
         ' affectation titre projet et pages graphiques à partir du fichier .blf
         If StrRight(f, ".BLF13") And Not Merge Then
@@ -1589,6 +1596,7 @@ p_ERR:
         For ix = -1 To 1 Step 2
             xtig = xv + (b2 - PiedCirc_PLA.Tig_s1) * ix
             TegLarg = 0
+            Angle = 0
             nutig = 1
             Do While nutig <= PiedCirc_PLA.PlatD.Nb
                 If Math.Abs(xtig - PiedCirc_PLA.PlatD.bX(nutig)) < 0.0001 Then
@@ -2132,7 +2140,6 @@ p_ERR:
 
         'affichage des combinaisons automatiques
         If attEdOpt.CmbAuto Then BOLERO1.ATT_EdCmbAuto(rtf)
-        If attEdOpt.CmbPerso Then CBU_Module.editRDMcmb(rtf, 0)
         'affichage des efforts maxi de la structure
         If attEdOpt.EffMax Then
             ' With a single ELU case, the maxima table is not printed.

@@ -136,7 +136,6 @@ Partial Module BL11_Module_AttTUBE_Soudés
 
             j = 11
             If AttOptED(j).CmbAuto Then Call ATT_EdCmbAuto(rtf)
-            If AttOptED(j).CmbPerso Then Call editRDMcmb(rtf, 0)
 
             If AttOptED(j).EffMax Then
                 Call BL_Ed_EFFmax_treillis(.MaxNb, .MaxNfo, 2, .MaxEf0, .nbdiag, .MaxEff, e_JType.TubeSoudure, rtf)

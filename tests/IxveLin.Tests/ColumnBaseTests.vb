@@ -129,7 +129,7 @@ Public Class ColumnBaseTests
 
     ''' <summary>
     ''' BL13, the circular tube on a base plate: created by CREA_PIED.TUBCIRC.PLA, no load gives a
-    ''' zero ratio, two load cases a ratio the plate and rods decide, drawn with the ratio; the note
+    ''' zero ratio, two load cases the plate's ratio (10 mm too thin for them), drawn with the ratio; the note
     ''' is an RTF file that names the tube; the display options open its own window.
     ''' </summary>
     <Fact>
@@ -146,7 +146,7 @@ Public Class ColumnBaseTests
                     f.Close()
                 End Sub))
             Assert.Equal(0.0!, r(0))
-            Assert.InRange(r(1), 0.1!, 1.0!)
+            Assert.InRange(r(1), 1.0!, 2.0!)
             Assert.Equal("BL13_OptAff", Seen(0))
             Assert.NotNull(w.GRAPH.BackgroundImage)
             Dim note As String = File.ReadAllText(RTFoutputFILE)
