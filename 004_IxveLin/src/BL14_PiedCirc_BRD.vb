@@ -137,6 +137,10 @@ Module BL14_PiedCirc_BRD
         ' Same rule for the coating: 0 in PLA_nurev_ini takes POT.nurev.
         PiedCirc_BRD.PLA_nurev = PiedCirc_BRD.PLA_nurev_ini : If PiedCirc_BRD.PLA_nurev = 0 Then PiedCirc_BRD.PLA_nurev = PiedCirc_BRD.POT.nurev
 
+        'dimensions de la plaque
+        PiedCirc_BRD.PLA_d = PiedCirc_BRD.PLA_d_ini
+        PiedCirc_BRD.PLA_e = PiedCirc_BRD.PLA_e_ini
+
     End Sub
 
     '*****************************************************************************************
@@ -176,10 +180,12 @@ Module BL14_PiedCirc_BRD
         'Ouverture
 
         SetCurrentCursor(Cursors.WaitCursor)
+        Try
         lastnu = 1
         nufic = CShort(FreeFile())
 
         FileOpen(nufic, f, OpenMode.Input)
+        Try
 
         InputLine1(nufic, xtyp, xdat, lotx)
         Input(nufic, TitreAttache)
@@ -237,7 +243,9 @@ Module BL14_PiedCirc_BRD
         End If
 
         'FIN des LECTURES
+        Finally
         FileClose(nufic)
+        End Try
 
         If StrRight(f, ".BLF14") And Not Merge Then
             fic = f
@@ -259,7 +267,9 @@ Module BL14_PiedCirc_BRD
                 If FichierExiste(w) Then BL14_OPTGRA_Load(w)
             End If
         End If
+        Finally
         SetCurrentCursor(Cursors.Default)
+        End Try
 
     End Sub '*****************************************************************************************
 
@@ -440,7 +450,7 @@ Module BL14_PiedCirc_BRD
         ' MAT and REV lines are written only when the _ini value is above 0.
         If PiedCirc_BRD.PLA_numat_ini > 0 Then PrintLine(nusav, "  MAT " & NomMateriau(PiedCirc_BRD.PLA_numat_ini))
         If PiedCirc_BRD.PLA_nurev_ini > 0 Then PrintLine(nusav, "  REV " & rev(PiedCirc_BRD.PLA_nurev_ini).nom)
-        PrintLine(nusav, "  B " & ChgComma(CStr(PiedCirc_BRD.PLA_d_ini), CStr(PiedCirc_BRD.PLA_d)))
+        PrintLine(nusav, "  D " & ChgComma(CStr(PiedCirc_BRD.PLA_d_ini), CStr(PiedCirc_BRD.PLA_d)))
         PrintLine(nusav, "  E " & ChgComma(CStr(PiedCirc_BRD.PLA_e_ini), CStr(PiedCirc_BRD.PLA_e)))
         ' Lines whose key starts with ' are skipped by the readers in this module, so PLA.TX,
         ' NBERR and REGLE are informative only and are not read back.
