@@ -156,21 +156,21 @@ Partial Friend Class BL15
     Private Sub txtNX_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtNX.TextChanged
         If IsInitializing Then Exit Sub
         Dim Index As Short = txtNX.GetIndex(eventSender)
+        Dim n As Integer
         ' Checks all three boxes whatever Index fired. The guard stops a loop: setting Value
         ' raises ValueChanged, which writes Text back and raises this handler again until both
         ' agree. For example, text "7" with the spinner on 5 sets the spinner to 7, and writing
         ' back "7" changes nothing.
         If _txtNX_1.Text <> _upd_txtNX_1.Value.ToString Then
             ' Empty text is skipped, so clearing the box leaves the spinner as it was. Non-numeric
-            ' text makes CInt throw, and a value outside the spinner's Minimum or Maximum makes
-            ' the assignment throw.
-            If _txtNX_1.Text <> "" Then _upd_txtNX_1.Value = CInt(_txtNX_1.Text)
+            ' text, or a value outside the spinner's Minimum or Maximum, is also skipped.
+            If _txtNX_1.Text <> "" AndAlso Integer.TryParse(_txtNX_1.Text, n) AndAlso n >= _upd_txtNX_1.Minimum AndAlso n <= _upd_txtNX_1.Maximum Then _upd_txtNX_1.Value = n
         End If
         If _txtNX_2.Text <> _upd_txtNX_2.Value.ToString Then
-            If _txtNX_2.Text <> "" Then _upd_txtNX_2.Value = CInt(_txtNX_2.Text)
+            If _txtNX_2.Text <> "" AndAlso Integer.TryParse(_txtNX_2.Text, n) AndAlso n >= _upd_txtNX_2.Minimum AndAlso n <= _upd_txtNX_2.Maximum Then _upd_txtNX_2.Value = n
         End If
         If _txtNX_3.Text <> _upd_txtNX_3.Value.ToString Then
-            If _txtNX_3.Text <> "" Then _upd_txtNX_3.Value = CInt(_txtNX_3.Text)
+            If _txtNX_3.Text <> "" AndAlso Integer.TryParse(_txtNX_3.Text, n) AndAlso n >= _upd_txtNX_3.Minimum AndAlso n <= _upd_txtNX_3.Maximum Then _upd_txtNX_3.Value = n
         End If
         VerifAuto()
 
@@ -179,14 +179,15 @@ Partial Friend Class BL15
     Private Sub txtNZ_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtNZ.TextChanged
         If IsInitializing Then Exit Sub
         Dim Index As Short = txtNZ.GetIndex(eventSender)
+        Dim n As Integer
         If _txtNZ_1.Text <> _upd_txtNZ_1.Value.ToString Then
-            If _txtNZ_1.Text <> "" Then _upd_txtNZ_1.Value = CInt(_txtNZ_1.Text)
+            If _txtNZ_1.Text <> "" AndAlso Integer.TryParse(_txtNZ_1.Text, n) AndAlso n >= _upd_txtNZ_1.Minimum AndAlso n <= _upd_txtNZ_1.Maximum Then _upd_txtNZ_1.Value = n
         End If
         If _txtNZ_2.Text <> _upd_txtNZ_2.Value.ToString Then
-            If _txtNZ_2.Text <> "" Then _upd_txtNZ_2.Value = CInt(_txtNZ_2.Text)
+            If _txtNZ_2.Text <> "" AndAlso Integer.TryParse(_txtNZ_2.Text, n) AndAlso n >= _upd_txtNZ_2.Minimum AndAlso n <= _upd_txtNZ_2.Maximum Then _upd_txtNZ_2.Value = n
         End If
         If _txtNZ_3.Text <> _upd_txtNZ_3.Value.ToString Then
-            If _txtNZ_3.Text <> "" Then _upd_txtNZ_3.Value = CInt(_txtNZ_3.Text)
+            If _txtNZ_3.Text <> "" AndAlso Integer.TryParse(_txtNZ_3.Text, n) AndAlso n >= _upd_txtNZ_3.Minimum AndAlso n <= _upd_txtNZ_3.Maximum Then _upd_txtNZ_3.Value = n
         End If
         VerifAuto()
     End Sub
