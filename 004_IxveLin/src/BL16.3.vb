@@ -170,13 +170,13 @@ Partial Friend Class BL16
         ' handler again. The comparison with Value.ToString stops that loop once both agree. An
         ' empty box is skipped so that clearing the text does not reset the spinner. All three
         ' pairs are synced whichever box changed.
-        If _txtNX_1.Text <> _upd_txtNX_1.Value.ToString AndAlso _txtNX_1.Text <> "" Then
+        If _txtNX_1.Text <> _upd_txtNX_1.Value.ToString AndAlso ValeurOk(_txtNX_1.Text, _upd_txtNX_1) Then
             _upd_txtNX_1.Value = CInt(_txtNX_1.Text)
         End If
-        If _txtNX_2.Text <> _upd_txtNX_2.Value.ToString AndAlso _txtNX_2.Text <> "" Then
+        If _txtNX_2.Text <> _upd_txtNX_2.Value.ToString AndAlso ValeurOk(_txtNX_2.Text, _upd_txtNX_2) Then
             _upd_txtNX_2.Value = CInt(_txtNX_2.Text)
         End If
-        If _txtNX_3.Text <> _upd_txtNX_3.Value.ToString AndAlso _txtNX_3.Text <> "" Then
+        If _txtNX_3.Text <> _upd_txtNX_3.Value.ToString AndAlso ValeurOk(_txtNX_3.Text, _upd_txtNX_3) Then
             _upd_txtNX_3.Value = CInt(_txtNX_3.Text)
         End If
         VerifAuto()
@@ -186,18 +186,26 @@ Partial Friend Class BL16
     Private Sub txtNZ_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtNZ.TextChanged
         If IsInitializing Then Exit Sub
         Dim index As Short = txtNZ.GetIndex(eventSender)
-        If _txtNZ_1.Text <> _upd_txtNZ_1.Value.ToString AndAlso _txtNZ_1.Text <> "" Then
+        If _txtNZ_1.Text <> _upd_txtNZ_1.Value.ToString AndAlso ValeurOk(_txtNZ_1.Text, _upd_txtNZ_1) Then
             _upd_txtNZ_1.Value = CInt(_txtNZ_1.Text)
         End If
-        If _txtNZ_2.Text <> _upd_txtNZ_2.Value.ToString AndAlso _txtNZ_2.Text <> "" Then
+        If _txtNZ_2.Text <> _upd_txtNZ_2.Value.ToString AndAlso ValeurOk(_txtNZ_2.Text, _upd_txtNZ_2) Then
             _upd_txtNZ_2.Value = CInt(_txtNZ_2.Text)
         End If
-        If _txtNZ_3.Text <> _upd_txtNZ_3.Value.ToString AndAlso _txtNZ_3.Text <> "" Then
+        If _txtNZ_3.Text <> _upd_txtNZ_3.Value.ToString AndAlso ValeurOk(_txtNZ_3.Text, _upd_txtNZ_3) Then
             _upd_txtNZ_3.Value = CInt(_txtNZ_3.Text)
         End If
         VerifAuto()
 
     End Sub
+    Private Function ValeurOk(ByVal txt As String, ByVal upd As System.Windows.Forms.NumericUpDown) As Boolean
+        Try
+            Dim v As Integer = CInt(txt)
+            Return v >= upd.Minimum AndAlso v <= upd.Maximum
+        Catch ex As Exception When TypeOf ex Is InvalidCastException OrElse TypeOf ex Is OverflowException
+            Return False
+        End Try
+    End Function
     ''' <summary>
     ''' Expects OptAffAtt(16).AutoVerif to be set before it is called. It only reads the flag.
     ''' </summary>
