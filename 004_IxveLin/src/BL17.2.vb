@@ -20,6 +20,7 @@ Partial Friend Class BL17
         iniCHK(chk_AffSecEFF, OA17_SecEFF)
         iniCHK(chk_AffSIG4, OA17_Sig4)
         iniCHK(chk_Cot4, OA17_Cot4)
+        iniCHK(chk_Cot_Axe, OA17_CotAXE)
         iniCHK(chk_AffANE, OA17_ANE)
         iniCHK(chk_AffANP, OA17_ANP)
         iniCHK(chk_AffAN4, OA17_AN4)
