@@ -179,11 +179,12 @@ Partial Friend Class BL17
         ' VplRD uses fyAME before the reduction below, so this line must stay ahead of it; the
         ' Vpl,rd printed later is this unreduced value.
         VplRD = AW * T17.fyAME / Sqrt(3) / gamma_M0
-        ' The web yield strength is multiplied by r = (2·|Ved|/VplRD − 1)². Ved = 0 gives r = 1,
-        ' |Ved| = 0.75·VplRD gives 0.25, |Ved| = 0.5·VplRD gives 0, and |Ved| above VplRD gives r
-        ' > 1, which the next line forces to 0.
-        r = (2 * Abs(T17.Ved) / VplRD - 1) ^ 2
-        If r > 1 Then r = 0
+        ' The web yield strength is multiplied by r = 1 − (2·|Ved|/VplRD − 1)². |Ved| up to
+        ' 0.5·VplRD keeps r = 1, |Ved| = 0.75·VplRD gives 0.75, |Ved| = VplRD gives 0, and |Ved|
+        ' above VplRD gives r < 0, which is forced to 0.
+        r = 1 - (2 * Abs(T17.Ved) / VplRD - 1) ^ 2
+        If Abs(T17.Ved) <= VplRD / 2 Then r = 1
+        If r < 0 Then r = 0
         T17.fyAME = maxi(r * T17.fyAME, 0)
         ' fyAME can only reach 0 here through r = 0; msgW_failed records that case.
         msgW_failed = (T17.fyAME <= 0)
@@ -383,14 +384,14 @@ Partial Friend Class BL17
             '-calcul Classe-------
             If niv Mod 2 = 0 Then
                 ' Only the web (even index) is classified here because its stress state depends on
-                ' the plastic axis. An axis above the web top means fully compressed. An axis
-                ' below its bottom means fully tensioned, class 1. Otherwise the web is compressed
+                ' the plastic axis. An axis above the web top means fully tensioned, class 1. An
+                ' axis below its bottom means fully compressed. Otherwise the web is compressed
                 ' over yp1 − yANPinf.
                 Select Case yANPinf
                     Case Is > yp1
-                        EC3_ParoiIntérieure(pla(niv).c, pla(niv).b, pla(niv).fy, e_ParoiStatut.Comprimée, , , , pla(niv).Classe)
-                    Case Is < ym1
                         pla(niv).Classe = 1
+                    Case Is < ym1
+                        EC3_ParoiIntérieure(pla(niv).c, pla(niv).b, pla(niv).fy, e_ParoiStatut.Comprimée, , , , pla(niv).Classe)
                     Case Else
                         EC3_ParoiIntérieure(pla(niv).c, pla(niv).b, pla(niv).fy, e_ParoiStatut.DiagPL_Bord1_Comp, yp1 - yANPinf, , , pla(niv).Classe)
                 End Select
@@ -615,8 +616,7 @@ Partial Friend Class BL17
             RTFTab_LineStart(oCH, "Caractéristiques section brute", r = 0, , 4, 2, "-320", 7)
             RTFTab_LineSEC(oCH, "Surface", ym)
             RTFTab_LineDIM4(oCH, "Inertie", ixx_G)
-            ' The warning appears whenever r is 0, which covers |Ved| above VplRD and also |Ved|
-            ' exactly half of VplRD.
+            ' The warning appears whenever r is 0, which covers |Ved| at or above VplRD.
             RTFTab_LineEFP(oCH, "Effort Résistant tranchant (Vpl,rd)", VplRD, IIf(r = 0, " ----> l'âme ne résiste pas à l'effort tranchant !!!!!", ""))
             RTFtab_end(oCH)
         End If
@@ -756,6 +756,7 @@ Partial Friend Class BL17
         If RTF_SavDerMnu Then Call saveder(RTFoutputFILE)
 L0:
         uRTF = uRTF_sav
+        RTF_AutoNumFile = AutoNumFile_sav
         Call SetCurrentCursor(Cursors.Default)
         On Error GoTo 0
         Exit Sub
