@@ -329,7 +329,7 @@ Partial Friend Class BL92_PLAQ_EFP
 
             ' The input table is always written. Results are left out when the dimensions are
             ' invalid.
-            If a <= 0 Or b <= 0 Or c > b Then
+            If a <= 0 Or b <= 0 Or c <= 0 Or c > b Then
                 GoTo FermerFichier
 			End If
 			
@@ -343,6 +343,7 @@ Partial Friend Class BL92_PLAQ_EFP
                 If nuabaq = 5 Then
                     If tf < tp Then
                         t = "P/m" & RTFindice("enc")
+                        es = "P/m" & RTFindice("app")
                         RTFTab_Line(g, es, CStr(Round(d, 3)), "", "=abaque2(a/c,b/c)", 0, "")
                         RTFTab_Line(g, t, CStr(Round(e, 3)), "", "=abaque4(a/c,b/c)", 0, "")
                         RTFTab_Line(g, "P/m", CStr(Round(PM, 3)), "", "=" & es & "+(tf/tp)^2* (" & t & "-" & es & ")", 0, "")
