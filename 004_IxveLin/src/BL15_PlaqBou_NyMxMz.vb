@@ -1066,6 +1066,7 @@ Module BL15_PlaqBou_NyMxMz
         uf = FreeFile()
         ' Ouverture du fichier pour la lecture .
         FileOpen(uf, f, OpenMode.Input, OpenAccess.Default, OpenShare.Default, -1)
+        Try
         'Modif 19-10-09
         s = CStr(LineInput(uf))
         ' Lines starting with ' are comments.
@@ -1112,7 +1113,9 @@ Module BL15_PlaqBou_NyMxMz
                 End Select
             End If
         Loop
-        FileClose(uf)
+        Finally
+            FileClose(uf)
+        End Try
         '
         If StrRight(f, ".BLF15", False) Then
             ' Only .BLF15 files become the current file and are added to the recent list.

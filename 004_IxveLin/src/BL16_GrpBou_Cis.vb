@@ -46,6 +46,7 @@ Module BL16_GrpBou_Cis
 		ATT_typ = e_JType.Tool_GrpBou_Cis
 		Dim fn As Short = FreeFile()
 		FileOpen(fn, f, OpenMode.Input)
+		Try
 
 		S = LineInput(fn)
 		S = LineInput(fn)
@@ -95,7 +96,9 @@ Module BL16_GrpBou_Cis
 			End With
 M_suivant:
 		Loop
-		FileClose(fn)
+		Finally
+			FileClose(fn)
+		End Try
 
 		' Only a file ending in .BLF16 becomes the current data file and can pull in its display
 		' options.

@@ -160,6 +160,7 @@ Module BL17_Module
         ATT_typ = e_JType.Tool_CarSec_PRS
         Dim fn As Short = FreeFile()
         FileOpen(fn, f, OpenMode.Input)
+        Try
         S = LineInput(fn)
         S = LineInput(fn)
         Do While Not EOF(fn)
@@ -185,7 +186,9 @@ Module BL17_Module
                 End Select
             End With
         Loop
-        FileClose(fn)
+        Finally
+            FileClose(fn)
+        End Try
 
         ' Only a file ending in .BLF17 becomes the current data file and can pull in its display
         ' options.

@@ -49,7 +49,10 @@ Friend Class BL93_VerifBOU
                     ToolTip1.SetToolTip(cmbBouCls, valPRS(Vnbcl(i).sig * 1000) & Unit_PRS())
                 End If
             Next
-            If .SelectedIndex = -1 Then .SelectedIndex = 0
+            If .SelectedIndex = -1 Then
+                .SelectedIndex = 0
+                ToolTip1.SetToolTip(cmbBouCls, valPRS(Vnbcl(1).sig * 1000) & Unit_PRS())
+            End If
         End With
         Call Ini_CmbBou(cmbBouDia, BouDia_ini)
         ' The spinner range follows the diameter list, so its value can always be used as an index
@@ -125,7 +128,7 @@ Friend Class BL93_VerifBOU
         VBOU.ClasseAtt = GCfgInt(nprg, "AttHR_Classe", 1)
 
         VBOU.BouCls.ClasBou = GcfgSng(nprg, "BoulonClasse", 8.8!)
-        VBOU.BouDia.diabou = GcfgSng(nprg, "BoulonDiam", 14.0! / 1000.0) * 1000 '.diabou ds METAL est en mm'
+        VBOU.BouDia.diabou = GcfgSng(nprg, "BoulonDiam", 14.0!) '.diabou ds METAL est en mm'
         VBOU.BouFic = GCfgStr(nprg, "BoulonFichier", "HR", False)
         modeCALCUL = GCfgInt(nprg, "Calcul", e_modeCALCUL.optim_dia)
 
@@ -157,7 +160,7 @@ Friend Class BL93_VerifBOU
     End Sub
 
 
-    Private Sub upDown_BoltDiameter_ValueChanged(sender As Object, e As EventArgs) Handles upDown_BoltDiameter.MouseUp
+    Private Sub upDown_BoltDiameter_ValueChanged(sender As Object, e As EventArgs) Handles upDown_BoltDiameter.ValueChanged
         If IsInitializing Then Return
         Me.cmbBouDia.SelectedIndex = Convert.ToInt32(Me.upDown_BoltDiameter.Value)
     End Sub
@@ -332,6 +335,7 @@ Friend Class BL93_VerifBOU
 
 ' uRTF is restored on both the normal and the error path.
 L0:     uRTF = init_uRTF
+        RTF_AutoNumFile = init_RTF_AutoNumFile
 
         SetCurrentCursor(System.Windows.Forms.Cursors.Default)
         On Error GoTo 0
@@ -418,6 +422,7 @@ L1:
 
         vF = FreeFile()
         Call FileOpen(vF, f, OpenMode.Input, OpenAccess.Default, OpenShare.Default, -1)
+        Try
 
         ' The first line is the header written by WriteHeader. Exactly one line is skipped, then
         ' the title is read.
@@ -458,7 +463,9 @@ L1:
             End If
         Loop
 
-        Call FileClose(vF)
+        Finally
+            Call FileClose(vF)
+        End Try
         ' The file name is remembered as the default for the next Save As.
         fic = f
 
