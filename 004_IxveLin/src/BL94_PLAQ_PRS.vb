@@ -289,7 +289,7 @@ Public Sub calcul(Optional ByRef periph As Short = 0)
 
     ' A negative overhang is clamped to 0. For any other support case c is forced to 0, so Fmax
     ' covers a*b only.
-    If nuabaq = 0 Then
+    If nuabaq = 1 Then
         c = Get_DIM(txtC.Text)
         If c < 0 Then c = 0
     Else
@@ -438,7 +438,7 @@ calcul_pmax:
         ' = 3916.7/(0.1*10000) ≈ 3.92.
         Pmax = M1 / (f * ui ^ 2)    'Rappel: M1 = f1 * papp * a² => papp=M1/(f1 * a²)
         formprs = "=Me/q/a²"
-        ' The overhang c widens the loaded area. It is non-zero only for nuabaq 0.
+        ' The overhang c widens the loaded area. It is non-zero only for nuabaq 1.
         Fmax = Pmax * ui * (vi + c)
         strMater = "=Pmax*a*" & IIf(c > 0, "(b+c)", "b")
         txtPMAX.Text = valPRS(Pmax)
@@ -489,7 +489,7 @@ idmencul:
 
         Call RTFTab_LineDIM(rtf, "#-654# (a)", a)
         Call RTFTab_LineDIM(rtf, "#-715# (b)", b)
-        If nuabaq = 0 And c > 0 Then Call RTFTab_LineDIM(rtf, "#-928# (c)", c)
+        If nuabaq = 1 And c > 0 Then Call RTFTab_LineDIM(rtf, "#-928# (c)", c)
 
         If calc_d Then Call RTFTab_LineDIM(rtf, "#-669# (t)", tp)
         If calc_prs Then Call RTFTab_LinePRS(rtf, "pression appliquée sous la plaque (p)", Papp, "=" & Format_EFS(Papp, False, e_ZeroMode.formated))
@@ -574,10 +574,10 @@ End Sub
 
 Private Sub txtB_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles txtB.KeyPress
     Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
-    ' Enter moves focus from B to C when the selected item index is 0, otherwise to T. From T it
+    ' Enter moves focus from B to C when the selected item index is 1, otherwise to T. From T it
     ' goes back to A.
     If KeyAscii = 13 Then    'touche entrée
-        If imgcmb.SelectedItem.Index = 0 Then
+        If imgcmb.SelectedItem.Index = 1 Then
             txtC.Focus()
         Else
             txtT.Focus()
