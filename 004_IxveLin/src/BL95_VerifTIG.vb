@@ -191,22 +191,24 @@ Friend Class BL95_VerifTIG
 
         Dim RE As New RTFENGINECOMLib.GrRtfDocumentEngine
         Dim X_uRTF, X_RTF_AutoNumFile As Short
+        Dim errEx As Exception = Nothing
+        Dim docFerme As Boolean
 
 
-        ' uRTF is forced on while the report is built and restored at end_calcul, which the error
-        ' path also reaches through Resume.
+        ' uRTF is forced on while the report is built and restored at end_calcul, which the Init_EdRTF
+        ' error path also reaches through Resume. Later errors restore it at end_err.
         X_uRTF = uRTF
         uRTF = True
 
         Nued = 0
         X_RTF_AutoNumFile = RTF_AutoNumFile
         RTF_AutoNumFile = False
-        ' Only Init_EdRTF is trapped. After the next line, errors from reading, checking or
-        ' editing go up to the caller.
+        ' Only Init_EdRTF is reported here. After the next line, errors from reading, checking or
+        ' editing restore the state at end_err and go up to the caller.
         On Error GoTo L1
 
         Call Init_EdRTF(RE, disc & "CalculTige.RTF", "")
-        On Error GoTo 0
+        On Error GoTo L2
         RTF_AutoNumFile = X_RTF_AutoNumFile
 
         ' The mode always comes from the hidden combo, so the value read from config at load is
@@ -241,6 +243,7 @@ Friend Class BL95_VerifTIG
 
         ' The document must be closed before the preview, open or print steps read RTFoutputFILE.
         RE.CloseDocument(False)
+        docFerme = True
 
         Call SetCurrentCursor(System.Windows.Forms.Cursors.Default)
 
@@ -267,12 +270,23 @@ Friend Class BL95_VerifTIG
 
 end_calcul:
         uRTF = X_uRTF
+        RTF_AutoNumFile = X_RTF_AutoNumFile
         Call SetCurrentCursor(System.Windows.Forms.Cursors.Default)
         On Error GoTo 0
         Exit Sub
 L1:
         MsgBox("erreur " & Err.Number & " : " & Err.Description & vbCr & vbCr & "Note au format RTF impossible", MsgBoxStyle.OkOnly, "Edition au format RTF")
         Resume end_calcul
+L2:
+        errEx = Err.GetException()
+        Resume end_err
+end_err:
+        On Error Resume Next
+        uRTF = X_uRTF
+        If Not docFerme Then RE.CloseDocument(False)
+        On Error GoTo 0
+        Call SetCurrentCursor(System.Windows.Forms.Cursors.Default)
+        Throw errEx
     End Sub
 	
 	
@@ -363,6 +377,7 @@ L1:
 		
 		Res = FreeFile()
         FileOpen(Res, f, OpenMode.Input, OpenAccess.Default, OpenShare.Default, -1)
+        Try
 		' Layout: one identifier line, which is ignored, then the title, then key/value lines.
 		' Lines starting with ' are skipped, TIG. and BET. keys go to their own loaders, and
 		' unknown keys are ignored.
@@ -386,7 +401,9 @@ L1:
                 End If
             End If
         Loop
+        Finally
 		FileClose(Res)
+        End Try
 		
 		fic = f
 	End Sub
