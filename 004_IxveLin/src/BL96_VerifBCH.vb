@@ -284,6 +284,7 @@ Friend Class BL96_VerifBCH
 
 L0:
         uRTF = bk_uRTF
+        RTF_AutoNumFile = bk_auto
 
         SetCurrentCursor(System.Windows.Forms.Cursors.Default)
 
@@ -325,6 +326,7 @@ L1:
 
         wcfgInt(nprg, "ED_DON2", CShort(chk_Ed_Don2.CheckState))
         wcfgInt(nprg, "ED_RES2", CShort(chk_Ed_Res2.CheckState))
+        wcfgInt(nprg, "Qview", CShort(cmb_Qview.SelectedIndex))
 
         Me.Dispose()
     End Sub
@@ -364,6 +366,10 @@ L1:
                 k = Main_ShowOpen("ML_ATT96|*.BLF96", eprg, "", "", disc, "", False, False)
                 If k > "" Then
                     TOOL96_Load(k)
+                    iniLoadForm = True
+                    iniCHK(chk_Optim_SEC, CShort(Optim_Sec))
+                    iniCHK(chk_Optim_LNG, CShort(Optim_Lng))
+                    iniLoadForm = False
                     ' Shows the loaded values, then recalculates.
                     VBCH_aff()
                 End If
@@ -390,6 +396,7 @@ L1:
 
         k = FreeFile()
         FileOpen(k, f, OpenMode.Input, OpenAccess.Default, OpenShare.Default, -1)
+        Try
 
         ' WriteHeader must write exactly one line, or the title would be read from the wrong line.
         c = LineInput(k) ' 1ère ligne ignorée
@@ -417,7 +424,9 @@ L1:
             End If
 
         Loop
-        FileClose(k)
+        Finally
+            FileClose(k)
+        End Try
         fic = f
     End Sub
 
