@@ -679,18 +679,20 @@ Friend Class BL_CHA2
 
                     ' Only the on-screen rows shift up by one here. ncas, tcas, nat and the case
                     ' count are not changed.
-                    For s = nucas + 1 To 79
+                    For s = nucas + 1 To 80
                         txtNOM(s - 1).Text = txtNOM(s).Text
                         txtTITRE(s - 1).Text = txtTITRE(s).Text
                         cmbNATURE(s - 1).SelectedIndex = cmbNATURE(s).SelectedIndex
                         If eff1 Then txtEFF1(s - 1).Text = txtEFF1(s).Text
                         If eff2 Then txtEFF2(s - 1).Text = txtEFF2(s).Text
                         If eff3 Then txtEFF3(s - 1).Text = txtEFF3(s).Text
+                        If eff4 Then txtEFF4(s - 1).Text = txtEFF4(s).Text
                     Next 
                     txtNOM(80).Text = "" : txtTITRE(80).Text = "" : cmbNATURE(80).SelectedIndex = -1
                     If eff1 Then txtEFF1(80).Text = ""
                     If eff2 Then txtEFF2(80).Text = ""
                     If eff3 Then txtEFF3(80).Text = ""
+                    If eff4 Then txtEFF4(80).Text = ""
                     Positionne_nota()
 		    
                 End If
@@ -711,6 +713,9 @@ Friend Class BL_CHA2
         End If
         If eff3 Then
             txtEFF3(nucas).Visible = eff3
+        End If
+        If eff4 Then
+            txtEFF4(nucas).Visible = eff4
         End If
 
     End Sub
@@ -1007,6 +1012,8 @@ Friend Class BL_CHA2
 				ret = e_CaseType.SNOW
 				tit = "NEIGE ACCIDENT"
 				ret = e_CaseType.ACC
+			Case "EX2", "EX3", "EX4", "EX5", "EX6", "EX7", "EX8", "EX9"
+				ret = e_CaseType.EX1
 			Case "EX1G" To "EX9G", "EX1D" To "EX9D"
 				ret = e_CaseType.EX2
 			Case "EX1" To "EX9"
