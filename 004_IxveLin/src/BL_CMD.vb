@@ -66,9 +66,9 @@ For i = 1 To ii
       'Mais on le met en vv si armf et GS en op...
       If i < ii Then
         c = Mid(l, i + 1, 1)
-        ' A sign followed by a digit is read as part of the number, so "2-3" gives the values 2
-        ' and -3 with no operator between them.
-        If InStr("0123456789.", c) = 0 Then
+        ' A sign followed by a digit is read as part of the number unless a value precedes it,
+        ' so "2*-3" gives 2, * and -3 while "2-3" gives 2, - and 3.
+        If InStr("0123456789.", c) = 0 Or vv(vi - 1) <> "" Then
           op(vi) = vv(vi)
           vv(vi) = ""
         Else
@@ -141,7 +141,7 @@ For j = 1 To 4
               If x(i + 2) = 0 Then x(i) = 0 Else x(i) = x(i) / x(i + 2) 'Ass
               depile2(change, i, vi, op, vv, x)
             Case "\"
-              If x(i + 2) = 0 Then x(i) = 0 Else x(i) = x(i) \ x(i + 2) 'Ass
+              If CLng(x(i + 2)) = 0 Then x(i) = 0 Else x(i) = x(i) \ x(i + 2) 'Ass
               depile2(change, i, vi, op, vv, x)
           End Select
         Case 3
@@ -174,14 +174,14 @@ For j = 1 To 4
     Next i
   Loop Until Not change
 Next j
-' Adding what remains completes signed literals: "2*3-1" leaves 6 and -1, giving 5.
+' Adding what remains gives the result: "2*3-1" leaves 5 alone.
 r = 0
 For i = 1 To vi
   r = r + x(i)
 Next i
 If Ass_Trace_ExprNum Then COMMUN.PrintLine(nuHIS, "' (" & l & ")=" & r)
 ' Values below 1 in magnitude keep 7 decimals: 0.123456789 becomes 0.1234568.
-If Math.Abs(r) < 1 Then l = CInt(r * 10000000.0) / 10000000 Else l = r
+If Math.Abs(r) < 1 Then l = (CInt(r * 10000000.0) / 10000000).ToString(System.Globalization.CultureInfo.InvariantCulture) Else l = r.ToString(System.Globalization.CultureInfo.InvariantCulture)
 End Sub
 Private Sub depile2(ByRef change As Boolean, ByRef i As Int16, ByRef j As Int16, ByRef op() As String, ByRef vv() As String, ByRef x() As Single)
   change = True : depile(i, j, op, vv, x) : depile(i, j, op, vv, x)
