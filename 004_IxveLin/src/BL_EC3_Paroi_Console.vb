@@ -376,6 +376,7 @@ L0:
 		If RTF_SavDerMnu Then saveder(RTFoutputFILE)
 L1: 
 		uRTF = uRTF_Sav
+		RTF_AutoNumFile = RTF_Flag
 		SetCurrentCursor(System.Windows.Forms.Cursors.Default)
 		On Error GoTo 0
 		Exit Sub

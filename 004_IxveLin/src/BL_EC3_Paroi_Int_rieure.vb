@@ -494,6 +494,7 @@ Err_RTF:
                 "Note au format RTF impossible", _
                 MsgBoxStyle.OkOnly, _
                 "Edition au format RTF")
+        RTF_AutoNumFile = RTFOutMode2
         Resume Exit_RTF
     End Sub
     Private Sub txtC_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtC.TextChanged

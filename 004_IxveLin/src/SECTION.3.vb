@@ -246,6 +246,7 @@ L0:
         Exit Sub
 L1:
         MsgBox("erreur " & Err.Number & " : " & Err.Description & vbCr & vbCr & "Décocher la case 'format RTF'", , "Edition au format RTF")
+        RTF_AutoNumFile = M <> 0
         Resume L0
     End Sub
     ''' <summary>
