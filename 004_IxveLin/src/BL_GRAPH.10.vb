@@ -107,6 +107,7 @@ Partial Module BL_GRAPH
         ' An empty name loads nothing and skips the redraw.
         If ATTFileName > "" Then
             Select Case attTYP
+                Case e_JType.Base_Isection : BL02_module_PIEDS.BL02_OPTGRA_Load(ATTFileName)
                 Case e_JType.Clip_AngleSimple : BL03_module_ArtPou_corn.BL03_OPTGRA_Load(ATTFileName)
                 Case e_JType.AngleGusset : BL04_module_AttCORN_Gousset.BL04_OPTGRA_Load(ATTFileName)
                 Case e_JType.Splice1 : BL06_module_Eclissage.BL06_OPTGRA_Load(ATTFileName)
