@@ -401,7 +401,7 @@ Partial Module BL_GRAPH
 			Case METAL.e_SectionForm.C
 				Select Case rotation
 					Case 0
-						GoTo traite_i
+						GoTo traite_prof
 					Case 90
 						Nbre_fibre = 3
 						fibre_y(1) = -e2
@@ -437,6 +437,7 @@ Partial Module BL_GRAPH
 					Next f1
 				End If
 			Case METAL.e_SectionForm.I, METAL.e_SectionForm.K, METAL.e_SectionForm.O
+traite_prof:
 				If rotation = 0 Or pro.typ = METAL.e_SectionForm.O Then
 					fibre_y(1) = e1
 					Nbre_fibre = 1
@@ -533,8 +534,8 @@ traite_i:
 				BL5_affsec_diag = xai(3)
 				BL5_affsec_memb = xai(4)
 				'affichage du Taux de travail sur les semelle (FD)
-				BL5_Aff_TxTrv = xai(4)
-				BL5_Aff_ElevPlat = xai(5)
+				BL5_Aff_TxTrv = xai(5)
+				BL5_Aff_ElevPlat = xai(6)
 			Case "AFF2"
 				BL5_D_SecDiag = xai(3) : BL5_D_SecMemb = xai(4) : BL5_D_ElevPla = xai(5)
 			Case "AFF_NOMSEC"
