@@ -111,10 +111,10 @@ Partial Module BL_GRAPH
                 MainForm.graph.BackColor = System.Drawing.ColorTranslator.FromOle(GraphBackColor)
 
             Case "RECADRER_AUTO"
-                NoZoomAuto = xai(3)
+                NoZoomAuto = Not CBool(xai(3))
 
             Case "USE.WIN.FONT"
-                UseWinFont = xai(4)
+                UseWinFont = xai(3)
 
             Case "WIN.FONT"
                 ' CByte throws an overflow error for a size outside 0 to 255.
@@ -123,7 +123,8 @@ Partial Module BL_GRAPH
                 Nota_Font.italic = xai(5)
                 Nota_Font.Underline = xai(6)
 
-            Case "WIN.FONT.NAME"
+            Case "WIN.FONT.NAME", "WIN.FONT.NAME*"
+                remplace(xac(3), "*", " ", -1)
                 Nota_Font.Name = xac(3)
 
             Case "OPT.GRA.CAR"
@@ -309,7 +310,7 @@ Partial Module BL_GRAPH
         PrintLine(nufic, n & "FOND           " & GraphBackColor)
 
         If inclure_RECADRER Then
-            PrintLine(nufic, "RECADRER")
+            PrintLine(nufic, n & "RECADRER")
         End If
     End Sub
 
