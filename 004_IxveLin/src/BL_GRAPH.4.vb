@@ -251,7 +251,7 @@ Partial Module BL_GRAPH
         End Select
 
         If MnuDer_FicAFF Then
-            saveder(f)
+            If AjMnuDer Then saveder(f)
         End If
 
     End Sub
