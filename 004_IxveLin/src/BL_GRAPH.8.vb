@@ -426,6 +426,7 @@ Partial Module BL_GRAPH
                     Call Gtrait(TxtTrait)
                     Call gldir(0)
                     Call glorg(e_lorg.inf_gauche)
+                    Call gmove(bou(ibou).xg, bou(ibou).yg)
                     Call g_bloc_textes(trxt, bloc, 1, False)
                 End If
             End If
