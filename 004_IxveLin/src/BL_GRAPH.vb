@@ -126,12 +126,12 @@ Partial Module BL_GRAPH
                 If FichierExiste(ficTpl) And Right(ficTpl, 1) <> "\" Then
                     TPL_FileName(nutpl) = ficTpl
                     Dim ks As Date
-                    ' The file time is read, and the template reloaded, only when the type or the
-                    ' path differs from the previous call and that time differs from the stored
-                    ' one.
-                    If nutpl_ATT <> ATT_typ Or kr_FicTplATT <> ficTpl Then
-                        ks = FileDateTime(ficTpl)
-                        If kx_FicTplATT <> ks Then TPL_Load(nutpl)
+                    ' The file time is read on every call, and the template reloaded when the type
+                    ' or the path differs from the previous call or that time differs from the
+                    ' stored one.
+                    ks = FileDateTime(ficTpl)
+                    If nutpl_ATT <> ATT_typ Or kr_FicTplATT <> ficTpl Or kx_FicTplATT <> ks Then
+                        TPL_Load(nutpl)
                     End If
                     nutpl_ATT = ATT_typ
                     kr_FicTplATT = ficTpl
@@ -360,14 +360,14 @@ Partial Module BL_GRAPH
         Call PEN_set(penCOT, False, False)
         Call GLine(xo, yo, Xf, yF)
         xa = xo + ydec
-        ya = yo + xdec
+        ya = yo - xdec
         xb = xo - ydec
-        yb = yo - xdec
+        yb = yo + xdec
         Call GLine(xa, ya, xb, yb)
         xa = Xf + ydec
-        ya = yF + xdec
+        ya = yF - xdec
         xb = Xf - ydec
-        yb = yF - xdec
+        yb = yF + xdec
         Call GLine(xa, ya, xb, yb)
     End Sub
     '-----------------------------------------------------------------------------------------------------------
