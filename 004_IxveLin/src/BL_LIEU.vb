@@ -347,8 +347,9 @@ Friend Class BL_LIEU
 		Dim iCrsTmP As Short
 		Dim use_info As Boolean
 		
-		' When TmpAtt_nb is 0, this checks slot 0, which no other routine fills.
+		' When TmpAtt_nb is 0 there is no last connection to check, so the first one is always added.
 		iCrsTmP = TmpAtt_nb
+		use_info = (TmpAtt_nb = 0)
 		If TmpAtt_nb = 1 Then
 			If TmpAtt_info(iCrsTmP).att_num = 0 Then
 				TmpAtt_info(iCrsTmP).att_num = 1
