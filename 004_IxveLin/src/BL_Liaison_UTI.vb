@@ -699,12 +699,10 @@ Module BL_Liaison_UTI
             Case "ELEV.DIV"
                 OptAffAtt(typ).Elev_NomSec_P = (xai(1) <> 0)
                 OptAffAtt(typ).Elev_NomSec_S = (xai(2) <> 0)
-                OptAffAtt(typ).Elev_AffSec_P = (xai(3) <> 0)
-                OptAffAtt(typ).Elev_AffSec_S = (xai(4) <> 0)
-                OptAffAtt(typ).ElevP_LigneCaché = (xai(5) <> 0)
-                OptAffAtt(typ).Elev_WldP = (xai(6) <> 0)
-                OptAffAtt(typ).Elev_WldS = (xai(7) <> 0)
-                OptAffAtt(typ).ElevS_LigneCaché = (xai(8) <> 0)
+                OptAffAtt(typ).ElevP_LigneCaché = (xai(3) <> 0)
+                OptAffAtt(typ).Elev_WldP = (xai(4) <> 0)
+                OptAffAtt(typ).Elev_WldS = (xai(5) <> 0)
+                OptAffAtt(typ).ElevS_LigneCaché = (xai(6) <> 0)
             Case "ELEV.AXE"
                 OptAffAtt(typ).Elev_Axe_P = (xai(1) <> 0)
                 OptAffAtt(typ).Elev_Epure = (xai(2) <> 0)
