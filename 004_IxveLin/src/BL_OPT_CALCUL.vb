@@ -125,8 +125,8 @@ Friend Class Bl_OPT_CALCUL
 
 		Cmb_AddLstItem(cmbClasseAttHR, CStr(-883), CStr(-884), "", "", "")
 
-		' Only 1 maps to the first item; any other value gives index -1, so nothing is selected.
-		If Classe <> 1 Then Classe = 0
+		' 1 and 2 map to the first and second items; any other value gives index -1, so nothing is selected.
+		If Classe < 0 Or Classe > 2 Then Classe = 0
 		cmbClasseAttHR.SelectedIndex = Classe - 1
 
 		iniCmbFICBOU(cmbFICBOU, "")
