@@ -40,6 +40,7 @@ Friend Class BL_REA3D
 	Private Sub affcmd()
 		Dim p As Boolean
 		Dim fich As Short
+		Dim nucas As Short
 		
         ' The first and previous buttons are disabled on the first attach; next and last are
         ' disabled on the last one.
@@ -371,9 +372,9 @@ Friend Class BL_REA3D
                 If nucas = 0 Then Exit Sub
                 nom = txtNOM.Item(nucas).Text & " " & txtTITRE.Item(nucas).Text
                 If MsgBox("Confirmation Suppression ligne " & nucas & cr & nom, MsgBoxStyle.OkCancel) = MsgBoxResult.Ok Then
-                    ' Only the on-screen rows move up. ncas, tcas and nat are rewritten from the
-                    ' controls when the user validates.
-                    For ICAS = nucas + 1 To MaxCas - 1
+                    ' The on-screen rows move up, and delcas deletes the stored case as the case
+                    ' table does: names, types, values of every attach and bar, combinations.
+                    For ICAS = nucas + 1 To MaxCas
                         txtNOM.Item(ICAS - 1).Text = txtNOM.Item(ICAS).Text
                         txtTITRE.Item(ICAS - 1).Text = txtTITRE.Item(ICAS).Text
                         cmbNATURE.Item(ICAS - 1).SelectedIndex = cmbNATURE.Item(ICAS).SelectedIndex
@@ -393,6 +394,17 @@ Friend Class BL_REA3D
                     txtMX.Item(MaxCas).Text = ""
                     txtMY.Item(MaxCas).Text = ""
                     txtMZ.Item(MaxCas).Text = ""
+                    txtNOM.Item(nbcas).Visible = False
+                    txtTITRE.Item(nbcas).Visible = False
+                    cmbNATURE.Item(nbcas).Visible = False
+                    txtRX.Item(nbcas).Visible = False
+                    txtRY.Item(nbcas).Visible = False
+                    txtRZ.Item(nbcas).Visible = False
+                    txtMX.Item(nbcas).Visible = False
+                    txtMY.Item(nbcas).Visible = False
+                    txtMZ.Item(nbcas).Visible = False
+                    BL_Tab_cas.delcas(nucas, -1)
+                    If nucas > nbcas Then nucas = 0
                     Positionne_nota()
                 End If
         End Select
@@ -645,6 +657,7 @@ Friend Class BL_REA3D
 			Case "TMP", "TEMP" : natCas = e_CaseType.TEMP : titre = "Température"
 			Case "TMP1" To "TMP9", "TEMP1" To "TEMP9"
 				natCas = e_CaseType.TEMP : titre = "Température " & StrRight(t, 1, False)
+			Case "EX2", "EX3", "EX4", "EX5", "EX6", "EX7", "EX8", "EX9" : natCas = e_CaseType.EX1
 			' This range must stay before "EX1" To "EX9", which would otherwise also catch "EX1G".
 			Case "EX1G" To "EX9G", "EX1D" To "EX9D"
 				natCas = e_CaseType.EX2
