@@ -203,6 +203,11 @@ Friend Class BL_Tab_AtP
                         End With
                     Next
                 End With
+                For iLoc = 1 To NbPtqAtt
+                    If lSel(iLoc) Then
+                        Me.ATT_vider(iLoc)
+                    End If
+                Next iLoc
                 Aff_TabAtP()
                 BL_UTI2.redess()
             Case "VALIDER"
@@ -238,7 +243,7 @@ Friend Class BL_Tab_AtP
 			Case System.Windows.Forms.Keys.Enter
 				xcmd("MODIFIER." & CStr(DerATT))
 			Case System.Windows.Forms.Keys.Delete
-				xcmd("SUPPRIMER")
+				' Code 46 is the period character in KeyPress; the Delete key is handled in KeyDown.
 			Case System.Windows.Forms.Keys.Escape
 				xcmd("QUITTER")
 		End Select
