@@ -128,6 +128,7 @@ S20:
             Case "SUPPRIMER"
                 jatt = DerATT
                 If jatt < 0 Then jatt = (-jatt) Mod 100
+                If jatt < 1 Or jatt > nbAtt Then Exit Select
                 ' Attachment 1 can never be deleted; the user gets message 9 instead.
                 If jatt = 1 Then
                     affmsg(9, "", "", "", "")
@@ -178,8 +179,6 @@ S30:
         Select Case KeyAscii
             Case System.Windows.Forms.Keys.Return
                 xcmd("MODIFIER." & DerATT)
-            Case System.Windows.Forms.Keys.Delete
-                xcmd("SUPPRIMER")
             Case System.Windows.Forms.Keys.Escape
                 xcmd("QUITTER")
         End Select
