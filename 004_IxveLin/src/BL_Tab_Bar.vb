@@ -111,8 +111,6 @@ Partial Friend Class BL_Tab_Bar
                 ' The command carries the bar number of the last clicked row, for example
                 ' "MODIFIER.12".
                 Call xcmd("MODIFIER." & Derbar)
-            Case System.Windows.Forms.Keys.Delete
-                Call xcmd("SUPPRIMER")
             Case System.Windows.Forms.Keys.Escape
                 Call xcmd("QUITTER")
         End Select
