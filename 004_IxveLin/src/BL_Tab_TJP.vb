@@ -302,15 +302,13 @@ Friend Class BL_Tab_TJP
     End Sub
 
     Private Sub BL_Tab_TJP_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
-        ' In KeyPress, 13 is Enter, 46 is the "." character and 27 is Escape. The Delete key is
-        ' handled separately as KeyCode 46 in KeyDown.
+        ' In KeyPress, 13 is Enter and 27 is Escape. The Delete key is handled as KeyCode 46 in
+        ' KeyDown.
         Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
 
         Select Case KeyAscii
             Case 13
                 xcmd("AFFICHER_OPT1." & der)
-            Case 46
-                xcmd("SUPPRIMER")
             Case 27
                 xcmd("QUITTER")
         End Select
