@@ -371,8 +371,6 @@ Friend Class BL_Tab_cas
 			Case 13
 				' Enter opens the last clicked case for editing, and Escape closes the table.
 				xcmd("MODIFIER." & DerCas)
-			Case System.Windows.Forms.Keys.Delete
-				xcmd("SUPPRIMER")
 			Case 27
 				xcmd("QUITTER")
 		End Select
@@ -621,7 +619,7 @@ continu:
                 For nofr = nucas + 1 To nbcas
                     CombCoefs(nofr - 1) = CombCoefs(nofr)
                 Next nofr
-                For nofr = nbcas + 1 To 80
+                For nofr = nbcas To 80
                     CombCoefs(nofr) = 0.0!
                 Next nofr
                 listCH = i
