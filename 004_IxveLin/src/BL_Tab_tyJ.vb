@@ -86,6 +86,9 @@ Friend Class BL_Tab_tyJ
 	Private Sub imgimgNOTE_Opt1_MouseDown(ByRef Button As Short, ByRef Shift As Short, ByRef X As Single, ByRef Y As Single)
 		DerButtonMouse = Button
 	End Sub
+	Private Sub imgNOTE_Opt1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles imgNOTE_Opt1.MouseDown
+		DerButtonMouse = eventArgs.Button \ &H100000
+	End Sub
 	Private Sub imgQUITTER_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ImgQuitter.Click
 		xcmd("QUITTER")
 	End Sub
@@ -196,8 +199,6 @@ Friend Class BL_Tab_tyJ
 		Select Case KeyAscii
 			Case 13
 				xcmd("DISP_OPT1." & der)
-			Case 46
-				xcmd("SUPPRIMER")
 			Case 27
 				xcmd("QUITTER")
 		End Select

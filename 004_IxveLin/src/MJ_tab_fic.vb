@@ -331,8 +331,6 @@ mod_label:
 		Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
 		
 		Select Case KeyAscii
-            Case 46 ' KEY DELETE
-                xcmd("SUPPRIMER")
             Case 27 ' KEY ECHAP
                 xcmd("QUITTER")
         End Select

@@ -108,9 +108,6 @@ Partial Friend Class ML_Tab_cmb
             ' Enter edits the last clicked combination. Unlike the double-click, it sends the
             ' command even while DerCmb is still 0.
             Case 13 : xcmd("MODIFIER." & DerCmb)
-            ' In KeyPress, 46 is the "." character, so typing a period asks for deletion. The
-            ' Delete key itself arrives through KeyDown.
-            Case 46 : xcmd("SUPPRIMER")
             Case 27 : xcmd("QUITTER")
         End Select
         ' KeyAscii is never changed above, so the key is marked handled only when it was character
@@ -491,8 +488,7 @@ Partial Friend Class ML_Tab_cmb
         Dim Shift As Short = eventArgs.KeyData \ &H10000
 
         Select Case KeyCode
-            ' In KeyDown, 46 is the Delete key code. Together with KeyPress, both Delete and "."
-            ' send SUPPRIMER.
+            ' In KeyDown, 46 is the Delete key code.
             Case 46 : xcmd("SUPPRIMER")
         End Select
     End Sub

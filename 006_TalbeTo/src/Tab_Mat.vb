@@ -404,10 +404,7 @@ Friend Class Tab_Mat
     Private Sub Tab_Mat_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles MyBase.KeyPress
         Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
         Select Case KeyAscii
-            ' In KeyPress, 46 is the character code of '.' and 27 is Esc. The Delete key itself is
-            ' handled in Tab_Mat_KeyDown, where 46 is Keys.Delete.
-            Case 46
-                xcmd("SUPPRIMER")
+            ' The Delete key is handled in Tab_Mat_KeyDown, where 46 is Keys.Delete.
             Case 27 'Esc
                 xcmd("QUITTER")
         End Select

@@ -231,7 +231,6 @@ bye:
 	Private Sub Tab_Rev_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles MyBase.KeyPress
 		Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
 		Select Case KeyAscii
-            Case System.Windows.Forms.Keys.Delete : xcmd("SUPPRIMER")
             Case System.Windows.Forms.Keys.Escape : xcmd("QUITTER")
         End Select
         eventArgs.KeyChar = Chr(KeyAscii)
