@@ -488,7 +488,7 @@ Module BL_Table
                         jtyp = StrRight_Int(jfile)
                         res = JType2Name(jtyp)
                     Case Else
-                        ValPropFIC = "?????"
+                        res = "?????"
 
                 End Select
 
@@ -674,7 +674,7 @@ Module BL_Table
         ' then updated. A caller that holds nucmb_prec across calls therefore skips the reload. A
         ' zero coefficient shows as valdef.
         v = valdef
-        If nucas < 0 Or nucas > nbcas Then
+        If nucas < 1 Or nucas > nbcas Then
             Exit Sub
         End If
 
@@ -1572,7 +1572,7 @@ Module BL_Table
                                     Else
                                         v = valdef
                                     End If
-                                Case "TY4", "FX4"
+                                Case "TY4", "FY4"
                                     V2_gosub(v, iCas, 4, nu) 'Fy4
                                 Case "MZ4"
                                     V3_gosub(v, iCas, 4, nu) 'Mz4
@@ -1879,7 +1879,7 @@ Module BL_Table
                         If FTR_AffObj(nu) Then
                             If Not ini Then
                                 ini = True
-                                Table_Aff_unit(BL_Tab_Att.ListView1)
+                                Table_Aff_unit(BL_Tab_TJP.ListView1)
                             End If
                             itm = ListView1.Items.Add("")
                             itm.Text = ValPropTYJ(nu, 1)
@@ -1910,7 +1910,7 @@ Module BL_Table
                         If FTR_AffObj(nu) Then
                             If Not ini Then
                                 ini = True
-                                Table_Aff_unit(BL_Tab_Att.ListView1)
+                                Table_Aff_unit(BL_Tab_tyJ.ListView1)
                             End If
                             itm = ListView1.Items.Add("")
                             itm.Text = ValPropTYJ(nu, 1)
