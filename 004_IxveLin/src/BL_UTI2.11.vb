@@ -321,7 +321,7 @@ Partial Class BL_UTI2
                 If Not j = Bar1 And CMN_PTQ_ATT.ngr(j) = CMN_PTQ_ATT.ngr(Bar1) Then
                     ' The reader overwrites nunoeG and nubarG through these by-reference
                     ' arguments, so neither holds the chord values for this joint after this call.
-                    n0 = CMN_PTQ_ATT.Noe_AutreExtrem(j, BOLERO1.Noe, 0)
+                    n0 = CMN_PTQ_ATT.Noe_AutreExtrem(j, nunoe, 0)
                     p = CMN_PTQ_ATT.Noe2p(n0)
                     If Math.Abs(Math.Round(Math2d.R2D(Math2d.Angle_3points(pn, p, p0, True, 0, 0)), 2)) = 180 Then
                         b0 = j
