@@ -23,11 +23,6 @@ Partial Class BL_UTI2
 		ReDim effUTI(80, 6)
 		Init_données_prog(True, True)
 		TitreStructure = StructureTitle
-		WsFicBou = dSTANDARD & WsFicBou & ".BLF07"
-		If FichierExiste(WsFicBou, False) Then BL07_Load(WsFicBou, False, True, False)
-		ReadBlockCHA()
-		BL07_Data_Def()
-		LireFicBou(BL1_FicBou_Defaut, False)
 		WsFicBou = UTI2_A07_Fic_Autres
 		For extr = 1 To nef
 			' An element whose node 3 is this joint's node, and differs from nodes 2 and 4,
@@ -39,6 +34,10 @@ Partial Class BL_UTI2
 				End If
 			End If
 		Next
+		WsFicBou = dSTANDARD & WsFicBou & ".BLF07"
+		If FichierExiste(WsFicBou, False) Then BL07_Load(WsFicBou, False, True, False) Else BL07_Data_Def()
+		ReadBlockCHA()
+		LireFicBou(BL1_FicBou_Defaut, False)
 		ATT_typ = e_JType.Enc_PouPou
 		assUTI = "A" & CStr(nuatt)
 		With PtqAtt(nuatt)
