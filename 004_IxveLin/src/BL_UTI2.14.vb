@@ -184,6 +184,8 @@ Partial Friend Class BL_UTI2
                     retourUTI = 2
                     btrag = 0 : gtrag = 0
                     barG = 0
+                    barD2 = barG2
+                    barG2 = 0
                 End If
             Case 0
                 Call affmsg(-630, CStr(bpoto), CStr(btrav), "", -628)
@@ -454,7 +456,7 @@ line307:
         If cpteur <> 0 Then
 
 
-            Select Case ang45
+            Select Case IIf(btrad > 0, -1, ang45)
 
                 Case -1 ''POU_D$
 
