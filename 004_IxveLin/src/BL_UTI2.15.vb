@@ -575,6 +575,7 @@ Partial Friend Class BL_UTI2
                         If typePied_NoEncastre <> trouvé Then
                             MsgBox("Le pied " & n & " n'est pas du même type que " & nuatt & "!!!")
                             msgerr = True
+                            FileClose((27))
                             Exit Sub
                         End If
                     End If
