@@ -347,14 +347,15 @@ Partial Friend Class BL_UTI2
 	End Sub
 	
 	Private Sub UTIRechVal(ByRef ex As String, ByRef va As Double)
-		Dim antcas As Short
-		Dim antbk As String = ""
+		Static antcas As Short
+		Static antbk As String = ""
 		Dim ant_nomfic As String = ""
 		
 		Dim sv2 As String
 		Dim nbk As Short
 		Dim snorm As Single
-		Dim a, ncas, ncas2, ntr, bk2 As Short
+		Dim a, ncas2, ntr, bk2 As Short
+		Static ncas As Short
 		Dim nomblk, noecha, nomcas, sv, locaut As String
 		Dim iln, icol As Short
 		Dim xncas As Short
@@ -365,7 +366,7 @@ Partial Friend Class BL_UTI2
 		If a > 1 Then locaut = VB.Left(ex, a - 1) Else locaut = ""
 		If locaut = "" Then Exit Sub
 		'UPGRADE_NOTE: InStr() a été mis à niveau vers VB.InStr(). Cliquez ici pour plus d'informations : 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="A9E4979A-37FA-4718-9994-97DD76ED70A7"'
-		If InStr(locaut, ".") = 0 Then ant_nomfic = locaut & ".UTI"
+		If InStr(locaut, ".") = 0 Then ant_nomfic = locaut & ".UTI" Else ant_nomfic = locaut
 		'UPGRADE_NOTE: InStr() a été mis à niveau vers VB.InStr(). Cliquez ici pour plus d'informations : 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="A9E4979A-37FA-4718-9994-97DD76ED70A7"'
 		If InStr(locaut, ":") = 0 And InStr(locaut, "\") = 0 Then ant_nomfic = disc & ant_nomfic
 		
