@@ -385,7 +385,7 @@ Partial Friend Class BL_UTI2
 	
 	
 	
-	Function testSEC0_Gusset(ByVal nubar As Integer, Optional ByVal rot_sec As Single = 0, Optional ByVal sensB1 As Integer = -1) As Boolean
+	Function testSEC0_Gusset(ByVal nubar As Integer, Optional ByRef rot_sec As Single = 0, Optional ByVal sensB1 As Integer = -1) As Boolean
 		'------------- Remplit section_tmp à partir d'un profil standard
 		' Renvoie False si les dimensions de prof.w (cmb ou std) sont incorrectes ou section non sym
 		' Rempli aussi le nuprf de la partie rainure exploitee dans testSem0
