@@ -198,6 +198,7 @@ Partial Friend Class BL_UTI2
                 ' still runs.
                 Do While (VB.DateAndTime.Timer - tp1) < SimulTempo_Time
                     System.Windows.Forms.Application.DoEvents()
+                    If VB.DateAndTime.Timer < tp1 - 1 Then tp1 = tp1 - 86400
                     If Simul_Stop Then
                         PTQ_TestSimul = 1
                     End If

@@ -193,6 +193,7 @@ Partial Module COMMUN
                 Tstart = DateAndTime.Timer
                 Do While DateAndTime.Timer - Tstart < SimulTempo_Time
                     System.Windows.Forms.Application.DoEvents()
+                    If DateAndTime.Timer < Tstart - 1 Then Tstart = Tstart - 86400
                     If Simul_Stop Then TestSimul = 1 : Exit Function
                 Loop
 
