@@ -24,6 +24,7 @@ Partial Class BL_UTI2
         fichier_tmp = FreeFile()
 
         FileOpen(fichier_tmp, ficLia_tmp, OpenMode.Output, OpenAccess.Default, OpenShare.Default, -1)
+        Try
 
         'clef
         ch = LineInput(fLia)
@@ -70,9 +71,11 @@ Partial Class BL_UTI2
             End Select
         End While
 
+        Finally
         ' Both files must be closed before Kill and Rename, since Windows will not delete or
         ' rename a file that is still open.
         FileClose(fLia, fichier_tmp)
+        End Try
 
         ' ficlia is deleted only after the whole copy has been written, so if a read fails earlier
         ' the original file is kept.
