@@ -18,7 +18,7 @@ Partial Friend Class BL_UTI2
         Dim rtf As RTFENGINECOMLib.GrRtfDocumentEngine = New RTFENGINECOMLib.GrRtfDocumentEngine
         Dim mytitle As String = ""
         Dim SeqDraw_device As COMMUN.e_SeqDraw_device = ModeRTF
-        Dim PageMilieu, skipFirst, GOONperiph As Boolean
+        Dim PageMilieu, skipFirst As Boolean, GOONperiph As Integer
         uRTF = True : Dim rtffich As String = COMMUN.disc + "NOTES_JOINTS.RTF"
         RTF_OpenDoc(rtffich, rtf)
         ' Recap 1 prints the summaries before the sequences, and Recap 2 prints them after the
@@ -202,6 +202,7 @@ Partial Friend Class BL_UTI2
                                     FillBrush = New SolidBrush(ColorTranslator.FromOle(CInt(Pic.BackgroundImage.Tag.FillColor)))
                                     gFill = Graphics.FromImage(Pic.BackgroundImage)
                                     gFill.FillPolygon(FillBrush, FillPts)
+                                    gFill.Dispose() : FillBrush.Dispose()
                                     ' The scale must be set again because ScaleMode was switched
                                     ' to pixels for the fill.
                                     iniScale_gosub()
@@ -300,9 +301,9 @@ Partial Friend Class BL_UTI2
                 Next n1
             End If
         Next i
-        ' With every node on one vertical line, the width becomes the height, centred on x = 0
-        ' rather than on the nodes.
-        If UTI2_Xmin = UTI2_Xmax Then J = (UTI2_Ymax - UTI2_Ymin) : UTI2_Xmin = -J / 2 : UTI2_Xmax = J / 2 'cette condition ne devrait pas être utile.
+        ' With every node on one vertical line, the width becomes the height, centred on the
+        ' nodes.
+        If UTI2_Xmin = UTI2_Xmax Then J = (UTI2_Ymax - UTI2_Ymin) : UTI2_Xmin = UTI2_Xmin - J / 2 : UTI2_Xmax = UTI2_Xmax + J / 2 'cette condition ne devrait pas être utile.
         With Pic.BackgroundImage.Tag
             ' X gets a margin of one unit on each side.
             .Scale_xmin = UTI2_Xmin - 1 : .Scale_xmax = UTI2_Xmin - 1 + (UTI2_Xmax - UTI2_Xmin + 2)
