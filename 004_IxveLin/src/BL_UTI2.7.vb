@@ -123,7 +123,7 @@ NextA:
                             'Error
                             msgLen = 0
                     End Select
-                    PrintLine(Nued, usin(msg))
+                    If msgLen Then PrintLine(Nued, usin(msg))
                 End If 'rtf or file
             End With
 NextL1:
@@ -441,7 +441,7 @@ NextL1:
                 RTFtab_text(kNom) = Fname(i)
                 RTFtab_text(kMat) = NomMateriau(Fnu(i))
                 RTFtab_val(kNb, Fnb(i), 0, False, e_ZeroMode.formated)
-                If StrLeft(nomk, "G", False) And InStr(nomk, "_S") Then
+                If StrLeft(Fname(i), "G", False) And InStr(Fname(i), "_S") Then
                     RTFtab_text(kLng) = ""
                 Else
                     RTFtab_val(kLng, FL(i), 0, False, e_ZeroMode.formated)
