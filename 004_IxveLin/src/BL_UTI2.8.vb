@@ -29,6 +29,8 @@ Partial Friend Class BL_UTI2
 				gam = gam
 				ref = ref
 				cods = 0
+			Else
+				cods = -1
 			End If
 			
 		Else
@@ -84,6 +86,7 @@ Partial Friend Class BL_UTI2
 
         nt = FreeFile()
         FileOpen(nt, ficUTI, OpenMode.Input)
+        Try
         nuficUTI = nt
         Input(nt, typmac)
         ' The second field is a file version read as a number. The rest of the first line is then
@@ -140,7 +143,9 @@ Partial Friend Class BL_UTI2
                     Next iv
             End Select
         End While
-        FileClose(nt)
+        Finally
+            FileClose(nt)
+        End Try
     End Sub
 
     ''' <summary>
@@ -160,6 +165,7 @@ Partial Friend Class BL_UTI2
 
         nt = FreeFile()
         FileOpen(nt, ficlia, OpenMode.Input)
+        Try
         NeigeCoefExtrem = 1.66
         UTI_BL4_NbBouMini = 2 'cas des portiques (1 montant + 1 traverse)
         UTI_BL4_DeformationGenante = 0
@@ -186,13 +192,13 @@ Partial Friend Class BL_UTI2
                         Call UTILectLig(nt)
                         For icc = 1 To 8
                             pnef(ic, icc) = xai(icc)
-                            ' A row with column 6 at zero and column 7 or 8 of 420 or more
-                            ' (integer division by 10 gives over 41) gets 410 + row, e.g. 413 for
-                            ' row 3.
-                            If pnef(ic, 6) = 0 And (pnef(ic, 7) \ 10 > 41 Or pnef(ic, 8) \ 10 > 41) Then
-                                pnef(ic, 6) = 410 + ic
-                            End If
                         Next icc
+                        ' A row with column 6 at zero and column 7 or 8 of 420 or more
+                        ' (integer division by 10 gives over 41) gets 410 + row, e.g. 413 for
+                        ' row 3.
+                        If pnef(ic, 6) = 0 And (pnef(ic, 7) \ 10 > 41 Or pnef(ic, 8) \ 10 > 41) Then
+                            pnef(ic, 6) = 410 + ic
+                        End If
                     Next ic
                 Case "FIC_CMB.AUTO"
                     Call CmbAuto_LoadBlocUTI(nlin, False)
@@ -471,7 +477,9 @@ Partial Friend Class BL_UTI2
         End While
         ' Reset so that later callers do not see this file's last block size.
         nlin = 0
-        FileClose(nt)
+        Finally
+            FileClose(nt)
+        End Try
         ' A spacing under 0.1 is taken as 5 so the division below stays finite.
         If EntraxePortique < 0.1 Then EntraxePortique = 5
         ' Frames = length / spacing + 1, rounded into a Short, e.g. 30 / 5 + 1 = 7.
