@@ -66,8 +66,7 @@ Module BL_XST
             AddHandler .FileOk, AddressOf HandleSaveDialogSaveClicked
             ' Output mode empties an existing file, and the dialog itself is set not to ask first.
             .OverwritePrompt = False
-            .ShowDialog()
-            ftmp = .FileName
+            If .ShowDialog() = System.Windows.Forms.DialogResult.OK Then ftmp = .FileName Else ftmp = ""
         End With
         If ftmp = "" Then Exit Sub
         ' The template is checked before the output is opened, so a missing template leaves no
@@ -143,6 +142,8 @@ trait:
 
 Err_:
         MsgBox("erreur " & Err.Number & " " & ErrorToString())
+        If fxsm > 0 Then FileClose(fxsm)
+        If fP > 0 Then FileClose(fP)
         ' Resume trait clears the error and leaves through trait.
         Resume trait
         Resume Next
@@ -694,7 +695,7 @@ Err_:
                                     Navant = ha_tube - qval(2, 16) * 10 * 2 - qval(2, 17) * 10
                                     ch = Navant & " " & qval(2, 17) * 10 & " " & Navant
                                 Case 2
-                                    ch = ha_tube - qval(2, 17) * 10 * 2
+                                    ch = ha_tube - qval(2, 16) * 10 * 2
                             End Select
                         ElseIf qval(2, 18) > 0 Then
                             ch = ha_tube - lb * 2

@@ -422,8 +422,7 @@ Testcmnd_End:
                     RemoveHandler .FileOk, AddressOf HandleSaveDialogSaveClicked
                     AddHandler .FileOk, AddressOf HandleSaveDialogSaveClicked
                     .OverwritePrompt = False
-                    .ShowDialog(Me)
-                    e_fich = .FileName
+                    If .ShowDialog(Me) = System.Windows.Forms.DialogResult.OK Then e_fich = .FileName
                 End With
 
                 If e_fich > "" Then

@@ -399,8 +399,7 @@ Friend Class G_DOC
                     RemoveHandler .FileOk, AddressOf HandleSaveDialogSaveClicked
                     AddHandler .FileOk, AddressOf HandleSaveDialogSaveClicked
                     .OverwritePrompt = False
-                    .ShowDialog()
-                    doc = .FileName
+                    If .ShowDialog() = System.Windows.Forms.DialogResult.OK Then doc = .FileName Else doc = ""
                 End With
 
                 If doc > "" Then

@@ -558,8 +558,7 @@ Partial Module tables
                 RemoveHandler .FileOk, AddressOf HandleSaveDialogSaveClicked
                 AddHandler .FileOk, AddressOf HandleSaveDialogSaveClicked
                 .OverwritePrompt = False
-                .ShowDialog()
-                T2 = .FileName
+                If .ShowDialog() = System.Windows.Forms.DialogResult.OK Then T2 = .FileName
             End With
             bm = True
         End If
