@@ -27,7 +27,7 @@ Partial Module BOLERO1
             ' Each dimension is divided by f before formatting. With the default of 1000, a value
             ' of 300 gives 0.3.
             Case "H" : w = valDIM(p.h / f)
-            Case "HW" : w = valDIM(p.h - 2 * p.tf / f)
+            Case "HW" : w = valDIM((p.h - 2 * p.tf) / f)
             Case "TW" : w = valDIM(p.tw / f)
             Case "B" : w = valDIM(p.b / f)
             Case "TF" : w = valDIM(p.tf / f)
