@@ -331,6 +331,7 @@ Module BL12_PiedRect
         nu = 1
         nufichi = FreeFile()
         FileOpen(nufichi, f, OpenMode.Input, OpenAccess.Default, OpenShare.Default, -1)
+        Try
         InputLine1(nufichi, xc, ficdon, DemAuCalcul)
         Input(nufichi, TitreAttache)
         bloc = ""
@@ -390,7 +391,12 @@ Module BL12_PiedRect
                 End Select
             End With
         Loop
-        FileClose(nufichi)
+        Catch
+            SetCurrentCursor(Windows.Forms.Cursors.Default)
+            Throw
+        Finally
+            FileClose(nufichi)
+        End Try
         If Not Merge And dcp > 0 Then affmsg(-300, CStr(dcp))
 
         If StrRight(f, ".BLF12") And Not Merge Then
@@ -816,7 +822,6 @@ Module BL12_PiedRect
             If .barSec AndAlso .barSecMat Then ImprMatSel(aff, rtf)
             If .CHAgen Then BL_Ed_CHAgen(e_JType.Base_RectTube, rtf)
             If .CHAeff1 Then REA3D_EdDon(rtf) : effmax = False
-            If .CmbPerso Then editRDMcmb(rtf, 0)
             ' Results are recomputed before the combinations and maximum efforts are printed.
             BL12_calcul()
             If .CmbAuto Then ATT_EdCmbAuto(rtf)
