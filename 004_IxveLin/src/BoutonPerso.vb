@@ -38,19 +38,19 @@ Friend Module BoutonPerso
     Public IcoPerso_DirectPrint(MaxButtonPerso) As Short     ' indique si une icone perso imprime direct
 
     ''' <summary>
-    ''' Returns without writing or showing a message when Nb equals the current count. Nb is written
-    ''' as given, and BoutonPerso_Init clamps the stored value to 1..MaxButtonPerso when it reads it
-    ''' back.
+    ''' Returns without writing or showing a message when Nb equals the current count. Nb is clamped
+    ''' to 1..MaxButtonPerso before it is written, and BoutonPerso_Init clamps the stored value to
+    ''' 1..MaxButtonPerso when it reads it back.
     ''' </summary>
     Sub Save_NbrButtonPerso(ByRef Nb As Short, Optional ByRef NoAffMsg As Boolean = False)
         If Nb = NbrButtonPerso Then Exit Sub
-        Select Case NbrButtonPerso
+        Select Case Nb
             Case Is < 1
                 MsgBox("Le nombre minimum d'icones personnalisables est 1")
-                NbrButtonPerso = 1
+                Nb = 1
             Case Is > MaxButtonPerso
                 MsgBox("Le nombre maximum d'icones personnalisables est " & MaxButtonPerso)
-                NbrButtonPerso = MaxButtonPerso
+                Nb = MaxButtonPerso
         End Select
         WCfgStr(Prog, "USER_BUTTON_NBR", CStr(Nb))
         If Not NoAffMsg Then affmsg(-171)
@@ -383,7 +383,7 @@ Friend Module BoutonPerso
         DAP = rac & "F"
         If rac = "BL" Then DAP = DAP & "*"
 
-        Msg = Main_ShowOpen("Standard|*." & ext, ext, "#-343# " & NumButtonPerso & " : #-442# #-775#", "", dSTANDARD)
+        Msg = Main_ShowOpen("Standard|*." & DAP, ext, "#-343# " & NumButtonPerso & " : #-442# #-775#", "", dSTANDARD)
 
         If Msg > "" Then
             TypButtonPerso(NumButtonPerso) = DAP
@@ -601,7 +601,7 @@ Friend Module BoutonPerso
                 Case "TAB" : Tmp = "G=" & IIf(visibPrinter, "#-545#", "#-497#") & " #-710#"
                 Case "DOC", rac & "D" : Tmp = "G=" & IIf(visibPrinter, "#-545#", "#-497#") & " #-772#"
                 Case "PRG" : Tmp = "G=Lancer logiciel"
-                Case rac & "G" : Tmp = "G=#" & IIf(visibPrinter, "#-545#", "#-546#") & " #-501#"
+                Case rac & "G" : Tmp = "G=" & IIf(visibPrinter, "#-545#", "#-546#") & " #-501#"
                 Case rac & "M" : Tmp = "G=Lancer #-624#"
                 Case rac & "A" : Tmp = "G=#-497# #-626#"
                 Case "HLP" : Tmp = "G=Aide sur ..."
