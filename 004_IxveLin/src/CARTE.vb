@@ -236,6 +236,9 @@ Friend Class CARTE
 
     Private Sub CARTE_FormClosed(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         SetupFormSave(Me)
+        Dim imgFond As System.Drawing.Image = imgCARTE.BackgroundImage
+        imgCARTE.BackgroundImage = Nothing
+        If imgFond IsNot Nothing Then imgFond.Dispose()
         Me.Dispose()
     End Sub
 
