@@ -91,11 +91,11 @@ Module CBU_Module
         ' Dispatch is by extension; any other extension does nothing.
         Select Case True
             Case StrRight(f, ".MLC", False)
-                LoadAssCmb(f, True)
+                LoadAssCmb(f, AffMsgBox)
             Case StrRight(f, ".CBA", False)
                 CmbAuto_ChargerFichier(f, 0)
             Case StrRight(f, ".ML_CMB", False)
-                LoadFicCmb(f, True)
+                LoadFicCmb(f, AffMsgBox)
         End Select
     End Sub
     '
@@ -1055,13 +1055,14 @@ dbt:    Do
             End If
             val = CmbRDM_SupprParCode("CM")
             If val > 0 Then
-                entete_avant_trt = entete_avant_trt & cr & msgout(-418, CStr(val), "CM", "")
+                titre_imposé = titre_imposé & cr & msgout(-418, CStr(val), "CM", "")
             End If
             '-----------
             nbcmb_avant = nbcmb
             sys(19) = 4
             Call mleffort()
             nbcmb_genere = nbcmb - nbcmb_avant
+            CmbRDM_recup_CmbAuto = nbcmb_genere
 
             If macrorun() = False And af_msg Then
                 titre = titre_imposé & cr & msgout(-415, CStr(nbcmb_genere), code, "") & cr & msgout(-413, "", "", "") & cr & msgout(-412, "", "", "")
@@ -1346,20 +1347,20 @@ dbt:    Do
             Select Case nat(k)
                 Case e_CaseType.PERM
                     ' All snow cases go with the permanent cases into combination nbcmb+1 with 1.5
-                    ' and into nbcmb+Neige+1 with coefNe, after the 2*Neige new slots have been
+                    ' and into nbcmb+2 with coefNe, after the 2*Neige new slots have been
                     ' zeroed.
                     nucmb = nbcmb + 1
                     CBU_Set_1Coef(nucmb, k, 1.3333334!)
-                    nucmb = Neige + 1 + nbcmb
+                    nucmb = 2 + nbcmb
                     CBU_Set_1Coef(nucmb, k, 1)
                 Case e_CaseType.SNOW
                     nucmb = 1 + nbcmb
                     CBU_Set_1Coef(nucmb, k, 1.5!)
-                    nucmb = Neige + 1 + nbcmb
+                    nucmb = 2 + nbcmb
                     CBU_Set_1Coef(nucmb, k, coefNe) 'Neige Coef Extrem
             End Select
         Next k
-        nbcmb = nbcmb + 2 * Neige
+        nbcmb = nbcmb + 2
     End Sub
     '
     Sub GenerCmbCMVent(ByRef vent As Short, ByRef numvent As Short,
@@ -1450,7 +1451,7 @@ dbt:    Do
                     CBU_Set_1Coef(nucmb, k, 1)
             End Select
         Next k
-        nbcmb = nbcmb + Neige
+        nbcmb = nbcmb + 1
     End Sub
     '
     Sub GenerCmbCMNeigeAccVent(ByRef vent As Short, ByRef numvent As Short,
@@ -1553,16 +1554,20 @@ dbt:    Do
             If StrLeft(tmp, "0", False) And AutoNewNumCmb Then GoTo extn
             ' A name starting with "0" takes the next free number instead. An unknown name creates
             ' a combination with that name when AutoNewNumCmb is set.
-            nucmb = RechNucas(tmp, -1)
+            nucmb = RechNucas(tmp, 0)
             'nucmb<0
             Select Case nucmb
                 Case 0 'cas n'existe pas
                     If AutoNewNumCmb Then
-                        nbcmb = nbcmb + 1
-                        nucmb = nbcmb
-                        ncmb(nucmb) = tmp
+                        If nbcmb < MAXCMB Then
+                            nbcmb = nbcmb + 1
+                            nucmb = nbcmb
+                            ncmb(nucmb) = tmp
+                        ElseIf NoAffMsg = False Then
+                            affmsg(-36, "", "", "", "")
+                        End If
                     End If
-                Case Is > 0 'combi existe...
+                Case Is > 0 'nom d'un cas existant
                     If NoAffMsg = False Then
                         affmsg(-298, tmp, "", "", "")
                     End If
@@ -1593,6 +1598,8 @@ extn:   'si Val(Tmp)=nbcmb+1 ds une banque de données
         If nbcmb < MAXCMB Then
             nbcmb = nbcmb + 1
             nucmb = nbcmb
+            ncmb(nucmb) = ""
+            CBU_Raz_flags(nucmb)
             Qnucmb = nucmb
         Else
             If NoAffMsg = False Then
