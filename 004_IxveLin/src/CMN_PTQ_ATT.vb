@@ -1513,7 +1513,7 @@ FINSUP:
     End Function
 
     Public Function Noe_PosPortiq(ByVal nu As Short) As String
-        If nef + 0 Then Return ""
+        If nef = 0 Then Return ""
         Dim i As Short
         Dim nup As Short
         Dim flg As Boolean
