@@ -174,19 +174,23 @@ Partial Module Calcul_Attaches_Planchers
                 .SelectedIndex = Typ_Connec
             End With
             With .cmb_Connec_PosElt2
-                With .items
-                    .add("droite") 'i = 0 à droite
-                    .add("gauche") 'i = 1 à gauche
-                    .add("ensemble") 'i = 2 ensemble
-                End With
+                If Not ini Then
+                    With .items
+                        .add("droite") 'i = 0 à droite
+                        .add("gauche") 'i = 1 à gauche
+                        .add("ensemble") 'i = 2 ensemble
+                    End With
+                End If
                 ' The item order must match e_pos_elt_connec: 0 right, 1 left, 2 both.
                 .SelectedIndex = Pos_Elt_connec
             End With
             With .cmb_CorniereAilePorteur
-                With .items
-                    .add("Grande aile") ' 0 grande aile
-                    .add("Petite aile") ' 1 petite aile
-                End With
+                If Not ini Then
+                    With .items
+                        .add("Grande aile") ' 0 grande aile
+                        .add("Petite aile") ' 1 petite aile
+                    End With
+                End If
                 ' Index 0 is the large leg. AttPlnch_LireValConnec reads it back the same way.
                 .Selectedindex = IIf(GdAilePorteur, 0, 1)
             End With
