@@ -49,10 +49,10 @@ Partial Module BL07_Module_EncPouPou
                 ' -10 gives a plate 220 wide. Zero or -2147484 take the profile width, and any
                 ' other value is used as the width itself.
                 Select Case .b_ini
-                    Case Is < 0
-                        .b = a07_BAR.PouD.sec.pro.b - 2 * .b_ini
                     Case 0, -2147484
                         .b = a07_BAR.PouD.sec.pro.b
+                    Case Is < 0
+                        .b = a07_BAR.PouD.sec.pro.b - 2 * .b_ini
                     Case Else
                         .b = .b_ini
                 End Select

@@ -193,9 +193,9 @@ Partial Module Calcul_Attaches_Planchers
         nbr = nbr + 1
         J3 = nbr
 
-        DO4_Write_EltSRF(J1, igSUR_P, P_numat, P_b)
+        DO4_Write_EltSRF(J1, igSUR_P, P_numat, P_tf)
         DO4_Write_EltSRF(J2, igSUR_P, P_numat, P_tw)
-        DO4_Write_EltSRF(J3, igSUR_P, P_numat, P_b)
+        DO4_Write_EltSRF(J3, igSUR_P, P_numat, P_tf)
 
         '**** groupe Solive
         nbr = 10
@@ -248,10 +248,10 @@ Partial Module Calcul_Attaches_Planchers
         ' A negative value is a multiple of the supporting depth: -2 with P_h = 0.3 gives 0.6. A
         ' value of 0 or -2147484 falls back to 0.1.
         Select Case bou_L1
-            Case Is < 0
-                bou_L1 = -bou_L1 * P_h
             Case 0, -2147484.0!
                 bou_L1 = 0.1
+            Case Is < 0
+                bou_L1 = -bou_L1 * P_h
         End Select
         If att.P_typ = BOLERO1.TypObjetML.POU Then
             xref = P_ame
@@ -357,7 +357,7 @@ Partial Module Calcul_Attaches_Planchers
         Next kx
 
         If att.P_typ = BOLERO1.TypObjetML.POT And att.angle = 0 Then
-            x1 = -P_h2 + (S_tf + ss)
+            x1 = -P_h2 + (P_tf + ss)
             x2 = -P_h2 - ss - c_pro.tf
         Else
             x1 = -(P_ame + ss + c_pro.tf)
