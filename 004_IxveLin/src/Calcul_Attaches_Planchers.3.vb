@@ -331,7 +331,7 @@ Partial Module Calcul_Attaches_Planchers
         Else
             XP(1) = xv + Xcoup
             yP(1) = (Yinf + b_cornière)
-            c = att.jeu + grug_sup.l
+            c = sens * (att.jeu + grug_sup.l)
             Y = yv
             XP(2) = (xv + c)
             yP(2) = (Y + b_cornière)
@@ -345,7 +345,7 @@ Partial Module Calcul_Attaches_Planchers
             ' and 3 change; drawn only when the lower notch has its own length.
             If grug_sup.h > 0 And Not grug_sup.l = grug_inf.l Then
                 'petits plats en dessous souslive
-                c = att.jeu + grug_inf.l
+                c = sens * (att.jeu + grug_inf.l)
                 Y = yv
                 XP(2) = (xv + c)
                 yP(2) = (Y + b_cornière)
