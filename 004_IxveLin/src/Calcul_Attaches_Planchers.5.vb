@@ -324,8 +324,8 @@ Partial Module Calcul_Attaches_Planchers
                 r.txtrv_sec_bloc = Math2d.maxi(r.txtrv_sec_bloc, taux)
             Next nap
 
-            ' The joist block ratio is folded into Vr_col, so it affects the reported
-            ' joist-side rate.
+            ' The joist block ratio is folded into Vr_col and into the reported joist
+            ' rate r.txtrv_S.
             Vr_col = Math2d.maxi(Vr_col, r.txtrv_sec_bloc)
 
             '***CISAILLEMENT DE BLOC DE LA CORNIERE COTE SOLIVE
@@ -344,7 +344,7 @@ Partial Module Calcul_Attaches_Planchers
             r.BlocC2_AvEff = A_p
             r.BlocC2_Veff = c_fy / Math.Sqrt(3) * A_p / EC3_Module.gamma_M0
 
-            c_Diaoi = c_cd2 - (Nsp - 1) * Dtr2 * (c_fu / c_fy)
+            c_Diaoi = (c_cd2 - (Nsp - 1) * Dtr2) * (c_fu / c_fy)
             h_ext = iic.h - att.S_bou.trusq_cal - att.S_bou.Dist_H_cal
             c_Dfr = 2 * Math2d.mini(h_ext, 5 * dia)
             Lv_eff = c_Dfr + c_Diaoi
@@ -443,7 +443,7 @@ Partial Module Calcul_Attaches_Planchers
 
             If Nsp = 1 Then
                 att.P_BOU.pince_cal = Lj / 2
-                If att.P_BOU.pince_cal < Pince_min Then att.pb_pince = True : att.P_BOU.pb_pince = True : sav_numsg_gosub(att, -142)
+                If att.P_BOU.pince_cal < Pince_min Then att.pb_pince = True : att.P_BOU.pb_pince = True : sav_numsg_gosub(att, -143)
             End If
 
             att.P_BOU.nbre_cal = Nsp
@@ -571,7 +571,7 @@ Partial Module Calcul_Attaches_Planchers
         r.txtrv_S = Math2d.maxis(r.txtrv_sec_pdia_att,
                                  r.txtrv_sec_Ame1, r.txtrv_sec_Ame2,
                                  r.txtrv_sec_AmeGi, r.txtrv_sec_AmeGs, r.txtrv_sec_AmeL,
-                                 -939393)
+                                 r.txtrv_sec_bloc)
 
         r.txtrv_P = r.txtrv_prm_pdia_prm
 
