@@ -51,6 +51,7 @@ Partial Module Calcul_Attaches_Planchers
         r.P_txtrxMAX_NT = 0
         r.P_txtrxMAX_NT_numax = 0
         r.P_txtrxMAX_N1 = 0
+        r.P_txtrxMAX_N1_numax = 0
         r.P_txtrxMAX_N1_valADM = 0
         r.P_txtrxMAX_N1_formule = ""
         '------------------- ARRACHEMENT En ame
