@@ -218,6 +218,7 @@ Partial Module Calcul_Attaches_Planchers
             ' fills it only for its own positive value.
             If a.P_BOU.Dist_H_cal > 0 Or a.S_bou.Dist_H_cal > 0 Then RTFtab_inicol_DIM(6, "Dist H", 2)
 
+            ColPince = CShort(IIf(a.P_BOU.Dist_H_cal > 0 Or a.S_bou.Dist_H_cal > 0, 7, 6))
             If a.P_BOU.pb_pince Or a.S_bou.pb_pince Then RTFtab_inicol(ColPince, "", 3, "", "", 1, "G", 5)
 
 
