@@ -99,7 +99,7 @@ Partial Module Calcul_Attaches_Planchers
                 ' unscaled values.
                 Call rtfPusinV(rtf, -59, a.S_bou.eV * 1000)
                 Call rtfPusinV(rtf, -57, a.S_bou.T1b * 1000)
-                If Math.Abs(a.S_bou.eN) > 0.0001 Then Call rtfPusinV(rtf, -69, a.S_bou.eN)
+                If Math.Abs(a.S_bou.eN) > 0.0001 Then Call rtfPusinV(rtf, -69, a.S_bou.eN * 1000)
 
                 Call P_TxTrv(rtf, -11, r.txtrv_sec_cis)
                 Call P_TxTrv(rtf, -12, r.txtrv_sec_pdia_sec)
@@ -123,9 +123,11 @@ Partial Module Calcul_Attaches_Planchers
                 If r.txtrv_Lsec_bou1 > 0 Then
                     Call rtfPusin(rtf, -138, True)
                     Call RTFtab_set_Align(2, 1)
+                    Call P_TxTrv(rtf, -133, r.txtrv_Lsec_bou1)
                     If r.txtrv_Lsec_bou2 > 0 Then
                         Call P_TxTrv(rtf, -134, r.txtrv_Lsec_bou2)
                     End If
+                    Call RTFtab_set_Align(1, 1)
                 End If
                 If a.S_bou.pb_pince Then
                     Call rtfPimag(rtf, -62, True, 0, 0, 0)
