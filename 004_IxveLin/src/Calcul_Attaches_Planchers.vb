@@ -194,7 +194,7 @@ Partial Module Calcul_Attaches_Planchers
         '------Grugeage supérieur
 
         ' ------Grugeage inférieur
-        h_grug = D_sol_i - D_pro_i
+        h_grug = LngGrug_i - D_pro_i
         If D_pro_i < D_sol_i Then
             l_grug = (P_pro.b - P_pro.tw) / 2
         Else
