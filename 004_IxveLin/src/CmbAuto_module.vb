@@ -221,6 +221,10 @@ Module CmbAuto_Module
         ' A 0 index, as from OuvreFicCBA, appends the file to the list. CmbAuto_Charger passes the
         ' file's index, so the list is left as it is.
         If nuFicCmbAuto = 0 Then
+            If nbFicCmbAuto = MAX_FIC_CMB_AUTO Then
+                affmsg(-409, MAX_FIC_CMB_AUTO, "", "", "")
+                Exit Sub
+            End If
             nbFicCmbAuto += 1
             nuFicCmbAuto = nbFicCmbAuto
             FicCmbAuto(nbFicCmbAuto) = f
@@ -394,7 +398,7 @@ Module CmbAuto_Module
     Public Sub CmbAuto_WcfgEDCM()
         WCfgLstBln(Prog, "EDCM.CMB", EDM_CmbAuto_Files, EDM_CmbAuto_Calcul, False, False, False, False, False, False, False, False, False)
         WCfgLstInt(Prog, "EDCM.CMB_DETAIL1_MAT", EDCM_CmbAuto_BARcm, EDCM_CmbAuto_BARcb, EDCM_CmbAuto_BARba, 0, 0, 0, 0, 0, 0)
-        WCfgLstInt(Prog, "EDCM.CMB_DETAIL1_DEP", EDCM_CmbAuto_DEPv, EDCM_CmbAuto_DEPt, 0, 0, 0, 0, 0, 0, 0)
+        WCfgLstInt(Prog, "EDCM.CMB_DETAIL1_DEP", EDCM_CmbAuto_DEPv, EDCM_CmbAuto_DEPt, EDCM_CmbAuto_DEPs, 0, 0, 0, 0, 0, 0)
         wCfgStr(Prog, "EDCM.CMB_DETAIL1_SIS", EDCM_CmbAuto_Sismiq, False)
         wCfgStr(Prog, "EDCM.CMB_DETAIL2", EDCM_CmbAuto_Expl & " " & EDCM_CmbAuto_Newmark, False)
         wCfgStr(Prog, "EDCM.CMB_DETAIL3", EDCM_CmbUser & " " & EDCM_CmbNotas, False)
@@ -973,7 +977,7 @@ Module CmbAuto_Module
                             xs1 = LSet(";" & s(j), Len(xs1))
                             Print(Nued, xs1)
                         Next
-
+                        PrintLine(Nued, "")
                     End If
                 Case 3
                     If itablb Then
@@ -1226,9 +1230,9 @@ Module CmbAuto_Module
                                               And SteelCode = e_GARBEROSteelCode.EC) Then
                         .XXmin = 0
                         .XXmax = 0
-                        .nuX1min = 0
+                        .nuXXmin = 0
                         .nuXXmax = 0
-                        cmbExpl_GenAuto(v, .XXmin, .XXmax, .nuX1min, .nuXXmax, 0, "XX", Nothing, CmbAuto(k).XXpsi)
+                        cmbExpl_GenAuto(v, .XXmin, .XXmax, .nuXXmin, .nuXXmax, 0, "XX", Nothing, CmbAuto(k).XXpsi)
                     End If
 
                     vMinCmb = PermLax
@@ -1660,6 +1664,7 @@ Module CmbAuto_Module
                 RaZ_col_gosub()
                 OKFic = False
                 coderet = ""
+                lCODview = ""
                 For j = 1 To nbCmbAuto
                     itib = j
                     With CmbAuto(itib)
@@ -1912,7 +1917,7 @@ Module CmbAuto_Module
                 For j = 1 To nbcmb
                     jb = j
                     With cmb_tab(jb)
-                        If .DEPt Or .DEPv Or .BARcm Or .BARba Or .BARcb Then
+                        If .DEPt Or .DEPv Or .DEPe Or .DEPs Or .BARcm Or .BARba Or .BARcb Then
                             RTFtab_init_Text()
                             ib = 1
                             RTFtab_val(ib, j, 0, False, e_ZeroMode.formated)
@@ -2972,6 +2977,7 @@ Module CmbAuto_Module
                 Case e_CaseType.EX1
                     nupos = 1
                     AjPont_gosub(nuCas, ini_NbMaxCasPont, nberr, nuhiscal, nupos)
+                    nupos = 0
                     NbCasExpl += 1
                     NbCasPont += 1
                     NuCasPont(NbCasPont) = 0
