@@ -712,7 +712,7 @@ zeronewcmb:
         okagain = True
         Call saisieDon(False)
         If xi < 1 Then Exit Sub
-        If xi Mod 2 = 2 Then
+        If xi Mod 2 = 0 Then
             Call affmsg(-44, "", "", "", "")
         Else
             nucmb = Qnucmb(xac(1), False, True)
@@ -791,7 +791,7 @@ zeronewcmb:
         End If
         ' Names made of CM followed by a digit are removed as well as those of code.
         Ncc = CmbRDM_SupprParCode("CM")
-        If Ncc > 0 Then mstmp = mstmp & cr & msgout(-418, Ncc, "CM", "")
+        If Ncc > 0 Then tmp = tmp & cr & msgout(-418, Ncc, "CM", "")
         ' nb1 is the number of combinations mleffort adds with sys(19) set to 4.
         nb0 = nbcmb : sys(19) = 4 : mleffort() : nb1 = nbcmb - nb0
         If macrorun() = False And af_msg = True Then
@@ -800,6 +800,7 @@ zeronewcmb:
             tmp = tmp & cr & msgout(-412, "", "", "")
             MsgBox(tmp, , mstmp)
         End If
+        CmbRDM_recup_CmbAuto = nb1
     End Function
 
     Public Function CmbRDM_genExpl(Optional ByRef code As String = "XX", Optional ByRef af_msg As Boolean = True) As Short
@@ -991,15 +992,15 @@ zeronewcmb:
         'on ne gere pas les cas accidentels pour le moment 
         For k = 1 To sys(3)
             ' All 2 * Neige rows are cleared first. Values are then set in two rows. Row nbcmb + 1
-            ' gets CP at 4/3 and every snow case at 1.5. Row nbcmb + Neige + 1 gets CP at 1 and
+            ' gets CP at 4/3 and every snow case at 1.5. Row nbcmb + 2 gets CP at 1 and
             ' every snow case at coefNe.
             For l = 1 To 2 * Neige : Call CmbUSER_Set_1Coef(nbcmb + l, k, 0) : Next l
             Select Case Nat(k)
-                Case e_nat_cas.natCP : Call CmbUSER_Set_1Coef(nbcmb + 1, k, 1.3333334) : Call CmbUSER_Set_1Coef(Neige + 1 + nbcmb, k, 1)
-                Case e_nat_cas.natNN : Call CmbUSER_Set_1Coef(1 + nbcmb, k, 1.5) : Call CmbUSER_Set_1Coef(Neige + 1 + nbcmb, k, coefNe)
+                Case e_nat_cas.natCP : Call CmbUSER_Set_1Coef(nbcmb + 1, k, 1.3333334) : Call CmbUSER_Set_1Coef(2 + nbcmb, k, 1)
+                Case e_nat_cas.natNN : Call CmbUSER_Set_1Coef(1 + nbcmb, k, 1.5) : Call CmbUSER_Set_1Coef(2 + nbcmb, k, coefNe)
             End Select
         Next k
-        nbcmb = nbcmb + (2 * Neige)
+        nbcmb = nbcmb + 2
     End Sub
 
     ''' <summary>
@@ -1060,7 +1061,7 @@ zeronewcmb:
     
     ''' <summary>
     ''' Writes a single row at nbcmb + 1 with CP and every accidental snow case at 1, then advances
-    ''' nbcmb by Neige.
+    ''' nbcmb by one.
     ''' </summary>
     Sub GenerCmbCMNeigeAcc(ByRef Neige As Short, ByRef nNac As Short)
         For k As Short = 1 To sys(3)
@@ -1074,7 +1075,7 @@ zeronewcmb:
                     Call CmbUSER_Set_1Coef(1 + nbcmb, k, 1)
             End Select
         Next k
-        nbcmb += Neige
+        nbcmb += 1
     End Sub
 
     ''' <summary>
@@ -1147,9 +1148,9 @@ zeronewcmb:
         If Val(tmp) = 0 Then
             '1er car du nom est un 0?
             If StrLeft(tmp, "0") And AutoNewNumCmb Then GoTo auto_new_num
-            ' With s = -1 only combinations are searched, and a match comes back negative, hence
-            ' the sign change below.
-            kcmb = RechNucas(tmp, -1)
+            ' With s = 0 cases are searched first and come back positive, while a combination
+            ' comes back negative, hence the sign change below.
+            kcmb = RechNucas(tmp, 0)
             If kcmb = 0 Then
                 'si le nom de la combi n'a pas été trouvé, on génère une nouvelle combi
                 'dans le fichier TRV
@@ -1157,9 +1158,13 @@ zeronewcmb:
                 'la combinaison est crée dans le fichier TRV avec juste le nom et on ne 
                 'définit pas de coefs
                 If AutoNewNumCmb Then
-                    nbcmb = nbcmb + 1
-                    kcmb = nbcmb
-                    ncmb(kcmb) = tmp
+                    If nbcmb < 998 Then
+                        nbcmb = nbcmb + 1
+                        kcmb = nbcmb
+                        ncmb(kcmb) = tmp
+                    ElseIf Not NoAffMsg Then
+                        Call affmsg(-36, "", "", "", "")
+                    End If
                 End If
             ElseIf kcmb > 0 Then    'cas d'une combinaison recherchee par son nom existante
                 If Not NoAffMsg Then Call affmsg(-298, tmp, "", "", "")
@@ -1182,7 +1187,7 @@ zeronewcmb:
 ' At 998 no number is reserved and 0 is returned.
 auto_new_num:
         'création d'un nouveau n° de combinaison
-        If nbcmb < 998 Then nbcmb += 1 : kcmb = nbcmb : Qnucmb = kcmb Else If Not NoAffMsg Then Call affmsg(-36, "", "", "", "") : Qnucmb = 0
+        If nbcmb < 998 Then nbcmb += 1 : kcmb = nbcmb : ncmb(kcmb) = "" : cmb_tab(kcmb) = Nothing : Qnucmb = kcmb Else If Not NoAffMsg Then Call affmsg(-36, "", "", "", "") : Qnucmb = 0
     End Function
 
     ''' <summary>
@@ -1249,8 +1254,8 @@ auto_new_num:
             If i Then
                 TabName_Extrac_nucmb = Qnucmb(Mid(k, i + 1), True, False)
             End If
-            If TabName_Extrac_nucmb = 0 Then TabName_Extrac_nucmb = Table_NuCmbConco
         End If
+        If TabName_Extrac_nucmb = 0 Then TabName_Extrac_nucmb = Table_NuCmbConco
         If TabName_Extrac_nucmb > 0 Then Table_NuCmbConco = TabName_Extrac_nucmb
     End Function
 
