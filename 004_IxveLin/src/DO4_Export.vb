@@ -396,6 +396,7 @@ Module DO4_Export
         Dim i As Short
         Dim x As Single
 
+        Write_Geo3D()
         Write_polygone3D()
         Print(DO4_nufic, nuelt & " ELT_SRF ")
         For i = 1 To Np
@@ -463,10 +464,10 @@ Module DO4_Export
         v(6) = -ds
         v(7) = dh
         v(8) = -ds
-        v(1) = -dh
-        v(2) = -ds
-        v(3) = v(1)
-        v(4) = ds
+        v(9) = dh
+        v(10) = -ds
+        v(11) = v(9)
+        v(12) = ds
         VPrint(DO4_nufic, 12)
     End Sub
 
