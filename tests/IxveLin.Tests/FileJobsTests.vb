@@ -274,6 +274,18 @@ Public Class FileJobsTests
                 End Sub)
     End Sub
 
+    ''' <summary>An unknown key in a fixed joint's file is reported with the name of that file.</summary>
+    <Fact>
+    Public Sub UnknownKeyIsReportedWithTheFileRead()
+        InStudy(Sub(dir)
+                    Dim f As String = Written(dir, "odd.BLF01")
+                    File.AppendAllText(f, "XYZ" & vbCrLf)
+                    Messages.Clear()
+                    Run("BL07_IMPORT_BL01", DialogForm, Typed(f), GetType(BL07), Shut)
+                    Assert.Contains(Messages, Function(m) m.Contains("odd.BLF01"))
+                End Sub)
+    End Sub
+
     <Fact>
     Public Sub PurgeDeletesTheStudysWorkFilesOnly()
         InStudy(Sub(dir)
