@@ -356,4 +356,47 @@ Public Class ColumnBaseTests
         Assert.Equal(2 * pu, pied.PotoArt_pla_Ntmax)
         Assert.Contains(valEFP(pied.PotoArt_pla_Ntmax), note)
     End Sub
+
+    ''' <summary>
+    ''' A fixed base with its 540 x 340 plate imposed, no concrete block size and the concrete the
+    ''' program starts with, under a compression whose eccentricity lies just past the plate's
+    ''' middle third, short of the rod line: the rods stay idle and the concrete bears on a
+    ''' triangle, so the peak stress is 2N / (3b(h/2 − e)).
+    ''' </summary>
+    <Fact>
+    Public Sub FixedBaseJustPastTheMiddleThirdBearsOnATriangle()
+        Dim w = MainWindow()
+        Dim peak, expected As Double
+        InStudy("bl02t", Sub()
+            Run(w, "NOUVEAU_PIED_ENC", GetType(BL02), New Action(Of Form)(
+                Sub(f)
+                    Within(f, "EFFORTS", GetType(BL_CHA2), New Action(Of Form)(
+                        Sub(c)
+                            Within(c, "AJOUT.XCAS", GetType(XX_AJ_XCAS), New Action(Of Form)(
+                                Sub(x)
+                                    CType(x, XX_AJ_XCAS).chg_PERM1.Checked = True
+                                    CType(x, XX_AJ_XCAS).chg_EX1.Checked = True
+                                    Xcmd(x, "VALIDER")
+                                End Sub))
+                            With CType(c, BL_CHA2)
+                                .txtEFF1(1).Text = "50" : .txtEFF2(1).Text = "0" : .txtEFF3(1).Text = "5.2"
+                            End With
+                            Xcmd(c, Nothing, "valide")
+                        End Sub))
+                    With CType(f, BL02)
+                        .chkHPLA.Checked = True : .txtHPLA.Text = "540"
+                        .chkLPLA.Checked = True : .txtLPLA.Text = "340"
+                        .txtHMAS.Text = "0" : .txtLMAS.Text = "0" : .txtCON.Text = valPRSba(200 * 10)
+                    End With
+                    HASP_Module.LastTime_testHASP = DateAndTime.Timer
+                    Xcmd(f, "APPLIQUER")
+                    ' combination 2 is the largest compression: t and t·m, the plate in cm
+                    Dim n As Double = effCM(2, 1) * 1000, e As Double = effCM(2, 3) * 100 / effCM(2, 1)
+                    expected = 2 * n / (3 * qval(2, 2) * (qval(2, 1) / 2 - e))
+                    peak = qval(2, 4)
+                    f.Close()
+                End Sub))
+                         End Sub)
+        Assert.InRange(peak / expected, 0.999, 1.001)
+    End Sub
 End Class
