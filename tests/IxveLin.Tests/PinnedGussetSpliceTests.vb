@@ -84,6 +84,44 @@ Public Class PinnedGussetSpliceTests
         Assert.Matches("ATTACHE (IN)?CORRECTE", note)
     End Sub
 
+    ''' <summary>
+    ''' A gusset on a column with two diagonals, each loaded alone in a case of its own: the weld
+    ''' takes each diagonal's force about that diagonal's own lever arm, so the two arms differ.
+    ''' </summary>
+    <Fact>
+    Public Sub GussetWeldTurnsEachDiagonalForceAboutItsOwnArm()
+        Dim arm(2) As Double
+        Study(Sub(w)
+                  Answer(GetType(BL04), Guarded(Sub(f)
+                                                    Dim o As Object = f
+                                                    o.cmbNbreDiag.SelectedIndex = 1
+                                                    o.txtDIAG_ANGLE(1).Text = "-45"
+                                                    Xcmd(f, "DIAG_SEC_2")
+                                                    Xcmd(f, "EFFORTS_DIAG")
+                                                    ' the second diagonal's length comes from the drawing the first APPLIQUER makes
+                                                    Xcmd(f, "APPLIQUER")
+                                                    Xcmd(f, "APPLIQUER")
+                                                End Sub),
+                         GetType(SECTION), Guarded(Sub(f)
+                                                       Dim o As Object = f
+                                                       o.cmb_SectionType.SelectedIndex = Item(o.cmb_SectionType, "Profilés")
+                                                       o.cmbGAM.SelectedIndex = Item(o.cmbGAM, "CAE")
+                                                       Xcmd(f, "VALIDER")
+                                                   End Sub),
+                         GetType(BL_CHA2), Loads({"100", "0"}, {"0", "100"}))
+                  w.tag2cmd("CREA_NOE_L_CVT")
+                  For cas As Short = 1 To 2
+                      arm(cas) = ATT_info(1).eff(4, cas, 3) / ATT_info(1).eff(4, cas, 1)
+                  Next
+              End Sub)
+        Assert.True(Math.Abs(arm(1) - arm(2)) > 0.001, "one arm for both diagonals: " & arm(1) & " " & arm(2))
+    End Sub
+
+    ''' <summary>The index of the first item of a list that starts with text.</summary>
+    Private Function Item(ByVal list As ComboBox, ByVal text As String) As Integer
+        Return list.Items.Cast(Of Object)().ToList().FindIndex(Function(i) i.ToString().StartsWith(text))
+    End Function
+
     Private Function Commands(ParamArray cmds As String()) As Action(Of Form)
         Return Guarded(Sub(f)
                            For Each c As String In cmds
