@@ -168,4 +168,28 @@ Public Class TubeJointTests
                     End With
                 End Sub)
     End Sub
+
+    ''' <summary>The column stiffener at the central bolts, entered in the plate window, comes back from the joint's file.</summary>
+    <Fact>
+    Public Sub ColumnStiffenerAtCentralBoltsIsSavedAndReopened()
+        InStudy(Sub()
+                    Dim w As Global.IxveLin.MainForm = MainWindow()
+                    Dim t As Timer = Answer(GetType(BL05), New Action(Of Form)(
+                                            Sub(f)
+                                                Xcmd(f, "ATTACHE")
+                                                Xcmd(f, "VALIDER")
+                                            End Sub),
+                                            GetType(BL5_att), New Action(Of Form)(
+                                            Sub(f)
+                                                CType(f, BL5_att).cmbRaidPotBouCentr_E.Text = "12"
+                                                Xcmd(f, "VALIDER")
+                                            End Sub))
+                    w.tag2cmd("CREA_TUB_POT")
+                    t.Stop()
+                    Assert.Equal(12.0!, BL05_module.don5.RaidPotBouCent.e)
+                    Run("ENREG", Nothing, Nothing)
+                    Run("DER.ATT", GetType(BL05), {"VALIDER"})
+                    Assert.Equal(12.0!, BL05_module.don5.RaidPotBouCent.e)
+                End Sub)
+    End Sub
 End Class
