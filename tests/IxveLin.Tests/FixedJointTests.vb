@@ -203,6 +203,28 @@ Public Class FixedJointTests
         Assert.Equal(2 * ratios(0), ratios(1), 3)
     End Sub
 
+    ''' <summary>
+    ''' The end plate's web weld throat, typed apart from its flange weld throat, is saved and
+    ''' comes back as typed when the joint reopens.
+    ''' </summary>
+    <Fact>
+    Public Sub MomentEndPlateKeepsItsWebWeldThroat()
+        Dim reopened As Single
+        Study(Sub(w)
+                  Answer(GetType(BL07), Guarded(Sub(f)
+                                                    Control(Of TextBox)(f, "_txtWLDw_a_0").Text = "-0.5"
+                                                    Xcmd(f, "ENREG")
+                                                    Xcmd(f, "VALIDER")
+                                                End Sub))
+                  w.tag2cmd("BL07.NOUVEAU.DEFAUT")
+                  Reopen(w, GetType(BL07), ".BLF07", Sub(f)
+                                                        Xcmd(f, "APPLIQUER")
+                                                        reopened = BL07_Module_EncPouPou.a07_VAL.PLaD.WLDw_a
+                                                    End Sub)
+              End Sub)
+        Assert.Equal(-0.5!, reopened)
+    End Sub
+
     ''' <summary>The case window: a permanent and a live case.</summary>
     Private Sub PermanentAndLiveCases(ByVal f As Form)
         CType(f, XX_AJ_XCAS).chg_PERM1.Checked = True
