@@ -225,6 +225,25 @@ Public Class FixedJointTests
         Assert.Equal(-0.5!, reopened)
     End Sub
 
+    ''' <summary>A bolt spacing typed as count x distance ("3x70") is three spacings, as "3*70" is.</summary>
+    <Fact>
+    Public Sub BoltSpacingTypedWithAnXCountsItsBolts()
+        Dim entries, count As Short
+        Study(Sub(w)
+                  Answer(GetType(BL07), Guarded(Sub(f)
+                                                    Xcmd(f, "BOU_MODIFIER")
+                                                    Control(Of TextBox)(f, "txtBOU_LST").Text = "3x70"
+                                                    Xcmd(f, "BOU_VALIDER")
+                                                    Xcmd(f, "APPLIQUER")
+                                                    entries = BL07_Module_EncPouPou.a07_VAL.GrpBou(1).nLstE
+                                                    count = BL07_Module_EncPouPou.a07_VAL.GrpBou(1).LstE_N(1)
+                                                End Sub))
+                  w.tag2cmd("BL07.NOUVEAU.DEFAUT")
+              End Sub)
+        Assert.Equal(1S, entries)
+        Assert.Equal(3S, count)
+    End Sub
+
     ''' <summary>The case window: a permanent and a live case.</summary>
     Private Sub PermanentAndLiveCases(ByVal f As Form)
         CType(f, XX_AJ_XCAS).chg_PERM1.Checked = True
