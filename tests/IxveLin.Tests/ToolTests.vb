@@ -457,4 +457,34 @@ Public Class ToolTests
                 End Try
             End Sub)
     End Sub
+
+    ''' <summary>
+    ''' BL94, the plate supported on its four edges (the first support case), the only one with an
+    ''' overhang c: an overhang widens the loaded area, so the force the plate bears grows; the
+    ''' support case is put back.
+    ''' </summary>
+    <Fact>
+    Public Sub PlateWithOverhangBearsMore()
+        InStudy(
+            Sub(dir)
+                Dim without As String = "", withC As String = ""
+                Run(Nothing, "TOOL|PLAQ_PRS", GetType(BL94_PLAQ_PRS), Shown(Of BL94_PLAQ_PRS)(
+                    Sub(b)
+                        Dim case0 As MSComctlLib.ComboItem = b.imgcmb.SelectedItem
+                        b.imgcmb.SelectedItem = b.imgcmb.ComboItems(1)
+                        b.cmbCALCUL.SelectedIndex = 0
+                        b.txtA.Text = valDIM(0.3, False, False)
+                        b.txtB.Text = valDIM(0.3, False, False)
+                        b.txtT.Text = valDIM(0.02, False, False)
+                        b.txtC.Text = valDIM(0, False, False)
+                        without = b.txtFmax.Text
+                        b.txtC.Text = valDIM(0.1, False, False)
+                        withC = b.txtFmax.Text
+                        b.imgcmb.SelectedItem = case0
+                        b.txtC.Text = ""
+                    End Sub))
+                Assert.NotEqual("", without)
+                Assert.NotEqual(without, withC)
+            End Sub)
+    End Sub
 End Class
