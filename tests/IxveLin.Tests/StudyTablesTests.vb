@@ -300,4 +300,37 @@ Public Class StudyTablesTests
                     Assert.Equal(0S, sys(20))
                 End Sub)
     End Sub
+
+    ''' <summary>
+    ''' A load case deleted in the 3-D reactions of a tube base: of its two cases the first is
+    ''' deleted (the deletion confirmed), the second, with its reaction, becomes the only one.
+    ''' </summary>
+    <Fact>
+    Public Sub ReactionCaseDeleted()
+        MainWindow()
+        Dim forces As Single(,,) = CType(ATT_info(1).eff.Clone(), Single(,,))
+        Try
+            Run("BL07.NOUVEAU.DEFAUT", GetType(BL07), Shut)
+            Run("CREA_PIED.TUBR", GetType(BL12), Shut)
+            Run("EFF", GetType(BL_REA3D), New Action(Of Form)(Sub(f)
+                                                                   Dim r = CType(f, BL_REA3D)
+                                                                   r.xcmd("AJOUT.XCAS")
+                                                                   r.txtRY(2).Text = "7"
+                                                                   ' the first row clicked, deleted
+                                                                   f.GetType().GetField("nucas", Hidden).SetValue(f, 1S)
+                                                                   r.xcmd("SUPPRIMER")
+                                                                   Valide(f)
+                                                               End Sub),
+                GetType(XX_AJ_XCAS), TwoCases,
+                "Confirmation Suppression", New Action(Of Form)(Sub(f)
+                                                                    f.DialogResult = DialogResult.OK
+                                                                    f.Close()
+                                                                End Sub))
+            Assert.Equal(1S, nbcas)
+            Assert.Equal("NN", ncas(1))
+            Assert.Equal(7.0!, ATT_info(1).eff(1, 1, 2))
+        Finally
+            ATT_info(1).eff = forces
+        End Try
+    End Sub
 End Class
