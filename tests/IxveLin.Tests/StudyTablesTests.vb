@@ -333,4 +333,47 @@ Public Class StudyTablesTests
             ATT_info(1).eff = forces
         End Try
     End Sub
+
+    ''' <summary>
+    ''' A load case deleted from the load-case table while a combination that does not use it is
+    ''' kept: the combination of snow alone keeps its coefficient on snow only, and a case added
+    ''' afterwards gets none.
+    ''' </summary>
+    <Fact>
+    Public Sub CombinationKeptWhenACaseIsDeleted()
+        Run("BL07.NOUVEAU.DEFAUT", GetType(BL07), Shut)
+        Dim cases As Short = nbcas, cmbs As Short = nbcmb
+        Try
+            Dim combos As New List(Of String)
+            Run("TAB_CHA", GetType(BL_Tab_cas), New Action(Of Form)(Sub(f)
+                                                                       Xcmd(f, "AJOUT_XCAS")
+                                                                       Xcmd(f, "QUITTER")
+                                                                   End Sub),
+                GetType(XX_AJ_XCAS), TwoCases)
+            Run("TAB_CMB", GetType(ML_Tab_cmb), New Action(Of Form)(Sub(f)
+                                                                       Xcmd(f, "AJ.CMB.RDM")
+                                                                       Xcmd(f, "QUITTER")
+                                                                   End Sub),
+                GetType(ML_PROP_CMB), Combination("NEIGE", "0", "1.5"))
+            Run("TAB_CHA", GetType(BL_Tab_cas), New Action(Of Form)(Sub(f)
+                                                                       ' the permanent case selected, deleted, then a permanent case added again
+                                                                       Dim lv As ListView = CType(f.GetType().GetProperty("ListView1").GetValue(f), ListView)
+                                                                       lv.Items.Cast(Of ListViewItem).First(Function(i) i.Text.Trim() = "1").Selected = True
+                                                                       Xcmd(f, "SUPPRIMER")
+                                                                       Xcmd(f, "AJOUT_XCAS")
+                                                                       Xcmd(f, "QUITTER")
+                                                                   End Sub),
+                GetType(XX_AJ_XCAS), New Action(Of Form)(Sub(f)
+                                                             Dim x = CType(f, XX_AJ_XCAS)
+                                                             x.chg_PERM1.Checked = True
+                                                             x.cmbPERM1_LSTNOM.Text = "G"
+                                                             Xcmd(f, "VALIDER")
+                                                         End Sub))
+            Run("TAB_CMB", GetType(ML_Tab_cmb), Listed(combos))
+            Assert.Equal(2S, nbcas)
+            Assert.StartsWith("1|NEIGE|1.5*NN|", combos(0))
+        Finally
+            nbcas = cases : nbcmb = cmbs
+        End Try
+    End Sub
 End Class
