@@ -376,4 +376,32 @@ Public Class StudyTablesTests
             nbcas = cases : nbcmb = cmbs
         End Try
     End Sub
+
+    ''' <summary>The standard file chosen for the study's beam-beam joints is what such a joint of the study starts from: its plate.</summary>
+    <Fact>
+    Public Sub StudyJointStartsFromTheStandardFileChosen()
+        InStudy(Sub(dir)
+                    Dim standard As String = dSTANDARD & "Plate22.BLF07"
+                    Dim chosen As String = BL07_Module_EncPouPou.UTI2_A07_Fic_Autres
+                    Dim plate As Single
+                    Try
+                        Run("BL07.NOUVEAU.DEFAUT", GetType(BL07), Shut)
+                        BL07_Module_EncPouPou.a07_VAL.PLaD.e_ini = 0.022!
+                        SaveDATA(standard)
+                        BL07_Module_EncPouPou.UTI2_A07_Fic_Autres = "Plate22"
+                        Run("OUVRE.UTI", DialogForm, Typed(Study(dir)),
+                            GetType(BL_UTI2), New Action(Of Form)(Sub(f) Xcmd(f, "TAB_ATP")),
+                            GetType(BL_Tab_AtP), New Action(Of Form)(Sub(f) Xcmd(f, "MODIFIER.1")),
+                            GetType(BL07), New Action(Of Form)(Sub(f)
+                                                                  plate = BL07_Module_EncPouPou.a07_VAL.PLaD.e_ini
+                                                                  CloseDialog(f)
+                                                              End Sub))
+                        Assert.Equal(0.022!, plate)
+                    Finally
+                        BL07_Module_EncPouPou.UTI2_A07_Fic_Autres = chosen
+                        File.Delete(standard)
+                        File.Delete(Path.ChangeExtension(standard, "BLG07"))
+                    End Try
+                End Sub)
+    End Sub
 End Class
