@@ -312,4 +312,31 @@ Public Class ExportsMenusTests
         Assert.Contains(dprg & "HR.BLB", lines(1))
         Assert.Contains(tpl, lines(2))
     End Sub
+
+    ''' <summary>
+    ''' The viewer file of a pinned beam whose cut length was cleared in its display options, which
+    ''' gives the default 0.1: the supporting beam is cut 0.1 each side of the joint, and its
+    ''' flanges are shells as thick as its flanges.
+    ''' </summary>
+    <Fact>
+    Public Sub VisionCutsThePinnedBeamAtTheDefaultLength()
+        Dim cut As Single = BL03_LngSol_Coupe
+        InStudy(Sub(dir)
+                    Try
+                        Run("ART_POUPOU", GetType(BL03), Shut)
+                        Run(Sub() OptAff_Show(), GetType(BL03_OptAff), New Action(Of Form)(Sub(f)
+                                                                                               CType(f, BL03_OptAff).txt03_LngS_Coupe.Text = ""
+                                                                                               Xcmd(f, "VALIDER")
+                                                                                           End Sub))
+                        Run("VISION")
+                        Dim lines As String() = File.ReadAllLines(disc & "MEL_ATT03_VIS.DO4")
+                        ' the shells of the IPE 300 carrier (flange, web, flange): their thicknesses, then the top flange's corners
+                        Assert.Equal({"0.0107", "0.0071", "0.0107"}, lines.SkipWhile(Function(l) l <> "##ELT_SRF #####").Skip(2).Take(3).Select(Function(l) l.Split({" "c}, StringSplitOptions.RemoveEmptyEntries)(6)))
+                        Assert.Equal("-0.1 0 0  0.1 0 0  0.1 -0.0107 0  -0.1 -0.0107 0", lines.First(Function(l) l.StartsWith("1 ELT_SRF")).Substring(9).Trim())
+                    Finally
+                        BL03_LngSol_Coupe = cut
+                        WCfgStr("ATT03", "AFF_SOL", cut)
+                    End Try
+                End Sub)
+    End Sub
 End Class
