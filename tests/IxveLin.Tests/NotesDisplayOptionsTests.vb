@@ -506,4 +506,26 @@ Public Class NotesDisplayOptionsTests
         Run("LST_SHORTS")
         Assert.Contains(Messages, Function(m) m.Contains("FRA_MEL_ATT.CHM"))
     End Sub
+
+    ' The line width retyped in the colours window: the field emptied on the way, as a user does
+    ' before typing the new width, which the spin box then takes.
+    <Fact>
+    Public Sub LineWidthRetypedInTheColoursWindow()
+        Dim width As Decimal
+        Dim failure As Exception = Nothing
+        Run("AFFICHER_PEN", GetType(Cfg_Couleurs), New Action(Of Form)(
+            Sub(f)
+                Dim c = CType(f, Cfg_Couleurs)
+                Try
+                    c.txtGrapTrait.Text = ""
+                    c.txtGrapTrait.Text = "3"
+                    width = c.UpDown1.Value
+                Catch ex As Exception
+                    failure = ex
+                End Try
+                CloseDialog(f)
+            End Sub))
+        Assert.Null(failure)
+        Assert.Equal(3D, width)
+    End Sub
 End Class
