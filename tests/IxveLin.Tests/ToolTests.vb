@@ -487,4 +487,30 @@ Public Class ToolTests
                 Assert.NotEqual(without, withC)
             End Sub)
     End Sub
+
+    ''' <summary>
+    ''' BL15 and BL16: a letter typed in a bolt count box leaves the form open with the count it had.
+    ''' </summary>
+    <Fact>
+    Public Sub BoltCountBoxesKeepTheirCountOnALetter()
+        InStudy(
+            Sub(dir)
+                Dim counts As New List(Of Decimal)
+                Run(Nothing, "TOOL|PLAQ_NMM", GetType(BL15), Shown(Of BL15)(
+                    Sub(b)
+                        b._txtNX_1.Text = "4"
+                        b._txtNX_1.Text = "x"
+                        counts.Add(b._upd_txtNX_1.Value)
+                        b._txtNX_1.Text = "4"
+                    End Sub))
+                Run(Nothing, "TOOL|GRPBOU_CIS", GetType(BL16), Shown(Of BL16)(
+                    Sub(b)
+                        b._txtNX_1.Text = "4"
+                        b._txtNX_1.Text = "x"
+                        counts.Add(b._upd_txtNX_1.Value)
+                        b._txtNX_1.Text = "4"
+                    End Sub))
+                Assert.Equal({4D, 4D}, counts)
+            End Sub)
+    End Sub
 End Class
