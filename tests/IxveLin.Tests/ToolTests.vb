@@ -513,4 +513,28 @@ Public Class ToolTests
                 Assert.Equal({4D, 4D}, counts)
             End Sub)
     End Sub
+
+    ''' <summary>
+    ''' BL17: a shear up to half the web's plastic shear resistance leaves the web's yield strength
+    ''' whole; 10 t on a 600 x 8 web is well under half of that resistance.
+    ''' </summary>
+    <Fact>
+    Public Sub PlateGirderWebKeepsItsStrengthUnderModerateShear()
+        InStudy(
+            Sub(dir)
+                Dim fy0 As Single, fy As Single
+                Run(Nothing, "EC3.CAR.PRS", GetType(BL17), Shown(Of BL17)(
+                    Sub(b)
+                        b.txtHW.Text = valDIM(0.6, False, False)
+                        b.txtTW.Text = valDIM(0.008, True, False)
+                        b.txtV_ED.Text = valEFP(0, False)
+                        fy0 = T17.fyAME
+                        b.txtV_ED.Text = valEFP(10, False)
+                        fy = T17.fyAME
+                        b.txtV_ED.Text = valEFP(0, False)
+                    End Sub))
+                Assert.True(fy0 > 0, "no web strength")
+                Assert.Equal(fy0, fy)
+            End Sub)
+    End Sub
 End Class
