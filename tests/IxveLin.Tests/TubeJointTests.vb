@@ -192,4 +192,29 @@ Public Class TubeJointTests
                     Assert.Equal(12.0!, BL05_module.don5.RaidPotBouCent.e)
                 End Sub)
     End Sub
+
+    ''' <summary>
+    ''' An X joint on an I chord, braces at 45° and 225° both in tension: each brace's tension check
+    ''' gets a finite resistance, taken with the brace's angle.
+    ''' </summary>
+    <Fact>
+    Public Sub WeldedXJointChecksItsBracesInTension()
+        InStudy(Sub()
+                    Dim t As Timer = Answer(GetType(BL11), New Action(Of Form)(
+                                            Sub(f)
+                                                CType(f, BL11).txtDIAG_ANGLE(0).Text = valROT(D2R(45))
+                                                CType(f, BL11).txtDIAG_ANGLE(1).Text = valROT(D2R(225))
+                                                Xcmd(f, "VALIDER")
+                                            End Sub))
+                    MainWindow().tag2cmd("CREA_NOE_TUB_I")
+                    t.Stop()
+                    Run("DON.GEN", GetType(BL11), {"EFF_S", "VALIDER"}, 3, 3)
+                    With BL11_Module_AttTUBE_Soudés.Att11
+                        Assert.Equal(BL11_Module_AttTUBE_Soudés.t_type_assemblage.X, .TypeAssemblage)
+                        For i = 1 To 2
+                            Assert.InRange(.diag(i).ResRuineBarre.ValRuine(3) / .diag(i).ResRuineBarre.ValMaxRuine(3), 0.0001!, 100.0!)
+                        Next
+                    End With
+                End Sub)
+    End Sub
 End Class
