@@ -156,7 +156,6 @@ Partial Friend Class BL15
     Private Sub txtNX_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtNX.TextChanged
         If IsInitializing Then Exit Sub
         Dim Index As Short = txtNX.GetIndex(eventSender)
-        Dim n As Integer
         ' Checks all three boxes whatever Index fired. The guard stops a loop: setting Value
         ' raises ValueChanged, which writes Text back and raises this handler again until both
         ' agree. For example, text "7" with the spinner on 5 sets the spinner to 7, and writing
@@ -164,13 +163,13 @@ Partial Friend Class BL15
         If _txtNX_1.Text <> _upd_txtNX_1.Value.ToString Then
             ' Empty text is skipped, so clearing the box leaves the spinner as it was. Non-numeric
             ' text, or a value outside the spinner's Minimum or Maximum, is also skipped.
-            If _txtNX_1.Text <> "" AndAlso Integer.TryParse(_txtNX_1.Text, n) AndAlso n >= _upd_txtNX_1.Minimum AndAlso n <= _upd_txtNX_1.Maximum Then _upd_txtNX_1.Value = n
+            If ValeurOk(_txtNX_1.Text, _upd_txtNX_1) Then _upd_txtNX_1.Value = CInt(_txtNX_1.Text)
         End If
         If _txtNX_2.Text <> _upd_txtNX_2.Value.ToString Then
-            If _txtNX_2.Text <> "" AndAlso Integer.TryParse(_txtNX_2.Text, n) AndAlso n >= _upd_txtNX_2.Minimum AndAlso n <= _upd_txtNX_2.Maximum Then _upd_txtNX_2.Value = n
+            If ValeurOk(_txtNX_2.Text, _upd_txtNX_2) Then _upd_txtNX_2.Value = CInt(_txtNX_2.Text)
         End If
         If _txtNX_3.Text <> _upd_txtNX_3.Value.ToString Then
-            If _txtNX_3.Text <> "" AndAlso Integer.TryParse(_txtNX_3.Text, n) AndAlso n >= _upd_txtNX_3.Minimum AndAlso n <= _upd_txtNX_3.Maximum Then _upd_txtNX_3.Value = n
+            If ValeurOk(_txtNX_3.Text, _upd_txtNX_3) Then _upd_txtNX_3.Value = CInt(_txtNX_3.Text)
         End If
         VerifAuto()
 
@@ -179,15 +178,14 @@ Partial Friend Class BL15
     Private Sub txtNZ_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtNZ.TextChanged
         If IsInitializing Then Exit Sub
         Dim Index As Short = txtNZ.GetIndex(eventSender)
-        Dim n As Integer
         If _txtNZ_1.Text <> _upd_txtNZ_1.Value.ToString Then
-            If _txtNZ_1.Text <> "" AndAlso Integer.TryParse(_txtNZ_1.Text, n) AndAlso n >= _upd_txtNZ_1.Minimum AndAlso n <= _upd_txtNZ_1.Maximum Then _upd_txtNZ_1.Value = n
+            If ValeurOk(_txtNZ_1.Text, _upd_txtNZ_1) Then _upd_txtNZ_1.Value = CInt(_txtNZ_1.Text)
         End If
         If _txtNZ_2.Text <> _upd_txtNZ_2.Value.ToString Then
-            If _txtNZ_2.Text <> "" AndAlso Integer.TryParse(_txtNZ_2.Text, n) AndAlso n >= _upd_txtNZ_2.Minimum AndAlso n <= _upd_txtNZ_2.Maximum Then _upd_txtNZ_2.Value = n
+            If ValeurOk(_txtNZ_2.Text, _upd_txtNZ_2) Then _upd_txtNZ_2.Value = CInt(_txtNZ_2.Text)
         End If
         If _txtNZ_3.Text <> _upd_txtNZ_3.Value.ToString Then
-            If _txtNZ_3.Text <> "" AndAlso Integer.TryParse(_txtNZ_3.Text, n) AndAlso n >= _upd_txtNZ_3.Minimum AndAlso n <= _upd_txtNZ_3.Maximum Then _upd_txtNZ_3.Value = n
+            If ValeurOk(_txtNZ_3.Text, _upd_txtNZ_3) Then _upd_txtNZ_3.Value = CInt(_txtNZ_3.Text)
         End If
         VerifAuto()
     End Sub

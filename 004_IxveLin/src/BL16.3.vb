@@ -198,14 +198,6 @@ Partial Friend Class BL16
         VerifAuto()
 
     End Sub
-    Private Function ValeurOk(ByVal txt As String, ByVal upd As System.Windows.Forms.NumericUpDown) As Boolean
-        Try
-            Dim v As Integer = CInt(txt)
-            Return v >= upd.Minimum AndAlso v <= upd.Maximum
-        Catch ex As Exception When TypeOf ex Is InvalidCastException OrElse TypeOf ex Is OverflowException
-            Return False
-        End Try
-    End Function
     ''' <summary>
     ''' Expects OptAffAtt(16).AutoVerif to be set before it is called. It only reads the flag.
     ''' </summary>

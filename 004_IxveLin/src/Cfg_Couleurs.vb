@@ -340,11 +340,8 @@ Friend Class Cfg_Couleurs
             Exit Sub
         End If
         ' The comparison stops the loop with UpDown1_ValueChanged, which writes the text back.
-        Dim v As Integer
         If txtGrapTrait.Text <> UpDown1.Value.ToString Then
-            If Integer.TryParse(txtGrapTrait.Text, v) AndAlso v >= UpDown1.Minimum AndAlso v <= UpDown1.Maximum Then
-                UpDown1.Value = v
-            End If
+            If ValeurOk(txtGrapTrait.Text, UpDown1) Then UpDown1.Value = CInt(txtGrapTrait.Text)
         End If
         ValideAuto()
     End Sub

@@ -41,6 +41,15 @@ Partial Module COMMUN
         End If
         If v0 <> v Then chg = 1
     End Sub
+    ''' <summary>True when CInt reads the text as a number, rounded, that the spinner can take; empty or other text is False.</summary>
+    Public Function ValeurOk(ByVal txt As String, ByVal upd As NumericUpDown) As Boolean
+        Try
+            Dim v As Integer = CInt(txt)
+            Return v >= upd.Minimum AndAlso v <= upd.Maximum
+        Catch ex As Exception When TypeOf ex Is InvalidCastException OrElse TypeOf ex Is OverflowException
+            Return False
+        End Try
+    End Function
     Public Sub Recu_DIMdef(ByRef txt As TextBox, ByRef v As Single, Optional ByRef chg As Boolean = False, Optional ByRef ratio As Boolean = False)
         Dim v0 As Single
         v0 = v
