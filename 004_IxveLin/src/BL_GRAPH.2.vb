@@ -452,7 +452,6 @@ traite_prof:
 					Nbre_fibre = Nbre_fibre + 1
 					fibre_y(Nbre_fibre) = -e1
 				Else
-traite_i:
 					Select Case pro.typ
 						Case METAL.e_SectionForm.I
 							fibre_y(1) = e2

@@ -242,8 +242,6 @@ Friend Class BL_Tab_AtP
 			' KeyPress.
 			Case System.Windows.Forms.Keys.Enter
 				xcmd("MODIFIER." & CStr(DerATT))
-			Case System.Windows.Forms.Keys.Delete
-				' Code 46 is the period character in KeyPress; the Delete key is handled in KeyDown.
 			Case System.Windows.Forms.Keys.Escape
 				xcmd("QUITTER")
 		End Select
