@@ -169,6 +169,7 @@ Partial Friend Class G_APPLICATIONS
 		Dim o As String
 		Dim u As Short
 		Dim imMAC As Short
+		Dim FicDate As String
 		Inic = ""
 		NomFic = ""
 		' Vide la listview
@@ -295,7 +296,9 @@ Partial Friend Class G_APPLICATIONS
 						icon = dirapplic & icon
 					End If
 					If Dir(icon) > "" Then
-						ImageList2.Images.Add(Image.FromFile(icon))
+						Using img As Image = Image.FromFile(icon)
+							ImageList2.Images.Add(New Bitmap(img))
+						End Using
 						' A custom icon is appended, so Count is its one-based position. Example:
 						' nine stock images plus one icon gives Count 10 and an ImageIndex of 9
 						' after the -1 below.
@@ -305,6 +308,8 @@ Partial Friend Class G_APPLICATIONS
 				If AppItm(imMAC).type <> e_TypButtonPerso.UBTN_Web Then
 					DecompNomFic(AppItm(imMAC).nom, Inic, NomDir, NomFic, "")
 				Else
+					Inic = ""
+					NomDir = ""
 					NomFic = AppItm(imMAC).nom
 				End If
 				With Item
@@ -318,11 +323,14 @@ Partial Friend Class G_APPLICATIONS
 				ListView_AddSubItem(Item, Col_Ordre, VB6.Format(imMAC, "00"))
 				ListView_AddSubItem(Item, Col_Dir, Inic & NomDir)
 				ListView_AddSubItem(Item, Col_Ico, AppItm(imMAC).icon)
-				If col_DATE Then
-					ListView_AddSubItem(Item, col_DATE, VB6.Format(FileDateTime(AppItm(imMAC).nom), "yy/mm/dd"))
+				' A web entry has no file date; a file stored by name alone is in the application folder.
+				FicDate = AppItm(imMAC).nom
+				If Inic & NomDir = "" Then FicDate = dirapplic & FicDate
+				If col_DATE AndAlso AppItm(imMAC).type <> e_TypButtonPerso.UBTN_Web Then
+					ListView_AddSubItem(Item, col_DATE, VB6.Format(FileDateTime(FicDate), "yy/mm/dd"))
 				End If
-				If col_TIME Then
-					ListView_AddSubItem(Item, col_TIME, VB6.Format(FileDateTime(AppItm(imMAC).nom), "hh:mm"))
+				If col_TIME AndAlso AppItm(imMAC).type <> e_TypButtonPerso.UBTN_Web Then
+					ListView_AddSubItem(Item, col_TIME, VB6.Format(FileDateTime(FicDate), "hh:mm"))
 				End If
 				Select Case AppItm(imMAC).type
 					Case e_TypButtonPerso.UBTN_Table, e_TypButtonPerso.UBTN_Filtre
