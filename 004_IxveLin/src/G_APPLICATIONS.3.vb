@@ -152,7 +152,7 @@ Partial Friend Class G_APPLICATIONS
 			Case "ENREG_SOUS" 
 				With diaSave
 					.FileName = ""
-					.CheckFileExists = True
+					.CheckFileExists = False
 					.InitialDirectory = dprg
 					.Title = "Sauver l'application en cours sous un autre nom"
 					.Filter = "#-627#|*." & rac & "A"
