@@ -233,7 +233,7 @@ Partial Module BL11_Module_AttTUBE_Soudés
                 End If
                 If i > 0 Then texte &= "Mode " & i
                 If uRTF And texte > "" Then texte &= "\par"
-                texte = Trim(texte & " " & imag(nuTitreModeRuine(i)))
+                texte = RTrim(If(texte > "", texte & " ", "") & imag(nuTitreModeRuine(i)))
                 If uRTF Then   'br RTF
                     Call RTFtab_Raz()
                     Call RTFtab_inicol(1, "éléments", 2.5, "", "", 1, "G", 5)
@@ -415,11 +415,11 @@ Partial Module BL11_Module_AttTUBE_Soudés
                     'br Si deux angles negatifs : retournement des 2 barres
                     If aINT1 < 0 And aINT2 < 0 Then aINT1 = -aINT1 : aINT2 = -aINT2
                     ' Same-sign angles are folded to their acute value (120° gives 60°). It is N
-                    ' if one angle is exactly pi/2, otherwise K.
+                    ' if one angle is pi/2 within 1e-5, otherwise K.
                     If Math.Sign(aINT1) = Math.Sign(aINT2) Then
                         If aINT1 > 1.570796326794895 Then aINT1 = 3.14159265358979 - aINT1
                         If aINT2 > 1.570796326794895 Then aINT2 = 3.14159265358979 - aINT2
-                        If aINT1 = 1.570796326794895 Or aINT2 = 1.570796326794895 Then
+                        If Math.Abs(aINT1 - 1.570796326794895) < 0.00001 Or Math.Abs(aINT2 - 1.570796326794895) < 0.00001 Then
                             .TypeAssemblage = t_type_assemblage.N
                         Else
                             .TypeAssemblage = t_type_assemblage.K
