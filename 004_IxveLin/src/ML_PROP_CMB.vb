@@ -276,6 +276,8 @@ Friend Class ML_PROP_CMB
                 Call XXX_selec_tmp_LST(nbcmb, cmb_cmn, txtLST, True, nbcmb)
                 If LTrim(txtLST.Text) = "" And Not macrorun() Then
                     Me.Close()
+                    ExitSub = True
+                    Exit Sub
                 End If
                 
                 autosav("Modif Combinaisons " & txtLST.Text, "", "", "")
