@@ -146,7 +146,7 @@ Partial Friend Class MainForm
                     Case "BLF14" : BL14_Load(w, True, False, False) : Call redess() : If OpenData_OnMnuNew Then Call BL14_calcul() : Call redess() : MsgBox("BL14.Show MODAL")
 
                     Case "BLF15" : BL15_Load(w) : Call redess() : If OpenData_OnMnuNew Then Call BL15_calcul() : Call redess() : BL15.ShowDialog(Me)
-                    Case "BLF16" : BL16_Load(w) : Call redess() : If OpenData_OnMnuNew Then Call BL15_calcul() : Call redess() : BL16.ShowDialog(Me)
+                    Case "BLF16" : BL16_Load(w) : Call redess() : If OpenData_OnMnuNew Then Call BL16_calcul() : Call redess() : BL16.ShowDialog(Me)
                     Case "BLF17" : BL17_Load(w) : Call redess() : If OpenData_OnMnuNew Then Call BL17_calcul() : Call redess() : BL17.ShowDialog(Me)
 
                         'de BL01à..
