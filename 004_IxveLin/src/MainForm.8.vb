@@ -45,8 +45,7 @@ Partial Class MainForm
 	Private Sub imgNOTE_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles imgNOTE.Click
 		Dim n As e_icoNOTE
 		
-		' If the stored button matches no case, n keeps the default value of the enum (zero), and
-		' that entry of cmd_icoNOTE is still sent.
+		' If the stored button matches no case, nothing is sent.
 		Select Case DerButtonMouse
 			Case e_MouseButton.LEFT
 				n = S1_icoNOTE
@@ -54,6 +53,8 @@ Partial Class MainForm
 				n = S2_icoNOTE
 			Case e_MouseButton.RIGHT
 				n = S3_icoNOTE
+			Case Else
+				Exit Sub
 		End Select
 		
 		cmd(cmd_icoNOTE(n))
