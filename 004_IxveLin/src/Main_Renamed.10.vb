@@ -187,7 +187,7 @@ Partial Friend Class Main_Renamed
 
         ' Dir can also match names whose extension only begins with the pattern's extension, so
         ' each name is checked again below.
-        fich = Dir(disc & "*." & old & vbNullChar)
+        fich = Dir(disc & "*." & old)
         lgOLD = Len(old)
         Do While fich > ""
             If ExtractExtFile(fich) = old Then
