@@ -276,7 +276,7 @@ Partial Friend Class Main_Renamed
 						Call BL16_Load(ficder)
 						Call redess()
 						If OpenData_OnMnuNew <> 0 Then
-							Call BL15_calcul()
+							Call BL16_calcul()
 							Call redess()
 							Call VB6.ShowForm(BL16, 1, Nothing)
 						End If
