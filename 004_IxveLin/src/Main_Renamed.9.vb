@@ -290,6 +290,7 @@ Partial Friend Class Main_Renamed
         ' Static, so it keeps the joint type last configured across calls; it lets the Case Else
         ' branch skip the full menu setup when the type has not changed.
         Static m_ATT_typ As e_TypAtt
+        Static m_typ_enc1 As e_typ_enc1
         ' When sys(20) is 1 the data and calculation entries below are disabled (Not boo) and only
         ' mnuCalculQuitter is enabled.
         boo = (sys(20) = 1) 'indique que l'on peut calculer
@@ -372,17 +373,17 @@ Partial Friend Class Main_Renamed
             Case Else
                 mnuDon.Visible = True : mnuDon.Enabled = Not boo
                 mnuDonPot.Enabled = Not boo : mnuCalPied.Enabled = Not boo
-                ' This block runs only when the joint type changed since the last call, or when
-                ' there is no type; otherwise the visibility set on an earlier call is left as it
-                ' was.
-                If m_ATT_typ <> ATT_typ Or ATT_typ = e_TypAtt.TypAtt_Aucun Then
+                ' This block runs only when the joint type or sub-type changed since the last call,
+                ' or when there is no type; otherwise the visibility set on an earlier call is left
+                ' as it was.
+                If m_ATT_typ <> ATT_typ Or m_typ_enc1 <> typ_enc1 Or ATT_typ = e_TypAtt.TypAtt_Aucun Then
                     Dim b As Boolean
                     b = (ATT_typ <> e_TypAtt.TypAtt_Aucun)
                     mnuDon.Enabled = b : mnuCALCUL.Enabled = b : mnuEd.Enabled = b
-                    ' With no joint type the sub ends here, before the mnuCAL block, before
-                    ' mnuCalculQuitter is updated and before m_ATT_typ is stored, so the next call
-                    ' with a real type always runs this reconfiguration again.
-                    If ATT_typ = e_TypAtt.TypAtt_Aucun Then Exit Sub
+                    ' With no joint type the sub ends here, before the mnuCAL block and before
+                    ' mnuCalculQuitter is updated. No type is stored, so the next call with a real
+                    ' type always runs this reconfiguration again.
+                    If ATT_typ = e_TypAtt.TypAtt_Aucun Then m_ATT_typ = ATT_typ : Exit Sub
 
                     Select Case ATT_typ
                         Case e_TypAtt.typatt_enc
@@ -417,9 +418,10 @@ Partial Friend Class Main_Renamed
                     End Select
                     ' The type is stored only after its menus are fully set up, which is what lets
                     ' later calls skip the reconfiguration.
-                    m_ATT_typ = ATT_typ
+                    m_ATT_typ = ATT_typ : m_typ_enc1 = typ_enc1
                 End If
         End Select
+        If m_ATT_typ <> ATT_typ Then m_ATT_typ = e_TypAtt.TypAtt_Aucun
         '---Détermine quels sont les menus (mnuCAL...) affichés -------------------------------------
         Select Case ATT_typ
             ' Runs after the data menus are set and overrides calculation labels and visibility
