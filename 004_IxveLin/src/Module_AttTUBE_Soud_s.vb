@@ -388,7 +388,7 @@ Partial Module BL11_Module_AttTUBE_Soudés
         If s1 > 0 Then
             alpha = 1
         Else
-            alpha = CSng(1 - 0.23 * (s1 + s1 * s1))
+            alpha = CSng(1 - 0.23 * (Abs(s1) + s1 * s1))
         End If
 
         nc = 0
@@ -438,11 +438,11 @@ Partial Module BL11_Module_AttTUBE_Soudés
         nuMt = 2
         dm = Att11.diag(nudiag).sec.pro.h
         vd = Sin(Att11.diag(nudiag).AngleMembLimite)
-        lh0 = Att11.ResRuineMemb.valRuine(0) / fe0
+        lh0 = Att11.ResRuineMemb.valRuine(0) / Att11.P_SEC.car.a / fe0
         If lh0 > 0 Then
             a1 = 1
         Else
-            a1 = CSng(1 - 0.23 * (lh0 + lh0 * lh0))
+            a1 = CSng(1 - 0.23 * (Abs(lh0) + lh0 * lh0))
         End If
         Nmax = 0.0#
         nca = -1
