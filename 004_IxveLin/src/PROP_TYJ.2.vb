@@ -320,6 +320,8 @@ Partial Friend Class PROP_TYJ
         If funload Then
             If change1 Then
                 GRAPH.cmdZoom(0, False)
+            Else
+                BL_GRAPH.redess()
             End If
             Me.Close()
         Else
