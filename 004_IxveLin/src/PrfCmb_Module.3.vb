@@ -1525,7 +1525,7 @@ Partial Module PrfCmb_Module
                 nlv = nlv + 1
                 lv(nlv) = -d2
                 nlv = nlv + 1
-                lv(nlv) = -d2 - d2 + d1f
+                lv(nlv) = -d2 + d1f
                 nlv = nlv + 1
                 lv(nlv) = d2 - d1f - prl2
                 nlv = nlv + 1
@@ -1707,7 +1707,7 @@ Partial Module PrfCmb_Module
                         sign = h4 + d1b
                         nsign = h4 - d1b
                         PrfCmb_Elev_msk(nsign, sign, nlv, NLC, lv, lc, -d2)
-                        PrfCmb_Elev_msk(nsign, sign, nlv, NLC, lv, lc, ecart + d1f)
+                        PrfCmb_Elev_msk(nsign, sign, nlv, NLC, lv, lc, -d2 + d1f)
                         PrfCmb_Elev_msk(nsign, sign, nlv, NLC, lv, lc, d2 - d1f)
                         NLC = NLC + 1
                         lc(NLC) = d2
