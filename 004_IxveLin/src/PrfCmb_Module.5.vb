@@ -19,7 +19,6 @@ Partial Module PrfCmb_Module
         ' yields the same operations as its positive.
         Select Case Math.Abs(jcod)
             Case e_cmbprf.U1to2U7802 'U2U1_SYM_D_Y_Axe 
-                OpCmbPrf_Aj_ChgRep(nbOp, LstOp, 1, 0, 0, rad90, 0)
                 b = p2.b
                 h = p2.h
                 If Jr2 Then
@@ -54,6 +53,7 @@ Partial Module PrfCmb_Module
                 ' p1.tw - p1.b/2 exactly. Example: with p1.b=100, p1.tw=10, h=40 and Je1=-60, YY
                 ' is -30 and YYl is -50 < -40, so YY becomes -20 and the edge lands at -40.
                 If YYl < ecr Then YY = p1.tw + (h - p1.b) / 2
+                OpCmbPrf_Aj_ChgRep(nbOp, LstOp, 1, 0, 0, rad90, 0)
                 OpCmbPrf_Aj_ChgRep(nbOp, LstOp, 2, -Y, YY, ang, 0)
                 OpCmbPrf_Aj_SymX(nbOp, LstOp, 3, 2)
                 rot = Math.PI
@@ -231,9 +231,9 @@ Partial Module PrfCmb_Module
 
                     Case e_cmbprf.U1to1789_1789_O_, e_cmbprf.U1to1789_1789_I_
                         Y = p2.b
-                        ' Y starts as p2.b and drops to p2.tw when p2.b - 2*p2.tf exceeds p1.b;
+                        ' Y starts as p2.b and drops to p2.tw when p2.h - 2*p2.tf exceeds p1.b;
                         ' Je1 is added only after that choice.
-                        If p2.b - 2 * p2.tf > p1.b Then Y = p2.tw
+                        If p2.h - 2 * p2.tf > p1.b Then Y = p2.tw
                         Y = Je1 + (p1.h + Y) / 2
                         OpCmbPrf_Aj_ChgRep(nbOp, LstOp, 1, 0, 0, 0, 0)
                         OpCmbPrf_Aj_ChgRep(nbOp, LstOp, 2, 0, Y, rad90, 0)
