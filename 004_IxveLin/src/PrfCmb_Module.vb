@@ -293,9 +293,9 @@ Partial Module PrfCmb_Module
                 iix = 2 * (Iy1 + C1.a * Math2d.car(yyb - yy1)) + (Iz2 + c2.a * Math2d.car(yy2 - yyb))
 
                 ' Module de resistance en flexion
-                C.WelYs = iix / yyb
+                C.WelYs = iix / zzb
                 ' Profile 2 enters iix through Iz2, not Iy2.
-                C.WelYi = iix / zzb
+                C.WelYi = iix / yyb
 
                 ' This is the offset between the angles' mid-height and the combined centroid,
                 ' both measured from the same base.
@@ -443,7 +443,7 @@ Partial Module PrfCmb_Module
                 ' Example: dz1 = 10 and Je1 = 20 give 15.
                 zz1 = (dz1 + Je1) / 2
                 iiz = (Iz1 + C1.a * Math2d.car(zz1)) * 2
-                Jb = 2 * (dz1 + Je1)
+                Jb = 2 * dz1 + Je1
                 Rr = iiz / (Jb / 2)
 
                 iix = Iy1 * 2
@@ -673,7 +673,7 @@ Partial Module PrfCmb_Module
                     Math2d.swap(zzz1, dz1)
                     Math2d.swap(Iy1, Iz1)
                     C.Avz = C1.Avy
-                    C.Avy = C1.Avz + 2 * C1.Avz
+                    C.Avy = C1.Avz + 2 * c2.Avz
                 Else
                     C.Avz = C1.Avz
                     C.Avy = C1.Avy + 2 * c2.Avz
@@ -1360,7 +1360,7 @@ Partial Module PrfCmb_Module
                 iiz = Iz1 + Iy2 + C1.a * Math2d.car(yyb - yy1) + c2.a * Math2d.car(yy2 - yyb)
 
                 zzb = h - yyb
-                C.WelZ = iix / Math2d.maxi(zzb, yyb)
+                Rr = iiz / Math2d.maxi(zzb, yyb)
 
                 Jey = 0
                 AngTourne = 0
@@ -1597,7 +1597,6 @@ Partial Module PrfCmb_Module
                     ' Quarter-turn cases are symmetric about the new axis, so one modulus serves
                     ' both fibres.
                     C.WelYi = C.WelYs
-                    Math2d.swap(C.Avy, C.Avz)
                     ' The old height becomes the width, so Jb takes yyy, the height a 90° case
                     ' leaves there. The centroid lies on the mid-line, so Jey is 0.
                     Jb = yyy
