@@ -267,9 +267,9 @@ L1:
         r = prf.h
         ' 36 steps of 10 cover a full circle. The outer diameter is h.
         ArcCercle(0, 0, r / 2, 0, 10, 36, colSEC)
-        ' The inner circle, of diameter h - tw, is drawn only when the wall thickness is above
+        ' The inner circle, of diameter h - 2tw, is drawn only when the wall thickness is above
         ' zero.
-        If prf.tw > 0 Then ArcCercle(0, 0, (r - prf.tw) / 2, 0, 10, 36, colSEC)
+        If prf.tw > 0 Then ArcCercle(0, 0, (r - 2 * prf.tw) / 2, 0, 10, 36, colSEC)
     End Sub
     Private Sub ApercuSecR(ByRef prf As METAL.Tprof)
         Dim b As Single, h As Single
