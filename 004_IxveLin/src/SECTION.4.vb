@@ -244,8 +244,8 @@ Partial Friend Class SECTION
 		Me.txtHS.Enabled = (nv > 2) And Not ok2
 		Me.txtES.Enabled = (nv > 3) And Not ok2
 		
-		Me.txtDxSEC.Enabled = (t <> 0)
-		Me.lblDxSEC.Enabled = (t <> 0)
+		Me.txtDxSEC.Enabled = (typ <> 0)
+		Me.lblDxSEC.Enabled = (typ <> 0)
 		
 	End Sub
 	
