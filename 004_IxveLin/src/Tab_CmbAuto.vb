@@ -103,7 +103,7 @@ Friend Class Tab_CmbAuto
         Dim Tabb(998) As Boolean
         Dim DerFicLue As String = ""
 
-        If cmd <> "INIT" Then
+        If c <> "INIT" Then
             Call his("  " + c, False, False)
         End If
         ' Cleared for every command, so only a QUITTER in this same call can end the Activated
@@ -157,6 +157,9 @@ Friend Class Tab_CmbAuto
                     If Not Selec(j) Then
                         i = i + 1
                         FicCmbAuto(i) = FicCmbAuto(j)
+                        If j = DerFicCmb Then DerFicCmb = i
+                    ElseIf j = DerFicCmb Then
+                        DerFicCmb = 0
                     End If
                 Next j
                 nbFicCmbAuto = i
@@ -168,11 +171,14 @@ Friend Class Tab_CmbAuto
             Case "ALL_REMOVE"
                 If ResetCalcul Then Call mllectu()
                 Call autosav("CombAuto\Tout\Supprimer", "", "", "")
-                ' Only the counts are reset; the entries in the arrays stay but are no longer
-                ' reached.
+                ' Only the counts and the current file are reset; the entries in the arrays stay
+                ' but are no longer reached.
                 nbFicCmbAuto = 0
                 nbCmbAuto = 0
+                DerFicCmb = 0
+                CmbAuto_Wcfg_LstFic()
                 Aff_TabCmbAuto()
+                If ResetCalcul Then Call calculML(False, True, False)
                 Call redess()
             Case "SELECTION_MINI"
                 Table_cmd_selec(ListView1, c, 0)
