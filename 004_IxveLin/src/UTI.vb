@@ -403,8 +403,8 @@ Module UTI
             sblk = suf
         End If
         pos = pos2 'Now position to  SubBlockName
-        pos2 = InStr(pos + 1, ex, "_")
-        nu0 = Val(Mid(ex, pos + 1))
+        If pos > 0 Then pos2 = InStr(pos + 1, ex, "_")
+        If pos > 0 Then nu0 = Val(Mid(ex, pos + 1))
         If nu0 = 0 Then nu0 = snublk Else snublk = nu0
         If pos2 > 0 Then
             nomcha = Mid(ex, pos2 + 1)
@@ -473,10 +473,11 @@ suite:
                 posi = "DEP"
             Case Else
                 ' Any other suffix is a block name plus a column, e.g. "EFF2" gives block EFF and
-                ' column 2. nucha is reset so the case from the previous call (snc) is used.
+                ' column 2. For REA, DEP and EFF an explicit case is kept and an omitted one takes
+                ' the case from the previous call (snc); for other blocks nucha is reset.
                 posi = Left(suf, 3)
                 j = CShort(Val(Mid(suf, 4)))
-                nucha = 0
+                If posi <> "REA" And posi <> "DEP" And posi <> "EFF" Then nucha = 0
         End Select
         If posi = "REA" Or posi = "DEP" Or posi = "EFF" Then
             ' Only these blocks are searched by case number; for NOE a zero nucha lets UTIRechbloc
