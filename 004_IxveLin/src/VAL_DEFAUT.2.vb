@@ -19,8 +19,9 @@ Partial Friend Class VAL_DEFAUT
 
 			Case "VALIDER"
 
-				' A non-numeric tube box makes CSng throw in recup_valdef_tube. The fixed-joint
-				' defaults are already written by then, and the form stays open.
+				' A non-numeric tube box would make CSng throw in recup_valdef_tube. Nothing is
+				' written in that case, and the form stays open.
+				If Not tube_numerique() Then Exit Select
 				recup_valdef_encas()
 				recup_valdef_tube()
 				Me.Close()
@@ -83,6 +84,13 @@ Partial Friend Class VAL_DEFAUT
 
 	End Sub
 
+
+	Private Function tube_numerique() As Boolean
+		For Each t As System.Windows.Forms.TextBox In New System.Windows.Forms.TextBox() {txtO5_jeu_ecrou_soud, txtO5_EDef_Plat_Fai, txtO5_BDef_Plat_Fai, txtO5_EDef_Plat_Pot, txtO5_BDef_Plat_Pot, txtO5_EGDef_Plat_Pot, txtO5_EGDef_Plat_Fai, txtO5_BGDef_Plat_Pot, txtO5_BGDef_Plat_Fai, txtO5_GCoinInfDef_Plat_Pot, txtO5_GCoinSupDef_Plat_Pot, txtO5_GCoinInfDef_Plat_Fai, txtO5_GCoinSupDef_Plat_Fai, txtO5_Gchp_EChp_mini, txtO5_Gchp_EGou_Def, txtO5_Gchp_Lng_Pen}
+			If Not IsNumeric(t.Text) Then Return False
+		Next
+		Return True
+	End Function
 
 	''' <summary>
 	''' Copies the tube boxes back into the modules and writes them under ML_ATT05. CSng throws on
