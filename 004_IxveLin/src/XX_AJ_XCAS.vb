@@ -828,7 +828,7 @@ Friend Class XX_AJ_XCAS
         cmdDonSismiq.Visible = avrec
 
 
-        If perm = 0 Then
+        If nPERM1 + nPERM2 = 0 Then
             chg_PP.CheckState = System.Windows.Forms.CheckState.Checked    ' poids propre
         End If
         chg_PP.Visible = avrec
