@@ -23,6 +23,7 @@ Partial Module mdl_pieds
 
         no_ficair = FreeFile()
         FileOpen(no_ficair, f, OpenMode.Input, OpenAccess.Default, OpenShare.Default, -1)
+        Try
 
         Input(no_ficair, bid)
 
@@ -69,7 +70,9 @@ Partial Module mdl_pieds
                 Input(no_ficair, .DiaCle)
             End With
         Next ntig
+        Finally
         FileClose(no_ficair)
+        End Try
 
     End Sub
 
