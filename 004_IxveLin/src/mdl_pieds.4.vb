@@ -180,7 +180,7 @@ Ed_3D_MaxTxt:
                 Dim Texte As String
                 Texte = ""
                 If nbAtt > 1 Then Texte = "Attache " & NBAX & "/" & nbAtt
-                If nbAtt > 1 And nbbar > 1 Then Texte = Texte & " "
+                If nbAtt > 1 And ATT_nbbar > 1 Then Texte = Texte & " "
                 If ATT_nbbar > 1 Then
                     Texte = Texte & "Barre " & NU_VIS & "/" & ATT_nbbar
                 End If
