@@ -13,6 +13,7 @@ Partial Module mdl_pieds
         Dim TxDesTige As String, TxDesTgC As String
 
         'initialisation champs cls_nfo et dia_nfo
+        TIG.nberr = 0
         TIG.cls_nfo = iclas
         ' Reset so that a failed lookup does not keep the class or diameter data from a previous
         ' call.
@@ -116,7 +117,6 @@ TIG_ini_nfo_continue:
         TIG.txA = 0
         TIG.txB = 0
 
-        TIG.nberr = 0
         '----dst_v
         '----coef_d1
         If TIG.d1 > 0 Then
@@ -187,7 +187,7 @@ tige_calc_1:
                 If PIM >= 5 * TIG.dia And GAMMAB * TIG.dia <= TIG.crs_ret _
                     And TIG.crs_ret <= 2 * TIG.dia Then
                     'GAMMAB * TIG.dia <= TIG.crs_ret <= 2 * TIG.dia:
-                    L2 = TIG.h + 2.7 * PIM + 4 * TIG.dia + 3.5 * TIG.crs_ret
+                    L2 = TIG.h + 2.5 * PIM + 4 * TIG.dia + 3.5 * TIG.crs_ret
                     PIMf = "H+2.5*D+4*d+3.5*L2"
                 ElseIf 2 * TIG.dia <= PIM And PIM <= 5 * TIG.dia And (7 * TIG.dia + PIM) / 6 <= TIG.crs_ret Then
                     '2*d<= PIM <= 5*d et (7*d+PIM)/6 <= L2
