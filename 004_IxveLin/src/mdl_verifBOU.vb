@@ -169,7 +169,7 @@ et_trac:
                 tn = Math.Sqrt((n) ^ 2 + 2.36 * (v) ^ 2)
 
                 txt1 = "\symbol Ö(N²+2.36*(" & txt1 & ")²)"
-                txt2 = "\symbol Ö(" & valEFP(n) & "²+2.36*(" & txt2 & ")"
+                txt2 = "\symbol Ö(" & valEFP(n) & "²+2.36*(" & txt2 & ")²)"
 
                 ' The full section A applies only when the shear plane misses the thread. A is the
                 ' value stored at the start of this routine.
@@ -224,8 +224,8 @@ et_trac:
             ElseIf n > 0 And v = 0 Then       'traction seul
 et_trac2:
                 bou.tx = n / tx2
-                bou.tx_f1 = "N / " & sig1 & "*As"
-                bou.tx_f2 = valEFP(n) & " / " & valPRS(sig_abc) & "*" & valSEC(sect)
+                bou.tx_f1 = "N / " & sig1 & "*As/1.25"
+                bou.tx_f2 = valEFP(n) & " / " & valPRS(sig_abc) & "*" & valSEC(sect) & "/1.25"
                 bou.tx_f3 = valEFP(n) & " / " & valEFP(tx2)
                 If bou.tx > 1 Then AjErr(bou, "#-746# #-878#")
             End If
