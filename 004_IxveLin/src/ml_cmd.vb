@@ -350,7 +350,7 @@ lecture:
                     If strleft(lili, "#") Then
                         xaX = 4
                         DecompLineInput(lili, " ")
-                        Select Case lili
+                        Select Case xac(1)
                             Case "#REGV" : i = 177 'registres de vérité(table de vérité PID)
                             Case Else : i = Val(Mid(lili, 2))
                         End Select
@@ -514,8 +514,8 @@ saisie:         saisieDon()
         FicTxtName_gosub = True
         If xi < 1 Then Exit Function
         FicTxtName = ligne
-        If InStr(FicTxtName, ":") = 0 And InStr(FicTxtName, "\") = 0 Then FicTxtName = disc & FicTxtName
         If InStr(FicTxtName, ".") = 0 Then FicTxtName = FicTxtName & ".TXT"
+        If InStr(FicTxtName, ":") = 0 And InStr(FicTxtName, "\") = 0 Then FicTxtName = disc & FicTxtName
         FicTxtName_gosub = False
     End Function
     ''' <summary>
@@ -555,7 +555,7 @@ saisie:         saisieDon()
                 'cet item est traité dans mlgraph grinit et GRcmd
                 Case "INIT" ' commande initiales
             End Select
-            If macrorun() Then Exit Do
+            If Not macrorun() Then Exit Do
         Loop
     End Sub
 
