@@ -239,8 +239,8 @@ Friend Class s_para
                     End If
                     ilst = InStr(w2, "[MAT")
                     If ilst > 0 Then
-                        w2 = Str1ierMot(Mid(w2, ilst + 4), " ")
-                        Select Case w2
+                        w1 = Str1ierMot(Mid(w2, ilst + 4), " ")
+                        Select Case w1
                             Case "CB" : MatTyp = e_MaterialType.timber
                             Case "CM" : MatTyp = e_MaterialType.steel
                             Case "BA" : MatTyp = e_MaterialType.concrete
@@ -558,9 +558,9 @@ Friend Class s_para
 				End If
 				' These run before the checks below, so a value that is then refused has already
 				' been passed to them.
-				If IsPente(i) Then LstPente_Save(valn0)
-				If IsEntraxPTQ(i) Then LstEntraxPTQ_Save(valn0)
-				If IsEntraxPOU(i) Then LstEntraxPOU_Save(valn0)
+				If IsPente(ncmb) Then LstPente_Save(valn0)
+				If IsEntraxPTQ(ncmb) Then LstEntraxPTQ_Save(valn0)
+				If IsEntraxPOU(ncmb) Then LstEntraxPOU_Save(valn0)
 				
 				If InStr(Mot, "[F2:FIC") > 0 Then
 					'*** FICHIER ***
