@@ -98,7 +98,7 @@ Friend Class s_prof
         ini = True
 
         ' Lecture buffer et mise en place des combos et lbl...
-        row = 1 : nupara_dia = 0 : nupara_epg = 0
+        row = 0 : nupara_dia = 0 : nupara_epg = 0
         irow = 0
         For ni = 1 To sXI
             If sXAC(ni) = "DIA_EPG" Then
@@ -128,8 +128,8 @@ Friend Class s_prof
                     irow = ii
                     ' Row 1 is the designer's own control set; later entries load new array
                     ' members.
-                    If ni > 1 Then
-                        row = row + 1
+                    row = row + 1
+                    If row > 1 Then
                         lblLIB.Load(row)
                         With lblLIB.Item(row)
                             .Top = Microsoft.VisualBasic.Compatibility.VB6.TwipsToPixelsY(icd_maxi)
