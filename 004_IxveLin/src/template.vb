@@ -164,6 +164,7 @@ Module template
                 Dim Csize As Single = 0.5, angle As Single = 0, alignment As Byte = 1, nu As Short, Titrebis As String
                 nu = FreeFile()
                 FileOpen(nu, fichier, OpenMode.Input, OpenAccess.Default, OpenShare.Default, -1)
+                Try
                 Do While Not EOF(nu)
 
                     titre = LineInput(nu)
@@ -172,7 +173,7 @@ Module template
                     ' only takes a value on lines after its definition. Only @1 to @20 are
                     ' replaced.
                     If InStr(titre, "@") Then
-                        For j = 1 To 20 ' remplacement de la variable en valeur réelle
+                        For j = 20 To 1 Step -1 ' remplacement de la variable en valeur réelle
                             If valpara_ok(j) Then
                                 titre = Replace(titre, "@" & CStr(j), Uformat(valpara_str(j)), 1, -1, CompareMethod.Binary)
                             End If
@@ -213,7 +214,7 @@ Module template
                             ' definition de parametres: nom: valeur
                             ' exemples:
                             '   @4: 10; @5=(@4*3); @7=#1854;"MES VARIABLES:"; "TOTAL (@4);"; "=";"=@4*15+@5";@7
-                            For i = 2 To n1str Step 2
+                            For i = 2 To Math.Min(n1str, UBound(xac) - 1) Step 2
                                 ' Arguments are read as (number, value) pairs starting at xac(2).
                                 ' Numbers outside 1 to 20 are ignored, and the value is taken with
                                 ' Val.
@@ -352,7 +353,7 @@ Module template
                                 With TPL_file(mode, nutxt)
                                     Select Case Titrebis
                                         Case "TAB_AAA" To "TAB_ZZZ" : .type = 2
-                                        Case Else : .type = IIf(StrRight(Titrebis, "BMP", False), 1, 0)
+                                        Case Else : .type = IIf(StrRight(tlig, "BMP", False), 1, 0)
                                     End Select
                                     .Name = tlig
                                     .trait = Pen
@@ -365,6 +366,7 @@ Module template
                                     .aff_si = aff_si
                                     .alignment = alignment
                                     .font = font
+                                    .interl = interl
                                 End With
                             End If
                         Case "ALIGN", "LORG", "POSITION"
@@ -460,7 +462,9 @@ Module template
                     End Select
 step1:
                 Loop
-                FileClose(nu)
+                Finally
+                    FileClose(nu)
+                End Try
                 ' True is returned even when some elements were dropped for exceeding a limit or
                 ' for a missing file.
                 Return True
@@ -731,10 +735,10 @@ step1:
         DecompCfgStr(prefix & "CARTOUCHE_AFF", CStr(AffTplDon) & " " & CStr(AffTplRes), False, "")
         Aff_Tpl(0) = xai(1) : Aff_Tpl(1) = xai(2)
 
-        DecompCfgStr(prefix & "CADRE_TEXT", CStr(vbBlack) & " 1", False, "")
+        DecompCfgStr("CADRE_TEXT", CStr(vbBlack) & " 1", False, "")
         TPLtxt.DrawColor = xad(1) : TPLtxt.DrawWidth = xai(2)
 
-        DecompCfgStr(prefix & "CADRE_TITRE", CStr(RGB(0, 0, 255)) & " 2", False, "")
+        DecompCfgStr("CADRE_TITRE", CStr(RGB(0, 0, 255)) & " 2", False, "")
         TPLtit.DrawColor = xad(1) : TPLtit.DrawWidth = xai(2)
 
         DecompCfgStr("CADRE_LINE", CStr(vbBlack) & " 1", False, "")
