@@ -181,9 +181,9 @@ Partial Module COMMUN
         ' c0 = "-", C1 = "+", n = 1 gives "a+b-c".
         Do While p > 0 And (i < n Or n <= 0)
             t = Left(t, p - 1) + C1 + Mid(t, p + Len(c0))
-            ' The next search starts one character after the start of the last match, so the
-            ' inserted text past its first character is searched again.
-            p = InStr(p + 1, t, c0)
+            ' The next search starts just after the inserted text, so that text is not searched
+            ' again.
+            p = InStr(p + Len(C1), t, c0)
             i = i + 1
         Loop
 
