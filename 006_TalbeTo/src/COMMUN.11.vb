@@ -134,7 +134,7 @@ Partial Module COMMUN
                     res2 = LSet(s(nv), Len(res2))
                 End If
                 usin = usin & res2
-                i = j
+                If j > 0 Then i = j
             Case Else
                 usin = usin & d
             End Select
@@ -383,7 +383,7 @@ Partial Module COMMUN
             If nw > 0 Then
                 wPente = Mid(tno(irech), nw + 1)
                 wdist = Val(tno(irech))
-                ncomp = maxi(wdist, 1000)
+                ncomp = mini(wdist, 1000)
             Else
                 ncomp = 1
                 wPente = Val(tno(irech))
@@ -531,6 +531,7 @@ Partial Module COMMUN
                     Else
                         Select Case s(1)
                             Case "CAPTION" : frm.Text = ReadStringFrm(t)
+                            Case "END" : Exit Do
                         End Select
                     End If
                 Loop
