@@ -180,6 +180,8 @@ Partial Module COMMUN
 
         '' Start the shelled application:
         ret = CreateProcessA(0, cmdline, 0, 0, 1, NORMAL_PRIORITY_CLASS, 0, 0, start, proc)
+        If ret = 0 Then Return -1
+        CloseHandle(proc.hThread)
 
         '' Wait for the shelled application to finish:
         ret = WaitForSingleObject(proc.hProcess, -1)
@@ -255,7 +257,7 @@ Partial Module COMMUN
                     wStrg = UCase(.Name)
                     wStrLeft(wStrg, "_")
                     If CompJoker(filtre, wStrg) Then
-                        If (.Visible) Then wCHK = wCHK * .CheckState
+                        If (.Visible) And (.CheckState <> 1) Then wCHK = 0
                     End If
                 End With
             End If
