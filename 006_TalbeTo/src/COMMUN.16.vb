@@ -376,6 +376,7 @@ erreur:
         Dim GRD_INPUTS As String
         Dim guillemets As String
         l = ""
+        Try
         fx_InpGrd_xst = FreeFile()
         FileOpen(fx_InpGrd_xst, dprg & "GRD.XST", OpenMode.Input)
         fx_OutGrd_xst = FreeFile()
@@ -389,6 +390,7 @@ erreur:
             ' (l) and the value (lx).
             Input(fx_InpGrd_xst, l) : l = Trim(l)
             i = InStr(l, " ")
+            If i = 0 Then i = Len(l) + 1
             lx = Trim(Mid(l, i))
             l = Trim(Left(l, i))
             i = InStr(l, ".")
@@ -416,7 +418,10 @@ erreur:
             RemplaceComma(lx)
             PrintLine(fx_OutGrd_xst, l & " " & lx)
         End While
-        FileClose(fx_OutGrd_xst, fx_InpGrd_xst)
+        Finally
+            If fx_OutGrd_xst <> 0 Then FileClose(fx_OutGrd_xst)
+            If fx_InpGrd_xst <> 0 Then FileClose(fx_InpGrd_xst)
+        End Try
     End Sub
 
     '
@@ -742,6 +747,7 @@ erreur:
             '
             If NewFile Then
                 .CheckPathExists = True
+                .CheckFileExists = False
             Else
                 .CheckFileExists = True
                 .ShowHelp = True
