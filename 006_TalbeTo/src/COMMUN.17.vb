@@ -578,7 +578,7 @@ suite:
 
     Sub DonByt(ByRef ii As Byte, ByVal l As String, Optional ByRef mini As Short = -9999, Optional ByRef modif As Boolean = False)
         Dim jj As Byte
-        jj = CalTxt(l, True, False)
+        jj = castbyte(CalTxt(l, True, False))
         If Not mini = -9999 And jj < mini Then jj = mini
         If jj <> ii Then
             DonModif(-1) : modif = True
