@@ -457,6 +457,7 @@ Partial Module COMMUN
                 End With
             Next i
         End With
+        Return nbSEL
     End Function
 
     Public Function ListViewSelected_2_selec(ByRef lvw As System.Windows.Forms.ListView, Optional ByRef nbSEL As Short = 0) As Short
