@@ -517,9 +517,9 @@ Partial Module COMMUN
         If NbLstPente = 0 Then
             ' The defaults are tangents; for example, 0.035 is a 3.5 % slope.
             LstPente(1) = 0.035 : LstPente(2) = 0.1 : LstPente(3) = 0.12 : LstPente(4) = 0.15
-            LstPente(5) = 0.2 : LstPente(6) = 0.25 : LstPente(8) = 0.3
-            LstPente(9) = 0.33
-            NbLstPente = 9
+            LstPente(5) = 0.2 : LstPente(6) = 0.25 : LstPente(7) = 0.3
+            LstPente(8) = 0.33
+            NbLstPente = 8
         Else
 
             For n = 1 To NbLstPente
@@ -691,13 +691,14 @@ p:
                     Select Case ux
                         Case "0" To "9", "-"
                             UB = UB + 1
-                            If UB = VB.Len(w) Then Exit Do
+                            If UB > VB.Len(w) Then Exit Do
                         Case Else
                             Exit Do
                     End Select
                 Loop
-                lb = VB.Val(VB.Mid(w, pos + 1, UB - pos))
-                w = VB.Left(w, pos - 1) & msgout(lb, "", "", "") & VB.Mid(w, UB + 1)
+                lb = VB.Val(VB.Mid(w, pos + 1, UB - pos - 1))
+                If VB.Mid(w, UB, 1) = "#" Then UB = UB + 1
+                w = VB.Left(w, pos - 1) & msgout(lb, "", "", "") & VB.Mid(w, UB)
             Loop
             w = Trim(w)
             w = Replace(w, "  ", " ")
