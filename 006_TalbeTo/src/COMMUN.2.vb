@@ -48,7 +48,7 @@ Partial Module COMMUN
             .Add("imgDEBORD_G", "Débord gauche")
             .Add("imgSELCAS", "Chargement")
             .Add("imgINVERSE", "Inverser")
-            .Add("imgSort_ZA", "Tri A-Z")
+            .Add("imgSort_ZA", "Tri Z-A")
             .Add("imgSort_AZ", "Tri A-Z")
             .Add("imgTO_CUT", "Couper")
             .Add("imgXSTEEL", "Export XSTEEL")
@@ -177,9 +177,9 @@ Partial Module COMMUN
                 VB.FileOpen(FileNumber, FileName, Mode, Access, Share, RecordLength)
             End If
         Catch ex As UnauthorizedAccessException
-            ' Only a read-only file is handled here. The exception is swallowed, the number stays
-            ' in hashOpenedFiles with no open file behind it, and the answer is stored per file
-            ' name.
+            ' Only a read-only file is handled here. On Yes the attribute is cleared and the open
+            ' is retried; otherwise the number is released and the exception goes back to the
+            ' caller. The answer is stored per file name.
             If My.Computer.FileSystem.GetFileInfo(FileName).IsReadOnly Then
                 If IsNothing(hashReadOnlyOpenedFiles) Then
                     hashReadOnlyOpenedFiles = New Hashtable
@@ -196,11 +196,21 @@ Partial Module COMMUN
                     ' Storing False makes handleReadOnlyFileWriteAttempt skip its prompt for this
                     ' name from now on.
                     hashReadOnlyOpenedFiles.Item(FileName) = False
+                    My.Computer.FileSystem.GetFileInfo(FileName).IsReadOnly = False
+                    hashOpenedFiles.Remove(FileNumber)
+                    FileOpen(FileNumber, FileName, Mode, Access, Share, RecordLength)
+                Else
+                    hashOpenedFiles.Remove(FileNumber)
+                    Throw
                 End If
             Else
                 ' Access failures on files that are not read-only go back to the caller.
+                hashOpenedFiles.Remove(FileNumber)
                 Throw ex
             End If
+        Catch ex As Exception
+            hashOpenedFiles.Remove(FileNumber)
+            Throw
         End Try
     End Sub
 
@@ -275,8 +285,9 @@ Partial Module COMMUN
             Return VB.FileSystem.LOF(FileNumber)
         Else
             st = hashWriteOpenedFiles.Item(hashOpenedFiles.Item(FileNumber))
-            ' BaseStream.Length counts only what the writer has flushed, so text still in its
-            ' buffer is not included.
+            ' The writer is flushed first so that BaseStream.Length includes text still in its
+            ' buffer.
+            st.Flush()
             Return st.BaseStream.Length
         End If
         
@@ -356,7 +367,7 @@ Partial Module COMMUN
             Else
                 type = Output(i).GetType().ToString
                 Select Case type
-                    Case "System.Single", "System.Double"
+                    Case "System.Single", "System.Double", "System.Decimal"
                         addSeparator = Output(i).ToString
                         If Not bPrintLike Then
                             ' The Write form always uses "." as decimal separator, so under a
@@ -383,9 +394,8 @@ Partial Module COMMUN
                         ' column.
                         addSeparator = Space(ti.Column)
                     Case Else
-                        ' Any other type is converted to Long. A Decimal loses its fraction by
-                        ' rounding, and a type with no numeric conversion throws
-                        ' InvalidCastException.
+                        ' Any other type is converted to Long. A type with no numeric conversion
+                        ' throws InvalidCastException.
                         Dim l As Long
                         l = Output(i)
                         addSeparator = l.ToString
