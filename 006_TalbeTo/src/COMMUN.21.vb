@@ -437,6 +437,8 @@ Partial Module COMMUN
 				CaseType = e_CaseType.wind 'WIND
 			' Case ranges compare text, not numbers, and the first matching Case wins, so
 			' reordering these ranges changes which names fall where.
+			Case "EX1G", "EX2G", "EX3G", "EX4G", "EX5G", "EX6G", "EX7G", "EX8G", "EX1D", "EX2D", "EX3D", "EX4D", "EX5D", "EX6D", "EX7D", "EX8D"
+				CaseType = e_CaseType.EX2 'EX2
 			Case "EX1" To "EX9"
 				CaseType = e_CaseType.ex1 'EX1
 			Case "EX10" To "EX16"
