@@ -111,13 +111,14 @@ Partial Module COMMUN
         ' Empty text still has the height of one font line, so a newline with no text moves
         ' CurrentY down one line.
         If txt = "" Then
-            Return transformFromPixelsY( img, ctrlFont.Height )
+            Return transformFromPixelsY( img, ctrlFont.Height, True )
         Else
             ' The text is measured with the image's own Graphics, and the pixel height is turned
             ' into a length on the user scale.
             Dim g As Graphics = Graphics.FromImage( img )
             Dim size As SizeF = New SizeF
             size = g.MeasureString( txt, ctrlFont )
+            g.Dispose()
             Return transformFromPixelsY( img, size.Height, True )
         End If
     End Function
@@ -128,6 +129,7 @@ Partial Module COMMUN
         Dim g As Graphics = Graphics.FromImage( img )
         Dim size As SizeF = New SizeF
         size = g.MeasureString( txt, ctrlFont )
+        g.Dispose()
         Return transformFromPixelsX( img, size.Width, True )
     End Function
 
@@ -152,6 +154,7 @@ Partial Module COMMUN
             If nColor = -1 Then brush.Color = ctrl.ForeColor
             g.DrawString( txt, ctrlFont, brush, 0, 0 )
             brush.Dispose()
+            g.Dispose()
         End If
 
         With CType( img.Tag, Object )
@@ -185,6 +188,7 @@ Partial Module COMMUN
             g.RotateTransform( dAngle )
             g.DrawString( txt, ctrlFont, brush, 0, 0 )
             brush.Dispose()
+            g.Dispose()
         End If
 
         ' This advances the position the same way as DrawText, but on the image passed in, not on
