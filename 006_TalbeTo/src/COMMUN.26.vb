@@ -56,13 +56,13 @@ Partial Module COMMUN
         Select Case w
             ' The text "1", "2", "3" and "0" also matches the numeric cases: steel, concrete,
             ' timber and unknown.
-            Case "METAL", "STEEL", "M", 1
+            Case "METAL", "STEEL", "M", "1"
                 w2 = e_MaterialType.steel
-            Case "BOIS", "TIMBER", "B", 3
+            Case "BOIS", "TIMBER", "B", "3"
                 w2 = e_MaterialType.timber
-            Case "BETON", "CONCRETE", 2
+            Case "BETON", "CONCRETE", "2"
                 w2 = e_MaterialType.concrete
-            Case "QQ", "RDM", "AUTRE", "OTHER", "INCONNU", "UNKNOWN", 0
+            Case "QQ", "RDM", "AUTRE", "OTHER", "INCONNU", "UNKNOWN", "0"
                 w2 = e_MaterialType.unknown
             Case Else
                 MainMESSAGE("type de matériau '" & str & "' inconnu", False)
@@ -309,7 +309,7 @@ Partial Module COMMUN
                         w = VB6.Format(cff, sw(2))
                     Else
                         ' Math.Round rounds halves to even, so 2.5 with Nround 0 gives 2.
-                        If Nround > 0 Then w = CStr(System.Math.Round(Val(w), Nround))
+                        If Nround > 0 Then w = CStr(System.Math.Round(cff, Nround))
                     End If
             End Select
             If StrRight(w, ".", False) Or StrRight(w, ",", False) Then w = StrDelRight(w, 1)
