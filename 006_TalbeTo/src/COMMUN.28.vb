@@ -650,15 +650,12 @@ Partial Module COMMUN
             ' Both texts must be numeric for a numeric comparison. Otherwise String.Compare orders
             ' them by the current culture, so "10" sorts before "9".
             If IsNumeric(Textx) And IsNumeric(Texty) Then
-                'ci-dessous, le Val transforme les "," en "." .... faut il faire une transformation avant ??? ... 
-                '... en tout cas, faut remplacer "." par "," dans la chaine avant convertion et le val
-
                 'passe par du single car imprécision du double rend possible (à l'affichage) à valeur supérieure < à une valeur inférieure
                 Dim XVar, YVar As Single
-                ' Val reads only "." as a decimal separator and stops at the first character it
-                ' cannot parse.
-                XVar = Val(Textx)
-                YVar = Val(Texty)
+                ' CDbl reads the text with the current culture's decimal separator, as IsNumeric
+                ' does.
+                XVar = CDbl(Textx)
+                YVar = CDbl(Texty)
 
                 ' Equality is tested on the Single values, so numbers that differ only beyond
                 ' Single precision compare as equal.
