@@ -189,15 +189,16 @@ L0:
     ''' caller.
     ''' </summary>
     Public Sub att(ByRef Temps_d_attente As Single)
-        Dim Heure As Single
+        Dim Heure As Double
 
         'Attend le temps précisé en secondes tout en laissant l'application accessible
         'Mémorisation du temps courant
         Heure = Microsoft.VisualBasic.DateAndTime.Timer
         'Bouclage jusqu'à l'expiration du temps de temporisation
-        While VB.DateAndTime.Timer - Heure < Temps_d_attente
+        While (VB.DateAndTime.Timer - Heure + 86400) Mod 86400 < Temps_d_attente
             'Donne le contrôle au système d'exploitation pour d'autres taches
             System.Windows.Forms.Application.DoEvents()
+            System.Threading.Thread.Sleep(10)
         End While
 
 
@@ -415,6 +416,8 @@ L0:
         bm2 = New Bitmap(fromImage.Image)
         bm2.MakeTransparent()
         gr.DrawImage(bm2, 0, 0)
+        gr.Dispose()
+        bm2.Dispose()
         inImage.Refresh()
     End Sub
 
@@ -431,6 +434,8 @@ L0:
         ' original is redrawn.
         gr.Clear(inImage.Parent.BackColor)
         gr.DrawImage(bm2, 0, 0)
+        gr.Dispose()
+        bm2.Dispose()
         inImage.Refresh()
 
     End Sub
@@ -657,9 +662,9 @@ L0:
             t = t & mot & cr
             NbLine += 1
         Loop
+        FileClose(nu)
 
         My.Computer.Clipboard.Clear()
         My.Computer.Clipboard.SetText(t)
-        FileClose(nu)
     End Sub
 End Module
