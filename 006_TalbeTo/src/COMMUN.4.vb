@@ -21,6 +21,7 @@ Partial Module COMMUN
         fin = FreeFile()
         FileOpen(fin, f, OpenMode.Input) 'fichier en lecture
         fou = FreeFile()
+        Try
         If prin = "" Then prin = "SANS_NOM.TXT"
         ' A nonzero inific creates or truncates prin; zero appends to it.
         If inific Then
@@ -33,7 +34,9 @@ Partial Module COMMUN
             testL(l, titlecasse)
             PrintLine(fou, l)
         Loop
+        Finally
         FileClose(fin, fou)
+        End Try
     End Sub
     Private Sub testL(ByRef l As String, ByVal titlecasse As Short)
         ' A line holding only "." becomes an empty line; the other branch hands castit the line
@@ -126,7 +129,7 @@ Partial Module COMMUN
                     'traitement de l'incr.(sauf si =+1)
                     If inci <> 1 Then R = R & SeparIncr & CStr(inci)
                 End If
-                I = tmp + 1
+                I = tmp
             End If
         Next I
         ' Only one character is dropped, so this assumes a one-character SeparLst; Trim then
@@ -183,7 +186,7 @@ Partial Module COMMUN
                     'traitement de l'incr.(sauf si =+1)
                     If inci <> 1 Then R = R & SeparIncr & CStr(inci)
                 End If
-                I = tmp + 1
+                I = tmp
             End If
         Next I
         If StrLeft(R, SeparLst, False) Then
@@ -436,9 +439,9 @@ Partial Module COMMUN
         Dim cmd As String
         If Not FichierExiste(f, True) Then Exit Sub
         If FileLen(f) > 32767 Or edit_with_write Then 'word wrap ok with write.exe
-            cmd = "WRITE.EXE " & f
+            cmd = "WRITE.EXE """ & f & """"
         Else
-            cmd = "NOTEPAD.EXE " & f
+            cmd = "NOTEPAD.EXE """ & f & """"
         End If
         ExecCmd(cmd)
     End Sub
@@ -524,9 +527,11 @@ Erreur_Esc:
         ' paste; nrows as left here sets how many Down keys follow.
         CopyClipBoard(fic, -1, nrows)
         On Error GoTo erreur
-        ' With Wait False, Shell returns at once with the process id; the keys go to whichever
-        ' window then has focus.
+        ' With Wait False, Shell returns at once with the process id; the keys are sent once the
+        ' spreadsheet waits for input and has the focus.
         lng = Shell(FullPathExcel, AppWinStyle.NormalFocus, False, -1)
+        System.Diagnostics.Process.GetProcessById(lng).WaitForInputIdle()
+        AppActivate(lng)
         SendKeys.SendWait("+{INSERT}")
         For lng = 1 To nrows + 1
             SendKeys.Send("{DOWN}")
@@ -614,6 +619,7 @@ erreur:
         ' rang = 0 leaves i at 0, so "" is returned.
         For ip = 1 To rang
             i = InStr(i + 1, M, "|")
+            If i = 0 Then Exit For
         Next ip
         n = Len(M)
         i1 = i
