@@ -254,6 +254,8 @@ Partial Module COMMUN
             nu = nu + 1
         End While
 
+        nufic.Close()
+
         ' The file name uses the program root, as <language>_messages.<rac>x.
         nufic = My.Computer.FileSystem.OpenTextFileReader(dRESOURCE & Langue_Interface.Value & "_messages." & rac & "x", System.Text.Encoding.Default)
 
@@ -269,6 +271,7 @@ Partial Module COMMUN
             ProgramMessages(nu) = msg
             nu = nu + 1
         End While
+        nufic.Close()
     End Sub
 
     ''' <summary>
