@@ -470,7 +470,7 @@ Partial Module COMMUN
             End With
         End If
 
-        If rac3 = "PTQ" Or (rac3 = "PLN" And rac3 = "ATT") Then
+        If rac3 = "PTQ" Or rac3 = "PLN" Then
             nPEN = nPEN + 1
             penEFP = nPEN
             With PEN_tab(penEFP)
@@ -674,7 +674,7 @@ Partial Module COMMUN
 
         Dim iFNT As Short
 
-        For iFNT = 0 To nFNT
+        For iFNT = 1 To nFNT
 
             If FNT_Visible(iFNT) Then
                 ' Each visible entry is written as one line: FNTTAB, the name, width and color,
