@@ -429,7 +429,7 @@ Friend Class Cfg_Ed
             .FontMustExist = True
             .ShowEffects = True
             ' Body text is limited to fixed-pitch fonts.
-            If j = 1 Then .FixedPitchOnly = True
+            .FixedPitchOnly = (j = 1)
             .Font = VB6.FontChangeName(.Font, Fname(j))
             .Font = VB6.FontChangeSize(.Font, Fsize(j))
             .Font = VB6.FontChangeBold(.Font, FBold(j))
