@@ -106,11 +106,16 @@ Public Class ClsAtenLocal
             oDataClass = oProvider.CreateDataClass
             strSQL = "SELECT Subfijo FROM COREXP Where cod_sec=" & CStr(iInc)
             oDataClass.ExecuteSQL(strSQL)
-            CNPUpdate("COR" & _sEntidad, iInc)
+            If Not CNPUpdate("COR" & _sEntidad, iInc) Then
+                NextCNP = ""
+                Exit Function
+            End If
             ' Needs _sInit and _sEntidad set by GetDatosCNP or CNPGeneral first. The counter is
             ' padded to the width of _sInit: "0041" with iInc 1 gives "0042", but "999" plus 1
             ' gives "1000", which is one digit wider.
-            NextCNP = sDoc & Format(CInt(_sInit) + iInc, StrDup(Len(_sInit), "0")) & FechaYMD
+            Dim sNum As String = Format(CInt(_sInit) + iInc, StrDup(Len(_sInit), "0"))
+            _sInit = sNum
+            NextCNP = sDoc & sNum & FechaYMD
 
         Catch ex As Exception
             NextCNP = ""
