@@ -337,8 +337,8 @@ Partial Module COMMUN
                 ' Each attachment is placed at character position iattach of the body. The body is
                 ' therefore padded with spaces to at least nbAttachedFiles characters, so every
                 ' position stays inside it. The next line keeps a minimum of 2 characters.
-                If .MsgNoteText.Length < nbAttachedFiles Then .MsgNoteText = Space(nbAttachedFiles)
-                If .MsgNoteText.Length < 2 Then .MsgNoteText = Space(2)
+                If .MsgNoteText.Length < nbAttachedFiles Then .MsgNoteText = .MsgNoteText.PadRight(nbAttachedFiles)
+                If .MsgNoteText.Length < 2 Then .MsgNoteText = .MsgNoteText.PadRight(2)
 
                 'Rajoute les pièce jointes client (s'il y en a).
                 If IsNothing(FilesList) = False Then
@@ -377,6 +377,10 @@ Partial Module COMMUN
 
             End With
         Catch eee
+            Try
+                If Mapi IsNot Nothing Then Mapi.SignOff()
+            Catch
+            End Try
             Dim stringError = eee.Message
             If AffMsg = True Then
                 MsgBox(msgout(-1019) & vbCrLf & stringError)
