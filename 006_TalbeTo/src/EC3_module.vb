@@ -410,10 +410,10 @@ fin:
                 ClasseF = EC3_Classe_Console_COMP(DctF, pro.tf, 0, fyf)
                 Classe = maxi(ClasseW, ClasseF)
                 ' Class 3 takes the smaller elastic modulus, and class 1 or 2 the plastic modulus.
-                ' Class 4 returns WelYi and updates only CFeff.
+                ' Class 4 returns the smaller elastic modulus and updates only CFeff.
                 Select Case Classe
                     Case 4
-                        wy = car.WelYi
+                        wy = mini(car.WelYi, car.WelYs)
                         If ClasseF = 4 Then Call EC3_4_Console_Beff( _
                                 DctF, pro.tf, fyf, _
                                 sigmaENC:=-1, sigmaLIB:=-1, _
@@ -1137,6 +1137,7 @@ Comprimee:
         myfic = FreeFile()
 
         FileOpen(myfic, fic, OpenMode.Input)
+        Try
         While Not EOF(myfic)
             w = LineInput(myfic)
             w = Trim(NoBlanc(UCase(w)))
@@ -1183,7 +1184,9 @@ Comprimee:
             End If
 pr_suivant:
         End While
+        Finally
         FileClose(myfic)
+        End Try
     End Sub
 
     Private Sub sav_gosub(ByRef numat As Short, ByRef NbAcier As Short, _
@@ -1439,7 +1442,7 @@ pr_suivant:
                 Nx_ClassF = EC3_Classe_Console_COMP(c, pro.tf, numat)
             Case e_SectionForm.K
                 c = pro.b - 2 * (pro.tw + Math.Abs(pro.r))
-                Nx_ClassF = EC3_Classe_Console_COMP(c, pro.tf, numat)
+                Nx_ClassF = EC3_Classe_ParoiInt_COMP(c, pro.tf, numat)
         End Select
     End Sub
 
@@ -1534,9 +1537,10 @@ pr_suivant:
                     ByRef ep As Single, ByRef v As Single)
         v = -2147484.0F
         Select Case pro.typ
-            Case e_SectionForm.I, e_SectionForm.T, e_SectionForm.U, _
-                        e_SectionForm.C
+            Case e_SectionForm.I, e_SectionForm.T, e_SectionForm.U
                 v = (pro.b - pro.tw) / 2 - Math.Abs(pro.r)
+            Case e_SectionForm.C
+                v = pro.b - pro.tw - Math.Abs(pro.r)
             Case e_SectionForm.K
                 If pro.r < 0 Then
                     v = pro.b - 2 * (pro.tw + Math.Abs(pro.r))
