@@ -29,7 +29,7 @@ Friend Class EDITION
     '
     Private Sub xcmd(ByRef c As String)
         ExitSub = False
-        Dim ligne As Short
+        Dim ligne As Integer
         Dim fichier As String
 
         Select Case c
@@ -72,7 +72,7 @@ Friend Class EDITION
             Case Else
                 Exit Sub
         End Select
-        Dim i As Short
+        Dim i As Integer
         With lstEd
             For i = ligne To .Items.Count - 1
                 If InStr(UCase(VB6.GetItemString(lstEd, i)), recherche) > 0 Then
@@ -113,7 +113,7 @@ Friend Class EDITION
     Public Sub EdCfgImp_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles EdCfgImp.Click
 
         Dim ligne As String, casettav As Short, casetitv As Short
-        Dim fich1 As Short, ii As Short, nititre As Short, jj As Integer
+        Dim fich1 As Short, ii As Integer, nititre As Integer, jj As Integer
 
         ' Both settings are saved before the dialog so that the list is rebuilt only when one of
         ' them changes.
@@ -125,10 +125,12 @@ Friend Class EDITION
         If Not (casettav = COMMUN.TitleNum) Or Not (casetitv = COMMUN.titlecasse) Then
             fich1 = FreeFile()
             FileOpen(fich1, COMMUN.NomFicEdit, OpenMode.Input)
+            Try
             nititre = 0
             ii = 0
-            Do Until EOF(fich1)
+            Do Until EOF(fich1) Or ii >= lstEd.Items.Count
                 ligne = LineInput(fich1)
+                COMMUN.remplace(ligne, ";", " ", 0)
                 ii = ii + 1
                 If ligne = "." Then
                     ligne = ""
@@ -138,6 +140,7 @@ Friend Class EDITION
                     If COMMUN.StrLeft(ligne, "{") Then
                         nititre = nititre + 1
                         ligne = COMMUN.NumTIT(COMMUN.TitleNum, nititre) & COMMUN.castit(COMMUN.titlecasse, Mid(ligne, 2))
+                        If nititre <= MAX_TITRE And nititre <= cmbATTEINDRE.Items.Count Then cmbATTEINDRE.Items(nititre - 1) = ligne
                     End If
                 End If
                 ' This assumes list row ii-1 is still file line ii, as loaded by affiche. ItemData
@@ -146,7 +149,9 @@ Friend Class EDITION
                 lstEd.Items(ii - 1) = ligne
                 VB6.SetItemData(lstEd, ii - 1, jj)
             Loop
+            Finally
             FileClose(fich1)
+            End Try
         End If
     End Sub
 
