@@ -321,7 +321,7 @@ Module FTEngineEC3eclaration
             dfLengthRatio = 0.2
             dfLengthValue = 0.5
             lHeightType = eHeightHaunchType.RATIO_HEIGHT_HAUNCH
-            dfHeightValue = 0.2
+            dfHeightRatio = 0.2
             dfB = 0
             dfH = 0
             dfTW = 0
