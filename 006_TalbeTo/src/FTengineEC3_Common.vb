@@ -646,7 +646,7 @@ Module FTengineEC3_Common
             Case "ROLLED", "LAMINE", UCase$("laminé") : Return EC3_CROSS_SECTION_ROLLING_TYPE.ROLLED
             Case "HOT_ROLLED", "FINI_CHAUD" : Return EC3_CROSS_SECTION_ROLLING_TYPE.HOT_ROLLED
             Case "COLD_ROLLED", "FINI_FROID" : Return EC3_CROSS_SECTION_ROLLING_TYPE.COLD_ROLLED
-            Case "WELDED", "PRS" : Return EC3_CROSS_SECTION_ROLLING_TYPE.WELDED
+            Case "WELDED", "PRS", UCase$("soudé") : Return EC3_CROSS_SECTION_ROLLING_TYPE.WELDED
             Case Else : Return EC3_CROSS_SECTION_ROLLING_TYPE.UNKNOWN
         End Select
     End Function
