@@ -812,8 +812,8 @@ Module FTengineEC3_declaration
 
     Public Declare Sub SetLateralTorsionBucklingFactors Lib "FTEngineEC3" Alias "?SetLateralTorsionBucklingFactors@@YAXNW4EC3_LOAD_TYPE@FTENGINEEC3@@W4EC3_LTB_CURVE@2@W4EC3_UNIFORM_MOMENT_FACTOR_TYPE@2@2NN@Z" _
                                                                (ByVal dblFValue As Double, _
-                                                                ByVal eLoadType As Boolean, _
-                                                                ByVal eLTBCurve As EC3_LOAD_TYPE, _
+                                                                ByVal eLoadType As EC3_LOAD_TYPE, _
+                                                                ByVal eLTBCurve As EC3_LTB_CURVE, _
                                                                 ByVal eUniformMomentFactorType_Y As EC3_UNIFORM_MOMENT_FACTOR_TYPE, _
                                                                 ByVal eUniformMomentFactorType_Z As EC3_UNIFORM_MOMENT_FACTOR_TYPE, _
                                                                 ByVal dblCmi0_Y As Double, _
@@ -833,9 +833,9 @@ Module FTengineEC3_declaration
     Public Declare Sub SetVariableSection Lib "FTEngineEC3" Alias "?SetVariableSection@@YAXH@Z" (ByVal bVariableSection As Boolean)
     Public Declare Sub SetSection Lib "FTEngineEC3" Alias "?SetSection@@YAXHPAD00W4EC3_CROSS_SECTION_SHAPE@FTENGINEEC3@@W4EC3_CROSS_SECTION_ROLLING_TYPE@2@W4EC3_CROSS_SECTION_CLASS@2@NNNNNNNNNNNNNNNNNNNNNNNHNNNNNNN@Z" _
                                                                (ByVal bStartSection As Boolean, _
-                                                                ByRef strSectionName As String, _
-                                                                ByRef strFamilyName As String, _
-                                                                ByRef strCatalogName As String, _
+                                                                ByVal strSectionName As String, _
+                                                                ByVal strFamilyName As String, _
+                                                                ByVal strCatalogName As String, _
                                                                 ByVal eShape As EC3_CROSS_SECTION_SHAPE, _
                                                                 ByVal eRollingType As EC3_CROSS_SECTION_ROLLING_TYPE, _
                                                                 ByVal eClass As EC3_CROSS_SECTION_CLASS, _
