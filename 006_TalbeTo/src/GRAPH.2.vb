@@ -106,7 +106,7 @@ Partial Module GRAPH
         PrintLine(nuGraOut, "3" & cr & "trait mixte pour axe")
         PrintLine(nuGraOut, "72" & cr & 65)
         PrintLine(nuGraOut, "73" & cr & 4)
-        PrintLine(nuGraOut, "40" & cr & 5)
+        PrintLine(nuGraOut, "40" & cr & 6)
         PrintLine(nuGraOut, "49" & cr & 3)
         PrintLine(nuGraOut, "49" & cr & Uformat(-1.5))
         PrintLine(nuGraOut, "49" & cr & 0)
@@ -220,8 +220,8 @@ Partial Module GRAPH
 
         'hachure 45 degre ou peu importe avec Pdx>py
         If Pdx >= py Then
-            ' When ang is not positive, pas is negated below. pas is ByRef, so the caller's
-            ' variable comes back with its sign flipped.
+            ' When ang is not positive, pas is negated below. pas is ByRef, so its sign is
+            ' restored after the loops.
             If ang > 0 Then
                 'hachure gauche bas vers droit haut
                 tdeb = t1
@@ -256,6 +256,7 @@ Partial Module GRAPH
                 ' Bottom-edge to side-edge lines: the closing triangle.
                 GLine(ix1, ymi, tfin, ymi + (tfin - ix1) * f)
             Next
+            If ang <= 0 Then pas = -pas
 
         Else
             'hachure normale gauche bas vers droit haut
