@@ -181,7 +181,7 @@ GLABE1:
                     PrintLine(nuGraOut, "8 " & cr & Uformat(Qdessin(91)))
                     PrintLine(nuGraOut, "10" & cr & Uformat(Qdessin(39) * DXF_Export_Scale))
                     PrintLine(nuGraOut, "20" & cr & Uformat(Qdessin(40) * DXF_Export_Scale))
-                    PrintLine(nuGraOut, "30" & cr & Uformat(Qdessin(38)))
+                    PrintLine(nuGraOut, "30" & cr & Uformat(0))
                     PrintLine(nuGraOut, "1 " & cr & qqq)
                     '40	Text height 	(double-precision floating-point scalar)
                     PrintLine(nuGraOut, "40" & cr & Uformat(Qdessin(45) * DXF_Export_Csize))
@@ -386,7 +386,7 @@ GLABE1:
                     ' EpAxe_tj_1 vaut 1 si la fonction est ax,lgcqut,lgctxt,lgtraite
                     If (EpAxe_tj_1 And (.DrawStyle = 3)) Then .DrawWidth = 1
                     ' Suppress offset pour le PrintPreview
-                    .Line(False, y1, pheight - x1, False, y2, pheight - x2, qcolor, False, False)
+                    .Line(False, y1, pheight - x1, False, y2, pheight - x2, color_loc, False, False)
                     .DrawWidth = ps
                 End With
         End Select
@@ -464,7 +464,7 @@ GLABE1:
             Case 3, 5
                 ' HPGL: "LT;" for solid or for values beyond ±6; otherwise Str() puts a leading
                 ' space before positive values.
-                If qdes1 >= 0 Then f0 = Str(qdes1)
+                f0 = Str(qdes1)
                 If qdes1 > 6 Or qdes1 < -6 Or qdes1 = -1 Then f0 = ""
                 PrintLine(nuGraOut, "LT" & f0 & ";")
             ' DXF gets no line type output, but Qdessin(26) is still updated.
