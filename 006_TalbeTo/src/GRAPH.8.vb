@@ -188,7 +188,12 @@ Partial Module GRAPH
     End Sub
 
     Public Sub Cotation_LoadCfg()
-        DecompCfgStr("COTATION", CStr(vbBlack) & " " & "1" & " " & CStr(vbBlack) & " " & "1", False, "MELODY")
+        With COMMUN.FNT_tab(fntCOT)
+            ' Without a saved value the font keeps the colour and width FNT_TabInit gave it.
+            DecompCfgStr("COTATION", CStr(.Color) & " " & CStr(.Width), False, "MELODY")
+            .Color = xad(1)
+            .Width = xad(2)
+        End With
     End Sub
 
     Public Sub OPTGRA_Save_PenStyle(ByRef nufic As Short, ByRef key As String, ByRef PenStyle As t_trait)
@@ -536,6 +541,7 @@ L1:
             If car_m.WelYs > 0 Then KS = Math.Round(car_m.iy / car_m.WelYs, 5)
             nufic = FreeFile()
             FileOpen(nufic, f, OpenMode.Input, OpenAccess.Default, OpenShare.Default, -1)
+            Try
             Input(nufic, c.Npolygones)
             For i = 1 To c.Npolygones
                 With c.Polygones(i)
@@ -568,7 +574,9 @@ L1:
                     .fin.y = FicSec_Calcul(y_s, prf, KSi, KS)
                 End With
             Next i
-            FileClose(nufic)
+            Finally
+                FileClose(nufic)
+            End Try
         End If
     End Sub
 
