@@ -119,7 +119,7 @@ L0:
         If TitreHaut <> "" Then
             Call GLine(0, 95, 100, 95)
             Select Case LorgTitreHaut
-                Case e_lorg.sup_milieu : gmove(50, 100) : glorg(e_lorg.sup_droite)
+                Case e_lorg.sup_milieu : gmove(50, 100) : glorg(e_lorg.sup_milieu)
                 Case e_lorg.sup_droite : gmove(100, 100) : glorg(e_lorg.sup_droite)
                 Case Else : gmove(0, 100) : glorg(e_lorg.sup_gauche)
             End Select
@@ -221,7 +221,7 @@ L1:
             a0 = a00
             a1 = a11
         End If
-        If a1 < a0 Then a1 = CSng(a1 + 3.14159265358979)
+        If a1 < a0 Then a1 = CSng(a1 + 6.28318530717958)
         arc_B = Math.Abs(a1 - a0)
         ' Each point adds one step of Qdessin(49). For example, a sweep of 1.0 with a step of 0.25
         ' gives 5 points. A sweep shorter than half a step gives 1 point, and nothing is drawn.
@@ -274,7 +274,7 @@ L1:
                 If (.BackgroundImage.Tag.DrawWidth > 1) Then
                     .Font = New Font(ff, FontStyle.Bold)
                 End If
-                .Font = New Font(.Font.FontFamily, ps, ff.Style)
+                .Font = New Font(.Font.FontFamily, ps, .Font.Style)
                 .BackgroundImage.Tag.CurrentX = Qxi
                 ' CurrentY is lifted by the text height, so Qyi is the bottom edge of the text.
                 .BackgroundImage.Tag.CurrentY = Qyi - COMMUN.getTextHeight(.BackgroundImage, qqq, .Font)
