@@ -181,6 +181,7 @@ Friend Class G_DOC
                 End With
             Next
         End With
+        modif = -1
         'refresh display
         Call GDoc_Display()
     End Sub
@@ -195,6 +196,7 @@ Friend Class G_DOC
                 GDoc_Orientation(nun) = NewOrientation
             End If
         Next
+        modif = -1
         'refresh display
         Call GDoc_Display()
     End Sub
@@ -323,6 +325,9 @@ Friend Class G_DOC
                 ' cannot move down.
                 If nuline < GDOC_Count Then
                     swap(GDoc_Item(nuline + 1), GDoc_Item(nuline))
+                    swap(GDoc_ModeFtr(nuline + 1), GDoc_ModeFtr(nuline))
+                    swap(GDoc_NomFtr(nuline + 1), GDoc_NomFtr(nuline))
+                    swap(GDoc_Orientation(nuline + 1), GDoc_Orientation(nuline))
                     Call GDoc_Display()
                     Call refreshmnu()
                     modif = -1
@@ -330,6 +335,9 @@ Friend Class G_DOC
             Case "PLACER_AVANT"
                 If nuline > 1 Then
                     swap(GDoc_Item(nuline - 1), GDoc_Item(nuline))
+                    swap(GDoc_ModeFtr(nuline - 1), GDoc_ModeFtr(nuline))
+                    swap(GDoc_NomFtr(nuline - 1), GDoc_NomFtr(nuline))
+                    swap(GDoc_Orientation(nuline - 1), GDoc_Orientation(nuline))
                     Call GDoc_Display()
                     Call refreshmnu()
                     modif = -1
@@ -339,6 +347,9 @@ Friend Class G_DOC
                     If MsgBox("Voulez-vous supprimer cette ligne n°" & nuline & "?", MsgBoxStyle.OkCancel) = MsgBoxResult.Ok Then
                         For nuFtr = nuline + 1 To GDOC_Count
                             GDoc_Item(nuFtr - 1) = GDoc_Item(nuFtr)
+                            GDoc_ModeFtr(nuFtr - 1) = GDoc_ModeFtr(nuFtr)
+                            GDoc_NomFtr(nuFtr - 1) = GDoc_NomFtr(nuFtr)
+                            GDoc_Orientation(nuFtr - 1) = GDoc_Orientation(nuFtr)
                             TitMacro(nuFtr - 1) = TitMacro(nuFtr)
                         Next
                         GDOC_Count = GDOC_Count - 1
@@ -373,6 +384,7 @@ Friend Class G_DOC
                 GDoc_Edit(e_Periph_graph.e_EDT_DISK, True)
             Case "DER.1" To "DER.9"
                 ''Appeler un des derniers fichiers du menu
+                If testmodif_gosub() Then Exit Sub
                 nuFtr = cmd.Substring(4, 1)
                 GDoc_FullName = GDoc_ListDer(nuFtr)
                 GDoc_Load()
@@ -417,6 +429,7 @@ Friend Class G_DOC
             Case "EXEC", "CALL"
                 nom_fic = GDoc_Item(nuline)
             Case "OUVRIR"
+                If testmodif_gosub() Then Exit Sub
                 Nom_Ftr_Libre = rac & "D"
                 Filter = "Documents|*." & Nom_Ftr_Libre
                 leTitre = "#-497# un document"
@@ -496,6 +509,8 @@ Friend Class G_DOC
             f = NameFile(f)
         End If
         GDoc_Item(nuline) = UCase(f)
+        GDoc_ModeFtr(nuline) = GDoc_TYPE.e_FtrMode.FtrAucun
+        GDoc_NomFtr(nuline) = ""
         ' Every added or inserted item takes the current default orientation. Items already in the
         ' list keep theirs.
         GDoc_Orientation(nuline) = DefaultOrientation
