@@ -169,6 +169,7 @@ Partial Module GRAPH
                         CInt(TwipsToPixelsY(fenZoom.Bottom - fenZoom.Top)))
         'enleve le focus
         ControlPaint.DrawFocusRectangle(hgr, rect)
+        hgr.Dispose()
 
         ' The corners are ordered so that min ≤ max whichever way the rectangle was dragged. An
         ' equal coordinate means a zero-size rectangle and stops the zoom.
