@@ -144,7 +144,7 @@ Partial Module METAL
 
         uLong_Renamed = SAVuLong
 
-        cmbREF.SelectedIndex = nmi
+        If cmbREF.Items.Count > 0 Then cmbREF.SelectedIndex = nmi
         If nrefm2 = 99999 Then cmbREF.SelectedIndex = cmbREF.Items.Count - 1
 
     End Sub
@@ -476,6 +476,7 @@ Partial Module METAL
 
             ' Dir() with no argument continues the enumeration started above.
             reponse = Dir()
+            NomFic = reponse
         Loop
 
         ' chargement des gammes suivantes
@@ -741,7 +742,7 @@ suivant:
         Loop
 suite:
 
-        FileClose(nufic)
+        If nufic <> 0 Then FileClose(nufic)
         Exit Sub
 
 erreur:
