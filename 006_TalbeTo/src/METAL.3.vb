@@ -60,7 +60,7 @@ Partial Module METAL
             Case 2 : msgerr = msgout(-22, ref, gam, "")
             Case Else : msgerr = ""
         End Select
-        If AffMsgErr Then MsgBox(msgerr)
+        If AffMsgErr And msgerr <> "" Then MsgBox(msgerr)
         ' This is true only when profcar reports no error and the section number is non-zero.
         ExisteProfilé = erro = 0 And nugam <> 0
     End Function
