@@ -42,9 +42,9 @@ Partial Module METAL
         If nuprf <> 0 Then
             ex = Math.Abs(nuprf) \ 101
             PROFlab(nuprf, gam, ref)
-            ' The characteristics are looked up only when the template contains %SX, in any case;
+            ' The characteristics are looked up only when the template contains %SX or %G, in any case;
             ' otherwise car keeps its default values.
-            If InStr(UCase(syntaxe), "%SX") > 0 Then
+            If InStr(UCase(syntaxe), "%SX") > 0 Or InStr(UCase(syntaxe), "%G") > 0 Then
                 car = car_nuprf(nuprf)
             End If
         End If
@@ -77,6 +77,7 @@ Partial Module METAL
                     ' reaches the dimensions copied into pro_temp. REF and SX values are used as
                     ' is unless the placeholder carries its own factor.
                     f = 1.0#
+                    go = False
                     p = ""
                     carac = ""
                     '** test format **
@@ -86,8 +87,8 @@ Partial Module METAL
                     ' 300 / 10 = 30.
                     If ex Then
                         f = Val(Mid(temp, ex + 2))
-                        ' go is never cleared between placeholders, so after one "_\" every later
-                        ' numeric value in the same call is truncated too.
+                        ' go is cleared for each placeholder, so only values marked by "_\" are
+                        ' truncated.
                         go = True
                         If f = 0 Then
                             f = 1.0#
@@ -307,7 +308,7 @@ Partial Module METAL
         '##ModelId=429A0FBC0242
         '****  lit un fichier de boulon   *****
         Dim fb As Short, L As String, j As Short, res() As String, i As Short, valeur As Single, v$
-        Dim vers As Single, nc As Short
+        Dim vers As Single, nc As Short, nbf As Short
 
         ' kPVu is reset so that a file without a KPVU line yields 0.
         kPVu = 0
@@ -345,11 +346,15 @@ Partial Module METAL
                     .fyb = 0
                     .ductilité = e_ductilité.Normal
                 End With
+            Else
+                Input(fb, v)
+                Input(fb, v)
             End If
         Next
 
         '*** eme ligne ***
         Input(fb, nb_bou)
+        nbf = nb_bou
         If nb_bou > 12 Then nb_bou = 12
         For i = 1 To nb_bou
             With LstBou(i)
@@ -362,6 +367,13 @@ Partial Module METAL
                 .Hcle = 0
             End With
         Next
+        For i = nb_bou + 1 To nbf
+            Input(fb, v)
+            Input(fb, v)
+            Input(fb, v)
+            Input(fb, v)
+            Input(fb, v)
+        Next
         ' Only version 2 files carry one extra comma-separated line per bolt for EpRond and Hcle.
         ' Other versions leave both at 0.
         If vers = 2 Then
@@ -370,6 +382,9 @@ Partial Module METAL
                 DecompString(L, ",", 10, res, j, False)
                 LstBou(i).EpRond = dblVal(res(1))
                 LstBou(i).Hcle = dblVal(res(2))
+            Next
+            For i = nb_bou + 1 To nbf
+                L = LineInput(fb)
             Next
         End If
         ReDim res(100)
