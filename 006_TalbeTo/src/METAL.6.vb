@@ -112,9 +112,9 @@ Public Sub REV_Save()
 
     For i = 1 To NbRev
         j = i
-        ' Fields are comma separated and read back with Input, so a name holding a comma would
-        ' shift every later field.
-        Call PrintLine(fic, Trim(rev(j).nom) & "," & rev(j).Color & "," & _
+        ' Fields are comma separated and read back with Input, so the name is quoted to keep a
+        ' comma inside it within its field.
+        Call PrintLine(fic, Chr(34) & Trim(rev(j).nom) & Chr(34) & "," & rev(j).Color & "," & _
             ChgComma(rev(j).prix, "", "", "", "", "", "") & "," & _
             ChgComma(rev(j).ep, "", "", "", "", "", "") & "," & _
             ChgComma(rev(j).PP, "", "", "", "", "", "") & "," & _
@@ -313,6 +313,11 @@ Public Sub SavFicRail(Optional ByRef AjFicIni As Boolean = False)
         Next i
     End If
     Call FileClose(fic)
+    If AjFicIni Then
+        Dim lignes() As String = System.IO.File.ReadAllLines(dprg & "rails.rlx")
+        lignes(0) = CStr(Val(lignes(0)) + 1)
+        System.IO.File.WriteAllLines(dprg & "rails.rlx", lignes)
+    End If
 End Sub
 
 Public Function LibelléRail(ByRef rail As t_rail, Optional ByRef coef As Single = 1, Optional ByRef NameByDim As Boolean = False) As String
