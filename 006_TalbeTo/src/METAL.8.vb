@@ -416,7 +416,7 @@ Partial Module METAL
 
                 DecompString(header, " ", 4, v, nbelt)
                 If nbelt = 4 _
-                         AndAlso UCase(v(3)) = gamML Then
+                         AndAlso UCase(v(3)) = UCase(gamML) Then
                     If v(4) = "*" Then
                         ret = True
                         gamFL = v(1)
