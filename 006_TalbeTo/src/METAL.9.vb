@@ -679,8 +679,8 @@ Partial Module METAL
         Dim pro As Tprof 'dim section
 
         Public Sub New(ByVal dummy As Integer)
-            Dim car As New Tcar
-            Dim pro As New Tprof
+            car = New Tcar
+            pro = New Tprof(0)
         End Sub
 
     End Structure
