@@ -65,7 +65,9 @@ Friend Class ML_OPEN
 3:      ff = Strings.Left(f, Len(f) - 3) & "BMP"
 4:      If Dir(ff) > "" Then
             If ff = FicApercu Then Exit Sub
+            Dim oldImg As System.Drawing.Image = picAPERCU.Image
 5:          picAPERCU.Image = System.Drawing.Image.FromFile(ff)
+            If oldImg IsNot Nothing Then oldImg.Dispose()
 6:          picAPERCU.Image.Tag = New COMMUN.Picture_VB6Data
 7:          FicApercu = ff
         Else
@@ -266,8 +268,8 @@ L0:
     End Sub
 
     Private Sub imgINIT_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles imgINIT.Click
-77:     Dir1.Path = InitDir
 78:     Drive1.Drive = InitDrv
+77:     Dir1.Path = InitDir
 79:     File1.Pattern = "*." & v_ML_OPEN
     End Sub
 
@@ -420,6 +422,7 @@ L0:
         clearGraphics_PictureBox(pic)
 12:     SetCurrentCursor(Cursors.WaitCursor)
 13:     j = FreeFile()
+        Try
 14:     FileClose(j)
 15:     FileOpen(j, f, OpenMode.Input, OpenAccess.Default, OpenShare.Default, -1)
 16:     Input(j, nom)
@@ -509,7 +512,10 @@ L0:
                 End If
             End If
         Next i
-77:     SetCurrentCursor(Cursors.Default)
+        Finally
+            FileClose(j)
+77:         SetCurrentCursor(Cursors.Default)
+        End Try
     End Sub
 
     Private Sub cmdCleanFolder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCleanFolder.Click
