@@ -18,9 +18,9 @@ Partial Public Class MX_RubricStyle
     ''' form itself has focus.
     ''' </summary>
     Private Sub ME_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
-        ' Asc gives the character code, so 27 is Escape. Short is enough because KeyChar is one
+        ' AscW gives the character code, so 27 is Escape. Integer holds any code because KeyChar is one
         ' UTF-16 unit.
-        Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
+        Dim KeyAscii As Integer = AscW(eventArgs.KeyChar)
         ' Escape hands the quit command to xcmd instead of closing the form directly, so quitting
         ' goes through one path.
         If KeyAscii = 27 Then
@@ -28,7 +28,7 @@ Partial Public Class MX_RubricStyle
         End If
         ' KeyAscii is written back so that any change made to it above reaches the control. As the
         ' code stands, the key passes through unchanged.
-        eventArgs.KeyChar = Chr(KeyAscii)
+        eventArgs.KeyChar = ChrW(KeyAscii)
         ' A code of 0 means the key is to be swallowed. Marking it handled stops the control from
         ' receiving it.
         If KeyAscii = 0 Then
