@@ -22,12 +22,12 @@ Partial Friend Class MX_tab_Fnt
 	Dim ExitSub As Boolean
 	
 	''' <summary>
-	''' Both fields start at 0, so SortOrder starts as SortOrder.None. The toggle in
+	''' LastSortColumn starts at 0 and SortOrder at Ascending. The toggle in
 	''' ListView1_ColumnClick only swaps Ascending and Descending.
 	''' </summary>
 	Dim LastSortColumn As Short 'Used to decide sort-direction by comparing to
 	' the currently selected column (e.Column)
-	Dim SortOrder As Short
+	Dim SortOrder As Short = System.Windows.Forms.SortOrder.Ascending
 	
 	''' <summary>
 	''' Font number of the last clicked row, read from its first column. It is 0 until a row is
@@ -111,7 +111,7 @@ Partial Friend Class MX_tab_Fnt
 
         Select Case COMMUN.DerButtonMouse
             Case CONSTANT.e_MouseButton.RIGHT
-                xcmd("TOUT_MODIF")
+                xcmd("ALL_MODIF")
             Case Else
                 xcmd("SELEC_MODIF")
         End Select
@@ -376,7 +376,7 @@ fin:
 		Select Case KeyAscii
 			Case 13 ' Enter
 				' Opens the dialog for the last clicked font only, whatever rows are picked.
-				xcmd("MODIFIER" & "." & CStr(derFNT))
+				If derFNT > 0 Then xcmd("MODIFIER" & "." & CStr(derFNT))
 				
 			Case 27 ' Escape
 				xcmd("QUITTER")
