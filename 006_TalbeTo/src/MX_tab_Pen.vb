@@ -9,7 +9,7 @@ Friend Class MX_tab_Pen
 	Private ExitSub As Boolean
 	'
 	Private LastSortColumn As Short
-	Private SortOrder As Short
+	Private SortOrder As Short = 1
 	'
 	Private derPEN As Short
 	'
@@ -264,7 +264,7 @@ NxtCmd3:
 		Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
 		Select Case KeyAscii
 			Case System.Windows.Forms.Keys.Return
-				xcmd("MODIFIER." & derPEN)
+				If derPEN > 0 Then xcmd("MODIFIER." & derPEN)
 			Case System.Windows.Forms.Keys.Escape
 				xcmd("QUITTER")
 		End Select
