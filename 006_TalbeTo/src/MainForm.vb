@@ -108,7 +108,7 @@ Friend Class MainForm
 			ElseIf StrLeft(CodeMat, "/MAT", False) Then 
 				Tab_Mat.ShowDialog()
 				End
-			ElseIf StrLeft(CodeMat, "/AJMAT", 0) Then 
+			ElseIf StrLeft(CodeMat, "/AJMAT", 0) And Not StrLeft(CodeMat, "/AJMAT=", 0) Then 
 				ML_val(1) = 999
 				ML_val(2) = NBMATER + 1
 				PROP_MAT.ShowDialog()
@@ -131,7 +131,7 @@ Friend Class MainForm
 				Tab_Rev.ShowDialog()
 				End
 			ElseIf StrLeft(CodeMat, "/AJREV", 0) Then 
-				Rev = Val(CodeMat)
+				Rev = Val(Mid(CodeMat, Len("/AJREV") + 1).TrimStart("="c))
 				ML_val(1) = 999
 				ML_val(2) = Rev
 				PROP_REV.ShowDialog()
