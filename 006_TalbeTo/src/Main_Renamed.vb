@@ -126,7 +126,7 @@ Friend Class Main_Renamed
 CHAR_:          VB6.ShowForm(Tab_Mat, 1, Nothing)
                 End
 
-            ElseIf StrLeft(varCMD, "/AJMAT") Then 'CREE UN NOUVEAU MATERIAU
+            ElseIf StrLeft(varCMD, "/AJMAT") And Not StrLeft(varCMD, "/AJMAT=") Then 'CREE UN NOUVEAU MATERIAU
 
                 ' 999 in ML_val(1) marks a creation, and ML_val(2) holds the number for the new
                 ' material. With NBMATER = 12, the new material is number 13.
@@ -159,8 +159,8 @@ CHAR_:          VB6.ShowForm(Tab_Mat, 1, Nothing)
                 VB6.ShowForm(Tab_Rev, 1, Nothing)
                 End
 
-            ElseIf StrLeft(varCMD, "/AJREV") Then 'CREE UN REVETEMENT
-                idv = CInt(Val(varCMD))
+            ElseIf wStrLeft(varCMD, "/AJREV") Then 'CREE UN REVETEMENT
+                idv = CInt(Val(varCMD.TrimStart("="c)))
                 ML_val(1) = 999
                 ML_val(2) = idv
                 VB6.ShowForm(PROP_REV, 1, Nothing)
