@@ -206,6 +206,7 @@ Friend Class OPT_EXPORT_SML
                 ' Restores the negative sign for the multiply mode. For example, "Multiplier" with
                 ' 1.5 is stored as -1.5.
                 If cmbMode_DimFut.SelectedIndex = 2 Then cmn_ml_jv.DimFutPot = -Math.Abs(cmn_ml_jv.DimFutPot)
+                If cmbMode_DimFut.SelectedIndex = 0 Then cmn_ml_jv.DimFutPot = 0
                 cmn_ml_jv.PTQSML_EffDallage = (chkEffDal.CheckState = CheckState.Checked)
                 cmn_ml_jv.PTQSML_NoPoteletPignon = (chkNonPoteletPignon.CheckState = CheckState.Checked)
                 cmn_ml_jv.BATSML_DelPrevF3 = (chk_DelPrevF3.CheckState = CheckState.Checked)
