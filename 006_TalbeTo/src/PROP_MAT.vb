@@ -194,6 +194,7 @@ Friend Class PROP_MAT
 		Dim m As Short
 		
 		If nbSEL = 1 Then
+			If NomMateriau(nuMAT) <> nom Then sav = True
 			NomMateriau(nuMAT) = nom
 		End If
 		
