@@ -297,11 +297,11 @@ Friend Class PROP_RAIL
                 iv = 1
                 DrawPoint(imgSEC, ctr.Polygones(ix).x(iv) * qx, (ctr.Polygones(ix).y(iv) - ymin) * qy, ccol)
                 For iv = 2 To ctr.Polygones(ix).Npoints
-                    DrawLineEx(imgSEC.Image, imgSEC.Image.Tag.CurrentX, imgSEC.Image.Tag.CurrentY, ctr.Polygones(ix).x(iv) * qx, ctr.Polygones(ix).y(iv) * qy, ccol, -1, 0)
+                    DrawLineEx(imgSEC.Image, imgSEC.Image.Tag.CurrentX, imgSEC.Image.Tag.CurrentY, ctr.Polygones(ix).x(iv) * qx, (ctr.Polygones(ix).y(iv) - ymin) * qy, ccol, -1, 0)
                 Next iv
                 iv = 1
                 ' This joins the last vertex back to the first, closing the polygon.
-                DrawLineEx(imgSEC.Image, imgSEC.Image.Tag.CurrentX, imgSEC.Image.Tag.CurrentY, ctr.Polygones(ix).x(iv) * qx, ctr.Polygones(ix).y(iv) * qy, ccol, -1, 0)
+                DrawLineEx(imgSEC.Image, imgSEC.Image.Tag.CurrentX, imgSEC.Image.Tag.CurrentY, ctr.Polygones(ix).x(iv) * qx, (ctr.Polygones(ix).y(iv) - ymin) * qy, ccol, -1, 0)
             Next ip
         Else
             Me.Width = VB6.TwipsToPixelsX(2 * VB6.PixelsToTwipsX(frmRAIL.Left) + VB6.PixelsToTwipsX(frmRAIL.Width))
