@@ -67,7 +67,7 @@ Friend Class PROP_REF
         Dim CptPrfMod2 As Boolean = False   'Visibilités
 
         For pouModif = 1 To gam(nugam).nref
-            If Selec(pouModif) Then
+            If (NbSelec > 1 And Selec(pouModif)) Or (NbSelec = 1 And pouModif = nuref) Then
                 nuprof = nugamref2nuprf(nugam, pouModif)
 
                 If ModifPrx Then
@@ -157,6 +157,11 @@ Friend Class PROP_REF
 
 
     Private Sub PROP_REF_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+        Dim iSel As Short
+        NbSelec = 0
+        For iSel = 1 To gam(TABPRF_nugam).nref
+            If Selec(iSel) Then NbSelec = NbSelec + 1
+        Next iSel
         With ICO
             barOutilsInit(imgQUITTER, .ImgQUITTER, "", 1, 0)
             barOutilsAjout(imgVALIDER, .imgVALIDER, True, "")
