@@ -36,9 +36,10 @@ Friend Class PROP_REV
             Case "COULEUR"
                 With dlgCOLORColor
                     .Color = prop_color.BackColor
-                    .ShowDialog()
-                    prop_color.BackColor = .Color
-                    chg_color.CheckState = System.Windows.Forms.CheckState.Checked
+                    If .ShowDialog() = System.Windows.Forms.DialogResult.OK Then
+                        prop_color.BackColor = .Color
+                        chg_color.CheckState = System.Windows.Forms.CheckState.Checked
+                    End If
                 End With
             Case "QUITTER"
                 ML_retour = False
@@ -288,6 +289,8 @@ Friend Class PROP_REV
           Call Affrev_gosub(NuRev, ini, col, prix, ep, pp, C_fr)
             ' Forces a single selection whatever Affrev_gosub counted, so the name box is shown.
             nbSEL = 1
+            ' The prefill covering is not the one being edited, so the name check skips none.
+            nurev1 = 0
             ' The number the new covering gets in VALIDER.
             txtNum.Text = "Nouveau=" & NbRev + 1
         Else
