@@ -280,7 +280,7 @@ Friend Class PROP_TAB
         l_NbrNonNul = (chg_NbrNonNul.CheckState = System.Windows.Forms.CheckState.Checked)
         If l_NbrNonNul Then v_NbrNonNul = (cmbNbrNonNul.SelectedIndex = 1)
 		
-        f_aff = (CHG_FTR_Aff.CheckState)
+        f_aff = (CHG_FTR_Aff.CheckState = System.Windows.Forms.CheckState.Checked)
         If f_aff Then
             v_aff = (cmbFTR_Aff.SelectedIndex = 1)
             ' The combo index is stored directly as the comparison value, so the entries
@@ -773,12 +773,12 @@ Friend Class PROP_TAB
 					tt = TabXXX(i).NbrNonNul <> v_NbrNonNul
 					If tt Then f_NbrNonNul = 2
                     If (vStrNum > "") Then
-                        If CHG_NOM.Text <> vStrNum Then
-                            If StrLeft(vStrNum, "NUM_", False) And StrLeft(CHG_NOM.Text, "NUM_", False) Then
-                                CHG_NOM.Text = "Numéros"
+                        If chg_Num.Text <> vStrNum Then
+                            If StrLeft(vStrNum, "NUM_", False) And StrLeft(chg_Num.Text, "NUM_", False) Then
+                                chg_Num.Text = "Numéros"
                             End If
-                            If Me.txtNum.Text <> vNum Then f_num = 2
                         End If
+                        If Me.txtNum.Text <> vNum Then f_num = 2
                     End If
 
                     ' The filter is compared as a whole: a difference in any of its three parts
