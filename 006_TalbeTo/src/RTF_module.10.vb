@@ -271,6 +271,7 @@ nOK:
         rtf.WriteImageC(fic, gtf_EIF_JPG, gtf_EIS_FIXED, wp, hp, 0, True, 100, 100)
         ' The turned shot takes up the page, so the next output starts on a fresh page.
         If Landscape And Not RTF_Landscape Then rtf.WritePageJump()
+        img0.Dispose()
     End Sub
 
     Public Sub rtf_MAINprnscr(ByRef rtf As GrRtfDocumentEngine, Optional ByVal Landscape As Boolean = False)
@@ -403,10 +404,10 @@ nOK:
             GCfgLstSng(Prog, ss + "COLGRP_WIDTHS", "5 5", colGRP_NameWidth, colGRP_LstbarWidth, 0, 0, 0, 0, 0)
             GCfgLstSng(Prog, ss + "COLCAS_WIDTHS", "2 7", colCAS_NameWidth, colCAS_TitleWidth, 0, 0, 0, 0, 0)
             GCfgLstSng(Prog, ss + "COLSTR_WIDTHS", "3 5", colSTR_NameWidth, colSTR_TitleWidth, 0, 0, 0, 0, 0)
-            GCfgLstSng(Prog, ss + "COLSEC_WIDTHS ", "5", colSEC_NameWidth, 0, 0, 0, 0, 0, 0)
-            GCfgLstSng(Prog, ss + "COLMAT_WIDTHS ", "3", colMAT_NameWidth, 0, 0, 0, 0, 0, 0)
+            GCfgLstSng(Prog, ss + "COLSEC_WIDTHS", "5", colSEC_NameWidth, 0, 0, 0, 0, 0, 0)
+            GCfgLstSng(Prog, ss + "COLMAT_WIDTHS", "3", colMAT_NameWidth, 0, 0, 0, 0, 0, 0)
 
-            GCfgInt(Prog, ss + "LINSTR", linSTR_once)
+            GCfgLstBln(Prog, ss + "LINSTR", CStr(CShort(linSTR_once)), linSTR_once)
         End Sub
 
         'sauvegarde d'un style de note
@@ -439,6 +440,7 @@ nOK:
 
             ss = Name + ".NOTESTYLE."
 
+            WCfgStr(Prog, ss + "NEVER_RUBRICNAMES", CStr(CShort(NeverRubricsNames)), False)
             WCfgStr(Prog, ss + "RUBRICNAMES", RubricName, False)
 
             WCfgLstSng(Prog, ss + "COLCAS_WIDTHS", colCAS_NameWidth, colCAS_TitleWidth, 0, 0, 0, 0, 0)
