@@ -244,7 +244,7 @@ Partial Module RTF_module
                 rub = Replace(rub, "<PDIR" & CStr(u) & ">", Lrub(i))
             Next i
             For i = CShort(n - 2) To CShort(10)
-                u = n - 2 - i
+                u = i
                 rub = Replace(rub, "<PDIR" & CStr(u) & ">", "")
             Next i
             rub = Replace(rub, "<DIR>", dir1)
@@ -263,14 +263,14 @@ Partial Module RTF_module
             End Select
 
             ' Any non-empty suffix compares greater than "", so it is appended after one space.
-            ' This happens before the numeric check below, so a suffix such as "A" stops a numeric
-            ' title from being looked up.
-            If suffix > "" Then tcas = tcas & " " & Trim$(suffix)
+            ' This happens after the numeric check below, so a suffix such as "A" does not stop a
+            ' numeric title from being looked up.
 
             rub = Replace(rub, "<RUBRICNAME>", Name)
             ' A numeric text outside the Short range raises an OverflowException, and a fractional
             ' one is rounded by CShort, e.g. "2.5" becomes 2.
             If IsNumeric(tcas) Then tcas = COMMUN.imag(CShort(Val(tcas)))
+            If suffix > "" Then tcas = tcas & " " & Trim$(suffix)
             rub = Replace(rub, "<RUBRICTITLE>", tcas)
 
             ' Case tokens are replaced only for a positive case number. With the default nucas
