@@ -88,10 +88,10 @@ Partial Module RTF_module
                     Case "COLNIV1" : v2lst(v, 0, colNIV_nu, colNIV_h, colNIV_yg, colNIV_yl, colNIV_ymin)
 
                     ' The flags follow the order of the saved line, not the declaration order.
-                    ' COLNIV1 takes h before yg, and POUgrp and POTbar come only in COLNIV3.
-                    Case "COLNIV2" : v2lst(v, 0, colNIV_lstNOE, colNIV_POTgrp, colNIV_POUbar, colNIV_POUsec, colNIV_POUgrpname)
+                    ' COLNIV1 takes h before yg, and POTgrp and POTbar come only in COLNIV3.
+                    Case "COLNIV2" : v2lst(v, 0, colNIV_lstNOE, colNIV_POUgrp, colNIV_POUbar, colNIV_POUsec, colNIV_POUgrpname)
 
-                    Case "COLNIV3" : v2lst(v, 0, colNIV_POTbar, colNIV_POUgrp)
+                    Case "COLNIV3" : v2lst(v, 0, colNIV_POTgrp, colNIV_POTbar)
 
                         '  ------------------
                     Case "COLGRP1" : v2lst(v, 0, colGRP_nu, colGRP_Name, colGRP_Lstbar, colGRP_NBtotal, colGRP_NBselec, colGRP_Len)
