@@ -234,10 +234,10 @@ Partial Module RTF_module
         ' Widths scale with the font size: size 9 gives 0.9, size 14 about 1.167, and size 12 or
         ' an unset size of 0 gives 1.
         Select Case COMMUN.TexteFontSize
-            Case Is < 12
-                rs = COMMUN.TexteFontSize / 10
             Case 12, 0
                 rs = 1
+            Case Is < 12
+                rs = COMMUN.TexteFontSize / 10
             Case Is > 12
                 rs = COMMUN.TexteFontSize / 12
         End Select
@@ -264,7 +264,7 @@ Partial Module RTF_module
             Dim tit(MAX_RTFTABCOLUMNS) As String, x(MAX_RTFTABCOLUMNS) As Short, y(MAX_RTFTABCOLUMNS) As Short
             For i = 1 To RTFtab_NbCol
                 tit(i) = RTFtab_titre(i)
-                TXT_TitlesWidth(i) = Len(RTFtab_titre(i))
+                TXT_TitlesWidth(i) = Math2d.maxis(TXT_TitlesWidth(i), Len(RTFtab_titre(i)), -939393, -939393, -939393, -939393, -939393)
                 x(i) = RTFtab_Titre_StartColumn(i)
                 y(i) = RTFtab_Titre_EndColumn(i)
             Next
@@ -327,7 +327,7 @@ Partial Module RTF_module
                 s = ChgComma(RTFtab_text(j), "", "", "", "", "", "")
                 If InStr(s, "#") Then RTFtab_text(j) = MsgNum(s, False)
                 If IsNumeric(RTFtab_text(j)) Then
-                    v = val(s)
+                    v = val(ChgComma(RTFtab_text(j), "", "", "", "", "", ""))
                     If v = 0! Then RTFtab_text(j) = ""
                 End If
             End If
