@@ -18,7 +18,7 @@ Friend Class Tab_AddLine
 	
 	Dim NProp(MAXDECCMN) As Short
 	
-	Dim DecCmn(MAXDECCMN, 20) As String
+	Dim DecCmn(MAXDECCMN, 30) As String
 	
 	Dim NbDom As Short
 	
@@ -137,8 +137,8 @@ Friend Class Tab_AddLine
 						
 					End If
 					
-					' The table is redrawn only when the row count changed.
-					If nbp_avant <> [NbTabXXX] Then Call Aff_TabTab()
+					' The table is redrawn when the row count changed or rows were inserted.
+					If nbp_avant <> [NbTabXXX] Or Not ajout Then Call Aff_TabTab()
 					
 				Else
 					
