@@ -130,13 +130,14 @@ Private Sub imgQUITTER_Click(ByVal eventSender As System.Object, ByVal eventArgs
                     Next i
                     NbCond = NbCond - 1
                     Aff_TabFtr()
-                    If index_der < 1 Then
-                        index_der = 1
+                    If index_der < 0 Then
+                        index_der = 0
                     End If
                     ' If the list is now too short for that position, der is reset to 0, so modify
                     ' and delete get hidden.
-                    If index_der <= ListView1.Items.Count Then
-                        ListView1.Items(index_der - 1).Selected = True
+                    If index_der < ListView1.Items.Count Then
+                        ListView1.Items(index_der).Selected = True
+                        der = Val(VB.Right((ListView1.Items(index_der).Text), 2))
                     Else
                         der = 0
                     End If
