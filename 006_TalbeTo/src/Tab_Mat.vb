@@ -8,7 +8,7 @@ Friend Class Tab_Mat
 
     Dim ExitSub As Boolean
     Dim LastSortColumn As Short
-    Dim SortOrder As Short
+    Dim SortOrder As Short = System.Windows.Forms.SortOrder.Ascending
 
     'indice du dernier matériau sélectionné
     Dim derMat As Short
@@ -128,7 +128,7 @@ Friend Class Tab_Mat
 
     Sub all_mask(ByVal mask As Boolean)
         Dim i As Short
-        For i = 1 To ngam
+        For i = 1 To NBMATER
             Materiau(i).Mask = mask
             wcfgInt("CatMat", NomMateriau(i), -CInt(mask))
         Next i
