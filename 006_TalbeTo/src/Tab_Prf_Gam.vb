@@ -8,7 +8,7 @@ Friend Class Tab_Prf_Gam
     Private ExitSub As Boolean
 
     Private LastSortColumn As Short
-    Private SortOrder As Short
+    Private SortOrder As Short = 1
     Private derGam As Short
 
 
@@ -247,7 +247,7 @@ Friend Class Tab_Prf_Gam
                     For nuRef = 1 To gam(k).nref
                         For nuRef1 = 1 To nuRef - 1
                             If listdoublons(nuRef) = listdoublons(nuRef1) Then
-                                If InStr(url, " " & listdoublons(nuRef)) = 0 Then
+                                If InStr(url & " ", " " & listdoublons(nuRef) & " ") = 0 Then
                                     url = url & " " & listdoublons(nuRef)
                                 End If
                             End If
@@ -998,8 +998,8 @@ SAISIE_LETTRE_CODE:
         copie = ""
         l1 = ""
 
-        ' This read is discarded; references are taken only from the lines read inside the loop.
-        ligneinput = LineInput(iL)
+        ' References are taken only from the lines read inside the loop.
+        ligneinput = ""
         Do While Not EOF(iL)
             ligneinput = LineInput(iL)
             DecompLineInput(ligneinput, ";")
