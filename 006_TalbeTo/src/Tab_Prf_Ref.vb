@@ -119,7 +119,9 @@ Friend Class Tab_Prf_Ref
 
             Case "SELEC_VISIBLE=1" : change_visible(True)
             Case "SELEC_VISIBLE=0" : change_visible(False)
-            Case "ALL_VISIBLE=1" : Mat_raz(Selec) : change_visible(True) : Aff_TabProfRef()
+            Case "ALL_VISIBLE=1" : Mat_raz(Selec)
+                For I As Integer = 1 To gam(nugam).nref : Selec(I) = True : Next I
+                change_visible(True) : Aff_TabProfRef()
 
             ' The Do While runs at most once and acts as an If. A neighbour number of 0 or less
             ' means there is no range on that side, so nothing changes.
