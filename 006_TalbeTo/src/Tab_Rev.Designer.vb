@@ -228,7 +228,7 @@ Partial Class Tab_Rev
         '
         'mnusSEL_COLOR
         '
-        Me.mnusSEL_COLOR.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem1})
+        Me.mnusSEL_COLOR.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me._mnuSEL_C_0})
         Me.mnusSEL_COLOR.Name = "mnusSEL_COLOR"
         Me.mnusSEL_COLOR.Size = New System.Drawing.Size(164, 22)
         Me.mnusSEL_COLOR.Text = "#-489#''Couleurs"
