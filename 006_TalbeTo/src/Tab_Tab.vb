@@ -112,10 +112,10 @@ Friend Class Tab_Tab
             Next i
         End With
         imgINS_LIN.Visible = (nsel = 1)
-        ' The move arrows appear only in the state set at load and after open or save (dercol 1,
-        ' SortOrder 1), or after an ascending sort on list column 1. The moves swap array entries
-        ' by list position.
-        sel = (dercol = 1 And SortOrder = 1)
+        ' The move arrows appear only in the state set at load and after open or save (dercol 0,
+        ' SortOrder 1), or after an ascending sort on list column 0 (Num). The moves swap array
+        ' entries by list position.
+        sel = (dercol = 0 And SortOrder = 1)
         imgArrowUp.Visible = sel
         imgArrowDown.Visible = sel
         imgTopArrowUp.Visible = sel
@@ -199,14 +199,14 @@ Friend Class Tab_Tab
                 read_selected_gosub(i, k)
                 j = 1
                 With ListView1
-                    If (.Items(0).Selected) Then
+                    If (TabXXX(1).selected) Then
                         'HELP_ID_QUITTER_PAS
                         affmsg(-168, "", "", "", "")
                     End If
 
                     '1ère ligne : noms de colonnes
                     For i = 2 To NbTabXXX
-                        If (Not .Items(i - 1).Selected) Then
+                        If (Not TabXXX(i).selected) Then
                             j = j + 1
                             swap_gosub(f, i, j)
                         End If
@@ -357,7 +357,7 @@ Friend Class Tab_Tab
         Table_SaveDer(fic)
         Aff_TabTab()
         ' Resets the sort state so the move arrows come back after the list is reloaded.
-        dercol = 1
+        dercol = 0
         SortOrder = 1
         refreshmnu()
     End Sub
@@ -600,7 +600,7 @@ Friend Class Tab_Tab
         End With
 
         ' Puts the sort state into the one that shows the move arrows in refreshmnu.
-        dercol = 1
+        dercol = 0
         SortOrder = 1
         refreshmnu()
 
@@ -644,8 +644,9 @@ Friend Class Tab_Tab
         Prompt = MsgNum("#-848# table", False)
         Title = MsgNum("#-710#", False)
 
-        ' If the box is cancelled, InputBox returns an empty string and that becomes the title.
-        Table_Titre = InputBox(Prompt, Title, Table_Titre)
+        ' If the box is cancelled, InputBox returns an empty string and the title is kept.
+        Dim c As String = InputBox(Prompt, Title, Table_Titre)
+        If c <> "" Then Table_Titre = c
     End Sub
 	
     Public Sub mnuToutAfficher_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuToutAfficher.Click
