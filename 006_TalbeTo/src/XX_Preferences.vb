@@ -6,7 +6,7 @@ Public Class XX_Preferences
 
     ''' <summary>
     ''' Every command is logged before it runs. ExitSub tells the macro loop in ME_Activated to
-    ''' stop: QUITTER sets it, unknown commands clear it.
+    ''' stop: QUITTER and VALIDER set it, unknown commands clear it.
     ''' </summary>
     Private Sub xcmd(ByRef c As String)
         Dim h As String = "CMD " & c
@@ -25,6 +25,7 @@ Public Class XX_Preferences
                 wcfgInt("MELODY", "CMBdetail.CondensEX", CmbDetail_CondensEX)
                 If (a = True) Then redess()
                 Me.Close()
+                ExitSub = True
             Case Else
                 ExitSub = False
         End Select
