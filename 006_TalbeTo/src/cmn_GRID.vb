@@ -451,9 +451,8 @@ Public Sub WriteBlocFiles(ByRef nufic As Short, ByRef sens As String, ByRef Nfil
 End Sub
 
 Public Sub WriteBlocTrame(ByRef nufic As Short)
-    Dim File_secondaire(MAXFILE) As Boolean
-    WriteBlocFiles(nufic, "X", N_File_X, X_File, Rep_File_X, File_secondaire)
-    WriteBlocFiles(nufic, "Y", N_File_Y, Y_File, Rep_File_Y, File_secondaire)
+    WriteBlocFiles(nufic, "X", N_File_X, X_File, Rep_File_X, FilX_secondaire)
+    WriteBlocFiles(nufic, "Y", N_File_Y, Y_File, Rep_File_Y, FilY_secondaire)
 End Sub
 
 Public Sub LireBlocFileX(ByRef nblin As Short)
