@@ -115,7 +115,7 @@ Partial Module cmn_ml_jv
             ReDim Str_NomVXVY(0 To 10)
             str_VXPS = 1 : str_VXPD = 2 : str_VXMS = 3 : str_VXMD = 4
             str_VYPS = 5 : str_VYPD = 6 : str_VYMS = 7 : str_VYMD = 8
-            Str_NomVXVY(0) = 0
+            Str_NomVXVY(0) = ""
             Str_NomVXVY(str_VXPS) = "VXPS"
             Str_NomVXVY(str_VXPD) = "VXPD"
             Str_NomVXVY(str_VXMS) = "VXMS"
@@ -460,10 +460,10 @@ Partial Module cmn_ml_jv
                 Select Case MsgBox("Les données n'ont pas été sauvées !" & cr _
                          & "Voulez-vous le faire ?", MsgBoxStyle.YesNoCancel, titre_prog)
 
-                    Case MsgBoxResult.Yes : Call Sauver_FicDon_Sous()
+                    Case MsgBoxResult.Yes : If Not Sauver_FicDon_Sous() Then Return False
                     Case MsgBoxResult.No
-                    ' Only Cancel returns False, which stops the caller from quitting or
-                    ' resetting.
+                    ' Cancel, or a save that was not done, returns False, which stops the caller
+                    ' from quitting or resetting.
                     Case MsgBoxResult.Cancel : Return False
                 End Select
 
