@@ -188,8 +188,8 @@ Partial Module cmn_ml_jv
         ' Elements are indexed 1..Nb and groups 1..900. An element whose groupe is outside 1..900
         ' adds to NbTOT but never to NbSEL, so TOUS is only returned when every existing element
         ' belongs to such a group.
-        Dim tsec_ini(300) As Short
-        Dim tsec_grp(300) As Short
+        Dim tsec_ini(Math.Max(Nb, 300)) As Short
+        Dim tsec_grp(Math.Max(Nb, 300)) As Short
         Dim tsec_num(900) As Short
         Dim tsec_nsel(900) As Short
         Dim NbTOT As Short, NbSEL As Short
@@ -379,8 +379,8 @@ SelecTout:
                 If COMMUN.xi = 0 Then Return
 
                 For j = 1 To COMMUN.xi
-                    Select Case UCase(COMMUN.xac(j))
-                        ' Tokens sorting between "A" and "Z" are name patterns matched with
+                    Select Case UCase(Left(COMMUN.xac(j), 1))
+                        ' Tokens whose first character sorts between "A" and "Z" are name patterns matched with
                         ' CompJoker against the upper-cased, trimmed name; every other token is
                         ' read as a number.
                         Case "A" To "Z" 'GAG: lettre
@@ -464,7 +464,7 @@ SelecTout:
                 If COMMUN.xi = 0 Then Return
 
                 For j = 1 To COMMUN.xi
-                    Select Case UCase(COMMUN.xac(j))
+                    Select Case UCase(Left(COMMUN.xac(j), 1))
                         Case "A" To "Z" 'GAG: lettre
                             Select Case COMMUN.xac(j)
                                 Case txtTOUS
