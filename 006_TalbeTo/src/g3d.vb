@@ -133,6 +133,8 @@ Module g3d
                 G3D_rot_v = 0
                 G3D_rot_h = 0
                 VuePers = False
+                keycode = 0
+                cmdZoom(0, False)
             Case vbKey3
                 G3D_rot_v = -180
                 G3D_rot_h = -90
