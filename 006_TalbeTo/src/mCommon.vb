@@ -100,7 +100,7 @@ Module mCommon
                 ' than 20 ticks after opening. CSIDL_FONTS is used here only for its value, &H14 =
                 ' 20. Only the result of the second call is kept.
                 If GetTickCount() - ActTime < CSIDL_FONTS Then
-                    .lpstrFile = ""
+                    .lpstrFile = New String(Chr(0), MAX_PATH)
                     If SaveDialog Then
                         lReturn = GetSaveFileName(OFN)
                     Else
@@ -170,12 +170,14 @@ Module mCommon
         bi.hwndOwner = CInt(FormObject.Handle.ToInt32)
 
         With bi
-            .lpszTitle = lstrcat(sMessage, "")
+            .lpszTitle = System.Runtime.InteropServices.Marshal.StringToHGlobalAnsi(sMessage).ToInt32
             .ulFlags = BrowseForFolders
         End With
         ' Roots the browse tree at My Computer.
         SHGetSpecialFolderLocation(FormObject.Handle.ToInt32, CSIDL_DRIVES, bi.pIDLRoot)
         lpuler = SHBrowseForFolder(bi)
+        System.Runtime.InteropServices.Marshal.FreeHGlobal(New IntPtr(bi.lpszTitle))
+        CoTaskMemFree(bi.pIDLRoot)
         If lpuler <> 0 Then
             sPath = New String(Chr(0), MAX_PATH)
             SHGetPathFromIDList(lpuler, sPath)
@@ -429,7 +431,7 @@ Handler:
 
         MsgBox(IIf(bRet, "", "Error " & Err.Number & ": " & Err.Description & ControlChars.CrLf) & "Could Not Create/Access Directory:" & vbCrLf & vbCrLf & Chr(34) & Path & Chr(34), MsgBoxStyle.Exclamation + MsgBoxStyle.OKOnly, My.Application.Info.Title & " - CreatePath Function")
 
-        CreatePath = bRet
+        CreatePath = False
     End Function
 
     Public Declare Function GetTickCount Lib "kernel32" () As Integer
