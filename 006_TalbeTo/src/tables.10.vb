@@ -463,8 +463,8 @@ Partial Module tables
 				trouve = (UCase(Trim(ligne)) = bloc)
 				If trouve Then Exit Do
 			Loop
-			If Not trouve And Not NoMsg Then
-				COMMUN.affmsg(-74, fichier, bloc, "", "")
+			If Not trouve Then
+				If Not NoMsg Then COMMUN.affmsg(-74, fichier, bloc, "", "")
 				COMMUN.FileClose(nufic)
 			End If
 		Else
