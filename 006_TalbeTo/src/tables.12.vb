@@ -433,7 +433,7 @@ Case_Texte:
                 ' two coordinates go into a 2D polygon. Example: (0,0,0) (2,0,0) (2,3,0) (0,3,0)
                 ' has constant Z and gives 6. Any other point set gives -2147484.
                 If constX Then
-                    ReDim LstPtsYZ(10)
+                    ReDim LstPtsYZ(Math.Max(10, Np))
                     For i = 1 To Np
                         With LstPtsYZ(i)
                             .X = p(i).Z : .Y = p(i).Y
@@ -441,7 +441,7 @@ Case_Texte:
                     Next
                     v = Math.Abs(Math2d.AireSgnPoly2D(LstPtsYZ, Np))
                 ElseIf constY Then
-                    ReDim LstPtsXZ(10)
+                    ReDim LstPtsXZ(Math.Max(10, Np))
                     For i = 1 To Np
                         With LstPtsXZ(i)
                             .X = p(i).X : .Y = p(i).Z
@@ -449,7 +449,7 @@ Case_Texte:
                     Next
                     v = Math.Abs(Math2d.AireSgnPoly2D(LstPtsXZ, Np))
                 ElseIf constZ Then
-                    ReDim LstPtsXY(10)
+                    ReDim LstPtsXY(Math.Max(10, Np))
                     For i = 1 To Np
                         With LstPtsXY(i)
                             .X = p(i).X : .Y = p(i).Y
