@@ -25,7 +25,7 @@ Partial Module tables
             ' No selected row that exists means the flag goes to every existing element from 1 to
             ' nbXXX, not only to the rows listed in the view.
             If NB = 0 Then
-                XXX_selec_tout_flag(nbXXX, cmn, Selec)
+                XXX_selecTMP_tout_flag(nbXXX, cmn, Selec)
             End If
         End With
     End Sub
@@ -180,7 +180,7 @@ Partial Module tables
                     autosav("Suppression de " & NB & " " & NomElt, "", "", "")
                     For i = 1 To .Items.Count
                         elt = CShort(Val(.Items.Item(i - 1).Text))
-                        If .Items.Item(i - 1).selected Then
+                        If .Items.Item(i - 1).selected And elt > 0 Then
                             cmn(elt).exist = False
                             cmn(elt).Selec = False
                         End If
