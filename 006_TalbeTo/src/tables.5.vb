@@ -120,6 +120,7 @@ Partial Module tables
                     End If
             End Select
 L0:
+            On Error GoTo -1
         Next
         On Error GoTo 0
     End Sub
@@ -308,7 +309,7 @@ L0:
                         UnitType2str = "MPa"
                     Case 101.9 To 102
                         UnitType2str = "daN/cm2"
-                    Case 0.00001019 To 0.0000102
+                    Case 10190000.0# To 10200000.0#
                         UnitType2str = "Pa"
                     Case Else
                         UnitType2str = CStr(c)
@@ -406,8 +407,7 @@ L0:
                 For j = 2 To NbTab
                     t = ""
                     If TabTab(j).NumMax And TabNumMax(j) <> -2147484.0F Then
-                        v = TabNumMax(j)
-                        Forma_gosub(j, v, t)
+                        t = CStr(TabNumMax(j))
                     End If
                     COMMUN.ListView_AddSubItem(Li2, (j - 1), t)
                 Next
@@ -475,7 +475,8 @@ L0:
                 For j = 2 To NbTab
                     t = ""
                     If TabTab(j).MinNonNul And TabMinNonNul(j) <> -2147484.0F Then
-                        t = VB6.Format(TabMinNonNul(j), TabTab(j).Forma)
+                        v = TabMinNonNul(j)
+                        Forma_gosub(j, v, t)
                     End If
                     COMMUN.ListView_AddSubItem(Li2, (j - 1), t)
                 Next
