@@ -250,7 +250,7 @@ Partial Module tables
 					frm.ListView1 = ListView_temp
 				Else
 					ListView_temp = frm.ListView1
-					Table_Imprimer(ListView_temp, "", MSComDlg.PrinterOrientationConstants.cdlLandscape)
+					Table_Imprimer(ListView_temp, "", MSComDlg.PrinterOrientationConstants.cdlPortrait)
 					frm.ListView1 = ListView_temp
 				End If
 				
