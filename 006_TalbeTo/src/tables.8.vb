@@ -66,7 +66,10 @@ Partial Module tables
         On Error GoTo erreur
 
         NumF = FreeFile()
+        On Error Resume Next
         FileOpen(NumF, GDoc_FullName, OpenMode.Input, OpenAccess.Default, OpenShare.Default, -1)
+        If Err.Number <> 0 Then Exit Sub
+        On Error GoTo erreur
 
         ' The first two lines are header lines; the entries that follow are read as key line then
         ' value line pairs.
@@ -156,7 +159,7 @@ erreur:
                 ' gaps.
                 If FichierExiste(f2, False) Then
                     GDoc_NbDer = GDoc_NbDer + 1
-                    ListTabDer(GDoc_NbDer) = f2
+                    GDoc_ListDer(GDoc_NbDer) = f2
                 End If
             End If
 GDoc_Next:
@@ -252,7 +255,7 @@ GDoc_Next:
     Public Sub GDoc_Edit(Optional ByVal periph As e_Periph_graph = e_Periph_graph.ecran, Optional ByRef ajndc As Boolean = False)
         Dim rtf_objet As RTFENGINECOMLib.GrRtfDocumentEngine = New RTFENGINECOMLib.GrRtfDocumentEngine
         Dim periphRTF As e_periphRTF
-        Dim rc As Short, ajndcRTF As Boolean
+        Dim rc As Integer, ajndcRTF As Boolean
         Dim useRTF_sav As Boolean = uRTF
         Dim useRTF As Boolean
         useRTF = False
@@ -306,7 +309,7 @@ GDoc_Next:
             Call Close_EdRTF(rtf_objet, periphRTF)
         Else
             Call CloseF(Nued)
-            ' ajndcRTF is set in this branch only for screen output in append mode.
+            ' GDoc_Build sets ajndcRTF when it output something, so an empty document ends here.
             If ajndcRTF Then
                 Select Case periph
                     Case e_Periph_graph.tableur, e_Periph_graph.exceldde
@@ -318,6 +321,7 @@ GDoc_Next:
                 End Select
             End If
         End If
+        uRTF = useRTF_sav
 
     End Sub
 #End Region
