@@ -60,6 +60,7 @@ Partial Module tables
                         FTR_NomFic = ""
                         Ftr_Actif = False
                     Case 1 ' STANDARD
+                        FTR_NomFic = ""
                         Ftr_Actif = True ' le rédacteur utilisera ordre "STA"
                     Case 2 ' FICHIER
                         FTR_NomFic = GDoc_NomFtr(ip_GDOC_Count)
