@@ -403,17 +403,23 @@ L1:     '---erreur
     ByRef Printer As ObvaLin)
 
         Dim F As ObvaLin
+        Dim j As Short
+        Dim x As Single
 
         If widt(nuColumn) > 0 Then
             With Printer
                 F = Printer
                 ' Column 1 starts at the left margin plus the text indent. Later columns are
-                ' offset from the current X by the width of the column before, so each cell
-                ' depends on the ones printed before it on the row.
+                ' offset from that start by the widths of all the columns before, so each cell
+                ' is placed independently of the text printed before it on the row.
                 If nuColumn = 1 Then
                     .CurrentX = PageMargeG + TexteRetraitG
                 Else
-                    F.CurrentX = F.CurrentX + widt(nuColumn - 1)
+                    x = PageMargeG + TexteRetraitG
+                    For j = 1 To nuColumn - 1
+                        x = x + widt(j)
+                    Next
+                    F.CurrentX = x
                 End If
                 F.Write(Text)
             End With
@@ -526,8 +532,8 @@ L1:     '---erreur
                 If Trim(.Forma) > "" Then PrintLine(nuFic, "  FORMAT " & Trim(.Forma))
                 If .length Then PrintLine(nuFic, "  LEN " & .length)
                 If .masquer Then PrintLine(nuFic, "  MASKED")
-                ' Only positive widths are written, so any other width reloads as 0.
-                If .Width > 0 Then PrintLine(nuFic, "  WIDTH " & .Width)
+                ' Only non-zero widths are written, so a width of 0 reloads as 0.
+                If .Width <> 0 Then PrintLine(nuFic, "  WIDTH " & .Width)
 
                 With col(InCol)
                     buff0 = ""
@@ -634,7 +640,7 @@ L1:     '---erreur
                 If Ncol = MAXCOLTAB Then Exit While
                 Ncol = Ncol + 1
                 ' Each new column starts from col_t. Coef is set to 1 and width to 0 because
-                ' tab_Save omits COEF when it is 1 and WIDTH when it is not positive.
+                ' tab_Save omits COEF when it is 1 and WIDTH when it is 0.
                 col(Ncol) = col_t
                 With col(Ncol)
                     .Name = ich
