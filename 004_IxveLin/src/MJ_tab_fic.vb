@@ -293,8 +293,8 @@ mod_label:
 
                 ' The caller reads TabFic_FileToOpen after the form closes. Load resets it to "",
                 ' so any other way of closing leaves no file to open.
+                If COMMUN.FichierExiste(BL_Table.LstJFiles(der), True) = False Then Exit Sub
                 BOLERO1.TabFic_FileToOpen = BL_Table.LstJFiles(der)
-                If COMMUN.FichierExiste(BOLERO1.TabFic_FileToOpen, True) = False Then Exit Sub
                 Me.Close()
                 Exit Sub
 
@@ -501,6 +501,7 @@ mod_label:
         RTF_module.RTF_OpenDoc(COMMUN.disc & "NOTES_JOINTS.RTF", DocRTF)
         COMMUN.SetCurrentCursor(System.Windows.Forms.Cursors.WaitCursor)
         ' Selec and LstJFiles share the same 1-based index, up to NbJFile.
+        Try
         For I = 1 To BL_Table.NbJFile
             If COMMUN.Selec(I) <> 0 Then
                 BOLERO1.loadDATA(BL_Table.LstJFiles(I))
@@ -515,10 +516,12 @@ mod_label:
                 PageSuivante = True
             End If
         Next
+        Finally
         Periph = RTF_module.e_periphRTF.editor
         RTF_module.Close_EdRTF(DocRTF, Periph)
-        ' The cursor is set back only when the loop ends normally.
+        ' The cursor is set back whether or not the loop ends normally.
         COMMUN.SetCurrentCursor(System.Windows.Forms.Cursors.Default)
+        End Try
     End Sub
 
 	''' <summary>
