@@ -67,6 +67,7 @@ Partial Friend Class MainForm
 		' When cal is true, the data and calculation entries below are disabled and only
 		' mnuCalculQuitter is enabled.
 		Dim cal As Boolean = sys(20) = 1
+		Static jv_enc1 As e_typ_enc1
 		imgPROP.Visible = True
 		mnuDon3.Visible = False
 		mnuDon4.Visible = False
@@ -149,18 +150,18 @@ Partial Friend Class MainForm
 				mnuDon.Enabled = cal = False
 				mnuDonPot.Enabled = cal = False
 				mnuCalPied.Enabled = cal = False
-				' This block runs only when the type differs from jv, the type it last laid out,
-				' or when there is no connection. jv is updated at its end, so repeated refreshes
-				' skip it.
-				If jv <> ATT_typ Or ATT_typ = e_JType.Aucun Then
+				' This block runs only when the type or sub-type differs from jv and jv_enc1, the
+				' ones it last laid out, or when there is no connection. They are updated at its
+				' end, so repeated refreshes skip it.
+				If jv <> ATT_typ Or jv_enc1 <> BL01_module.typ_enc1 Or ATT_typ = e_JType.Aucun Then
 					Dim b As Boolean = ATT_typ <> e_JType.Aucun
 					mnuDon.Enabled = b
 					mnuCALCUL.Enabled = b
 					mnuEd.Enabled = b
 
-					' With no connection the sub returns here. The second Select and the
-					' mnuCalculQuitter update are skipped.
-					If ATT_typ = e_JType.Aucun Then Exit Sub
+					' With no connection the sub returns here, and no type is kept as laid out. The
+					' second Select and the mnuCalculQuitter update are skipped.
+					If ATT_typ = e_JType.Aucun Then jv = ATT_typ : Exit Sub
 
 					Select Case ATT_typ
 						Case e_JType.enc
@@ -227,9 +228,11 @@ Partial Friend Class MainForm
 							mnuCalPied.Visible = False
 
 					End Select
-					jv = ATT_typ
+					jv = ATT_typ : jv_enc1 = BL01_module.typ_enc1
 				End If
 		End Select
+		' The other types change these menus too, so the next one of this block lays them out again.
+		If jv <> ATT_typ Then jv = e_JType.Aucun
 
 		' This part runs on every refresh, even when the layout above was skipped, because its
 		' Enabled states follow cal.
