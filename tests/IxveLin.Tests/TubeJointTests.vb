@@ -217,4 +217,20 @@ Public Class TubeJointTests
                     End With
                 End Sub)
     End Sub
+
+    ''' <summary>Two braces on one side of the chord, one of them square to it, make an N joint.</summary>
+    <Fact>
+    Public Sub WeldedJointWithASquareBraceIsAnNJoint()
+        InStudy(Sub()
+                    Dim t As Timer = Answer(GetType(BL11), New Action(Of Form)(
+                                            Sub(f)
+                                                CType(f, BL11).txtDIAG_ANGLE(0).Text = valROT(D2R(90))
+                                                CType(f, BL11).txtDIAG_ANGLE(1).Text = valROT(D2R(45))
+                                                Xcmd(f, "VALIDER")
+                                            End Sub))
+                    MainWindow().tag2cmd("CREA_NOE_TUB_R")
+                    t.Stop()
+                    Assert.Equal(BL11_Module_AttTUBE_Soudés.t_type_assemblage.N, BL11_Module_AttTUBE_Soudés.Att11.TypeAssemblage)
+                End Sub)
+    End Sub
 End Class
