@@ -233,4 +233,25 @@ Public Class TubeJointTests
                     Assert.Equal(BL11_Module_AttTUBE_Soudés.t_type_assemblage.N, BL11_Module_AttTUBE_Soudés.Att11.TypeAssemblage)
                 End Sub)
     End Sub
+
+    ''' <summary>
+    ''' An X joint on a circular chord (RON 219.1x4 in S275 by default): the chord compressed to
+    ''' n = 0.53 of its yield lowers the brace capacity 9.6 t0² / (1.2 - d/h0) fy / sin 45° = 30.45
+    ''' by 1 - 0.23 (n + n²) = 0.81.
+    ''' </summary>
+    <Fact>
+    Public Sub CompressedCircularChordLowersTheXJointCapacity()
+        InStudy(Sub()
+                    Dim t As Timer = Answer(GetType(BL11), New Action(Of Form)(
+                                            Sub(f)
+                                                CType(f, BL11).txtDIAG_ANGLE(0).Text = valROT(D2R(45))
+                                                CType(f, BL11).txtDIAG_ANGLE(1).Text = valROT(D2R(225))
+                                                Xcmd(f, "VALIDER")
+                                            End Sub))
+                    MainWindow().tag2cmd("CREA_NOE_TUB_O")
+                    t.Stop()
+                    Run("DON.GEN", GetType(BL11), {"EFF_P", "VALIDER"}, -30, -30)
+                    Assert.Equal(24.8!, BL11_Module_AttTUBE_Soudés.Att11.diag(1).ResRuineBarre.ValMaxRuine(2), 1)
+                End Sub)
+    End Sub
 End Class
