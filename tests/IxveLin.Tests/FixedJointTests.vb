@@ -244,6 +244,19 @@ Public Class FixedJointTests
         Assert.Equal(3S, count)
     End Sub
 
+    ''' <summary>
+    ''' A moment joint between two beams, then one of a beam on a column: the data menu offers the
+    ''' column's left beam.
+    ''' </summary>
+    <Fact>
+    Public Sub BeamOnColumnAfterBeamToBeamOffersItsLeftBeam()
+        Study(Sub(w)
+                  w.tag2cmd("ENC_POUPOU")
+                  w.tag2cmd("ENC_POUPOT")
+                  Assert.True(w.mnuTRG.Available, "no left beam in the data menu")
+              End Sub)
+    End Sub
+
     ''' <summary>The case window: a permanent and a live case.</summary>
     Private Sub PermanentAndLiveCases(ByVal f As Form)
         CType(f, XX_AJ_XCAS).chg_PERM1.Checked = True
