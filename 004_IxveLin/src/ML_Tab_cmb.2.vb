@@ -131,7 +131,7 @@ Partial Friend Class ML_Tab_cmb
 		' When sys(20) = 1, the grid values are read before a change and a recalculation follows
 		' it.
 		s = sys(20) = 1
-		If cmd <> "INIT" Then his("  " & c, False, False)
+		If c <> "INIT" Then his("  " & c, False, False)
 		ExitSub = False
 		' A _OUI or _NON suffix only sets a flag. It returns before the selection sync and the
 		' toolbar refresh.
