@@ -306,7 +306,7 @@ Dim val As Short
 
             s = ""
             If nbAtt > 1 Then s = "Attache " & nu & "/" & nbAtt
-            If nbAtt > 1 And nbbar > 1 Then s = s & " "
+            If nbAtt > 1 And ATT_nbbar > 1 Then s = s & " "
             If ATT_nbbar > 1 Then s = s & "Barre " & no_bar & "/" & ATT_nbbar
 
             If uRTF Then
