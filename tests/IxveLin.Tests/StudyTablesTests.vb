@@ -404,4 +404,15 @@ Public Class StudyTablesTests
                     End Try
                 End Sub)
     End Sub
+
+    ''' <summary>A value of the study file named in an expression, (&amp;file_EFF1_line_case): the efforts of the load case it names.</summary>
+    <Fact>
+    Public Sub ExpressionReadsTheLoadCaseItNames()
+        InStudy(Sub(dir)
+                    Study(dir)
+                    Dim l As String = "(&PORTIQUE_EFF1_1_2)"
+                    ML_CMD.calcul(l)
+                    Assert.Equal("-85000", l)
+                End Sub)
+    End Sub
 End Class
