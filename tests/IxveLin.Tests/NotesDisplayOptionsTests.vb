@@ -528,4 +528,25 @@ Public Class NotesDisplayOptionsTests
         Assert.Null(failure)
         Assert.Equal(3D, width)
     End Sub
+
+    ' The default values validated with a tube box left empty: no conversion fails, and the
+    ' window stays open for the value.
+    <Fact>
+    Public Sub DefaultsValidatedWithAnEmptyTubeBox()
+        Dim failure As Exception = Nothing
+        Dim open As Boolean
+        Run("VALDEF", GetType(VAL_DEFAUT), New Action(Of Form)(
+            Sub(f)
+                CType(f, VAL_DEFAUT).txtO5_jeu_ecrou_soud.Text = ""
+                Try
+                    f.GetType().GetMethod("cmd", Hidden).Invoke(f, New Object() {"VALIDER"})
+                Catch ex As Exception
+                    failure = ex
+                End Try
+                open = f.Visible
+                CloseDialog(f)
+            End Sub))
+        Assert.Null(failure)
+        Assert.True(open)
+    End Sub
 End Class
