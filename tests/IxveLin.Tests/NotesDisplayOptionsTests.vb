@@ -424,6 +424,23 @@ Public Class NotesDisplayOptionsTests
                 End Sub)
     End Sub
 
+    ' A title block's parameters: a line of ten words is read, and @12 takes its own value.
+    <Fact>
+    Public Sub TitleBlockParametersKeepTheirNumbers()
+        Dim kept As String = TPL_FileName(0)
+        InStudy(Sub(dir)
+                    Try
+                        TPL_FileName(0) = Path.Combine(dir, "para.BL_TPL03")
+                        File.WriteAllLines(TPL_FileName(0), {"PARA 1 5 12 90 3 3 4 4 5", "RECT 1 1 @12 99"})
+                        Assert.True(TPL_Load(0))
+                        Assert.Equal(90, CInt(TPL_shap(0, 1).x1))
+                    Finally
+                        TPL_FileName(0) = kept
+                        TPL_Load(0)
+                    End Try
+                End Sub)
+    End Sub
+
     ' The preferences. The note icon's left click set in the module preferences gives the
     ' text note; the suite preference is kept for the next start; the default values are
     ' validated with the default bolt class (10.9) in the ordinary bolts file chosen; a default
