@@ -426,7 +426,7 @@ Partial Module METAL
         Obsol = False
         ' The obsolete-flag file stays open in nufic_vis_prf with one Boolean per record, so it is
         ' closed before reopening on reload.
-        FileClose(nufic_vis_prf)
+        If nufic_vis_prf <> 0 Then FileClose(nufic_vis_prf)
 
         NomficObso = dprg & "PRO_OBSO.MLX"
         nufic_vis_prf = FreeFile()

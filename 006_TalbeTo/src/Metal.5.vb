@@ -612,7 +612,7 @@ Partial Module METAL
         Dim nufic_fourn_prf As Short, t As Byte
         Dim erreur As Short
 
-        FileClose(nufic_prx_prf)
+        If nufic_prx_prf <> 0 Then FileClose(nufic_prx_prf)
 
         nufic_prx_prf = FreeFile()
         ' The file has 8-byte records. Every record of every range is zeroed below, even when the
