@@ -221,6 +221,27 @@ Public Class ExportsMenusTests
                 End Sub)
     End Sub
 
+    ''' <summary>
+    ''' A document item of the applications list opens in G_DOC, as G_APPLICATIONS opens it: its
+    ''' first drawing, in landscape, is deleted (confirmed); the second keeps its portrait.
+    ''' </summary>
+    <Fact>
+    Public Sub DocumentDrawingDeletedTheNextKeepsItsOrientation()
+        InStudy(Sub(dir)
+                    File.WriteAllLines(disc & "d.BLD", {"", "", "NOM", "A.BLG", "ORIENTATION", "2", "NOM", "B.BLG", "ORIENTATION", "1"})
+                    GDoc_FullName = disc & "d.BLD"
+                    GDoc_Load()
+                    Run(Sub() Global.IxveLin.My.MyProject.Forms.G_DOC.ShowDialog(), GetType(G_DOC), AndClose(
+                        Sub(f)
+                            f.GetType().GetMethod("allum", Hidden).Invoke(f, {CShort(1)})
+                            Xcmd(f, "SUPPRIMER")
+                        End Sub),
+                        "supprimer cette ligne", New Action(Of Form)(Sub(m) m.DialogResult = DialogResult.OK))
+                    Assert.Equal("B.BLG", GDoc_Item(1))
+                    Assert.Equal(PrnScrFormat.Portrait, GDoc_Orientation(1))
+                End Sub)
+    End Sub
+
     <Fact>
     Public Sub CreateAndOpenAStandardApplicationsList()
         MainWindow()
