@@ -75,6 +75,24 @@ Public Class ProfileTests
         End Try
     End Sub
 
+    ' A CSV laid out as the import asks, the section letter then the reference rows, keeps its
+    ' first reference.
+    <Fact>
+    Public Sub Ranges_ImportACsvWithoutHeadings_KeepsItsFirstReference()
+        Dim dir As String = Scratch()
+        Try
+            Dim f As New Tab_Prf_Gam
+            f.Show()
+            Dim csv As String = Path.Combine(dir, "HEB.CSV")
+            File.WriteAllLines(csv, {"I", "100;26.04;449.5;89.91;167.3;33.45;9.25;100;100;6;10;12;0;104.2;51.42;9.04;21.71;0;3.38"})
+            f.ImportProfilCSV(csv, False)
+            Assert.Equal(1, METAL.gam(12).nref)
+            f.Close()
+        Finally
+            Restore()
+        End Try
+    End Sub
+
     ' A reference of the IPE range gets a price (PRX_PRF.MLT and the supplier's price file)
     ' and is hidden (PRO_OBSO.MLX) through PROP_REF; the references' listing holds it.
     <Fact>
