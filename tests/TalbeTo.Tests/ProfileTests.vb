@@ -136,6 +136,30 @@ Public Class ProfileTests
         End Try
     End Sub
 
+    ' The references' column editor (Tab_Tab), sorted by name: the row picked is the one deleted,
+    ' and the others stay.
+    <Fact>
+    Public Sub References_ColumnEditorSortedByName_DeletesThePickedRow()
+        Scratch()
+        Dim t As Tab_Prf_Ref = Global.TalbeTo.My.MyProject.Forms.Tab_Prf_Ref
+        Dim c As Tab_Tab = Global.TalbeTo.My.MyProject.Forms.Tab_Tab
+        Try
+            tables.TABPRF_nugam = 1
+            t.Show()
+            c.Show()
+            c.GetType().GetMethod("ListView1_ColumnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, New Object() {c.ListView1, New ColumnClickEventArgs(tables.TabTab_nuCol_Name)})
+            Dim picked As ListViewItem = c.ListView1.Items.Cast(Of ListViewItem).First(Function(i) i.Index > 0 AndAlso i.Text <> "01" AndAlso CInt(i.Text) <> i.Index + 1)
+            Dim kept As String() = c.ListView1.Items.Cast(Of ListViewItem).OrderBy(Function(i) CInt(i.Text)).Where(Function(i) i IsNot picked).Select(Function(i) i.SubItems(tables.TabTab_nuCol_Name).Text).ToArray()
+            picked.Selected = True
+            Cmd(c, "SUPPRIMER")
+            Assert.Equal(kept, Enumerable.Range(1, tables.NbTabXXX).Select(Function(i) Trim(tables.TabXXX(i).Name)))
+        Finally
+            Cmd(c, "QUITTER")
+            t.Close()
+            Restore()
+        End Try
+    End Sub
+
     ' /NUGAM=2\\1 opens range 2 in PROP_GAM on its second tab; its default price and unit
     ' are saved in the supplier's price file and read back as the next start reads them.
     <Fact>
