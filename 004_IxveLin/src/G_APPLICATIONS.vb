@@ -112,6 +112,6 @@ Imports System.Management
 	Dim dirapplic As String
 	Dim xmouse As Single
 	Dim ymouse As Single
-	Private SortOrder As Short
+	Private SortOrder As Short = 1
 	Private LastSortColumn As Short
 End Class
