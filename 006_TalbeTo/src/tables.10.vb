@@ -239,7 +239,7 @@ Partial Module tables
 			For iCol = 2 To NbTab
 				buf = ""
 				If TabTab(iCol).NumMax And Not (TabNumMax(iCol) = -2147484.0F) Then
-					buf = VB6.Format(TabNumMax(iCol), TabTab(iCol).Forma)
+					buf = CStr(TabNumMax(iCol))
 				End If
 				prn_gosub(col, iCol, periph, numColRtf, ligne, largeur, buf, COMMUN.Printer)
 			Next

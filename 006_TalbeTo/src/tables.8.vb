@@ -163,6 +163,7 @@ erreur:
                 End If
             End If
 GDoc_Next:
+            On Error GoTo -1
         Next i
         On Error GoTo 0
     End Sub
