@@ -542,8 +542,7 @@ Partial Module tables
                 ' The initial folder is applied only on the first open; later calls leave
                 ' InitialDirectory unchanged.
                 If Not bn Then .InitialDirectory = InitDir
-                .ShowDialog()
-                T2 = .FileName
+                If .ShowDialog() = System.Windows.Forms.DialogResult.OK Then T2 = .FileName
             End With
             bn = True
         End If
