@@ -360,4 +360,30 @@ Public Class ExportsMenusTests
                     End Try
                 End Sub)
     End Sub
+
+    ''' <summary>The document editor reopens the recent document from its File menu; exported to PDF, it leaves the notes in text.</summary>
+    <Fact>
+    Public Sub DocumentEditorReopensTheRecentDocumentAndPdfKeepsTextNotes()
+        InStudy(Sub(dir)
+                    Dim doc As String = disc & "recent.BLD", reopened As String = "", items As Short
+                    File.WriteAllLines(doc, {"'DOCUMENT", "", "NOM", "item"})
+                    WCfgStr(Prog, "DOC_Dernier1", doc)
+                    WCfgStr(Prog, "DOC_Dernier2", "")
+                    Dim rtf As Boolean = RTF_module.uRTF
+                    Try
+                        RTF_module.uRTF = False
+                        Run(Sub() OuvreDocument(disc & "autre.BLD"), GetType(G_DOC), AndClose(
+                            Sub(f)
+                                Xcmd(f, "DER.1")
+                                reopened = tables.GDoc_FullName : items = tables.GDOC_Count
+                                Xcmd(f, "PDF")
+                            End Sub))
+                        Assert.Equal(doc, reopened)
+                        Assert.Equal(1S, items)
+                        Assert.False(RTF_module.uRTF)
+                    Finally
+                        RTF_module.uRTF = rtf
+                    End Try
+                End Sub)
+    End Sub
 End Class
