@@ -22,7 +22,7 @@ Partial Module COMMUN
         Dim s As String
 
         ' nPEN is the highest index, not a count, so PEN_tab needs nPEN + 1 entries.
-        For iT = 0 To nPEN
+        For iT = 1 To nPEN
             ' Only visible pens are written. A pen left out keeps whatever value it had when the
             ' file is read back.
             If Not PEN_Visible(iT) Then GoTo suiv_PEN
