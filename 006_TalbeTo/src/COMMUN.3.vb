@@ -635,7 +635,7 @@ L0:
     ''' A nonzero tableur turns ";" into tabs for a spreadsheet; otherwise ";" becomes a space.
     ''' NbLine returns the number of lines copied.
     ''' </summary>
-    Public Sub CopyClipBoard(ByRef f As String, ByRef tableur As Short, ByRef NbLine As Short) '1)tableur 0) non tableur')
+    Public Sub CopyClipBoard(ByRef f As String, ByRef tableur As Short, ByRef NbLine As Integer) '1)tableur 0) non tableur')
         Dim nu As Short
         Dim t, mot As String
         Dim ntit As Short

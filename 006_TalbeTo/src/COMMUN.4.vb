@@ -514,7 +514,7 @@ Erreur_Esc:
     End Sub
     Public Sub exportexcel(Optional ByRef fic As String = "")
         Dim msg As String
-        Dim nrows As Short
+        Dim nrows As Integer
         Dim lng As Integer
         If FullPathExcel = "" Then ExportExcel_CHG()
         If FullPathExcel = "" Then Exit Sub ' J'ai quand même vérifié
