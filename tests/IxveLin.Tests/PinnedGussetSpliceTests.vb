@@ -117,6 +117,16 @@ Public Class PinnedGussetSpliceTests
         Assert.True(Math.Abs(arm(1) - arm(2)) > 0.001, "one arm for both diagonals: " & arm(1) & " " & arm(2))
     End Sub
 
+    ''' <summary>
+    ''' The splice names its bolts in its messages as runs, as BL06_module_Eclissage.14 does
+    ''' ("1à3p2" for bolts 1 and 3): a bolt just after a run by twos is named too.
+    ''' </summary>
+    <Fact>
+    Public Sub SpliceBoltListKeepsTheBoltAfterARunByTwos()
+        Dim bolts() As Short = {0, -1, 0, -1, -1, 0, 0}
+        Assert.Equal("1à3p2,4", COMMUN.cvLstElt(6, bolts, ",", "à", "p"))
+    End Sub
+
     ''' <summary>The index of the first item of a list that starts with text.</summary>
     Private Function Item(ByVal list As ComboBox, ByVal text As String) As Integer
         Return list.Items.Cast(Of Object)().ToList().FindIndex(Function(i) i.ToString().StartsWith(text))
