@@ -145,6 +145,30 @@ Public Class CatalogueTests
         End Try
     End Sub
 
+    ' A new coating that keeps the name of the coating it is prefilled from is refused with the
+    ' program's message (ML_erreur.ERR_txtNOMelt), and nothing is saved.
+    <Fact>
+    Public Sub Coatings_NewCoatingWithItsModelsName_IsRefused()
+        MainWindow()
+        Dim dir As String = ScratchFolders()
+        Try
+            METAL.REV_Load()
+            Dim n As Short = METAL.NbRev
+            COMMUN.Mat_raz(COMMUN.ML_val, 0)
+            COMMUN.ML_val(1) = 999 : COMMUN.ML_val(2) = 2
+            Dim f As New PROP_REV
+            f.Show()
+            Dim shown As Func(Of String) = AnswerNextMessageBox()
+            Cmd(f, "VALIDER")
+            Assert.NotNull(shown())
+            Assert.Equal(n, METAL.NbRev)
+            Assert.False(File.Exists(dir & "USER_REV.MLX"))
+            Cmd(f, "QUITTER")
+        Finally
+            RestoreFolders()
+        End Try
+    End Sub
+
     ' A rail edited in PROP_RAIL is saved in U_Rails.rlx in the working folder, read back by
     ' the program's loader (the format with price, colour and name) and listed in MX_Tab_Rails.
     <Fact>
