@@ -160,6 +160,37 @@ Public Class ProfileTests
         End Try
     End Sub
 
+    ' One reference open in PROP_REF; the user goes to the next one and types its price: the
+    ' price is written to the reference shown.
+    <Fact>
+    Public Sub References_NextReference_GetsThePriceTyped()
+        Dim dir As String = Scratch()
+        Try
+            tables.TABPRF_nugam = 1
+            Dim t As Tab_Prf_Ref = Global.TalbeTo.My.MyProject.Forms.Tab_Prf_Ref
+            t.Show()
+            COMMUN.Mat_raz(COMMUN.Selec, 0)
+            COMMUN.Selec(2) = True
+            Dim p As PROP_REF = Global.TalbeTo.My.MyProject.Forms.PROP_REF
+            p.Show()
+            Application.DoEvents()
+            Cmd(p, "SUIVANT")
+            p.txtPrix.Text = "2.5"
+            Cmd(p, "VALIDER")
+            ' the records of IPE 240 (1 * 101 + 2) and of the next reference
+            Dim rec(15) As Byte
+            Using fs As New FileStream(Path.Combine(dir, "PRX_PRF.MLT"), FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
+                fs.Seek(102 * 8, SeekOrigin.Begin)
+                fs.Read(rec, 0, 16)
+            End Using
+            Assert.Equal(0F, BitConverter.ToSingle(rec, 0))
+            Assert.Equal(2.5F, BitConverter.ToSingle(rec, 8))
+            t.Close()
+        Finally
+            Restore()
+        End Try
+    End Sub
+
     ' /NUGAM=2\\1 opens range 2 in PROP_GAM on its second tab; its default price and unit
     ' are saved in the supplier's price file and read back as the next start reads them.
     <Fact>
