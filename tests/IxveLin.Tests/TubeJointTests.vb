@@ -200,14 +200,7 @@ Public Class TubeJointTests
     <Fact>
     Public Sub WeldedXJointChecksItsBracesInTension()
         InStudy(Sub()
-                    Dim t As Timer = Answer(GetType(BL11), New Action(Of Form)(
-                                            Sub(f)
-                                                CType(f, BL11).txtDIAG_ANGLE(0).Text = valROT(D2R(45))
-                                                CType(f, BL11).txtDIAG_ANGLE(1).Text = valROT(D2R(225))
-                                                Xcmd(f, "VALIDER")
-                                            End Sub))
-                    MainWindow().tag2cmd("CREA_NOE_TUB_I")
-                    t.Stop()
+                    NewWeldedJoint("CREA_NOE_TUB_I", 45, 225)
                     Run("DON.GEN", GetType(BL11), {"EFF_S", "VALIDER"}, 3, 3)
                     With BL11_Module_AttTUBE_Soudés.Att11
                         Assert.Equal(BL11_Module_AttTUBE_Soudés.t_type_assemblage.X, .TypeAssemblage)
@@ -222,14 +215,7 @@ Public Class TubeJointTests
     <Fact>
     Public Sub WeldedJointWithASquareBraceIsAnNJoint()
         InStudy(Sub()
-                    Dim t As Timer = Answer(GetType(BL11), New Action(Of Form)(
-                                            Sub(f)
-                                                CType(f, BL11).txtDIAG_ANGLE(0).Text = valROT(D2R(90))
-                                                CType(f, BL11).txtDIAG_ANGLE(1).Text = valROT(D2R(45))
-                                                Xcmd(f, "VALIDER")
-                                            End Sub))
-                    MainWindow().tag2cmd("CREA_NOE_TUB_R")
-                    t.Stop()
+                    NewWeldedJoint("CREA_NOE_TUB_R", 90, 45)
                     Assert.Equal(BL11_Module_AttTUBE_Soudés.t_type_assemblage.N, BL11_Module_AttTUBE_Soudés.Att11.TypeAssemblage)
                 End Sub)
     End Sub
@@ -242,16 +228,21 @@ Public Class TubeJointTests
     <Fact>
     Public Sub CompressedCircularChordLowersTheXJointCapacity()
         InStudy(Sub()
-                    Dim t As Timer = Answer(GetType(BL11), New Action(Of Form)(
-                                            Sub(f)
-                                                CType(f, BL11).txtDIAG_ANGLE(0).Text = valROT(D2R(45))
-                                                CType(f, BL11).txtDIAG_ANGLE(1).Text = valROT(D2R(225))
-                                                Xcmd(f, "VALIDER")
-                                            End Sub))
-                    MainWindow().tag2cmd("CREA_NOE_TUB_O")
-                    t.Stop()
+                    NewWeldedJoint("CREA_NOE_TUB_O", 45, 225)
                     Run("DON.GEN", GetType(BL11), {"EFF_P", "VALIDER"}, -30, -30)
                     Assert.Equal(24.8!, BL11_Module_AttTUBE_Soudés.Att11.diag(1).ResRuineBarre.ValMaxRuine(2), 1)
                 End Sub)
+    End Sub
+
+    ''' <summary>Creates the welded tube joint of the menu tag, its two braces at the angles given (degrees).</summary>
+    Private Sub NewWeldedJoint(tag As String, angle0 As Single, angle1 As Single)
+        Dim t As Timer = Answer(GetType(BL11), New Action(Of Form)(
+                                Sub(f)
+                                    CType(f, BL11).txtDIAG_ANGLE(0).Text = valROT(D2R(angle0))
+                                    CType(f, BL11).txtDIAG_ANGLE(1).Text = valROT(D2R(angle1))
+                                    Xcmd(f, "VALIDER")
+                                End Sub))
+        MainWindow().tag2cmd(tag)
+        t.Stop()
     End Sub
 End Class
