@@ -177,9 +177,10 @@ Partial Module COMMUN
                 VB.FileOpen(FileNumber, FileName, Mode, Access, Share, RecordLength)
             End If
         Catch ex As UnauthorizedAccessException
-            ' Only a read-only file is handled here. On Yes the attribute is cleared and the open
-            ' is retried; otherwise the number is released and the exception goes back to the
+            ' Only a read-only file is handled here. The number is released; on Yes the attribute
+            ' is cleared and the open is retried, otherwise the exception goes back to the
             ' caller. The answer is stored per file name.
+            hashOpenedFiles.Remove(FileNumber)
             If My.Computer.FileSystem.GetFileInfo(FileName).IsReadOnly Then
                 If IsNothing(hashReadOnlyOpenedFiles) Then
                     hashReadOnlyOpenedFiles = New Hashtable
@@ -197,15 +198,12 @@ Partial Module COMMUN
                     ' name from now on.
                     hashReadOnlyOpenedFiles.Item(FileName) = False
                     My.Computer.FileSystem.GetFileInfo(FileName).IsReadOnly = False
-                    hashOpenedFiles.Remove(FileNumber)
                     FileOpen(FileNumber, FileName, Mode, Access, Share, RecordLength)
                 Else
-                    hashOpenedFiles.Remove(FileNumber)
                     Throw
                 End If
             Else
                 ' Access failures on files that are not read-only go back to the caller.
-                hashOpenedFiles.Remove(FileNumber)
                 Throw ex
             End If
         Catch ex As Exception

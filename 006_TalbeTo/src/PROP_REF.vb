@@ -157,21 +157,6 @@ Friend Class PROP_REF
 
 
     Private Sub PROP_REF_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
-        Dim iSel As Short
-        NbSelec = 0
-        For iSel = 1 To gam(TABPRF_nugam).nref
-            If Selec(iSel) Then NbSelec = NbSelec + 1
-        Next iSel
-        With ICO
-            barOutilsInit(imgQUITTER, .ImgQUITTER, "", 1, 0)
-            barOutilsAjout(imgVALIDER, .imgVALIDER, True, "")
-            If NbSelec = 1 Then
-                barOutilsAjout(imgOK_PREVIOUS, .imgOK_PREVIOUS, True, "")
-                barOutilsAjout(imgOK_NEXT, .imgOK_NEXT, True, "")
-            End If
-        End With
-
-
         iniLoadForm = True
 
         ' The items must exist before the loop below sets SelectedIndex, or the assignment fails.
@@ -224,6 +209,15 @@ Friend Class PROP_REF
                 End If
             End If
         Next nref
+        ' The previous and next buttons need NbSelec, counted in the loop above.
+        With ICO
+            barOutilsInit(imgQUITTER, .ImgQUITTER, "", 1, 0)
+            barOutilsAjout(imgVALIDER, .imgVALIDER, True, "")
+            If NbSelec = 1 Then
+                barOutilsAjout(imgOK_PREVIOUS, .imgOK_PREVIOUS, True, "")
+                barOutilsAjout(imgOK_NEXT, .imgOK_NEXT, True, "")
+            End If
+        End With
 
         With chg_Prix
             ' Setting CheckState here runs the CheckStateChanged handler, which enables or

@@ -264,7 +264,6 @@ Partial Module RTF_module
             Dim tit(MAX_RTFTABCOLUMNS) As String, x(MAX_RTFTABCOLUMNS) As Short, y(MAX_RTFTABCOLUMNS) As Short
             For i = 1 To RTFtab_NbCol
                 tit(i) = RTFtab_titre(i)
-                TXT_TitlesWidth(i) = Math2d.maxis(TXT_TitlesWidth(i), Len(RTFtab_titre(i)), -939393, -939393, -939393, -939393, -939393)
                 x(i) = RTFtab_Titre_StartColumn(i)
                 y(i) = RTFtab_Titre_EndColumn(i)
             Next
