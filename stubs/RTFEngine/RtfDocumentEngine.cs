@@ -209,25 +209,25 @@ namespace RTFEngine
 		public object SetDocumentFormatDD(GrRtfEnginePaperSizeConstants PaperSize, double PaperWidth, double PaperHeight, double LeftMargin, double RightMargin, double TopMargin, double BottomMargin, double HeaderMargin, double FooterMargin, short StartPageNumber, bool FacingPages, bool Landscape, double DefaultTabSpacing, int Language, bool EnableWidowOrphanControl, GrRtfEngineNotePositionConstants FootnotesPosition, GrRtfEngineNotePositionConstants EndnotePositions, double HyphenationHotZone, bool AlignPageAndParagraphBorders, bool PageBorderSurroundHeader, bool PageBorderSurroundFooter, ref GrRTFEngineBorderInfo BorderInfo)
 		{
 			// sizes in cm; an H size is the landscape form of the one below it
-			switch ((int)PaperSize)
+			switch (PaperSize)
 			{
-				case 1: paperW = PaperWidth; paperH = PaperHeight; break;
-				case 2: case 3: paperW = 14.8; paperH = 21; break;
-				case 6: case 7: paperW = 29.7; paperH = 42; break;
-				case 8: case 9: paperW = 17.6; paperH = 25; break;
-				case 10: case 11: paperW = 21.59; paperH = 35.56; break;
-				case 12: case 13: paperW = 21.59; paperH = 27.94; break;
-				case 14: case 15: paperW = 18.41; paperH = 26.67; break;
-				case 16: case 17: paperW = 9.84; paperH = 22.54; break;
-				case 18: case 19: paperW = 10.48; paperH = 24.13; break;
-				case 20: case 21: paperW = 11; paperH = 22; break;
-				case 22: case 23: paperW = 16.2; paperH = 22.9; break;
-				case 24: case 25: paperW = 17.6; paperH = 25; break;
-				case 26: case 27: paperW = 9.84; paperH = 19.05; break;
-				case 28: case 29: paperW = 22.9; paperH = 32.4; break;
+				case GrRtfEnginePaperSizeConstants.grepscPaperSize_Custom: paperW = PaperWidth; paperH = PaperHeight; break;
+				case GrRtfEnginePaperSizeConstants.grepscPaperSize_A5: case GrRtfEnginePaperSizeConstants.grepscPaperSize_A5H: paperW = 14.8; paperH = 21; break;
+				case GrRtfEnginePaperSizeConstants.grepscPaperSize_A3: case GrRtfEnginePaperSizeConstants.grepscPaperSize_A3H: paperW = 29.7; paperH = 42; break;
+				case GrRtfEnginePaperSizeConstants.grepscPaperSize_B5: case GrRtfEnginePaperSizeConstants.grepscPaperSize_B5H: paperW = 17.6; paperH = 25; break;
+				case GrRtfEnginePaperSizeConstants.grepscPaperSize_Legal: case GrRtfEnginePaperSizeConstants.grepscPaperSize_LegalH: paperW = 21.59; paperH = 35.56; break;
+				case GrRtfEnginePaperSizeConstants.grepscPaperSize_Letter: case GrRtfEnginePaperSizeConstants.grepscPaperSize_LetterH: paperW = 21.59; paperH = 27.94; break;
+				case GrRtfEnginePaperSizeConstants.grepscPaperSize_Executive: case GrRtfEnginePaperSizeConstants.grepscPaperSize_ExecutiveH: paperW = 18.41; paperH = 26.67; break;
+				case GrRtfEnginePaperSizeConstants.grepscPaperSize_Envelope9: case GrRtfEnginePaperSizeConstants.grepscPaperSize_Envelope9H: paperW = 9.84; paperH = 22.54; break;
+				case GrRtfEnginePaperSizeConstants.grepscPaperSize_Envelope10: case GrRtfEnginePaperSizeConstants.grepscPaperSize_Envelope10H: paperW = 10.48; paperH = 24.13; break;
+				case GrRtfEnginePaperSizeConstants.grepscPaperSize_EnvelopeDL: case GrRtfEnginePaperSizeConstants.grepscPaperSize_EnvelopeDLH: paperW = 11; paperH = 22; break;
+				case GrRtfEnginePaperSizeConstants.grepscPaperSize_EnvelopeC5: case GrRtfEnginePaperSizeConstants.grepscPaperSize_EnvelopeC5H: paperW = 16.2; paperH = 22.9; break;
+				case GrRtfEnginePaperSizeConstants.grepscPaperSize_EnvelopeB5: case GrRtfEnginePaperSizeConstants.grepscPaperSize_EnvelopeB5H: paperW = 17.6; paperH = 25; break;
+				case GrRtfEnginePaperSizeConstants.grepscPaperSize_Envelope7: case GrRtfEnginePaperSizeConstants.grepscPaperSize_Envelope7H: paperW = 9.84; paperH = 19.05; break;
+				case GrRtfEnginePaperSizeConstants.GrRtfEnginePaperSizeEnv4: case GrRtfEnginePaperSizeConstants.GrRtfEnginePaperSizeEnv4 + 1: paperW = 22.9; paperH = 32.4; break;
 				default: paperW = 21; paperH = 29.7; break;
 			}
-			landscape = Landscape || ((int)PaperSize > 1 && (int)PaperSize % 2 == 1);
+			landscape = Landscape || (PaperSize != GrRtfEnginePaperSizeConstants.grepscPaperSize_Custom && (int)PaperSize % 2 == 1);
 			marginL = LeftMargin; marginR = RightMargin; marginT = TopMargin; marginB = BottomMargin;
 			headerY = HeaderMargin; footerY = FooterMargin; tabSpacing = DefaultTabSpacing > 0 ? DefaultTabSpacing : 1.25;
 			startPage = Math.Max((int)StartPageNumber, 1);
