@@ -204,7 +204,7 @@ Public Class ExportsMenusTests
                             End Sub),
                             GetType(Applic_options), AndClose(
                             Sub(f)
-                                Field(Of ComboBox)(f, "cmbARRANGE").SelectedIndex = 2
+                                Field(Of ComboBox)(f, "cmbARRANGE").SelectedIndex = e_arrange.autotop
                                 f.GetType().GetMethod("Toolbar1_ButtonClick", Hidden).Invoke(f, {Nothing,
                                     New ToolStripItemClickedEventArgs(Field(Of ToolStrip)(f, "Toolbar1").Items("VALIDER"))})
                             End Sub))

@@ -75,7 +75,7 @@ Public Class FixedJointTests
                                                     Next
                                                 End Sub),
                          GetType(BL07_BoltWizard), Guarded(Sub(f)
-                                                               Control(Of ComboBox)(f, "cmbBoltType").SelectedIndex = 3
+                                                               Control(Of ComboBox)(f, "cmbBoltType").SelectedIndex = e_BoltWizard_Mode.BoltGroup_underBeam
                                                                Control(Of TextBox)(f, "txtDistance").Text = "0.04"
                                                                Xcmd(f, "VALIDER")
                                                            End Sub))

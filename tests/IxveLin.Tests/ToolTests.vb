@@ -323,7 +323,7 @@ Public Class ToolTests
                 Run(Nothing, "TOOL|PLAQ_PRS", GetType(BL94_PLAQ_PRS), Shown(Of BL94_PLAQ_PRS)(
                     Sub(b)
                         b.chk_ksi.CheckState = CheckState.Checked
-                        b.cmbCALCUL.SelectedIndex = 0
+                        b.cmbCALCUL.SelectedIndex = BL94_PLAQ_PRS.e_PressureOnPlate_ModeCalcul.calcul_Pmax
                         b.txtA.Text = valDIM(0.5, False, False)
                         b.txtB.Text = valDIM(0.3, False, False)
                         b.txtT.Text = valDIM(0.01, False, False)
@@ -332,7 +332,7 @@ Public Class ToolTests
                         pMax = b.txtPMAX.Text
                         fy = Materiau(CMB_ItemData(b.cmbMAT)).fy
                         Run(b, "EDITER", DialogForm, Shut)
-                        b.cmbCALCUL.SelectedIndex = 1
+                        b.cmbCALCUL.SelectedIndex = BL94_PLAQ_PRS.e_PressureOnPlate_ModeCalcul.calcul_sigma
                         b.txtT.Text = valDIM(0, False, False)
                         refused = b.msg.Visible AndAlso b.msg.Text.StartsWith("contrainte>")
                     End Sub))
@@ -472,7 +472,7 @@ Public Class ToolTests
                     Sub(b)
                         Dim case0 As MSComctlLib.ComboItem = b.imgcmb.SelectedItem
                         b.imgcmb.SelectedItem = b.imgcmb.ComboItems(1)
-                        b.cmbCALCUL.SelectedIndex = 0
+                        b.cmbCALCUL.SelectedIndex = BL94_PLAQ_PRS.e_PressureOnPlate_ModeCalcul.calcul_Pmax
                         b.txtA.Text = valDIM(0.3, False, False)
                         b.txtB.Text = valDIM(0.3, False, False)
                         b.txtT.Text = valDIM(0.02, False, False)
