@@ -57,7 +57,7 @@ Public Class CatalogueTests
             COMMUN.ML_val(1) = 999
             Dim f As New PROP_MAT
             f.Show()
-            f.txtNom.Text = "s460" : f.cmbTYP.SelectedIndex = 1 : f.txtD.Text = "7.85"
+            f.txtNom.Text = "s460" : f.cmbTYP.SelectedIndex = e_MaterialType.steel : f.txtD.Text = "7.85"
             f.txtE.Text = "210000" : f.txtG.Text = "81000" : f.txtFY.Text = "460" : f.TXTFU.Text = "540"
             f.txtNomExport.Text = "S460M"
             Cmd(f, "VALIDER")

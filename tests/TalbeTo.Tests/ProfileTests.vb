@@ -207,14 +207,14 @@ Public Class ProfileTests
             Assert.Equal("HEA", f.lblNomGam.Text)
             Assert.Equal(1, f.SSTab1.SelectedIndex)
             f.txtPrix.Text = "900"
-            f.cmbModePrix.SelectedIndex = 1
+            f.cmbModePrix.SelectedIndex = METAL.e_ModePrixRef.m3
             Cmd(f, "VALIDER")
 
             Assert.Equal({"IPE/kg", "HEA/m3 DEF=900"}, File.ReadAllLines(Path.Combine(dir, "DEFAUT.ML_PRF_PRX")).Take(2))
             METAL.gam(2).PrixDefaut = 0 : METAL.gam(2).ModePrixRef = 0
             METAL.PrixProfils_Load(METAL.Profil_Fournisseur)
             Assert.Equal(900.0F, METAL.gam(2).PrixDefaut)
-            Assert.Equal(1S, CShort(METAL.gam(2).ModePrixRef))
+            Assert.Equal(METAL.e_ModePrixRef.m3, METAL.gam(2).ModePrixRef)
         Finally
             Restore()
         End Try
