@@ -29,7 +29,7 @@ Friend Class PROP_GAM
     End Sub
 
     Private Sub PROP_GAM_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
-        Dim n, k As Short
+        Dim n As Short
         Dim noms As String = ""
         Dim ModifMat As Short = 1, ModifPrx As Short = 1
 
@@ -80,9 +80,8 @@ Friend Class PROP_GAM
         _SSTab1_TabPage1.Enabled = (NbSelec = 1)
         If NbSelec = 1 Then
             For n = 1 To gam(nugam).nref
-                k = n
-                cmbMiniPou.Items.Add(CStr(RefProfMini(nugam, k)))
-                cmbMiniPot.Items.Add(CStr(RefProfMini(nugam, k)))
+                cmbMiniPou.Items.Add(CStr(RefProfMini(nugam, n)))
+                cmbMiniPot.Items.Add(CStr(RefProfMini(nugam, n)))
             Next
             If gam(nugam).nref > 0 Then
                 cmbMiniPou.SelectedIndex = Math.Min(Math.Max(gam(nugam).nuRefMiniOptim(1), 1), gam(nugam).nref) - 1
