@@ -11,9 +11,7 @@ Partial Module COMMUN
     Private Function GCfgLst(ByVal a As String, ByVal key As String, ByVal defaut As String) As Single()
         Dim v(11) As Single, d(11) As Single
         Dim n, nd, i As Short
-        Dim W As String
-        W = GCfgStr(a, key, defaut, False)
-        DecompLstSng(W, n, v)
+        DecompLstSng(GCfgStr(a, key, defaut, False), n, v)
         DecompLstSng(defaut, nd, d)
         For i = n + 1 To 11
             If i <= nd Then v(i) = d(i) Else v(i) = 0
