@@ -31,7 +31,7 @@ Friend Class PROP_GAM
     Private Sub PROP_GAM_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         Dim n As Short
         Dim noms As String = ""
-        Dim ModifMat As Short = 1, ModifPrx As Short = 1
+        Dim ModifMat As CheckState = CheckState.Checked, ModifPrx As CheckState = CheckState.Checked
 
         With ICO
             barOutilsInit(imgQUITTER, .ImgQUITTER, "", 1, 0)
@@ -56,8 +56,8 @@ Friend Class PROP_GAM
                     nugam = n
                 Else
                     ' Ranges that differ leave the box indeterminate.
-                    If gam(n).numat <> gam(nugam).numat Then ModifMat = 2
-                    If gam(n).PrixDefaut <> gam(nugam).PrixDefaut Or gam(n).ModePrixRef <> gam(nugam).ModePrixRef Then ModifPrx = 2
+                    If gam(n).numat <> gam(nugam).numat Then ModifMat = CheckState.Indeterminate
+                    If gam(n).PrixDefaut <> gam(nugam).PrixDefaut Or gam(n).ModePrixRef <> gam(nugam).ModePrixRef Then ModifPrx = CheckState.Indeterminate
                 End If
             End If
         Next
@@ -155,8 +155,8 @@ Friend Class PROP_GAM
 
     Private Sub PROP_GAM_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         Select Case Asc(eventArgs.KeyChar)
-            Case 27 : xcmd("QUITTER")
-            Case 13 : xcmd("VALIDER")
+            Case Keys.Escape : xcmd("QUITTER")
+            Case Keys.Return : xcmd("VALIDER")
         End Select
     End Sub
 
