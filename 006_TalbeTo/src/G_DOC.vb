@@ -38,7 +38,7 @@ Friend Class G_DOC
     Private modif As Short
     Private xmouse As Single
     Private ymouse As Single
-    Private SortOrder As Short = 1
+    Private SortOrder As Short = MODULE_GR.e_ListSort.Ascending
     Private LastSortColumn As Short
     ''' <summary>
     ''' The orientation given to each newly added or inserted item.

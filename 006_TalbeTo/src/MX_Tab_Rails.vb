@@ -9,7 +9,7 @@ Friend Class MX_Tab_Rails
 	
 	
 	Dim LastSortColumn As Short
-	Dim SortOrder As Short = 1
+	Dim SortOrder As Short = System.Windows.Forms.SortOrder.Ascending
 	
 	Dim der As Short
 	

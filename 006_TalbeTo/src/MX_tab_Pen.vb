@@ -9,7 +9,7 @@ Friend Class MX_tab_Pen
 	Private ExitSub As Boolean
 	'
 	Private LastSortColumn As Short
-	Private SortOrder As Short = 1
+	Private SortOrder As Short = System.Windows.Forms.SortOrder.Ascending
 	'
 	Private derPEN As Short
 	'

@@ -8,7 +8,7 @@ Friend Class Tab_Prf_Gam
     Private ExitSub As Boolean
 
     Private LastSortColumn As Short
-    Private SortOrder As Short = 1
+    Private SortOrder As Short = System.Windows.Forms.SortOrder.Ascending
     Private derGam As Short
 
 

@@ -2,7 +2,7 @@ Friend Class Tab_Rev
     Inherits System.Windows.Forms.Form
 	Dim ExitSub As Boolean
 	Dim LastSortColumn As Short
-	Dim SortOrder As Short = 1
+	Dim SortOrder As Short = System.Windows.Forms.SortOrder.Ascending
 	Dim derRev As Short
     Private nuTab_Nom, nuTab_Color, nuTab_Prix, nutab_Ep, nutab_Pp, nutab_cfr As Byte
     Private IsInitializing As Boolean
