@@ -391,7 +391,7 @@ Friend Class PROP_MAT
 	End Sub
 	
 	'UPGRADE_WARNING: L'événement chg_color.CheckStateChanged peut se déclencher lors de l'initialisation du formulaire. Cliquez pour plus d'informations.
-	Private Sub chkCol_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles chg_color.CheckStateChanged
+	Private Sub chg_color_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles chg_color.CheckStateChanged
 		If IsInitializing Then Exit Sub
 		Dim Cocher As Boolean
 		Cocher = (chg_color.CheckState = System.Windows.Forms.CheckState.Checked)
@@ -475,7 +475,7 @@ Friend Class PROP_MAT
         AppelAide("FIC_MAT", "")
 	End Sub
 	
-	Private Sub lblCol_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles prop_color.Click
+	Private Sub prop_color_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles prop_color.Click
 		xcmd("COULEUR")
 	End Sub
 	

@@ -214,7 +214,7 @@ Friend Class PROP_REV
         Call AppelAide("FIC_REV", "")
 	End Sub
 	
-	Private Sub lblCol_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles prop_color.Click
+	Private Sub prop_color_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles prop_color.Click
         xcmd("COULEUR")
 	End Sub
 	

@@ -798,7 +798,7 @@ Friend Class Tab_Mat
         DerButtonMouse = eventArgs.Button \ &H100000
     End Sub
 
-    Private Sub mnuFILE_quit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuMAT_quit.Click
+    Private Sub mnuMAT_quit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuMAT_quit.Click
         xcmd("QUITTER")
     End Sub
 
