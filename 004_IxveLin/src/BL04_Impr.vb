@@ -69,8 +69,8 @@ Friend Class BL04_Impr
 		' Under Option Strict Off, True converts to -1, so Math.Abs gives 1 (Checked) and False
 		' gives 0 (Unchecked).
 		chg_BouDon.CheckState = Math.Abs(CShort(ED04_BouDon))
-		chg_Recap.CheckState = Math.Abs(CShort(ED04_Recap))
-		chg_calcul.CheckState = Math.Abs(CShort(ED04_Detail))
+		chg_Recap.CheckState = Math.Abs(ED04_Recap)
+		chg_calcul.CheckState = Math.Abs(ED04_Detail)
 		chg_POINTS.CheckState = Math.Abs(CShort(ED04_Points))
 		chg_Weld.CheckState = Math.Abs(CShort(ED04_Weld))
 		
