@@ -469,16 +469,16 @@ Partial Friend Class BL_UTI2
 			' positions 1..10 in this order.
 			Case ""
 				With ren
-					.e_ini = CSng(xad(CInt(1)))
-					.lng_Ini = CSng(xad(CInt(2)))
-					.lng = CSng(xad(CInt(3)))
-					.numat_ini = CShort(xad(CInt(4)))
-					.numat = CShort(xad(CInt(5)))
-					.e = CSng(xad(CInt(6)))
-					.H_ini = CSng(xad(CInt(7)))
-					.h = CSng(xad(CInt(8)))
-					.s = CSng(xad(CInt(9)))
-					.LngTout = CSng(xad(CInt(10)))
+					.e_ini = CSng(xad(1))
+					.lng_Ini = CSng(xad(2))
+					.lng = CSng(xad(3))
+					.numat_ini = CShort(xad(4))
+					.numat = CShort(xad(5))
+					.e = CSng(xad(6))
+					.H_ini = CSng(xad(7))
+					.h = CSng(xad(8))
+					.s = CSng(xad(9))
+					.LngTout = CSng(xad(10))
 				End With
 		End Select
 	End Sub
@@ -487,20 +487,20 @@ Partial Friend Class BL_UTI2
 		Select Case w
 			Case "SEC"
 				With ren
-					.e_ini = CSng(xad(CInt(1)))
-					.b_ini = CSng(xad(CInt(2)))
-					.e = CSng(xad(CInt(3)))
-					.b = CSng(xad(CInt(4)))
+					.e_ini = CSng(xad(1))
+					.b_ini = CSng(xad(2))
+					.e = CSng(xad(3))
+					.b = CSng(xad(4))
 				End With
 			Case "DIV"
 				With ren
-					.typ = xad(CInt(1))
-					.L_ini = CSng(xad(CInt(2)))
-					.l = CSng(xad(CInt(3)))
-					.numat_ini = CShort(xad(CInt(4)))
+					.typ = xad(1)
+					.L_ini = CSng(xad(2))
+					.l = CSng(xad(3))
+					.numat_ini = CShort(xad(4))
 					' CByte throws OverflowException for values outside 0..255, and CShort does
 					' the same outside -32768..32767.
-					.numat = CByte(xad(CInt(5)))
+					.numat = CByte(xad(5))
 				End With
 		End Select
 	End Sub
