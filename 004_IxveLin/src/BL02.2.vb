@@ -216,7 +216,7 @@ Partial Friend Class BL02
         ' A zero value, or one with no matching item, leaves the previous selection in place,
         ' unlike AffiCmb.
         If qval(2, i) <> Nothing Then
-            str = CStr(VB6.Format(qval(2, i)))
+            str = VB6.Format(qval(2, i))
             For li = 0 To cmb.Items.Count - 1
                 If CStr(cmb.Items(li).ToString) = str Then
                     cmb.SelectedIndex = li
@@ -235,7 +235,7 @@ Partial Friend Class BL02
     Private Sub affiQval(ByRef txt As System.Windows.Forms.TextBox, ByRef chk As System.Windows.Forms.CheckBox, ByRef i As Short)
 
         ' Unlike affiQvalmm, the value is shown unscaled, and a zero leaves the text as it was.
-        If qval(2, i) <> Nothing Then txt.Text = CStr(VB6.Format(qval(2, i)))
+        If qval(2, i) <> Nothing Then txt.Text = VB6.Format(qval(2, i))
         If (Not Vimpose(i)) Then
             chk.CheckState = System.Windows.Forms.CheckState.Unchecked
             txt.Enabled = False

@@ -27,9 +27,9 @@ Partial Friend Class BL03
         If Not AttPlnch_LireValConnec(Me, l_typ, l_pos, GdAile_Porteur) Then Return False
         recup_repPage(Me)
 
-        Etude = CStr(Me.txtTitre_Etude.Text)
-        TitreStructure = CStr(Me.txtTitre_Structure.Text)
-        TitreAttache = CStr(Me.txtTitre_Attache.Text)
+        Etude = Me.txtTitre_Etude.Text
+        TitreStructure = Me.txtTitre_Structure.Text
+        TitreAttache = Me.txtTitre_Attache.Text
 
         With At3_don
             .Classe_bou = cmb_val(Me.cmbClasseBou)
