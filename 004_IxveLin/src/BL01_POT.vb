@@ -18,7 +18,7 @@ Friend Class BL01_POT
 
     Private Sub BL01_POT_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         ' Escape closes without saving anything.
-        If Asc(eventArgs.KeyChar) = 27 Then cmd("QUITTER") : eventArgs.Handled = True
+        If Asc(eventArgs.KeyChar) = System.Windows.Forms.Keys.Escape Then cmd("QUITTER") : eventArgs.Handled = True
     End Sub
 
     Private Sub BL01_POT_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load

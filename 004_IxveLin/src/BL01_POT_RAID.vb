@@ -44,7 +44,7 @@ Friend Class BL01_POT_RAID
 
         Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
         ' Escape closes without saving anything.
-        If KeyAscii = 27 Then cmd("QUITTER")
+        If KeyAscii = System.Windows.Forms.Keys.Escape Then cmd("QUITTER")
 
         eventArgs.KeyChar = Chr(KeyAscii)
         If KeyAscii = 0 Then eventArgs.Handled = True

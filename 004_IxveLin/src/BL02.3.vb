@@ -338,8 +338,8 @@ suite:
 		Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
 		' Enter (13) validates and closes. Escape (27) quits.
 		Select Case KeyAscii
-			Case 13 : xcmd("VAL")
-			Case 27 : xcmd("QUITTER")
+			Case System.Windows.Forms.Keys.Return : xcmd("VAL")
+			Case System.Windows.Forms.Keys.Escape : xcmd("QUITTER")
 		End Select
 		eventArgs.KeyChar = Chr(KeyAscii)
 		If KeyAscii = 0 Then eventArgs.Handled = True

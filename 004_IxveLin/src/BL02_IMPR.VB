@@ -29,7 +29,7 @@ Friend Class BL02_IMPR
 	
 	Private Sub BL02_IMPR_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles MyBase.KeyPress
 		Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
-		If KeyAscii = 27 Then
+		If KeyAscii = System.Windows.Forms.Keys.Escape Then
 			xcmd("QUITTER")
 		End If
 		eventArgs.KeyChar = Chr(KeyAscii)

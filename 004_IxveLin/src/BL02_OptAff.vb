@@ -252,9 +252,9 @@ Partial Friend Class BL02_OptAff
         ' control. Enter is 13 (validate and close), Escape is 27 (close without validating).
         Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
         Select Case KeyAscii
-            Case 13
+            Case System.Windows.Forms.Keys.Return
                 xcmd("VALIDER")
-            Case 27
+            Case System.Windows.Forms.Keys.Escape
                 xcmd("QUITTER")
         End Select
         eventArgs.KeyChar = Chr(KeyAscii)

@@ -207,8 +207,7 @@ Partial Friend Class BL03
         ' &H40000), so this division gives 1, 2 or 4.
         Dim Shift As Short = eventArgs.KeyData \ &H10000
         Select Case KeyAscii
-            ' Key code 27 is Escape.
-            Case 27
+            Case System.Windows.Forms.Keys.Escape
                 xcmd("QUITTER")
                 KeyAscii = 0
         End Select

@@ -493,7 +493,7 @@ Partial Friend Class BL5_att
         Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
 
         ' Escape quits the form like the Quit button.
-        If KeyAscii = 27 Then
+        If KeyAscii = System.Windows.Forms.Keys.Escape Then
             xcmd("QUITTER")
         End If
         eventArgs.KeyChar = Chr(KeyAscii)
