@@ -42,7 +42,7 @@ Friend Class BL_AFFC
         Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
         ' Escape closes without saving; KeyPreview lets the form see it before the focused
         ' control.
-        If KeyAscii = 27 Then cmd("QUITTER")
+        If KeyAscii = System.Windows.Forms.Keys.Escape Then cmd("QUITTER")
 
         eventArgs.KeyChar = Chr(KeyAscii)
         If KeyAscii = 0 Then

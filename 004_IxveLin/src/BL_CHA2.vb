@@ -860,7 +860,7 @@ Friend Class BL_CHA2
 		'
 		index = cmbNATURE.GetIndex(eventSender)
         Select Case KeyAscii
-            Case 13 : eff1_setfocus(index)
+            Case System.Windows.Forms.Keys.Return : eff1_setfocus(index)
         End Select
         eventArgs.KeyChar = Chr(KeyAscii)
         If KeyAscii = 0 Then
@@ -874,7 +874,7 @@ Friend Class BL_CHA2
 		'
 		index = txtEFF1.GetIndex(eventSender)
         Select Case KeyAscii
-            Case 13 : eff2_setfocus(index)
+            Case System.Windows.Forms.Keys.Return : eff2_setfocus(index)
         End Select
         eventArgs.KeyChar = Chr(KeyAscii)
         If KeyAscii = 0 Then
@@ -919,7 +919,7 @@ Friend Class BL_CHA2
         '
         index = txtEFF2.GetIndex(eventSender)
         Select Case KeyAscii
-            Case 13 : eff3_setfocus(index)
+            Case System.Windows.Forms.Keys.Return : eff3_setfocus(index)
         End Select
         eventArgs.KeyChar = Chr(KeyAscii) '
         If KeyAscii = 0 Then
@@ -934,7 +934,7 @@ Friend Class BL_CHA2
         index = txtEFF3.GetIndex(eventSender)
         'v3.1c
         Select Case KeyAscii
-            Case 13
+            Case System.Windows.Forms.Keys.Return
                 If index < CMN_CM.nbcas Then
                     txtNOM(CShort(index + 1)).Focus()
                 End If
@@ -1049,7 +1049,7 @@ Friend Class BL_CHA2
 		Dim l As Short
 		l = txtNOM.GetIndex(eventSender)
         Select Case KeyAscii
-            Case 13
+            Case System.Windows.Forms.Keys.Return
                 txtTITRE(l).Focus()
 
             ' Typed letters are uppercased; pasted text is not. txtNOM_TextChanged matches
@@ -1074,7 +1074,7 @@ Friend Class BL_CHA2
         Dim l As Short
 		l = txtTITRE.GetIndex(eventSender)
         Select Case KeyAscii
-            Case 13 : cmbNATURE(l).Focus()
+            Case System.Windows.Forms.Keys.Return : cmbNATURE(l).Focus()
         End Select
         eventArgs.KeyChar = Chr(KeyAscii)
         If KeyAscii = 0 Then

@@ -30,7 +30,7 @@ Friend Class BL_LIEU
 		Select Case KeyAscii
 			' Escape quits without saving. KeyPreview lets the form see the key before the focused
 			' control.
-			Case 27
+			Case System.Windows.Forms.Keys.Escape
 				xcmd("QUITTER")
 
 		End Select

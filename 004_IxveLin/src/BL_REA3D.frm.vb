@@ -149,7 +149,7 @@ Friend Class BL_REA3D
         Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
         ' Escape (27) closes the dialog. KeyPreview is on, so this form sees the key before the
         ' focused control does.
-        If KeyAscii = 27 Then
+        If KeyAscii = System.Windows.Forms.Keys.Escape Then
             Me.Close()
         End If
         eventArgs.KeyChar = Chr(KeyAscii)

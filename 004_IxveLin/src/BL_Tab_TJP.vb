@@ -307,9 +307,9 @@ Friend Class BL_Tab_TJP
         Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
 
         Select Case KeyAscii
-            Case 13
+            Case System.Windows.Forms.Keys.Return
                 xcmd("AFFICHER_OPT1." & der)
-            Case 27
+            Case System.Windows.Forms.Keys.Escape
                 xcmd("QUITTER")
         End Select
         eventArgs.KeyChar = Chr(KeyAscii)
@@ -392,7 +392,7 @@ Friend Class BL_Tab_TJP
         Dim Shift As Short = eventArgs.KeyData \ &H10000
 
         Select Case KeyCode
-            Case 46
+            Case System.Windows.Forms.Keys.Delete
                 xcmd("SUPPRIMER")
         End Select
 

@@ -368,10 +368,10 @@ Friend Class BL_Tab_cas
 	Private Sub BL_Tab_cas_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
 		Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
 		Select Case KeyAscii
-			Case 13
+			Case System.Windows.Forms.Keys.Return
 				' Enter opens the last clicked case for editing, and Escape closes the table.
 				xcmd("MODIFIER." & DerCas)
-			Case 27
+			Case System.Windows.Forms.Keys.Escape
 				xcmd("QUITTER")
 		End Select
 		eventArgs.KeyChar = Chr(KeyAscii)

@@ -197,9 +197,9 @@ Friend Class BL_Tab_tyJ
 	Private Sub BL_Tab_tyJ_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
 		Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
 		Select Case KeyAscii
-			Case 13
+			Case System.Windows.Forms.Keys.Return
 				xcmd("DISP_OPT1." & der)
-			Case 27
+			Case System.Windows.Forms.Keys.Escape
 				xcmd("QUITTER")
 		End Select
 		eventArgs.KeyChar = Chr(KeyAscii)
@@ -266,8 +266,7 @@ Friend Class BL_Tab_tyJ
 		Dim KeyCode As Short = eventArgs.KeyCode
 		Dim Shift As Short = eventArgs.KeyData \ &H10000
 		Select Case KeyCode
-			' In KeyDown, 46 is Keys.Delete.
-			Case 46
+			Case System.Windows.Forms.Keys.Delete
 				xcmd("SUPPRIMER")
 		End Select
 	End Sub

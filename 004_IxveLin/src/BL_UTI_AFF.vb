@@ -251,7 +251,7 @@ Friend Class BL_UTI_AFF
         Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
         ' KeyPreview is set, so Escape reaches the form from any control and closes it without
         ' reading the values.
-        If KeyAscii = 27 Then Me.xcmd("QUITTER")
+        If KeyAscii = System.Windows.Forms.Keys.Escape Then Me.xcmd("QUITTER")
         eventArgs.KeyChar = Chr(KeyAscii)
         If KeyAscii = 0 Then eventArgs.Handled = True
     End Sub

@@ -135,7 +135,7 @@ Friend Class BL_UTI_ED
     Private Sub BL_UTI_ED_KeyPress(ByVal eventSender As Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles MyBase.KeyPress
         Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
         ' The Escape key cancels the dialog, just like the quit icon.
-        If KeyAscii = 27 Then Call xcmd("ANNULER")
+        If KeyAscii = System.Windows.Forms.Keys.Escape Then Call xcmd("ANNULER")
 		eventArgs.KeyChar = Chr(KeyAscii)
         If KeyAscii = 0 Then
             eventArgs.Handled = True

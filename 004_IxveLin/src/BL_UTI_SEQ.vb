@@ -49,7 +49,7 @@ Friend Class BL_UTI_SEQ
 		Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
 		' Escape cancels: the choices are discarded, and neither the globals nor the configuration
 		' change.
-		If KeyAscii = 27 Then
+		If KeyAscii = System.Windows.Forms.Keys.Escape Then
 			cmd("ANNULER")
 		End If
 		eventArgs.KeyChar = Chr(KeyAscii)
