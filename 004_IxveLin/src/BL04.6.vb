@@ -445,7 +445,7 @@ Partial Friend Class BL04
         ' Changes only the drawing, so the check is not re-run.
         redess()
     End Sub
-    Private Sub cmb_GussetVerif_BlockShearing_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmb_Verif_BlockShearing_Gusset.SelectedIndexChanged
+    Private Sub cmb_Verif_BlockShearing_Gusset_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmb_Verif_BlockShearing_Gusset.SelectedIndexChanged
         If IsInitializing Then Exit Sub
         VerifAuto()
     End Sub

@@ -148,7 +148,7 @@ Partial Friend Class BL_UTI2
         End If
     End Sub
 
-    Private Sub mnuDisplayOptions1_AllJoints_Click_1(eventSender As Object, eventArgs As EventArgs) Handles mnuDisplayOptions1_AllJoints.Click
+    Private Sub mnuDisplayOptions1_AllJoints_Click(eventSender As Object, eventArgs As EventArgs) Handles mnuDisplayOptions1_AllJoints.Click
         xcmd("OPT.AFF1_TYP99")
     End Sub
 

@@ -94,7 +94,7 @@ Friend Class BL_UTI_SEQ
 		cmd("AIDE")
 	End Sub
 	
-	Private Sub imgEDIT_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles imgVALIDE.Click
+	Private Sub imgVALIDE_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles imgVALIDE.Click
 		cmd("VALIDER")
 	End Sub
 	
