@@ -202,14 +202,14 @@ Partial Friend Class BL03
 	End Sub
 
     Private Sub BL03_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
-        Dim KeyAscii As Short = eventArgs.KeyCode
+        Dim KeyCode As Short = eventArgs.KeyCode
         ' Modifier bits sit above &H10000 in KeyData (Shift &H10000, Control &H20000, Alt
         ' &H40000), so this division gives 1, 2 or 4.
         Dim Shift As Short = eventArgs.KeyData \ &H10000
-        Select Case KeyAscii
+        Select Case KeyCode
             Case System.Windows.Forms.Keys.Escape
                 xcmd("QUITTER")
-                KeyAscii = 0
+                KeyCode = 0
         End Select
     End Sub
 	

@@ -73,10 +73,10 @@ Friend Class Bl_OPT_CALCUL
     End Sub
 
     Private Sub Bl_OPT_CALCUL_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
-        Dim KeyCode As Short = Asc(eventArgs.KeyChar)
-        If KeyCode = System.Windows.Forms.Keys.Escape Then Call cmd("QUITTER")
-        eventArgs.KeyChar = Chr(KeyCode)
-        If KeyCode = 0 Then eventArgs.Handled = True
+        Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
+        If KeyAscii = System.Windows.Forms.Keys.Escape Then Call cmd("QUITTER")
+        eventArgs.KeyChar = Chr(KeyAscii)
+        If KeyAscii = 0 Then eventArgs.Handled = True
     End Sub
 
     Private Sub Bl_OPT_CALCUL_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
