@@ -94,37 +94,37 @@ Partial Friend Class BL_UTI2
 		DerButtonMouse = Button
 	End Sub
 	Private Sub Pic_MouseMove(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Pic.MouseMove
-		Dim str77, str78 As String
+		Dim statut, nomMat As String
 		Dim npc As Short
 		Dim x!, y!
 		x! = transformFromPixelsX(eventSender.BackgroundImage, eventArgs.X, False)
 		y! = transformFromPixelsY(eventSender.BackgroundImage, eventArgs.Y, False)
-		str77 = ""
+		statut = ""
 		FindNearlyMember(x!, y!)
 		npc = S1_OBJnum
 		Select Case S1_OBJtyp
 			Case TypObjetUTI.ATP
-				str77 = "Attache " & CStr(npc)
+				statut = "Attache " & CStr(npc)
 				With CMN_PTQ_ATT.PtqAtt(npc)
 					If 0 < .nugrp Then
-						str77 = str77 & " groupe " & CStr(.nugrp) & " (nombre " & CStr(CompteAttGrp(.JType, .nugrp)) & ")"
+						statut = statut & " groupe " & CStr(.nugrp) & " (nombre " & CStr(CompteAttGrp(.JType, .nugrp)) & ")"
 					End If
 				End With
-				str77 = str77 & " type " & CMN_PTQ_ATT.JType2Name(CMN_PTQ_ATT.PtqAtt(npc).JType)
+				statut = statut & " type " & CMN_PTQ_ATT.JType2Name(CMN_PTQ_ATT.PtqAtt(npc).JType)
 				
 			Case TypObjetUTI.BAR
 				With bar(npc)
-					str78 = NomMateriau(.numat)
-					If str78 <> "ACIER" And str78 <> "E24" Then str77 = str77 & " " & str78
+					nomMat = NomMateriau(.numat)
+					If nomMat <> "ACIER" And nomMat <> "E24" Then statut = statut & " " & nomMat
 				End With
-				str77 = "barre " & CStr(npc) & " groupe " & CStr(CMN_PTQ_ATT.ngr(npc)) & " " & NomGroupe(npc) & " " & str77 & " noeuds=" & CStr(CMN_PTQ_ATT.jzz(npc, 1)) & "," & CStr(CMN_PTQ_ATT.jzz(npc, 2))
+				statut = "barre " & CStr(npc) & " groupe " & CStr(CMN_PTQ_ATT.ngr(npc)) & " " & NomGroupe(npc) & " " & statut & " noeuds=" & CStr(CMN_PTQ_ATT.jzz(npc, 1)) & "," & CStr(CMN_PTQ_ATT.jzz(npc, 2))
 				
 			Case TypObjetUTI.NUL
-				str77 = "X=" & valDIS(x!, False) & Unit_DIS() & " Y=" & valDIS(y!, False) & Unit_DIS()
+				statut = "X=" & valDIS(x!, False) & Unit_DIS() & " Y=" & valDIS(y!, False) & Unit_DIS()
 			Case TypObjetUTI.NOE
-				str77 = "Noeud " & CStr(npc) & " X=" & valDIS(CMN_PTQ_ATT.xzz(npc), False) & Unit_DIS() & " Y=" & valDIS(CMN_PTQ_ATT.yzz(npc), False) & Unit_DIS()
+				statut = "Noeud " & CStr(npc) & " X=" & valDIS(CMN_PTQ_ATT.xzz(npc), False) & Unit_DIS() & " Y=" & valDIS(CMN_PTQ_ATT.yzz(npc), False) & Unit_DIS()
 		End Select
-		_StatusBar_Panel1.Text = str77
+		_StatusBar_Panel1.Text = statut
 	End Sub
 	Public Function CompteAttGrp(ByVal JType As Short, ByVal nugrp As Short) As Short
 		Dim i As Short
