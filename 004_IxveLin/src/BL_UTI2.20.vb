@@ -234,8 +234,8 @@ Partial Class BL_UTI2
                 nel = nof_v
             End If
             Dim v_l As Math2d.vecteur2D
-            v_l.x = xzz(CShort(nel)) - xzz(CShort(Noe))
-            v_l.y = yzz(CShort(nel)) - yzz(CShort(Noe))
+            v_l.x = xzz(nel) - xzz(Noe)
+            v_l.y = yzz(nel) - yzz(Noe)
             '
             'ANGLE
             '
