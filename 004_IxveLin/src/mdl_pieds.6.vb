@@ -1,4 +1,4 @@
-﻿Imports VB = Microsoft.VisualBasic
+Imports VB = Microsoft.VisualBasic
 Imports VB6 = Microsoft.VisualBasic.Compatibility.VB6
 Imports RTFENGINECOMLib
 Imports IxveLin.mdlDefTypesPublics
