@@ -584,7 +584,7 @@ Friend Class XX_AJ_XCAS
         CmbQtype.Enabled = Etat
     End Sub
 
-    Private Sub chg_NN_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles chg_SNOW.CheckStateChanged
+    Private Sub chg_SNOW_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles chg_SNOW.CheckStateChanged
         If Me.IsInitializing Then
             Exit Sub
         End If
@@ -616,7 +616,7 @@ Friend Class XX_AJ_XCAS
         txtPR_nb.Enabled = Etat
     End Sub
 
-    Private Sub chg_QQ_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles chg_RDM.CheckStateChanged
+    Private Sub chg_RDM_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles chg_RDM.CheckStateChanged
         If Me.IsInitializing Then
             Exit Sub
         End If
@@ -872,13 +872,13 @@ Friend Class XX_AJ_XCAS
         ' end ---------------------------
         Call chg_PERM1_CheckStateChanged(chg_PERM1, New System.EventArgs())
         Call chg_PERM2_CheckStateChanged(chg_PERM2, New System.EventArgs())
-        Call chg_NN_CheckStateChanged(chg_SNOW, New System.EventArgs())
-        Call chg_NA_CheckStateChanged(chg_ACC, New System.EventArgs())
+        Call chg_SNOW_CheckStateChanged(chg_SNOW, New System.EventArgs())
+        Call chg_ACC_CheckStateChanged(chg_ACC, New System.EventArgs())
         Call chg_vn_CheckStateChanged(chg_vn, New System.EventArgs())
         Call chg_EX1_CheckStateChanged(chg_EX1, New System.EventArgs())
         Call chg_PR_CheckStateChanged(chg_PR, New System.EventArgs())
         Call chg_DY_CheckStateChanged(chg_DY, New System.EventArgs())
-        Call chg_QQ_CheckStateChanged(chg_RDM, New System.EventArgs())
+        Call chg_RDM_CheckStateChanged(chg_RDM, New System.EventArgs())
         Call chg_ELU_CheckStateChanged(chg_ELU, New System.EventArgs())
         Call chg_Temp_CheckStateChanged(chg_TEMP, New System.EventArgs())
 
@@ -935,7 +935,7 @@ Friend Class XX_AJ_XCAS
         Call hisUPD(txtEX1_nb)
     End Sub
 
-    Private Sub txtPOND_nb_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtELU_nb.Leave
+    Private Sub txtELU_nb_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtELU_nb.Leave
         Call hisUPD(txtELU_nb)
     End Sub
 
@@ -943,7 +943,7 @@ Friend Class XX_AJ_XCAS
         Call hisUPD(txtPR_nb)
     End Sub
 
-    Private Sub txtQQ_nb_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtRDM_nb.Leave
+    Private Sub txtRDM_nb_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtRDM_nb.Leave
         Call hisUPD(txtRDM_nb)
     End Sub
 
@@ -951,7 +951,7 @@ Friend Class XX_AJ_XCAS
         Call hisCMB(CmbQtype)
     End Sub
 
-    Private Sub chg_NN_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chg_SNOW.CheckedChanged
+    Private Sub chg_SNOW_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chg_SNOW.CheckedChanged
         Call hisCHK(chg_SNOW)
     End Sub
 
@@ -967,7 +967,7 @@ Friend Class XX_AJ_XCAS
         cmb_TEMP_Type.Enabled = Etat
     End Sub
 
-    Private Sub cmb_TType_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmb_TEMP_Type.SelectedIndexChanged
+    Private Sub cmb_TEMP_Type_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmb_TEMP_Type.SelectedIndexChanged
         Call hisCMB(cmb_TEMP_Type)
     End Sub
 
@@ -980,7 +980,7 @@ Friend Class XX_AJ_XCAS
         Call CHMcmn("AJ_XCAS", "FRA_MEL_CMN")
     End Sub
 
-    Private Sub chg_NA_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chg_ACC.CheckStateChanged
+    Private Sub chg_ACC_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chg_ACC.CheckStateChanged
         Dim Etat As Boolean = chg_ACC.CheckState = System.Windows.Forms.CheckState.Checked
         lblACC_nb.Enabled = Etat
         txtACC_nb.Enabled = Etat
@@ -1023,7 +1023,7 @@ Friend Class XX_AJ_XCAS
 
     End Sub
 
-    Private Sub cmb_AccType_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbAType.SelectedIndexChanged
+    Private Sub cmbAType_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbAType.SelectedIndexChanged
         Call hisCMB(cmbAType)
     End Sub
 End Class
