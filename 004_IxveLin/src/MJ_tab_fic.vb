@@ -73,11 +73,11 @@ Partial Friend Class MJ_tab_fic
 		COMMUN.DerButtonMouse = Button
 	End Sub
 
-	Public Sub mnuOPEN_PLN_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuOPEN.Click
+	Public Sub mnuOPEN_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuOPEN.Click
 		xcmd("OUVRIR")
 	End Sub
 
-	Public Sub mnuSEL_recalculer_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuSEL_GlobalNote.Click
+	Public Sub mnuSEL_GlobalNote_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuSEL_GlobalNote.Click
 		xcmd("SELEC_NOTE")
 	End Sub
 
@@ -381,7 +381,7 @@ mod_label:
 		End Select
 	End Sub
 
-	Public Sub mnuTOUT_recalculer_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuALL_GlobalNote.Click
+	Public Sub mnuALL_GlobalNote_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuALL_GlobalNote.Click
 		xcmd("TOUT_NOTE")
 	End Sub
 
