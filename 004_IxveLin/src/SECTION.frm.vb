@@ -159,7 +159,7 @@ Partial Friend Class SECTION
 		If IsInitializing Then Return
 		Call apercuSEC()
 	End Sub
-	Private Sub cmbTypProf_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmb_SectionForm.SelectedIndexChanged
+	Private Sub cmb_SectionForm_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmb_SectionForm.SelectedIndexChanged
 		If IsInitializing Then Return
 
 		Dim nu, Typ_SectionType As Short
@@ -225,7 +225,7 @@ Partial Friend Class SECTION
 		Call txtENABLED(Typ_SectionType)
 		Call apercuSEC()
 	End Sub
-	Private Sub cmbTYPSEC_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmb_SectionType.SelectedIndexChanged
+	Private Sub cmb_SectionType_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmb_SectionType.SelectedIndexChanged
 		If IsInitializing Then Return
 
 		txtENABLED(4)
@@ -421,7 +421,7 @@ Partial Friend Class SECTION
 		' The flag is cleared before calling the handler, so its label and list updates take
 		' effect.
 		iniLoadForm = False
-		Call cmbTypProf_SelectedIndexChanged(cmb_SectionForm, New System.EventArgs())
+		Call cmb_SectionForm_SelectedIndexChanged(cmb_SectionForm, New System.EventArgs())
 		Call iniCmbTypProf()
 		Call apercuSEC()
 	End Sub
