@@ -10,7 +10,7 @@ Friend Class Applic_options
     Private Sub Applic_options_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
         Select Case KeyAscii
-            Case 27 : Applic_Options_QUITTER()
+            Case System.Windows.Forms.Keys.Escape : Applic_Options_QUITTER()
         End Select
         eventArgs.KeyChar = Chr(KeyAscii)
         If KeyAscii = 0 Then

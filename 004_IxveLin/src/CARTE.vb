@@ -58,7 +58,7 @@ Friend Class CARTE
 
         Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
 
-        If KeyAscii = 27 Then
+        If KeyAscii = System.Windows.Forms.Keys.Escape Then
             xcmd(("QUITTER"))
         End If
 

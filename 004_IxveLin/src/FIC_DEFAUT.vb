@@ -190,7 +190,7 @@ Friend Class FIC_DEFAUT
 		Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
 		
 		' Esc acts like the quit button and closes without saving.
-		If KeyAscii = 27 Then
+		If KeyAscii = System.Windows.Forms.Keys.Escape Then
 			Call xcmd("QUITTER")
 		End If
 		

@@ -331,7 +331,7 @@ mod_label:
 		Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
 		
 		Select Case KeyAscii
-            Case 27 ' KEY ECHAP
+            Case System.Windows.Forms.Keys.Escape ' KEY ECHAP
                 xcmd("QUITTER")
         End Select
 

@@ -405,10 +405,10 @@ Friend Class ML_CAS
         Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
 		Select Case KeyAscii			
 			
-            Case 27  'touche Echap
+            Case System.Windows.Forms.Keys.Escape  'touche Echap
                 xcmd("QUITTER")
 			
-            Case 13   'touche Entree
+            Case System.Windows.Forms.Keys.Return   'touche Entree
                 xcmd("VALIDER")
 			
 		End Select

@@ -107,8 +107,8 @@ Partial Friend Class ML_Tab_cmb
         Select Case KeyAscii
             ' Enter edits the last clicked combination. Unlike the double-click, it sends the
             ' command even while DerCmb is still 0.
-            Case 13 : xcmd("MODIFIER." & DerCmb)
-            Case 27 : xcmd("QUITTER")
+            Case System.Windows.Forms.Keys.Return : xcmd("MODIFIER." & DerCmb)
+            Case System.Windows.Forms.Keys.Escape : xcmd("QUITTER")
         End Select
         ' KeyAscii is never changed above, so the key is marked handled only when it was character
         ' 0.
@@ -488,8 +488,7 @@ Partial Friend Class ML_Tab_cmb
         Dim Shift As Short = eventArgs.KeyData \ &H10000
 
         Select Case KeyCode
-            ' In KeyDown, 46 is the Delete key code.
-            Case 46 : xcmd("SUPPRIMER")
+            Case System.Windows.Forms.Keys.Delete : xcmd("SUPPRIMER")
         End Select
     End Sub
 

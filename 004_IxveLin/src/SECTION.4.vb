@@ -192,7 +192,7 @@ Partial Friend Class SECTION
 	Private Sub txtEA_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles txtEA.KeyPress
 		Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
 		' Enter moves to the next dimension field, skipping txtHS when it is disabled.
-		If KeyAscii = 13 Then
+		If KeyAscii = System.Windows.Forms.Keys.Return Then
 			If txtHS.Enabled Then
 				txtHS.Focus()
 			Else
@@ -256,7 +256,7 @@ Partial Friend Class SECTION
 	
 	Private Sub txtES_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles txtES.KeyPress
 		Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
-		If KeyAscii = 13 Then txtHT.Focus()
+		If KeyAscii = System.Windows.Forms.Keys.Return Then txtHT.Focus()
 		eventArgs.KeyChar = Chr(KeyAscii)
 		If KeyAscii = 0 Then
 			eventArgs.Handled = True
@@ -277,7 +277,7 @@ Partial Friend Class SECTION
 	
 	Private Sub txtHA_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles txtHA.KeyPress
 		Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
-		If KeyAscii = 13 Then txtEA.Focus()
+		If KeyAscii = System.Windows.Forms.Keys.Return Then txtEA.Focus()
 		eventArgs.KeyChar = Chr(KeyAscii)
 		If KeyAscii = 0 Then
 			eventArgs.Handled = True
@@ -292,7 +292,7 @@ Partial Friend Class SECTION
 	
 	Private Sub txtHS_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles txtHS.KeyPress
 		Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
-		If KeyAscii = 13 And txtES.Enabled Then txtES.Focus()
+		If KeyAscii = System.Windows.Forms.Keys.Return And txtES.Enabled Then txtES.Focus()
 		eventArgs.KeyChar = Chr(KeyAscii)
 		If KeyAscii = 0 Then
 			eventArgs.Handled = True
@@ -314,7 +314,7 @@ Partial Friend Class SECTION
 	
 	Private Sub txtHT_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles txtHT.KeyPress
 		Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
-		If KeyAscii = 13 Then txtEA.Focus()
+		If KeyAscii = System.Windows.Forms.Keys.Return Then txtEA.Focus()
 		eventArgs.KeyChar = Chr(KeyAscii)
 		If KeyAscii = 0 Then
 			eventArgs.Handled = True

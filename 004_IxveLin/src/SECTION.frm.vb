@@ -332,7 +332,7 @@ Partial Friend Class SECTION
 	Private Sub SECTION_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
 		Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
 		' Escape acts like QUITTER.
-		If KeyAscii = 27 Then Call xcmd("QUITTER")
+		If KeyAscii = System.Windows.Forms.Keys.Escape Then Call xcmd("QUITTER")
 		eventArgs.KeyChar = Chr(KeyAscii)
 		If KeyAscii = 0 Then
 			eventArgs.Handled = True

@@ -161,7 +161,7 @@ End Sub
         Select Case KeyAscii
             ' KeyPreview is set on the form, so Esc closes it even when a list or the combo box
             ' has focus.
-            Case 27
+            Case System.Windows.Forms.Keys.Escape
                 xcmd("QUITTER")
         End Select
         eventArgs.KeyChar = Chr(KeyAscii)

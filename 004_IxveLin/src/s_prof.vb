@@ -51,8 +51,8 @@ Friend Class s_prof
         Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
         ' Enter validates, Escape cancels.
         Select Case KeyAscii
-            Case 13 : valide()
-            Case 27 : annule()
+            Case System.Windows.Forms.Keys.Return : valide()
+            Case System.Windows.Forms.Keys.Escape : annule()
         End Select
         eventArgs.KeyChar = Chr(KeyAscii)
         If KeyAscii = 0 Then
