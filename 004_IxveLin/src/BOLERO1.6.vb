@@ -730,7 +730,7 @@ Partial Module BOLERO1
 																																		Case "ADD80_MAXADD80" : w = CStr(System.Math.Abs(CInt(pied.Tige_TxMaxAdd80)))
 																																		Case "ADD80_MU" : w = valMOM(pied.Tige_Add80_Mu, False)
 																																		Case "ADD80_MUV" : w = valMOM(pied.Tige_Add80_Muv, False)
-																																		Case "ADD80_NUCMBMAX" : w = CStr(pied.Tige_Add80_nucmbmax.Name)
+																																		Case "ADD80_NUCMBMAX" : w = pied.Tige_Add80_nucmbmax.Name
 																																		Case "ADD80_NUCMBMAX_NUPOS" : w = CStr(pied.Tige_Add80_nucmbmax_nupos)
 																																		Case "ADD80_NUCMBMAX_NOMPOS"
 																																			ii = pied.Tige_Add80_nucmbmax_nupos

@@ -86,7 +86,7 @@ Friend Class XX_AJ_XCAS
         avrec = sys(20) = 1
 
         '--> destiné à la ligne de commande
-        phi = caltxt(CStr(txtCoefPHI.Text), True, False)
+        phi = caltxt(txtCoefPHI.Text, True, False)
         ' phi must lie between 0 and 1, and this is checked only in the ML version.
         If rac = "ML" AndAlso (phi < 0 Or phi > 1) Then
             Call affmsg(-578, "", "", "", "")
