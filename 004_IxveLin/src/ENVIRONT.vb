@@ -1,7 +1,5 @@
 Option Strict Off
 Option Explicit On
-Imports VB = Microsoft.VisualBasic
-Imports Microsoft.VisualBasic.Compatibility
 ''' <summary>
 ''' Options\Environnement: shows and writes the INI keys that init_données_prog (ENVIRON, MOUSE,
 ''' USE.FONT.WINDOWS, AFF.NOTAS.FONT.*, ENVIRON.MNUDER.*, CALCULER_FIC_DER, OpenData_OnFileByCmdLine,

@@ -1,7 +1,6 @@
 Option Strict Off
 Option Explicit On
 Imports VB = Microsoft.VisualBasic
-Imports VB6 = Microsoft.VisualBasic.Compatibility.VB6
 ''' <summary>
 ''' Start of the applications manager, the list reader that matches sauvApplic, and the list,
 ''' key and menu events.

@@ -1,7 +1,5 @@
 Option Strict Off
 Option Explicit On
-Imports System.Math
-Imports METAL
 
 Partial Module PrfCmb_Module
 
