@@ -84,8 +84,7 @@ Partial Module BOLERO1
     ''' The text after the key word of the line last read by LectDecode, with its case and spaces.
     ''' </summary>
     Private Function Reste_Ligne() As String
-        Dim s As String = Trim(LineDecode)
-        Return Trim(Mid(s, Len(xac(1)) + 1))
+        Return Trim(Mid(Trim(LineDecode), Len(xac(1)) + 1))
     End Function
 
     ''' <summary>

@@ -108,8 +108,7 @@ Partial Friend Class G_APPLICATIONS
 
 	''' <summary>The item's place in AppItm is in its Num column (Col_Ordre), whatever the sort.</summary>
 	Private Sub ListView_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ListView.Click
-		Dim Index As Short = ListView.GetIndex(eventSender)
-		Dim itm As System.Windows.Forms.ListViewItem = ListView.Item(Index).FocusedItem
+		Dim itm As System.Windows.Forms.ListViewItem = ListView.Item(ListView.GetIndex(eventSender)).FocusedItem
 		If itm Is Nothing Then Exit Sub
 		If itm.SubItems.Count > Col_Ordre Then
 			allum(CShort(Val(itm.SubItems(Col_Ordre).Text)))
@@ -130,8 +129,7 @@ Partial Friend Class G_APPLICATIONS
 		DerButtonMouse = Button
 		' The right button opens the Elément menu on the item under the pointer.
 		If Button = e_MouseButton.RIGHT Then
-			Dim lvw As System.Windows.Forms.ListView = ListView.Item(ListView.GetIndex(eventSender))
-			Dim itm As System.Windows.Forms.ListViewItem = lvw.GetItemAt(eventArgs.X, eventArgs.Y)
+			Dim itm As System.Windows.Forms.ListViewItem = ListView.Item(ListView.GetIndex(eventSender)).GetItemAt(eventArgs.X, eventArgs.Y)
 			If Not itm Is Nothing Then
 				itm.Focused = True
 				ListView_Click(eventSender, eventArgs)
