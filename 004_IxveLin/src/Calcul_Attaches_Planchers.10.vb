@@ -421,7 +421,7 @@ Partial Module Calcul_Attaches_Planchers
         Dim n, J0 As Short
         ' At most 20 messages are drawn, and fewer if the error count or the display option is
         ' smaller.
-        n = minis(att.nberr, OptAffAtt(3).Aff_NbErr, 20, -939393, -939393, -939393, -939393)
+        n = minis(att.nberr, OptAffAtt(e_typatt.Sol_Attache).Aff_NbErr, 20, -939393, -939393, -939393, -939393)
         If n > 0 Then
             ' s is sized to n and filled from index 1. Nothing is drawn when there are no errors.
             Dim s(n) As String

@@ -107,7 +107,7 @@ Partial Module Calcul_Attaches_Planchers
             End If
 
             'nom profil poteau: Elevation de la liste de pieces
-            If OptAffAtt(3).Elev_NomSec_P Then
+            If OptAffAtt(e_typatt.Sol_Attache).Elev_NomSec_P Then
                 Gcsize(5 * VueAtt_Prof_csize, 0.6) 'hauteur=0.15=3 lignes si interl=0.6
                 TraitTx(res.txtrv_P, PouTxt_draw, att.P_pb_colli)
 
@@ -296,7 +296,7 @@ Partial Module Calcul_Attaches_Planchers
         End If
 
         'nom profil solive: Elevation de la liste de pieces
-        If OptAffAtt(3).Elev_NomSec_S Then
+        If OptAffAtt(e_typatt.Sol_Attache).Elev_NomSec_S Then
             Gcsize(5 * VueAtt_Prof_csize, 0.6) 'hauteur voulue pour avoir 3 lignes
             TraitTx(res.txtrv_S, PouTxt_draw, False)
             gmove(xcot(1), Sy) : glorg(e_lorg.sup_milieu)
@@ -376,7 +376,7 @@ Partial Module Calcul_Attaches_Planchers
                 Next i
 
                 'cotation des boulons et de la cornière
-                If OptAffAtt(3).AffCota Then
+                If OptAffAtt(e_typatt.Sol_Attache).AffCota Then
                     aff_cot_corniere(att, ycot_h, yv, S_sec, P_sec, C_Sec, ix, xv, dtMail, NcotPv, y_bou_sup, y_bou_inf, x_cla, y1s, y2s, iy)
                 End If
             Case METAL.e_typ_elt_connec.plat_plié

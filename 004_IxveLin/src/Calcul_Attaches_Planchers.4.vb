@@ -18,8 +18,8 @@ Partial Module Calcul_Attaches_Planchers
         If rac = "JV" Then
             ' The mode and error count come from the form only when rac is "JV". Otherwise the
             ' saved values are those already in OptAffAtt(3).
-            OptAffAtt(3).ModeDessin = frm.cmb_ModeDessin.SelectedIndex
-            OptAffAtt(3).Aff_NbErr = cmn_ml_jv.caltxt(frm.txtNbErr.text)
+            OptAffAtt(e_typatt.Sol_Attache).ModeDessin = frm.cmb_ModeDessin.SelectedIndex
+            OptAffAtt(e_typatt.Sol_Attache).Aff_NbErr = cmn_ml_jv.caltxt(frm.txtNbErr.text)
         End If
         ' Affichage solive | potelets
         AffVueAtt_SolPou_elev = frm.chkVueAttache_SolPou_Elev.Checked
@@ -31,7 +31,7 @@ Partial Module Calcul_Attaches_Planchers
         ' Nota interligne
         VueAtt_Nota_Interligne = DBLval(frm.txtVueAtt_Nota_Interligne.Text)
         ' Profils
-        OptAffAtt(3).Elev_NomSec_P = frm.chkVueAtt_Prof_Name.Checked
+        OptAffAtt(e_typatt.Sol_Attache).Elev_NomSec_P = frm.chkVueAtt_Prof_Name.Checked
         VueAtt_Prof_csize = DBLval(frm.txtVueAtt_Prof_Csize.Text)
         ' A zero, negative or unreadable size is forced to 1. Loading does not reapply this rule.
         If VueAtt_Prof_csize <= 0 Then

@@ -600,7 +600,7 @@ Partial Module Calcul_Attaches_Planchers
         DessinSoliveElev(att, 1, xv + (P_pro.h - P_pro.tw) / 2, yv, AfAxePou, aff_nota, aff_att_txtrv, res)
 
         ' ------Libellé du profilé porteur en élévation
-        If Not CMN_PTQ_ATT.OptAffAtt(3).Elev_NomSec_P Then Exit Sub
+        If Not CMN_PTQ_ATT.OptAffAtt(e_typatt.Sol_Attache).Elev_NomSec_P Then Exit Sub
 
         Gcsize(5 * VueAtt_Prof_csize, 0.6)
         glorg(e_lorg.inf_gauche)
@@ -752,7 +752,7 @@ Partial Module Calcul_Attaches_Planchers
             DessinSoliveElev(att, 1, xv, yv, AfAxePou, aff_nota, aff_att_txtrv, res)
 
             ' ------Libellé du profilé porteur en élévation
-            If CMN_PTQ_ATT.OptAffAtt(3).Elev_NomSec_P Then
+            If CMN_PTQ_ATT.OptAffAtt(e_typatt.Sol_Attache).Elev_NomSec_P Then
                 Gcsize(5 * VueAtt_Prof_csize, 0.6)
                 glorg(e_lorg.inf_gauche)
                 gldir(90)
