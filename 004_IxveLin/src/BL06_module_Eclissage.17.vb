@@ -405,7 +405,7 @@ Partial Module BL06_module_Eclissage
         BL06_Init_graph()
         GRAPH.Gdegre()
 
-        If Math.Abs(qtyp) <> 9 Then
+        If Math.Abs(qtyp) <> GRAPH.e_Periph_graph.fic_dxf Then
             MsgAssOK(Math.Round(Eclisse.txtrv * 100), Eclisse.nberr = 0, "")
             Select Case template.Aff_Tpl(template.nutpl)
                 Case e_tpl_type.BA_Norm : TPL_draw(qtyp)

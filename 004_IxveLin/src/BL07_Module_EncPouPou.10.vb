@@ -476,10 +476,10 @@ Partial Module BL07_Module_EncPouPou
         VecR2d.y = rtr * Sn
 
         GRAPH.G_Gzon = False
-        ' Output type 9 skips the check result, title block and error list; only the views are
+        ' DXF output skips the check result, title block and error list; only the views are
         ' drawn.
         Select Case Math.Abs(qtyp)
-            Case 9
+            Case GRAPH.e_Periph_graph.fic_dxf
             Case Else
                 ' The work ratio is shown as a rounded percentage: txtrv = 0.873 gives 87. The
                 ' check is OK only when nberr is 0.

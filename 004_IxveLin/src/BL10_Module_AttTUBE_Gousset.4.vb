@@ -381,7 +381,7 @@ Partial Module BL10_Module_AttTUBE_Gousset
         BL10_cal_lng_bar(lp)
 
         'affichage notas
-        If Abs(qtyp) <> 9 Then
+        If Abs(qtyp) <> e_Periph_graph.fic_dxf Then
             Dim Aff_Note As Boolean
             If sys(20) = 1 Then
                 Dim important As Boolean
@@ -432,7 +432,7 @@ Partial Module BL10_Module_AttTUBE_Gousset
         G_Gzon = False
 
         'cartouche
-        If Abs(qtyp) <> 9 Then
+        If Abs(qtyp) <> e_Periph_graph.fic_dxf Then
             Gcsize(6, 0.6)
 
             Select Case Aff_Tpl(nutpl)

@@ -58,7 +58,7 @@ Partial Module BL11_Module_AttTUBE_Soudés
         Call MsgAssOK(Math.Round(Att11.txtrv * 100), Att11.nberr = 0)
 
         GRAPH.G_Gzon = False
-        If Math.Abs(qtyp) <> 9 Then
+        If Math.Abs(qtyp) <> GRAPH.e_Periph_graph.fic_dxf Then
             Select Case template.Aff_Tpl(template.nutpl)
             Case 2
                 Call template.TPL_draw(qtyp)

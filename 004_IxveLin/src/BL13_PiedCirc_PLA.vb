@@ -1405,7 +1405,7 @@ p_ERR:
         '
         ' template
         Select Case Math.Abs(qtyp)
-            Case 9
+            Case GRAPH.e_Periph_graph.fic_dxf
             Case Else
                 Select Case template.Aff_Tpl(template.nutpl)
                     Case 2

@@ -491,7 +491,7 @@ Module BL12_PiedRect
         GRAPH.Gdegre()
         MsgAssOK(Math.Round(PiedR.txtrv * 100), (PiedR.nberr = 0))
         G_Gzon = False
-        If Math.Abs(qtyp) <> 9 Then
+        If Math.Abs(qtyp) <> e_Periph_graph.fic_dxf Then
             Select Case template.Aff_Tpl(template.nutpl)
                 Case e_tpl_type.BA_Norm : template.TPL_draw(qtyp)
                 Case e_tpl_type.ML_Norm : BL_GRAPH.MLcartouche(qtyp)
