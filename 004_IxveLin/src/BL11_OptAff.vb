@@ -143,8 +143,8 @@ Partial Friend Class BL11_OptAff
 
     Private Sub BL11_OptAff_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         Select Case Asc(eventArgs.KeyChar)
-            Case 13 : xcmd("VALIDER")
-            Case 27 : xcmd("QUITTER")
+            Case Keys.Enter : xcmd("VALIDER")
+            Case Keys.Escape : xcmd("QUITTER")
         End Select
     End Sub
 

@@ -172,8 +172,8 @@ Partial Friend Class BL13_OptAff
 
     Private Sub BL13_OptAff_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         Select Case Asc(eventArgs.KeyChar)
-            Case 13 : xcmd("VALIDER")
-            Case 27 : xcmd("QUITTER")
+            Case Keys.Enter : xcmd("VALIDER")
+            Case Keys.Escape : xcmd("QUITTER")
         End Select
     End Sub
 
