@@ -203,18 +203,17 @@ Partial Friend Class BL16
     ''' </summary>
     Private Sub chkAutoVerif_Click()
 
-        Dim qat As Short = 16
-        If OptAffAtt(qat).AutoVerif And Not iniLoadForm Then VerifAuto()
+        If OptAffAtt(attTYP).AutoVerif And Not iniLoadForm Then VerifAuto()
         ' Validate and Apply are needed only in manual mode. In automatic mode every edit already
         ' runs the check.
-        imgVALIDER.Visible = Not OptAffAtt(qat).AutoVerif
-        imgAPPLIQUER.Visible = Not OptAffAtt(qat).AutoVerif
+        imgVALIDER.Visible = Not OptAffAtt(attTYP).AutoVerif
+        imgAPPLIQUER.Visible = Not OptAffAtt(attTYP).AutoVerif
         ' The ON icon is shown while checking is off and the OFF icon while it is on, so each icon
         ' offers the opposite state.
-        imgAUTOCALCUL_ON.Visible = Not OptAffAtt(qat).AutoVerif
-        imgAUTOCALCUL_OFF.Visible = OptAffAtt(qat).AutoVerif
+        imgAUTOCALCUL_ON.Visible = Not OptAffAtt(attTYP).AutoVerif
+        imgAUTOCALCUL_OFF.Visible = OptAffAtt(attTYP).AutoVerif
         ' Stores the choice under the nprg section so it survives a restart.
-        wcfgInt(nprg, "AutoVerif", OptAffAtt(qat).AutoVerif)
+        wcfgInt(nprg, "AutoVerif", OptAffAtt(attTYP).AutoVerif)
     End Sub
     Private Sub imgAUTOCALCUL_OFF_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles imgAUTOCALCUL_OFF.Click
         ' The flag must change first because chkAutoVerif_Click reads it.
