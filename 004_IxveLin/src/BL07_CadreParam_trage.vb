@@ -149,7 +149,7 @@ Partial Friend Class BL07
         VerifAuto()
     End Sub
 
-    Private Sub chk_Calcul_SecRDM_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) _
+    Private Sub chk_VerifSecRDM_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) _
     Handles chk_VerifSecRDM.CheckStateChanged
         If IsInitializing Then Exit Sub
         VerifAuto()
