@@ -43,7 +43,7 @@ Partial Module BL10_Module_AttTUBE_Gousset
 
         Dim nPin As Short
         Dim nF_x_Maxi As Short, nFiletageNoCis As Short
-        Dim nBolCadre As Short, nbdJudas As Short, nBolTaux As Short
+        Dim nucolA As Short, nucolU As Short, nucolR As Short
         Dim angle_P As Single
 
         Dim H0 As Single 'Hauteur mini du gousset
@@ -55,9 +55,9 @@ Partial Module BL10_Module_AttTUBE_Gousset
             AntDim = "      \                    \ ###0.00 mm     !   ##0.00 (#0.00%) &"
             AntupF2 = "      \                    \ ###0.00 kg/cm2 !   ##0.00 (#0.00%) &"
             AntupF1 = "      \                    \ ###0.00 kg/cm2 ! #*##0.00 (#0.00%) &"
-            nBolCadre = 3
-            nbdJudas = 4
-            nBolTaux = 5
+            nucolA = 3
+            nucolU = 4
+            nucolR = 5
 
             'Affichage Pour le cadre compose.
             If att10.FiletageNoCis Then
@@ -80,15 +80,15 @@ Partial Module BL10_Module_AttTUBE_Gousset
                     RTFtab_Raz()
                     RTFtab_inicol(1, "", 6, "", "", 1, "G", 5)
                     RTFtab_inicol(2, "Val", 2, "", "", 1, "D", 5)
-                    RTFtab_inicol(nBolCadre, "Adm", 2, "", "", 1, "D", 5)
-                    RTFtab_inicol(nbdJudas, "Unités", 2, "", "", 1, "G", 5)
-                    RTFtab_inicol(nBolTaux, "Taux - Commentaires", 6, "", "", 1, "G", 5)
+                    RTFtab_inicol(nucolA, "Adm", 2, "", "", 1, "D", 5)
+                    RTFtab_inicol(nucolU, "Unités", 2, "", "", 1, "G", 5)
+                    RTFtab_inicol(nucolR, "Taux - Commentaires", 6, "", "", 1, "G", 5)
 
 
                     Call RTFtab_Start(rtf, titre, True, True, False, 0)
                     RTFtab_text(1) = "Fx Maxi"
                     RTFtab_text(2) = FormatEFP(att10.diag(iD).gchp.fxmax, RTF_module.e_ZeroMode.formated)
-                    RTFtab_text(nbdJudas) = Unit_EFP()
+                    RTFtab_text(nucolU) = Unit_EFP()
                     Call RTFtab_WriteLine(rtf, False, False, False, 1, False)
 
                     ' A diagonal with zero force gets only its force line, and its table is
@@ -108,7 +108,7 @@ Partial Module BL10_Module_AttTUBE_Gousset
                     AntBou = "Boulons " & CStr(att10.diag(iD).gchp.Bou_NX * att10.diag(iD).gchp.Bou_NY) & libbou & ChgComma(CStr(att10.diag(iD).gchp.BouDia.diabou) & " " & CStr(att10.BouClasse.ClasBou), "", "", "", "", "", "")
                     If uRTF Then
                         RTFtab_text(1) = AntBou
-                        RTFtab_text(nBolTaux) = "dtr=" & valDIM(att10.diag(iD).gchp.BouDia.DiaTrou, False, False) & Unit_DIM()
+                        RTFtab_text(nucolR) = "dtr=" & valDIM(att10.diag(iD).gchp.BouDia.DiaTrou, False, False) & Unit_DIM()
 
                         Call RTFtab_WriteLine(rtf, False, False, False, 1, False)
                     Else
@@ -117,7 +117,7 @@ Partial Module BL10_Module_AttTUBE_Gousset
                     s(1) = "Cisaillement"
                     v(2) = att10.diag(iD).gchp.Bou_Sigma
                     v(4) = att10.BouClasse.sig
-                    Call Prn_imSigm(rtf, AntupF2, nBolCadre, nbdJudas, nBolTaux)
+                    Call Prn_imSigm(rtf, AntupF2, nucolA, nucolU, nucolR)
 
                     'Gousset secondaire
                     If uRTF Then
@@ -125,13 +125,13 @@ Partial Module BL10_Module_AttTUBE_Gousset
                         Call RTFtab_WriteLine(rtf, False, False, False, 1, False)
                         RTFtab_text(1) = "Section brute"
                         RTFtab_text(2) = FormatSEC(att10.diag(iD).gchp.GOU_H * att10.diag(iD).gchp.GOU_e)
-                        RTFtab_text(nbdJudas) = Unit_SEC()
-                        RTFtab_text(nBolTaux) = "=" & valDIM(att10.diag(iD).gchp.GOU_H, False, False) & "x" & valDIM(att10.diag(iD).gchp.GOU_e, False, False)
+                        RTFtab_text(nucolU) = Unit_SEC()
+                        RTFtab_text(nucolR) = "=" & valDIM(att10.diag(iD).gchp.GOU_H, False, False) & "x" & valDIM(att10.diag(iD).gchp.GOU_e, False, False)
                         Call RTFtab_WriteLine(rtf, False, False, False, 0, False)
                         RTFtab_text(1) = "Section nette"
                         RTFtab_text(2) = FormatSEC(SectNet(i))
-                        RTFtab_text(nbdJudas) = Unit_SEC()
-                        RTFtab_text(nBolTaux) = "=(" & valDIM(att10.diag(iD).gchp.GOU_H, False, False) & "-dtr)x" & valDIM(att10.diag(iD).gchp.GOU_e, False, False)
+                        RTFtab_text(nucolU) = Unit_SEC()
+                        RTFtab_text(nucolR) = "=(" & valDIM(att10.diag(iD).gchp.GOU_H, False, False) & "-dtr)x" & valDIM(att10.diag(iD).gchp.GOU_e, False, False)
                         Call RTFtab_WriteLine(rtf, False, False, False, 0, False)
                     Else
                         PrintLine(Nued, "   Calcul gousset de tube")
@@ -142,16 +142,16 @@ Partial Module BL10_Module_AttTUBE_Gousset
                         s(1) = "Epaisseur"
                         v(2) = att10.diag(iD).gchp.GOU_e
                         v(4) = epgou(i)
-                        Call Prn_imPdim(rtf, AntDim, nBolCadre, nbdJudas, nBolTaux)
+                        Call Prn_imPdim(rtf, AntDim, nucolA, nucolU, nucolR)
                     End If
                     s(1) = "Contrainte nette"
                     v(2) = att10.diag(iD).gchp.SGOU_SigNet
                     v(4) = att10.diag(iD).gchp.GOU_fy
-                    Call Prn_imSigm(rtf, AntupF2, nBolCadre, nbdJudas, nBolTaux)
+                    Call Prn_imSigm(rtf, AntupF2, nucolA, nucolU, nucolR)
                     s(1) = "Pression diamètrale"
                     v(2) = att10.diag(iD).gchp.SGOU_Pdia
                     v(5) = att10.diag(iD).gchp.GOU_fy
-                    Call Prn_imPdia(rtf, AntupF1, nBolCadre, nbdJudas, nBolTaux, angle_P)
+                    Call Prn_imPdia(rtf, AntupF1, nucolA, nucolU, nucolR, angle_P)
 
 
                     If att10.diag(iD).gchp.Gou_Pen Then
@@ -163,31 +163,31 @@ Partial Module BL10_Module_AttTUBE_Gousset
                             Call rtfPRINT(rtf, usin(Antxt), True, False, False)
                         Else
                             v(4) = att10.diag(iD).gchp.Pen_L_mini
-                            Call Prn_imDIMmin(rtf, AntDim, nBolCadre, nbdJudas, nBolTaux)
+                            Call Prn_imDIMmin(rtf, AntDim, nucolA, nucolU, nucolR)
                         End If
                         s(1) = "Soudure Gousset/Tube"
                         v(2) = Sou_GT(i)
                         v(4) = fy_Soudure
-                        Call Prn_imSigm(rtf, AntupF2, nBolCadre, nbdJudas, nBolTaux)
+                        Call Prn_imSigm(rtf, AntupF2, nucolA, nucolU, nucolR)
 
                         s(1) = "Cisaillement tube"
                         v(2) = Sou_T(i)
                         v(4) = fyTube(i)
-                        Call Prn_imSigm(rtf, AntupF2, nBolCadre, nbdJudas, nBolTaux)
+                        Call Prn_imSigm(rtf, AntupF2, nucolA, nucolU, nucolR)
                     Else
                         s(1) = "Epaisseur Chape"
                         v(2) = att10.diag(iD).gchp.Chp_E
                         v(4) = att10.diag(iD).gchp.Chp_E_mini
-                        Call Prn_imDIMmin(rtf, AntDim, nBolCadre, nbdJudas, nBolTaux)
+                        Call Prn_imDIMmin(rtf, AntDim, nucolA, nucolU, nucolR)
 
                         s(1) = "Soudure Gousset/Chape"
                         v(2) = SouGC(i)
                         v(4) = fy_Soudure
-                        Call Prn_imSigm(rtf, AntupF2, nBolCadre, nbdJudas, nBolTaux)
+                        Call Prn_imSigm(rtf, AntupF2, nucolA, nucolU, nucolR)
                         s(1) = "Soudure Chape/Tube"
                         v(2) = SouCT(i)
                         v(4) = fy_Soudure
-                        Call Prn_imSigm(rtf, AntupF2, nBolCadre, nbdJudas, nBolTaux)
+                        Call Prn_imSigm(rtf, AntupF2, nucolA, nucolU, nucolR)
                     End If
 
                     'gousset principal
@@ -196,7 +196,7 @@ Partial Module BL10_Module_AttTUBE_Gousset
                         Call RTFtab_WriteLine(rtf, False, False, False, 1, False)
                         RTFtab_text(1) = "Epaisseur"
                         RTFtab_text(2) = valDIM(att10.GOU_e, False, False)
-                        RTFtab_text(nbdJudas) = Unit_DIM()
+                        RTFtab_text(nucolU) = Unit_DIM()
                         Call RTFtab_WriteLine(rtf, False, False, False, 0, False)
                     Else
                         PrintLine(Nued, "   Calcul gousset sur poteau")
@@ -211,7 +211,7 @@ Partial Module BL10_Module_AttTUBE_Gousset
                     s(1) = "Pression diamètrale"
                     v(2) = att10.diag(iD).gchp.PGOU_Pdia
                     v(5) = att10.PGOU_fy
-                    Call Prn_imPdia(rtf, AntupF1, nBolCadre, nbdJudas, nBolTaux, angle_P)
+                    Call Prn_imPdia(rtf, AntupF1, nucolA, nucolU, nucolR, angle_P)
                     Call RTFtab_end(rtf, False)
                 End If
             Next i
