@@ -15,7 +15,7 @@ Partial Module BL07_Module_EncPouPou
         Dim formL, formH As String
         Dim iC1, iC2, iC5, iC12, iC31, iC61, iC62, iC71, iC72 As Short
         Dim jmax As Short
-        Dim sæ, lmaxx, smaxy As Single
+        Dim aMAX, lmaxx, smaxy As Single
         Dim iWLD, iPLA As Short
 
         ' --------
@@ -94,7 +94,7 @@ Partial Module BL07_Module_EncPouPou
                 'validation de la ligne
                 RTFtab_WriteLine(rtf, False, False, False, 0, False)
                 ' calcul du maximum
-                maxF(iPLA, sæ, smaxy, lmaxx)
+                maxF(iPLA, aMAX, smaxy, lmaxx)
             Next iPLA
 
             'linge de l'âme
@@ -117,7 +117,7 @@ Partial Module BL07_Module_EncPouPou
                 ' validation de la ligne
                 RTFtab_WriteLine(rtf, False, False, False, 0, False)
                 'calcul du maximum
-                maxW(iWLD, sæ, smaxy, lmaxx)
+                maxW(iWLD, aMAX, smaxy, lmaxx)
             Next iWLD
             ' The totals row appears only when the welds were computed, because it fills the
             ' utilisation column, which exists only in that case.
@@ -125,7 +125,7 @@ Partial Module BL07_Module_EncPouPou
                 ' Total Maximum
                 RTFtab_init_Text()
                 RTFtab_text(1) = "Total & Maximum"
-                RTFtab_val(iC2, sæ, 0, False, e_ZeroMode.formated)      ' epaisseurs
+                RTFtab_val(iC2, aMAX, 0, False, e_ZeroMode.formated)      ' epaisseurs
                 RTFtab_val(iC12, smaxy, 0, False, e_ZeroMode.formated)  ' taux de travail
                 RTFtab_val(iC5, lmaxx, 0, False, e_ZeroMode.formated) ' longueurs
                 RTFtab_WriteLine(rtf, False, False, False, 0, False)
@@ -157,7 +157,7 @@ Partial Module BL07_Module_EncPouPou
                 v(2) = a07_VAL.PLaD.WldF(jmax).a_cal * 1000 : v(3) = a07_VAL.PLaD.WldF(jmax).alpha : v(4) = a07_VAL.PLaD.WldF(jmax).lng * 1000 : v(5) = a07_VAL.PLaD.WldF(jmax).p0.x * 1000 : v(6) = a07_VAL.PLaD.WldF(jmax).p0.y * 1000 : v(7) = a07_VAL.PLaD.WldF(jmax).p1.x * 1000 : v(8) = a07_VAL.PLaD.WldF(jmax).p1.y * 1000 : v(9) = a07_VAL.PLaD.WldF(jmax).txtrv * 100
                 Pusin(formL, True)
                 ' calcul du maximum
-                maxF(iPLA, sæ, smaxy, lmaxx)
+                maxF(iPLA, aMAX, smaxy, lmaxx)
 
             Next iPLA
 
@@ -169,7 +169,7 @@ Partial Module BL07_Module_EncPouPou
                 v(2) = a07_VAL.PLaD.WldW(jmax).a_cal * 1000 : v(3) = a07_VAL.PLaD.WldW(jmax).alpha : v(4) = a07_VAL.PLaD.WldW(jmax).lng * 1000 : v(5) = a07_VAL.PLaD.WldW(jmax).p0.x * 1000 : v(6) = a07_VAL.PLaD.WldW(jmax).p0.y * 1000 : v(7) = a07_VAL.PLaD.WldW(jmax).p1.x * 1000 : v(8) = a07_VAL.PLaD.WldW(jmax).p1.y * 1000 : v(9) = a07_VAL.PLaD.WldW(jmax).txtrv * 100
                 Pusin(formL, True)
                 ' calcul du maximum
-                maxW(iWLD, sæ, smaxy, lmaxx)
+                maxW(iWLD, aMAX, smaxy, lmaxx)
 
             Next iWLD
 
@@ -177,7 +177,7 @@ Partial Module BL07_Module_EncPouPou
             formH = "Total et Maximum          ;##;   ;######;    ;    ;    ;    ;####"
             ' The total throat and total length use the same ×1000 scale as the rows above, and
             ' the maximum utilisation uses ×100.
-            v(1) = sæ * 1000 : v(2) = lmaxx * 1000 : v(3) = smaxy * 100
+            v(1) = aMAX * 1000 : v(2) = lmaxx * 1000 : v(3) = smaxy * 100
             Pusin(formH, True)
 
         End If
