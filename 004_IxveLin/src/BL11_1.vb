@@ -662,7 +662,7 @@ Partial Module BL11_Module_AttTUBE_Soudés
         'INPUT: Nvt affichage
 
 
-        Dim nudiag As Short, toto As Short
+        Dim nudiag As Short, w As Short
         Dim b As Single, Nmax As Single, h As Single
         Dim cas As Short
 
@@ -670,8 +670,8 @@ Partial Module BL11_Module_AttTUBE_Soudés
         t0 = Att11.memb.epaisseur
         '***************************************************************************************************************************
 
-        toto = 7
-        Att11.NuArticle(toto) = 64213
+        w = 7
+        Att11.NuArticle(w) = 64213
         '1.25Npl[a0t0^3/a1t1^2]^(1/4)
         'Pour une barre 40x40x4  -  Ats=5.287 et Nply=100.5 toujours en daN 
         '(à mapper en euro pour avoir 1.25*10.05*10^-2*KN=1.25Npl en dan)
@@ -685,13 +685,13 @@ Partial Module BL11_Module_AttTUBE_Soudés
             ' reused to hold Np.
             If Nmax < 0 Then
                 With Att11.diag(nudiag)
-                    .ResRuineBarre.fRuine(toto) = t_fRuine.fr_n
-                    .ResRuineBarre.ValRuine(toto) = Nmax
-                    .ResRuineBarre.CasRuine(toto) = cas
+                    .ResRuineBarre.fRuine(w) = t_fRuine.fr_n
+                    .ResRuineBarre.ValRuine(w) = Nmax
+                    .ResRuineBarre.CasRuine(w) = cas
                     Nmax = .ResRuineBarre.Np
                     ' Here h is the brace wall thickness. Example: t0 = 4, b = 40 and h = 4 give
                     ' (64/640)^0.25, about 0.56, so the resistance is about 0.70*Np.
-                    .ResRuineBarre.ValMaxRuine(toto) = 1.25 * Nmax * ((t0 ^ 3 / b / h ^ 2) ^ 0.25)
+                    .ResRuineBarre.ValMaxRuine(w) = 1.25 * Nmax * ((t0 ^ 3 / b / h ^ 2) ^ 0.25)
                 End With
             End If
 
