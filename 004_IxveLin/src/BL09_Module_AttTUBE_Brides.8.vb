@@ -385,7 +385,7 @@ Partial Module BL09_Module_AttTUBE_Brides
 #Region "note"
 
     Public Sub BL09_NoteLoad(ByRef f As String)
-        Dim toto As String
+        Dim ligne As String
         Dim no As String
         Dim GChaine As String
         Dim n As Short
@@ -400,19 +400,19 @@ Partial Module BL09_Module_AttTUBE_Brides
 
         Do Until EOF(fno)
             GChaine = LineInput(fno)
-            toto = Trim$(GChaine)
+            ligne = Trim$(GChaine)
 
-            n = InStr(toto, " ")
+            n = InStr(ligne, " ")
             If n = 0 Then
                 no = ""
             Else
-                no = Trim$(Mid$(toto, n))
+                no = Trim$(Mid$(ligne, n))
             End If
 
             GChaine = " "
             ' Splits the line on spaces into at most 30 columns. Lst(1) is the keyword, and later
             ' columns are read as numbers.
-            Call DecompString(toto, GChaine, 30, Lst, NbColonneOK, False)
+            Call DecompString(ligne, GChaine, 30, Lst, NbColonneOK, False)
 
             For n = 1 To NbColonneOK
                 ValNum(n) = Val(Lst(n))
