@@ -156,7 +156,7 @@ Partial Module BL11_Module_AttTUBE_Soudés
                             Case "ATT.NUM" : nuatt = xai(2)
                             Case "EFF01", "EFF02"
                                 ' EFF0k case N V M: the chord forces at side k.
-                                If 0 < nuatt And nuatt <= 40 And 0 < xai(2) And xai(2) <= 80 Then
+                                If 0 < nuatt And nuatt <= 40 And 0 < xai(2) And xai(2) <= MAXCAS Then
                                     nbAtt = Math2d.maxi(nuatt, nbAtt)
                                     For i As Short = 1 To 3
                                         ATT_info(nuatt).eff0(CShort(Right(xac(1), 1)), xai(2), i) = xas(2 + i)
@@ -180,7 +180,7 @@ Partial Module BL11_Module_AttTUBE_Soudés
                                 Case "ATT.NUM" : nuatt = xai(2)
                                 Case "EFF"
                                     ' EFF case N: the brace's axial force.
-                                    If 0 < nuatt And nuatt <= 40 And 0 < xai(2) And xai(2) <= 80 Then
+                                    If 0 < nuatt And nuatt <= 40 And 0 < xai(2) And xai(2) <= MAXCAS Then
                                         nbAtt = Math2d.maxi(nuatt, nbAtt)
                                         ATT_info(nuatt).eff(nudiag, xai(2), 1) = xad(3)
                                     End If
