@@ -199,27 +199,27 @@ Partial Friend Class BL15
         '----- POINT, ALIGN 
         For i = 1 To 3
             With cmbPointX.Item(i)
-                .Items.Add((CStr("-")))
-                .Items.Add((CStr("0")))
-                .Items.Add((CStr("+")))
+                .Items.Add("-")
+                .Items.Add("0")
+                .Items.Add("+")
                 .SelectedIndex = 1
             End With
             With cmbPointZ.Item(i)
-                .Items.Add((CStr("-")))
-                .Items.Add((CStr("0")))
-                .Items.Add((CStr("+")))
+                .Items.Add("-")
+                .Items.Add("0")
+                .Items.Add("+")
                 .SelectedIndex = 1
             End With
             With cmbAlignX.Item(i)
-                .Items.Add((CStr("-")))
-                .Items.Add((CStr("0")))
-                .Items.Add((CStr("+")))
+                .Items.Add("-")
+                .Items.Add("0")
+                .Items.Add("+")
                 .SelectedIndex = 1
             End With
             With cmbAlignZ.Item(i)
-                .Items.Add((CStr("-")))
-                .Items.Add((CStr("0")))
-                .Items.Add((CStr("+")))
+                .Items.Add("-")
+                .Items.Add("0")
+                .Items.Add("+")
                 .SelectedIndex = 1
             End With
         Next i
@@ -227,8 +227,8 @@ Partial Friend Class BL15
         '----- COMBO DU MODE (RDM/BETON)
 
         With cmbModeCalcul
-            .Items.Add((CStr("RDM")))
-            .Items.Add((CStr("ACIER_BETON")))
+            .Items.Add("RDM")
+            .Items.Add("ACIER_BETON")
         End With
 
         ' Cleared before affi_val, which sets it again itself and then restores this False value.

@@ -1068,9 +1068,9 @@ Module BL15_PlaqBou_NyMxMz
         FileOpen(uf, f, OpenMode.Input, OpenAccess.Default, OpenShare.Default, -1)
         Try
         'Modif 19-10-09
-        s = CStr(LineInput(uf))
+        s = LineInput(uf)
         ' Lines starting with ' are comments.
-        s = CStr(LineInput(uf))
+        s = LineInput(uf)
         '-----
         Do While Not EOF(uf)
             LectDecode(uf, True, False)
