@@ -232,7 +232,7 @@ Partial Module BL06_module_Eclissage
                     ' Keys are matched by string order, so any key sorting between "GR1" and "GR2"
                     ' lands here and the text after "GR" becomes the group index into BouAME.
                     Case "GR1" To "GR" & CStr(2)
-                        nugrp = CShort(CStr(Mid(xac(1), 3)))
+                        nugrp = CShort(Mid(xac(1), 3))
                         Eclisse.BouAme_NbGrp = maxi(Eclisse.BouAme_NbGrp, nugrp)
                         BL06_LoadGrpBou(Eclisse.BouAME(nugrp), nlf)
 
@@ -275,7 +275,7 @@ Partial Module BL06_module_Eclissage
                     ' Same string-order match as the web groups; the digits after "GR" index
                     ' BouAIL, and the group count only ever grows to the highest index read.
                     Case "GR1" To "GR" & CStr(2)
-                        nugrp = CShort(CStr(Mid(xac(1), 3)))
+                        nugrp = CShort(Mid(xac(1), 3))
                         Eclisse.BouAil_NbGrp = maxi(Eclisse.BouAil_NbGrp, nugrp)
                         BL06_LoadGrpBou(Eclisse.BouAIL(nugrp), nlf)
 
