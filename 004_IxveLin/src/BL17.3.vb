@@ -1,4 +1,4 @@
-﻿Imports RTFENGINECOMLib
+Imports RTFENGINECOMLib
 Imports System.Math
 Imports IxveLin.COMMUN
 Imports IxveLin.CONSTANT
