@@ -1,6 +1,3 @@
-Imports IxveLin.COMMUN
-Imports IxveLin.METAL
-
 Partial Friend Class BL06
     Inherits System.Windows.Forms.Form
 

@@ -1,6 +1,3 @@
-Imports IxveLin.COMMUN
-Imports IxveLin.METAL
-
 Partial Module BL06_module_Eclissage
 
     ''' <summary>

@@ -1,5 +1,3 @@
-Imports System.Math
-
 Partial Module BL07_Module_EncPouPou
 
 #Region "BL07_calcul"

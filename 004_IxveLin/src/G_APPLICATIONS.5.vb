@@ -1,6 +1,5 @@
 Option Strict Off
 Option Explicit On
-Imports VB = Microsoft.VisualBasic
 ''' <summary>
 ''' Start of the applications manager, the list reader that matches sauvApplic, and the list,
 ''' key and menu events.
