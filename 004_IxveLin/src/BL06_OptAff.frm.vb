@@ -315,10 +315,10 @@ Partial Friend Class BL06_OptAff
 
         ' 13 is Enter and 27 is Escape.
         Select Case KeyAscii
-            Case 13 'VALIDER
+            Case System.Windows.Forms.Keys.Return 'VALIDER
                 xcmd("VALIDER")
 
-            Case 27  'QUITTER 
+            Case System.Windows.Forms.Keys.Escape  'QUITTER 
                 xcmd("QUITTER")
 
         End Select

@@ -316,7 +316,7 @@ Partial Friend Class BL07_Impr
     Private Sub BL07_Impr_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
         ' Esc closes the form without validating.
-        If KeyAscii = 27 Then Call cmd("QUITTER")
+        If KeyAscii = System.Windows.Forms.Keys.Escape Then Call cmd("QUITTER")
         ' KeyAscii is never changed above, so the key passes through unchanged and only a value of
         ' 0 would be swallowed.
         eventArgs.KeyChar = Chr(KeyAscii)

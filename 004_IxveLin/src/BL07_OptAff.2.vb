@@ -538,9 +538,9 @@ Partial Friend Class BL07_OptAff
 		' Enter (13) validates and closes. Escape (27) closes without validating.
 		Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
 		Select Case KeyAscii
-			Case 13
+			Case System.Windows.Forms.Keys.Return
 				Me.xcmd("VALIDER")
-			Case 27
+			Case System.Windows.Forms.Keys.Escape
 				Me.xcmd("QUITTER")
 		End Select
 		' The key is written back unchanged. It is marked as handled only when KeyAscii is 0.

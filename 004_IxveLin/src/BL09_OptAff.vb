@@ -133,9 +133,9 @@ Friend Class BL09_OptAff
         ' checkbox has focus.
         Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
         Select Case KeyAscii
-            Case 13
+            Case System.Windows.Forms.Keys.Return
                 Call xcmd("VALIDER")
-            Case 27 : Call xcmd("QUITTER")
+            Case System.Windows.Forms.Keys.Escape : Call xcmd("QUITTER")
         End Select
         eventArgs.KeyChar = Chr(KeyAscii)
         If KeyAscii = 0 Then eventArgs.Handled = True

@@ -291,8 +291,8 @@ Partial Friend Class BL10_OptAff
         Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
         Select Case KeyAscii
             ' Enter validates and closes the form, and Escape quits without validating.
-            Case 13 : Call xcmd("VALIDER")
-            Case 27 : Call xcmd("QUITTER")
+            Case System.Windows.Forms.Keys.Return : Call xcmd("VALIDER")
+            Case System.Windows.Forms.Keys.Escape : Call xcmd("QUITTER")
         End Select
         ' The key is written back unchanged. It is marked handled only when its code is 0.
         eventArgs.KeyChar = Chr(KeyAscii)

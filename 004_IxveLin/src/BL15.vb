@@ -246,7 +246,7 @@ Partial Friend Class BL15
         '----- TRAITE LA PRESSION DES TOUCHES --------------------------
         Select Case KeyAscii
             ' Escape closes the form the same way as the Quit button.
-            Case 27             'ECHAP (sortie)
+            Case System.Windows.Forms.Keys.Escape             'ECHAP (sortie)
                 Call xcmd("QUITTER")
         End Select
 

@@ -392,7 +392,7 @@ FermerFichier:
 	
 	Private Sub txt2A_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles txt2A.KeyPress
 		Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
-		If KeyAscii = 13 Then
+		If KeyAscii = System.Windows.Forms.Keys.Return Then
 			txtB.Focus()
 		End If
 		eventArgs.KeyChar = Chr(KeyAscii)
@@ -403,7 +403,7 @@ FermerFichier:
 	
 	Private Sub txtB_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles txtB.KeyPress
 		Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
-		If KeyAscii = 13 Then
+		If KeyAscii = System.Windows.Forms.Keys.Return Then
 			txtC.Focus()
 		End If
 		eventArgs.KeyChar = Chr(KeyAscii)
@@ -414,7 +414,7 @@ FermerFichier:
 	
 	Private Sub txtC_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles txtC.KeyPress
 		Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
-		If KeyAscii = 13 Then
+		If KeyAscii = System.Windows.Forms.Keys.Return Then
 			txtTP.Focus()
 		End If
 		eventArgs.KeyChar = Chr(KeyAscii)
@@ -425,7 +425,7 @@ FermerFichier:
 	
 	Private Sub txtTP_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles txtTP.KeyPress
 		Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
-		If KeyAscii = 13 Then
+		If KeyAscii = System.Windows.Forms.Keys.Return Then
 			' Index 4 is case 5, the only case where the flange thickness field is active.
 			If cmbABAQ.SelectedIndex = 4 Then
 				txtTF.Focus()
@@ -441,7 +441,7 @@ FermerFichier:
 	
 	Private Sub txtTF_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles txtTF.KeyPress
 		Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
-		If KeyAscii = 13 Then
+		If KeyAscii = System.Windows.Forms.Keys.Return Then
 			txt2A.Focus()
 		End If
 		eventArgs.KeyChar = Chr(KeyAscii)

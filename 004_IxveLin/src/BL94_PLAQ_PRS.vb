@@ -198,7 +198,7 @@ End Sub
 Private Sub BL94_PLAQ_PRS_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles MyBase.KeyPress
     Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
     Select Case KeyAscii
-        Case 27    ' touche Echappement --> Annulation
+        Case System.Windows.Forms.Keys.Escape    ' touche Echappement --> Annulation
             Call Me.xcmd("QUITTER")
     End Select
     eventArgs.KeyChar = Chr(KeyAscii)
@@ -565,7 +565,7 @@ End Sub
 
 Private Sub txtA_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles txtA.KeyPress
     Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
-    If KeyAscii = 13 Then    'touche entrée
+    If KeyAscii = System.Windows.Forms.Keys.Return Then
         txtB.Focus()
     End If
     eventArgs.KeyChar = Chr(KeyAscii)
@@ -576,7 +576,7 @@ Private Sub txtB_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As
     Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
     ' Enter moves focus from B to C when the selected item index is 1, otherwise to T. From T it
     ' goes back to A.
-    If KeyAscii = 13 Then    'touche entrée
+    If KeyAscii = System.Windows.Forms.Keys.Return Then
         If imgcmb.SelectedItem.Index = 1 Then
             txtC.Focus()
         Else
@@ -598,7 +598,7 @@ End Sub
 
 Private Sub txtT_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles txtT.KeyPress
     Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
-    If KeyAscii = 13 Then    'touche entrée
+    If KeyAscii = System.Windows.Forms.Keys.Return Then
         txtA.Focus()
     End If
     eventArgs.KeyChar = Chr(KeyAscii)
@@ -607,7 +607,7 @@ End Sub
 
 Private Sub txtC_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles txtC.KeyPress
     Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
-    If KeyAscii = 13 Then    'touche entrée
+    If KeyAscii = System.Windows.Forms.Keys.Return Then
         txtT.Focus()
     End If
     eventArgs.KeyChar = Chr(KeyAscii)

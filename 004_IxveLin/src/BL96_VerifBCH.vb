@@ -106,7 +106,7 @@ Friend Class BL96_VerifBCH
         Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
         Select Case KeyAscii
             ' KeyPreview lets Esc reach the form even when a child control has focus.
-            Case 27 : xcmd("QUITTER")
+            Case System.Windows.Forms.Keys.Escape : xcmd("QUITTER")
         End Select
         eventArgs.KeyChar = Chr(KeyAscii)
         If KeyAscii = 0 Then eventArgs.Handled = True

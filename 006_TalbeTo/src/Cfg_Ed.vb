@@ -247,9 +247,9 @@ Friend Class Cfg_Ed
         Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
 
         Select Case KeyAscii
-            Case 13 '[\r]
+            Case System.Windows.Forms.Keys.Return
                 valide()
-            Case 27 ' [ESC]
+            Case System.Windows.Forms.Keys.Escape
                 annule()
             Case Else
         End Select

@@ -168,7 +168,7 @@ Friend Class EDITION
 
         ' KeyPreview is on, so Esc or Enter closes the form from any control. The key is then
         ' swallowed by setting it to Chr(0) and marking it handled.
-        If KeyAscii = 27 Or KeyAscii = 13 Then
+        If KeyAscii = System.Windows.Forms.Keys.Escape Or KeyAscii = System.Windows.Forms.Keys.Return Then
             KeyAscii = 0
             Me.Close()
         End If

@@ -585,7 +585,7 @@ Friend Class G_DOC
                 If nuline > 5 Then allum(nuline - 5)
             Case 40
                 If nuline < GDOC_Count - 4 Then allum(nuline + 5)
-            Case 46
+            Case System.Windows.Forms.Keys.Delete
                 If nuline > 0 Then xcmd("SUPPRIMER")
             ' Home and End jump to the first and last item.
             Case 36

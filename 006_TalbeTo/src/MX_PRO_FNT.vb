@@ -17,7 +17,7 @@ Public Class MX_PRO_FNT
 	End Sub
 	Private Sub MX_PRO_FNT_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
 		Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
-		If KeyAscii = 27 Then 'quitter
+		If KeyAscii = System.Windows.Forms.Keys.Escape Then 'quitter
 			xcmd("QUITTER")
 		End If
 		eventArgs.KeyChar = Chr(KeyAscii)

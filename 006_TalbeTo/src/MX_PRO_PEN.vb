@@ -22,7 +22,7 @@ Partial Public Class MX_PRO_PEN
 		Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
 		
 		' Esc closes the form through the same path as the quit button.
-		If KeyAscii = 27 Then
+		If KeyAscii = System.Windows.Forms.Keys.Escape Then
 			xcmd("QUITTER")
 		End If
 		eventArgs.KeyChar = Chr(KeyAscii)

@@ -23,7 +23,7 @@ Partial Public Class MX_RubricStyle
         Dim KeyAscii As Integer = AscW(eventArgs.KeyChar)
         ' Escape hands the quit command to xcmd instead of closing the form directly, so quitting
         ' goes through one path.
-        If KeyAscii = 27 Then
+        If KeyAscii = System.Windows.Forms.Keys.Escape Then
             xcmd("QUITTER")
         End If
         ' KeyAscii is written back so that any change made to it above reaches the control. As the

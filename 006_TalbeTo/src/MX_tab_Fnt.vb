@@ -374,11 +374,11 @@ fin:
 		Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
 		
 		Select Case KeyAscii
-			Case 13 ' Enter
+			Case System.Windows.Forms.Keys.Return
 				' Opens the dialog for the last clicked font only, whatever rows are picked.
 				If derFNT > 0 Then xcmd("MODIFIER" & "." & CStr(derFNT))
 				
-			Case 27 ' Escape
+			Case System.Windows.Forms.Keys.Escape
 				xcmd("QUITTER")
 				
 		End Select

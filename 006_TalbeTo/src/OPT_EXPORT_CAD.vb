@@ -54,7 +54,7 @@ Friend Class OPT_EXPORT_CAD
 	Private Sub OPT_EXPORT_CAD_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles MyBase.KeyPress
 		Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
 		' Escape is handled as QUITTER, so it goes through the same close path as the button.
-		If KeyAscii = 27 Then Call xcmd("QUITTER")
+		If KeyAscii = System.Windows.Forms.Keys.Escape Then Call xcmd("QUITTER")
 		eventArgs.KeyChar = Chr(KeyAscii)
 		If KeyAscii = 0 Then
 			eventArgs.Handled = True

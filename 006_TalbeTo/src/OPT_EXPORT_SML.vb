@@ -147,7 +147,7 @@ Friend Class OPT_EXPORT_SML
     Private Sub OPT_EXPORT_SML_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
         ' Esc behaves like the quit icon; KeyPreview lets the form see the key first.
-        If KeyAscii = 27 Then Call xcmd("QUITTER")
+        If KeyAscii = System.Windows.Forms.Keys.Escape Then Call xcmd("QUITTER")
         eventArgs.KeyChar = Chr(KeyAscii)
         If KeyAscii = 0 Then eventArgs.Handled = True
     End Sub

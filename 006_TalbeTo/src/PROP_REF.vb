@@ -145,8 +145,8 @@ Friend Class PROP_REF
     Private Sub PROP_REF_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         Dim KeyAscii As Short = CShort(Asc(eventArgs.KeyChar))
         Select Case KeyAscii
-            Case 27 : xcmd("QUITTER")
-            Case 13 ' Return
+            Case System.Windows.Forms.Keys.Escape : xcmd("QUITTER")
+            Case System.Windows.Forms.Keys.Return
                 xcmd("VALIDER")
         End Select
         eventArgs.KeyChar = Chr(KeyAscii)

@@ -261,9 +261,9 @@ Partial Friend Class RTF_Options
         ' 13 is Enter (validate), 27 is Escape (quit).
         Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
         Select Case KeyAscii
-            Case 13
+            Case System.Windows.Forms.Keys.Return
                 xcmd("VALIDER")
-            Case 27
+            Case System.Windows.Forms.Keys.Escape
                 xcmd("QUITTER")
         End Select
         eventArgs.KeyChar = Chr(KeyAscii)

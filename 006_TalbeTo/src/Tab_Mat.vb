@@ -405,7 +405,7 @@ Friend Class Tab_Mat
         Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
         Select Case KeyAscii
             ' The Delete key is handled in Tab_Mat_KeyDown, where 46 is Keys.Delete.
-            Case 27 'Esc
+            Case System.Windows.Forms.Keys.Escape
                 xcmd("QUITTER")
         End Select
         eventArgs.KeyChar = Chr(KeyAscii)
@@ -655,7 +655,7 @@ Friend Class Tab_Mat
         Dim Shift As Short = eventArgs.KeyData \ &H10000
 
         Select Case KeyCode
-            Case 46 'Suppr
+            Case System.Windows.Forms.Keys.Delete
                 xcmd("SUPPRIMER")
         End Select
     End Sub

@@ -469,7 +469,7 @@ fin2:
             Select Case KeyAscii
                 Case 46 'point
                     Call xcmd("SUPPRIMER")
-                Case 27 'Echap
+                Case System.Windows.Forms.Keys.Escape
                     Call xcmd("QUITTER")
             End Select
         End With
@@ -769,9 +769,9 @@ fin2:
             Select Case KeyCode
                 ' In KeyDown, 46 is the Delete key, while KeyPress treats 46 as the full stop
                 ' character. Both send SUPPRIMER, which xcmd passes on to Table_Cmd.
-                Case 46 'Suppr
+                Case System.Windows.Forms.Keys.Delete
                     Call xcmd("SUPPRIMER")
-                Case 13 'Entr
+                Case System.Windows.Forms.Keys.Return
                     Call xcmd("TAB_REF")
             End Select
         End With

@@ -19,7 +19,7 @@ Friend Class About
 		Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
 		
 		' 27 is Escape; KeyPreview lets it close the dialog even when a button has focus.
-		If KeyAscii = 27 Then
+		If KeyAscii = System.Windows.Forms.Keys.Escape Then
 			Me.Close()
 		End If
 		
