@@ -138,10 +138,10 @@ Partial Friend Class G_APPLICATIONS
 		' Only a second click on the same column swaps 1 (ascending) and 2 (descending). Any other
 		' SortOrder value is left as it is. The sort state is shared by both lists.
 		If LastSortColumn = eventArgs.Column Then
-			If SortOrder = 1 Then
-				SortOrder = 2
-			ElseIf SortOrder = 2 Then 
-				SortOrder = 1
+			If SortOrder = System.Windows.Forms.SortOrder.Ascending Then
+				SortOrder = System.Windows.Forms.SortOrder.Descending
+			ElseIf SortOrder = System.Windows.Forms.SortOrder.Descending Then 
+				SortOrder = System.Windows.Forms.SortOrder.Ascending
 			End If
 		End If
 		LastSortColumn = eventArgs.Column

@@ -112,6 +112,6 @@ Imports System.Management
 	Dim dirapplic As String
 	Dim xmouse As Single
 	Dim ymouse As Single
-	Private SortOrder As Short = 1
+	Private SortOrder As Short = System.Windows.Forms.SortOrder.Ascending
 	Private LastSortColumn As Short
 End Class

@@ -102,14 +102,14 @@ End Sub
      '---- Determine the new sort order.
      If CLS_LastSortColumn = eventArgs.Column Then
          ' Reverse the current sort direction for this column.
-         If cls_SortOrder = 1 Then
-             cls_SortOrder = 2
-         ElseIf cls_SortOrder = 2 Then
-             cls_SortOrder = 1
+         If cls_SortOrder = System.Windows.Forms.SortOrder.Ascending Then
+             cls_SortOrder = System.Windows.Forms.SortOrder.Descending
+         ElseIf cls_SortOrder = System.Windows.Forms.SortOrder.Descending Then
+             cls_SortOrder = System.Windows.Forms.SortOrder.Ascending
          End If
      End If
      ' Clicking a new column keeps the current direction; only a repeated click on the same column
-     ' flips it. The values 1 and 2 match SortOrder.Ascending and Descending.
+     ' flips it.
      CLS_LastSortColumn = eventArgs.Column
      ' Perform the sort with these new sort options
      lvwCLS.Sorting = cls_SortOrder
@@ -121,14 +121,14 @@ End Sub
         '---- Determine the new sort order.
         If DIA_LastSortColumn = eventArgs.Column Then
             ' Reverse the current sort direction for this column.
-            If DIA_SortOrder = 1 Then
-                DIA_SortOrder = 2
-            ElseIf DIA_SortOrder = 2 Then
-                DIA_SortOrder = 1
+            If DIA_SortOrder = System.Windows.Forms.SortOrder.Ascending Then
+                DIA_SortOrder = System.Windows.Forms.SortOrder.Descending
+            ElseIf DIA_SortOrder = System.Windows.Forms.SortOrder.Descending Then
+                DIA_SortOrder = System.Windows.Forms.SortOrder.Ascending
             End If
         End If
         ' Clicking a new column keeps the current direction; only a repeated click on the same
-        ' column switches between 1 and 2.
+        ' column flips it.
         DIA_LastSortColumn = eventArgs.Column
         ' Perform the sort with these new sort options
         lvwDIA.Sorting = DIA_SortOrder
@@ -215,7 +215,7 @@ End Sub
         End With
 
         'Initialisation lvw diamètres
-        DIA_SortOrder = 1
+        DIA_SortOrder = System.Windows.Forms.SortOrder.Ascending
         ' With column 1 recorded as last sorted, a first click on column 1 switches to descending,
         ' while any other column keeps ascending.
         DIA_LastSortColumn = 1
@@ -255,7 +255,7 @@ End Sub
         LoadListView_setup(lvwDIA, "TAB_BOU_DIA")
         '----------------------------------------------------------------------
  
-        cls_SortOrder = 1
+        cls_SortOrder = System.Windows.Forms.SortOrder.Ascending
         ' With column 1 recorded as last sorted, a first click on column 1 switches to descending.
         CLS_LastSortColumn = 1
  

@@ -66,10 +66,10 @@ Friend Class MX_Tab_Rails
 		' The order flips between 1 (Ascending) and 2 (Descending) only when the same column is
 		' clicked again. Clicking a new column keeps the current order.
 		If LastSortColumn = eventArgs.Column Then
-			If SortOrder = 1 Then
-				SortOrder = 2
-			ElseIf SortOrder = 2 Then 
-				SortOrder = 1
+			If SortOrder = System.Windows.Forms.SortOrder.Ascending Then
+				SortOrder = System.Windows.Forms.SortOrder.Descending
+			ElseIf SortOrder = System.Windows.Forms.SortOrder.Descending Then 
+				SortOrder = System.Windows.Forms.SortOrder.Ascending
 			End If
 		End If
 		

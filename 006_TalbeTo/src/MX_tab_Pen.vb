@@ -81,12 +81,12 @@ Friend Class MX_tab_Pen
 	Private Sub ListView1_ColumnClick(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.ColumnClickEventArgs) Handles ListView1.ColumnClick
 		Dim ColumnNum As Integer = eventArgs.Column
 		' The order flips only when the same column is clicked again. A new column keeps the
-		' current order. The values 1 and 2 are the SortOrder Ascending and Descending values.
+		' current order.
 		If LastSortColumn = ColumnNum Then
-			If SortOrder = 1 Then
-				SortOrder = 2
-			ElseIf SortOrder = 2 Then 
-				SortOrder = 1
+			If SortOrder = System.Windows.Forms.SortOrder.Ascending Then
+				SortOrder = System.Windows.Forms.SortOrder.Descending
+			ElseIf SortOrder = System.Windows.Forms.SortOrder.Descending Then 
+				SortOrder = System.Windows.Forms.SortOrder.Ascending
 			End If
 		End If
 		

@@ -126,12 +126,12 @@ Friend Class Tab_Prf_Gam
     Private Sub ListView1_ColumnClick(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.ColumnClickEventArgs) Handles ListView1.ColumnClick
         ' Handle Clicked column : Toggle Asc <-> Desc
         If LastSortColumn = eventArgs.Column Then
-            ' 1 and 2 are Ascending and Descending. A repeat click on the same column swaps them;
+            ' A repeat click on the same column swaps Ascending and Descending;
             ' a click on another column keeps the current order.
-            If SortOrder = 1 Then
-                SortOrder = 2
+            If SortOrder = System.Windows.Forms.SortOrder.Ascending Then
+                SortOrder = System.Windows.Forms.SortOrder.Descending
             Else
-                If SortOrder = 2 Then SortOrder = 1
+                If SortOrder = System.Windows.Forms.SortOrder.Descending Then SortOrder = System.Windows.Forms.SortOrder.Ascending
             End If
         End If
         LastSortColumn = eventArgs.Column

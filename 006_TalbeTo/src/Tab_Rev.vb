@@ -57,13 +57,13 @@ Friend Class Tab_Rev
     End Sub
 
     Private Sub ListView1_ColumnClick(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.ColumnClickEventArgs) Handles ListView1.ColumnClick
-        ' Sorting values 1 and 2 are Ascending and Descending; clicking the same column again
-        ' flips them, while a new column keeps the current direction.
+        ' Clicking the same column again flips Ascending and Descending,
+        ' while a new column keeps the current direction.
         If LastSortColumn = eventArgs.Column Then
-            If SortOrder = 1 Then
-                SortOrder = 2
-            ElseIf SortOrder = 2 Then
-                SortOrder = 1
+            If SortOrder = System.Windows.Forms.SortOrder.Ascending Then
+                SortOrder = System.Windows.Forms.SortOrder.Descending
+            ElseIf SortOrder = System.Windows.Forms.SortOrder.Descending Then
+                SortOrder = System.Windows.Forms.SortOrder.Ascending
             End If
         End If
         LastSortColumn = eventArgs.Column

@@ -113,9 +113,9 @@ Friend Class Tab_Tab
         End With
         imgINS_LIN.Visible = (nsel = 1)
         ' The move arrows appear only in the state set at load and after open or save (dercol 0,
-        ' SortOrder 1), or after an ascending sort on list column 0 (Num). The moves swap array
+        ' ascending), or after an ascending sort on list column 0 (Num). The moves swap array
         ' entries by list position.
-        sel = (dercol = 0 And SortOrder = 1)
+        sel = (dercol = 0 And SortOrder = System.Windows.Forms.SortOrder.Ascending)
         imgArrowUp.Visible = sel
         imgArrowDown.Visible = sel
         imgTopArrowUp.Visible = sel
@@ -129,13 +129,13 @@ Friend Class Tab_Tab
 
         Dim Column As Short = eventArgs.Column
         ' Clicking the same column again reverses the order. A different column keeps the current
-        ' order. In the ListView SortOrder enum, 1 is ascending and 2 is descending.
+        ' order.
         If (dercol = Column) Then
             'trier dans l'ordre opposé
-            If SortOrder = 1 Then
-                SortOrder = 2
-            ElseIf SortOrder = 2 Then
-                SortOrder = 1
+            If SortOrder = System.Windows.Forms.SortOrder.Ascending Then
+                SortOrder = System.Windows.Forms.SortOrder.Descending
+            ElseIf SortOrder = System.Windows.Forms.SortOrder.Descending Then
+                SortOrder = System.Windows.Forms.SortOrder.Ascending
             End If
         End If
         dercol = eventArgs.Column
@@ -358,7 +358,7 @@ Friend Class Tab_Tab
         Aff_TabTab()
         ' Resets the sort state so the move arrows come back after the list is reloaded.
         dercol = 0
-        SortOrder = 1
+        SortOrder = System.Windows.Forms.SortOrder.Ascending
         refreshmnu()
     End Sub
     ''' <summary>
@@ -601,7 +601,7 @@ Friend Class Tab_Tab
 
         ' Puts the sort state into the one that shows the move arrows in refreshmnu.
         dercol = 0
-        SortOrder = 1
+        SortOrder = System.Windows.Forms.SortOrder.Ascending
         refreshmnu()
 
     End Sub
