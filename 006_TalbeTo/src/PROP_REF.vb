@@ -57,8 +57,8 @@ Friend Class PROP_REF
         ' With a single selection the checkboxes are hidden, so the price and visibility are
         ' always written back. With several, only the fields whose checkbox is ticked are applied
         ' to every selected reference.
-        ModifPrx = (chg_Prix.CheckState = 1) Or (NbSelec = 1)
-        ModifVisible = (chg_Visible.CheckState = 1) Or (NbSelec = 1)
+        ModifPrx = (chg_Prix.CheckState = CheckState.Checked) Or (NbSelec = 1)
+        ModifVisible = (chg_Visible.CheckState = CheckState.Checked) Or (NbSelec = 1)
 
         Prix = caltxt(txtPrix.Text, True, False)
         ' Index 0 is "Oui", so the first item means visible.
@@ -99,7 +99,7 @@ Friend Class PROP_REF
         Dim OnOff As Short
         ' CShort(True) is -1, which converts back to Enabled = True. An indeterminate state (2)
         ' gives 0 and disables the fields.
-        OnOff = CShort(chg_Prix.CheckState = 1)
+        OnOff = CShort(chg_Prix.CheckState = CheckState.Checked)
         hisCHK(chg_Prix)
         lblModePrix.Enabled = OnOff
         txtPrix.Enabled = OnOff
@@ -113,7 +113,7 @@ Friend Class PROP_REF
     Private Sub chg_Visible_CheckStateChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chg_Visible.CheckStateChanged
         If Me.IsInitializing Then Exit Sub
         Dim OnOff As Short
-        OnOff = CShort(chg_Visible.CheckState = 1)
+        OnOff = CShort(chg_Visible.CheckState = CheckState.Checked)
         hisCHK(chg_Visible)
         cmb_Visible.Enabled = OnOff
         lbl_Visible.Enabled = OnOff
@@ -192,20 +192,20 @@ Friend Class PROP_REF
 
                 If NbSelec = 1 Then
                     txtPrix.Text = CStr(deuxPrx)
-                    ModifPrx = 1
+                    ModifPrx = CheckState.Checked
                     PremPrx = deuxPrx
 
                     ' True is -1 in VB, so visible gives index 0 ("Oui") and hidden gives index 1
                     ' ("Non").
                     cmb_Visible.SelectedIndex = -(deuxVisible = False)
-                    ModifVisb = 1
+                    ModifVisb = CheckState.Checked
                     PremVisible = deuxVisible
 
                 Else
-                    ' Value 2 sets the checkbox to indeterminate when the selected references hold
-                    ' different values. It stays 1 (checked) when they all agree.
-                    If deuxPrx <> PremPrx Then ModifPrx = 2
-                    If deuxVisible <> PremVisible Then ModifVisb = 2
+                    ' The checkbox is indeterminate when the selected references hold different
+                    ' values. It stays checked when they all agree.
+                    If deuxPrx <> PremPrx Then ModifPrx = CheckState.Indeterminate
+                    If deuxVisible <> PremVisible Then ModifVisb = CheckState.Indeterminate
                 End If
             End If
         Next nref
