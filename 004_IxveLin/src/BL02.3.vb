@@ -336,7 +336,7 @@ suite:
 	
 	Private Sub BL02_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles MyBase.KeyPress
 		Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
-		' Enter (13) validates and closes. Escape (27) quits.
+		' Enter validates and closes. Escape quits.
 		Select Case KeyAscii
 			Case System.Windows.Forms.Keys.Return : xcmd("VAL")
 			Case System.Windows.Forms.Keys.Escape : xcmd("QUITTER")

@@ -119,7 +119,7 @@ Partial Friend Class BL03
 
 	Private Sub BL03_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
 		Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
-        ' The Escape key (ASCII 27) quits the dialog.
+        ' The Escape key quits the dialog.
         If KeyAscii = System.Windows.Forms.Keys.Escape Then xcmd("QUITTER")
         eventArgs.KeyChar = Chr(KeyAscii)
 		If KeyAscii = 0 Then

@@ -348,7 +348,7 @@ Partial Friend Class BL04_OptAff
     End Sub
 
     ''' <summary>
-    ''' Enter (13) validates and closes; Escape (27) closes without applying. The character code is
+    ''' Enter validates and closes; Escape closes without applying. The character code is
     ''' compared with the Keys values.
     ''' </summary>
     Private Sub BL04_OptAff_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress

@@ -313,7 +313,6 @@ Partial Friend Class BL06_OptAff
     Private Sub BL06_OptAff_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
 
-        ' 13 is Enter and 27 is Escape.
         Select Case KeyAscii
             Case System.Windows.Forms.Keys.Return 'VALIDER
                 xcmd("VALIDER")

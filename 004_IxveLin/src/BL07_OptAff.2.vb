@@ -535,7 +535,7 @@ Partial Friend Class BL07_OptAff
 		End If
 	End Sub
 	Private Sub BL07_OptAff_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
-		' Enter (13) validates and closes. Escape (27) closes without validating.
+		' Enter validates and closes. Escape closes without validating.
 		Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
 		Select Case KeyAscii
 			Case System.Windows.Forms.Keys.Return

@@ -172,7 +172,7 @@ Partial Friend Class BL09
     End Sub
     Private Sub BL09_KeyPress(ByVal eventSender As Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
-        ' Escape (27) acts like the quit command.
+        ' Escape acts like the quit command.
         If KeyAscii = System.Windows.Forms.Keys.Escape Then xcmd("QUITTER")
         eventArgs.KeyChar = Chr(KeyAscii)
         If KeyAscii = 0 Then eventArgs.Handled = True

@@ -129,7 +129,7 @@ Friend Class BL09_OptAff
         iniSS = True
     End Sub
     Private Sub BL09_OptAff_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
-        ' KeyPreview is set on the form, so Enter (13) and Esc (27) reach this handler even when a
+        ' KeyPreview is set on the form, so Enter and Esc reach this handler even when a
         ' checkbox has focus.
         Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
         Select Case KeyAscii

@@ -172,8 +172,8 @@ Partial Friend Class BL13_OptAff
 
     Private Sub BL13_OptAff_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         Select Case Asc(eventArgs.KeyChar)
-            Case Keys.Enter : xcmd("VALIDER")
-            Case Keys.Escape : xcmd("QUITTER")
+            Case System.Windows.Forms.Keys.Return : xcmd("VALIDER")
+            Case System.Windows.Forms.Keys.Escape : xcmd("QUITTER")
         End Select
     End Sub
 

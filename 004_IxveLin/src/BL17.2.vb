@@ -347,7 +347,7 @@ Partial Friend Class BL17
 
     Private Sub BL17_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
-        ' Escape (27) quits through the same path as the quit button.
+        ' Escape quits through the same path as the quit button.
         If KeyAscii = System.Windows.Forms.Keys.Escape Then
             xcmd("QUITTER")
         End If

@@ -147,7 +147,7 @@ Friend Class BL_REA3D
         'echap
         '---------------------------------------------
         Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
-        ' Escape (27) closes the dialog. KeyPreview is on, so this form sees the key before the
+        ' Escape closes the dialog. KeyPreview is on, so this form sees the key before the
         ' focused control does.
         If KeyAscii = System.Windows.Forms.Keys.Escape Then
             Me.Close()

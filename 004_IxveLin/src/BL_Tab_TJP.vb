@@ -302,8 +302,7 @@ Friend Class BL_Tab_TJP
     End Sub
 
     Private Sub BL_Tab_TJP_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
-        ' In KeyPress, 13 is Enter and 27 is Escape. The Delete key is handled as KeyCode 46 in
-        ' KeyDown.
+        ' The Delete key is handled in KeyDown.
         Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
 
         Select Case KeyAscii

@@ -71,7 +71,7 @@ Friend Class BL_UTI_FICDEF
 	
 	Private Sub BL_UTI_FICDEF_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles MyBase.KeyPress
 		Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
-		' 27 is Escape; KeyPreview lets the form see it while a combo has focus.
+		' KeyPreview lets the form see Escape while a combo has focus.
 		If KeyAscii = System.Windows.Forms.Keys.Escape Then Call xcmd("QUITTER")
 		eventArgs.KeyChar = Chr(KeyAscii)
 		If KeyAscii = 0 Then

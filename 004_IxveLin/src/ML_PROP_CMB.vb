@@ -512,7 +512,7 @@ Friend Class ML_PROP_CMB
 
     Private Sub ML_PROP_CMB_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
 		Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
-		' Escape (27) acts as the quit button.
+		' Escape acts as the quit button.
 		If KeyAscii = System.Windows.Forms.Keys.Escape Then xcmd("QUITTER")
 		eventArgs.KeyChar = Chr(KeyAscii)
 		If KeyAscii = 0 Then eventArgs.Handled = True

@@ -365,7 +365,7 @@ Partial Friend Class PROP_TYJ
 
     Private Sub PROP_TYJ_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
-        ' Escape (ASCII 27) runs the QUITTER command.
+        ' Escape runs the QUITTER command.
         If KeyAscii = System.Windows.Forms.Keys.Escape Then xcmd("QUITTER")
         eventArgs.KeyChar = Chr(KeyAscii)
         ' A key code of 0 is marked handled so the form does not process it further.

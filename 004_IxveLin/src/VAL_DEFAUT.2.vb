@@ -256,7 +256,7 @@ Partial Friend Class VAL_DEFAUT
 
 	Private Sub VAL_DEFAUT_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
 		Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
-		' 27 is Escape; it closes without saving.
+		' Escape closes without saving.
 		If KeyAscii = System.Windows.Forms.Keys.Escape Then
 			cmd("QUITTER") '--28/12/04
 		End If

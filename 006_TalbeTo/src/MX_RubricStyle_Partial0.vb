@@ -18,7 +18,7 @@ Partial Public Class MX_RubricStyle
     ''' form itself has focus.
     ''' </summary>
     Private Sub ME_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
-        ' AscW gives the character code, so 27 is Escape. Integer holds any code because KeyChar is one
+        ' AscW gives the character code. Integer holds any code because KeyChar is one
         ' UTF-16 unit.
         Dim KeyAscii As Integer = AscW(eventArgs.KeyChar)
         ' Escape hands the quit command to xcmd instead of closing the form directly, so quitting

@@ -503,8 +503,8 @@ Friend Class PROP_TAB
 	Private Sub PROP_TAB_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         Dim keyascii As Short = Asc(eventArgs.KeyChar)
 		
-		' Escape (27) closes the form without applying anything, the same as the quit button.
-		If keyascii = 27 Then
+		' Escape closes the form without applying anything, the same as the quit button.
+		If keyascii = System.Windows.Forms.Keys.Escape Then
 			xcmd("QUITTER")
 		End If
 		

@@ -258,7 +258,7 @@ Partial Friend Class RTF_Options
         End While
     End Sub
     Private Sub RTF_Options_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
-        ' 13 is Enter (validate), 27 is Escape (quit).
+        ' Enter validates, Escape quits.
         Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
         Select Case KeyAscii
             Case System.Windows.Forms.Keys.Return

@@ -404,7 +404,7 @@ Friend Class Tab_Mat
     Private Sub Tab_Mat_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles MyBase.KeyPress
         Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
         Select Case KeyAscii
-            ' The Delete key is handled in Tab_Mat_KeyDown, where 46 is Keys.Delete.
+            ' The Delete key is handled in Tab_Mat_KeyDown.
             Case System.Windows.Forms.Keys.Escape
                 xcmd("QUITTER")
         End Select

@@ -767,8 +767,8 @@ fin2:
 
         With KeyCode
             Select Case KeyCode
-                ' In KeyDown, 46 is the Delete key, while KeyPress treats 46 as the full stop
-                ' character. Both send SUPPRIMER, which xcmd passes on to Table_Cmd.
+                ' The Delete key here and the full stop (46) in KeyPress both send SUPPRIMER, which xcmd
+                ' passes on to Table_Cmd.
                 Case System.Windows.Forms.Keys.Delete
                     Call xcmd("SUPPRIMER")
                 Case System.Windows.Forms.Keys.Return

@@ -18,7 +18,7 @@ Friend Class About
 	Private Sub About_KeyPress(ByVal eventSender As Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
 		Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
 		
-		' 27 is Escape; KeyPreview lets it close the dialog even when a button has focus.
+		' KeyPreview lets Escape close the dialog even when a button has focus.
 		If KeyAscii = System.Windows.Forms.Keys.Escape Then
 			Me.Close()
 		End If
