@@ -495,7 +495,7 @@ Partial Module BL06_module_Eclissage
         Dim EfX As Single
         Dim x As Single
         For nu = 1 To NbBou
-            EfX = Math.Abs(BouLst(nu).VxMz + BouLst(nu).VxMz)
+            EfX = Math.Abs(BouLst(nu).VxNx + BouLst(nu).VxMz)
             Q1 = cy * EfX
             x = BouLst(nu).X - xbord
             'le test ci-dessous est fait pour x <= 0, donc flexion ok si Q1x <= xBoul-xbord

@@ -118,6 +118,23 @@ Public Class PinnedGussetSpliceTests
     End Sub
 
     ''' <summary>
+    ''' A web splice under an axial force alone: the end distance of its bolt is checked against
+    ''' the bolt's share of that force (Q1 = 0.8*Vx/e/fy) and found too short.
+    ''' </summary>
+    <Fact>
+    Public Sub SpliceEndDistanceTakesTheAxialForce()
+        Dim errors As String = ""
+        Study(Sub(w)
+                  Answer(GetType(BL06), Commands("EFFORTS", "APPLIQUER"), GetType(BL_CHA2), Loads({"10"}))
+                  w.tag2cmd("BL06.NOUVEAU.DEFAUT2")
+                  For k = 1 To BL06_module_Eclissage.Eclisse.nberr
+                      errors &= BL06_module_Eclissage.Eclisse.lsterr(k) & vbLf
+                  Next
+              End Sub)
+        Assert.Contains("pince(Q1)", errors)
+    End Sub
+
+    ''' <summary>
     ''' The splice names its bolts in its messages as runs, as BL06_module_Eclissage.14 does
     ''' ("1à3p2" for bolts 1 and 3): a bolt just after a run by twos is named too.
     ''' </summary>
