@@ -227,12 +227,13 @@ Partial Module BL09_Module_AttTUBE_Brides
 
             If Att09.BrdR_Bou_dist < 0 Then
                 ' A negative distance keeps |dist| hole diameters clear at each end, e.g. ft=0.3,
-                ' gj=0.022, -1.5 gives 0.3-0.066=0.234, shared over Nb-1 gaps.
+                ' gj=0.022, -1.5 gives 0.3-0.066=0.234, shared over Nb-1 gaps; a single bolt
+                ' takes the whole of that length.
                 t3 = ft + 2 * Att09.BrdR_Bou_dist * gj
                 If Att09.BrdR_Bou_Nb > 1 Then
                     Att09.BrdR_Bou_dist = CType(mini(t3, t1) / (Att09.BrdR_Bou_Nb - 1), Single)
                 Else
-                    Att09.BrdR_Bou_dist = 0
+                    Att09.BrdR_Bou_dist = CType(mini(t3, t1), Single)
                 End If
             End If
             ' Rounding to 4 decimals keeps a spacing of exactly 3 hole diameters from being
@@ -240,8 +241,8 @@ Partial Module BL09_Module_AttTUBE_Brides
             If 0 < Att09.BrdR_Bou_dist And Math.Round(Att09.BrdR_Bou_dist, 4) < Math.Round(3 * gj, 4) And 1 < Att09.BrdR_Bou_Nb Then BL09_AjErr("#-613#", "#-740#=" & valDIM(Att09.BrdR_Bou_dist, False, False) & "<3*dtr=" & valDIM(3 * gj, True, False))
             gl = Att09.BrdR_Bou_Nb
             gx = Att09.BrdR_Bou_dist
-            ' With one bolt per row the spacing is zero, so the method returns here, before gb and
-            ' fp divide by gx; every design value below keeps what it held before.
+            ' With no room for the bolts the spacing is zero, so the method returns here, before gb
+            ' and fp divide by gx; every design value below keeps what it held before.
             If gx = 0 Then Exit Sub
             ' Two rows of gl bolts, one on each side of the tube.
             Att09.NbBou = CShort(2 * gl) 'nb Total de boulons

@@ -128,6 +128,18 @@ Public Class TubeJointTests
                         Run("DER.ATT", GetType(BL09), {"APPLIQUER", "VALIDER"})
                         Assert.Equal(13.333!, .MaxFx, 3)
                         Assert.Equal(ratio, .txtrv, 4)
+                        ' one bolt per row: two bolts in all, each taking more of the load
+                        Dim t As Timer = Answer(GetType(BL09), New Action(Of Form)(
+                                                Sub(f)
+                                                    CType(f, BL09).txtBrdR_NBBOU.Value = 1
+                                                    Xcmd(f, "APPLIQUER")
+                                                    Xcmd(f, "VALIDER")
+                                                End Sub))
+                        MainWindow().tag2cmd("BL09_PROP")
+                        t.Stop()
+                        MainWindow()
+                        Assert.Equal(2S, .NbBou)
+                        Assert.True(.txtrv > ratio, "ratio " & .txtrv & " not above " & ratio)
                     End With
                 End Sub)
     End Sub
