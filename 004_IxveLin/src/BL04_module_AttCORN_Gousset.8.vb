@@ -199,9 +199,9 @@ Partial Module BL04_module_AttCORN_Gousset
                             If b / page < 2.5 Then
                                 m2 = 0.4
                             ElseIf b / page > 5 Then
-                                m2 = 0.5
+                                m2 = 0.7
                             Else
-                                m2 = interpol_y(b / page, 2.5, 0.4, 5, 0.5)
+                                m2 = interpol_y(b / page, 2.5, 0.4, 5, 0.7)
                             End If
 
                             C = m2 * D

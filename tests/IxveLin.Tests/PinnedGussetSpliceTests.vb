@@ -85,6 +85,31 @@ Public Class PinnedGussetSpliceTests
     End Sub
 
     ''' <summary>
+    ''' Angles on a gusset with their bolts 6 hole diameters apart: past 5 diameters the net
+    ''' section takes 0.7 of its area for two bolts as for three (EC3 3.10.3), so both counts give
+    ''' the same net section resistance.
+    ''' </summary>
+    <Fact>
+    Public Sub GussetAnglesAtAWidePitchHaveTheSameNetSectionForTwoBoltsAsForThree()
+        Dim nuRd As New List(Of Single)
+        Study(Sub(w)
+                  Answer(GetType(BL04), Guarded(Sub(f)
+                                                    Dim o As Object = f
+                                                    Xcmd(f, "EFFORTS_DIAG")
+                                                    o.txtECART(0).Text = "-6"
+                                                    For Each n As String In {"2", "3"}
+                                                        o._txtNOMBRE_0.Text = n
+                                                        Xcmd(f, "APPLIQUER")
+                                                        nuRd.Add(BL04_module_AttCORN_Gousset.Att04.diag(1).bou_res.L_NuRd)
+                                                    Next
+                                                End Sub),
+                         GetType(BL_CHA2), Loads({"100"}))
+                  w.tag2cmd("CREA_NOE_L_CVT")
+              End Sub)
+        Assert.Equal(nuRd(0), nuRd(1), 4)
+    End Sub
+
+    ''' <summary>
     ''' A gusset on a column with two diagonals, each loaded alone in a case of its own: the weld
     ''' takes each diagonal's force about that diagonal's own lever arm, so the two arms differ.
     ''' </summary>
