@@ -130,7 +130,7 @@ Partial Module BL07_Module_EncPouPou
                         A07_YVuePlat = p.y
 
                     Case -1
-                        Xmin = Xmin - (OA.VPLA_Dis - s0)
+                        Xmin = Xmin - (OA.VPLA_Dis + s0)
                         A07_XVuePlat = Xmin
                         Xmin = Xmin - s0
                         Dim p As point2D = Point_axelocal_2pt(p1, p0, x1, 0)

@@ -127,6 +127,28 @@ Public Class FixedJointTests
     End Sub
 
     ''' <summary>
+    ''' The end plate's plate view, put right or left of the elevation, widens the drawing's
+    ''' limits by the same room on either side.
+    ''' </summary>
+    <Fact>
+    Public Sub MomentEndPlateViewTakesTheSameRoomLeftAsRight()
+        Dim pos As Short = OptAffAtt(e_JType.Enc_PouPou).VPLA_Pos
+        Dim xMin(2), xMax(2), y1, y2 As Single
+        Study(Sub(w)
+                  Answer(GetType(BL07), Guarded(Sub(f)
+                                                    For p As Short = -1 To 1
+                                                        OptAffAtt(e_JType.Enc_PouPou).VPLA_Pos = p
+                                                        Xcmd(f, "APPLIQUER")
+                                                        BL_GRAPH.LimStr(xMin(p + 1), xMax(p + 1), y1, y2)
+                                                    Next
+                                                End Sub))
+                  w.tag2cmd("BL07.NOUVEAU.DEFAUT")
+              End Sub, Sub() OptAffAtt(e_JType.Enc_PouPou).VPLA_Pos = pos)
+        Assert.True(xMax(2) > xMax(1), "no plate view on the right")
+        Assert.Equal(xMax(2) - xMax(1), xMin(1) - xMin(0), 4)
+    End Sub
+
+    ''' <summary>
     ''' A new beam-on-column joint is drawn; its beam window validated untouched keeps the beam;
     ''' the end plate window that the calculation opens (after BLcalcul's licence re-check, which
     ''' refuses here, so the side is set up as BL1_TestCalcul_PouD_Pot does) predimensions the
