@@ -1160,10 +1160,10 @@ Comprimee:
                 Pos = 2
                 For nuAcier = 1 To NbAcier
                     With Aciers(nuAcier)
-                        ' Thickness is divided by 1000 and strength multiplied by 98.1. A row with
-                        ' the values 16 and 24 gives tmin 0.016 and fy 2354.4.
+                        ' Thickness is divided by 1000 and strength in N/mm2 taken to the internal
+                        ' unit. A row with the values 16 and 235 gives tmin 0.016 and fy 23955.
                         .tmin = Val(acier(Pos)) / 1000
-                        .fy = Val(acier(Pos + 1)) * 98.1
+                        .fy = Val(acier(Pos + 1)) / 9.81 * 1000
                     End With
                     Pos = Pos + 2
                 Next
