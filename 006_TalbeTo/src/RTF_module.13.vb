@@ -64,9 +64,8 @@ Partial Module RTF_module
                     Case "TOPNOTE" : v2lst(v, 0, TopNote)
 
                     Case "COLHEAD" : v2lst(v, 0, colhead1)
-                    ' These two keys keep a leading dot, so the saved key must carry it as well.
-                    Case ".TABHEAD" : v2lst(v, 0, TableHeader)
-                    Case ".NULLVAL" : v2lst(v, 0, NullValues)
+                    Case "TABHEAD" : v2lst(v, 0, TableHeader)
+                    Case "NULLVAL" : v2lst(v, 0, NullValues)
 
                     Case "UNIT" : v2lst(v, 0, Me.unit)
 
