@@ -389,6 +389,8 @@ Public Class ToolTests
                 Assert.Equal(notes(0), notes(1))
                 Assert.Contains("classe=1", notes(2))
                 Assert.EndsWith("=" & Format_PRS(EC3_FyT(NuMaterio("S235"), 0.03!)), notes(3))
+                ' S235 from 16 to 40 mm thick: 225 N/mm2 in the band file
+                Assert.Equal(225 / 9.81 * 1000, EC3_FyT(NuMaterio("S235"), 0.03!), 0)
                 Assert.True(File.Exists(Path.Combine(dir, "EC3TOOLS_ParoiConsole.RTF")))
             End Sub)
     End Sub
