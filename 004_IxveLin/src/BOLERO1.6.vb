@@ -329,12 +329,12 @@ Partial Module BOLERO1
 										Select Case w_1
 											Case "T1MIN"
 												Select Case ATT_typ
-													Case COMMUN.e_JType.Base_Isection : w = CStr(pied.tp_t2min)
+													Case COMMUN.e_JType.Base_Isection : w = CStr(pied.tp_t1min)
 													Case Else : w = ""
 												End Select
 											Case "T2MIN"
 												Select Case ATT_typ
-													Case COMMUN.e_JType.Base_Isection : w = CStr(pied.tp_t1min)
+													Case COMMUN.e_JType.Base_Isection : w = CStr(pied.tp_t2min)
 													Case Else : w = ""
 												End Select
 												

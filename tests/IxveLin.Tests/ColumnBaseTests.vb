@@ -358,6 +358,34 @@ Public Class ColumnBaseTests
     End Sub
 
     ''' <summary>
+    ''' BL02 with a 20 mm plate imposed and its weldability check ticked: the report's codes for
+    ''' the two minimum thicknesses (PLATINE.T1MIN, PLATINE.T2MIN) print each its own minimum.
+    ''' </summary>
+    <Fact>
+    Public Sub IsectionBaseReportsEachMinimumThicknessUnderItsCode()
+        Dim t1 As String = "PLATINE.T1MIN", t2 As String = "PLATINE.T2MIN", min1, min2 As Single
+        Study(Sub(w)
+                  Program.Run("NOUVEAU_PIED_ENC", GetType(BL02), Guarded(
+                      Sub(f)
+                          With CType(f, BL02)
+                              .chk_Verif_PLA_soudable.Checked = True
+                              .chkEPLA.Checked = True : .cmbEPLA.Text = "20"
+                          End With
+                          HASP_Module.LastTime_testHASP = DateAndTime.Timer
+                          Xcmd(f, "APPLIQUER")
+                          min1 = pied.tp_t1min : min2 = pied.tp_t2min
+                          BOLERO1.ProgCodes(t1) : BOLERO1.ProgCodes(t2)
+                          ' the setting it saved goes back as it was
+                          CType(f, BL02).chk_Verif_PLA_soudable.Checked = False
+                          CType(f, BL02).chkEPLA.Checked = False
+                          Xcmd(f, "APPLIQUER")
+                      End Sub))
+              End Sub)
+        Assert.NotEqual(min1, min2)
+        Assert.Equal({CStr(min1), CStr(min2)}, {t1, t2})
+    End Sub
+
+    ''' <summary>
     ''' A fixed base with its 540 x 340 plate imposed, no concrete block size and the concrete the
     ''' program starts with, under a compression whose eccentricity lies just past the plate's
     ''' middle third, short of the rod line: the rods stay idle and the concrete bears on a
