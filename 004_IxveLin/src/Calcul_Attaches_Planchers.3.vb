@@ -423,7 +423,7 @@ Partial Module Calcul_Attaches_Planchers
         End Select
     End Sub
 
-    Public Sub bou_prim(ByRef att As t_At3_don, ByRef x_bou_g As Single, ByRef xv As Single, ByRef P_pro As Tprof, ByRef x_bou_d As Single, ByRef sens As Short, ByRef C_pro As Tprof, ByRef j As Short, ByRef yw As Short, ByRef y_bou As Short)
+    Public Sub bou_prim(ByRef att As t_At3_don, ByRef x_bou_g As Single, ByRef xv As Single, ByRef P_pro As Tprof, ByRef x_bou_d As Single, ByRef sens As Short, ByRef C_pro As Tprof, ByRef j As Short, ByRef yw As Single, ByRef y_bou As Single)
         BL03_GPen_Bou1(att)
         ' Bolt lines start at the flange thickness for a column fixed on its flange, otherwise at
         ' the web thickness, and stop at the angle leg thickness on the sens side.

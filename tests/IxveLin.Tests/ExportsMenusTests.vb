@@ -88,6 +88,44 @@ Public Class ExportsMenusTests
                 End Sub)
     End Sub
 
+    ''' <summary>
+    ''' The pinned beam on a column with its top view shown: in the DXF, each bolt through the
+    ''' angles into the column is drawn as two lines one bolt diameter apart, at the bolt.
+    ''' </summary>
+    <Fact>
+    Public Sub TopViewOfTheCleatsDrawsTheColumnBoltsWhereTheyAre()
+        Dim shown As Short = Calcul_Attaches_Planchers.AffVueAtt_PouPot_Dessus
+        Dim dia As Double, gaps As New List(Of Double)
+        Try
+            InStudy(Sub(dir)
+                        ' the joint's display options (its own or a display file) are read as it opens
+                        Run("ART_POUPOT", GetType(BL03), New Action(Of Form)(Sub(f)
+                                                                                Calcul_Attaches_Planchers.AffVueAtt_PouPot_Dessus = -1
+                                                                                CloseDialog(f)
+                                                                            End Sub))
+                        Run("EXPORT.DXF", DialogForm, Typed(disc & "j.DXF"))
+                        dia = BL03_module_ArtPou_corn.At3_don.P_BOU.dia / 1000
+                        ' the LINE entities (codes 10, 20, 30, 11, 21, 31) drawn across: x from, x to, y
+                        Dim l As String() = File.ReadAllLines(disc & "j.DXF").Select(Function(s) s.Trim()).ToArray()
+                        Dim across As New List(Of Double())
+                        For i As Integer = 0 To l.Length - 11
+                            If l(i) = "LINE" Then
+                                Dim k As Integer = Array.IndexOf(l, "10", i)
+                                Dim v As Double() = {0, 2, 6, 8}.Select(Function(n) Double.Parse(l(k + n + 1), Globalization.CultureInfo.InvariantCulture)).ToArray()
+                                If v(1) = v(3) Then across.Add({v(0), v(2), v(1)})
+                            End If
+                        Next
+                        For Each a As Double() In across
+                            gaps.AddRange(across.Where(Function(b) b(0) = a(0) AndAlso b(1) = a(1) AndAlso b(2) > a(2)).Select(Function(b) b(2) - a(2)))
+                        Next
+                    End Sub)
+        Finally
+            Calcul_Attaches_Planchers.AffVueAtt_PouPot_Dessus = shown
+        End Try
+        ' one bolt on each side of the beam
+        Assert.Equal(2, gaps.Where(Function(g) Math.Abs(g - dia) < 0.00001).Count())
+    End Sub
+
     <Fact>
     Public Sub VisionWritesTheViewerFileThenStopsWithoutTheViewer()
         InStudy(Sub(dir)
