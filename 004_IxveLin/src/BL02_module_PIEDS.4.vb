@@ -286,7 +286,7 @@ Partial Module BL02_module_PIEDS
         If (uRTF) Then
             tx = TWmin_àsouder_TP(mppt)
 
-            Ed_VerifSoudabilité((tx / 1000!), pied.tp_t1min / 1000!, pied.tp_t1min / 1000!, rtf)
+            Ed_VerifSoudabilité((tx / 1000!), pied.tp_t1min / 1000!, pied.tp_t2min / 1000!, rtf)
 
         End If
 

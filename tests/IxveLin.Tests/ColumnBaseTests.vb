@@ -358,23 +358,30 @@ Public Class ColumnBaseTests
     End Sub
 
     ''' <summary>
-    ''' BL02 with a 20 mm plate imposed and its weldability check ticked: the report's codes for
-    ''' the two minimum thicknesses (PLATINE.T1MIN, PLATINE.T2MIN) print each its own minimum.
+    ''' BL02 with a 40 mm plate imposed and its weldability check ticked: the report's codes for
+    ''' the two minimum thicknesses (PLATINE.T1MIN, PLATINE.T2MIN) and the note's weldability
+    ''' check print each its own minimum.
     ''' </summary>
     <Fact>
     Public Sub IsectionBaseReportsEachMinimumThicknessUnderItsCode()
-        Dim t1 As String = "PLATINE.T1MIN", t2 As String = "PLATINE.T2MIN", min1, min2 As Single
+        Dim t1 As String = "PLATINE.T1MIN", t2 As String = "PLATINE.T2MIN", min1, min2 As Single, note As String = ""
         Study(Sub(w)
                   Program.Run("NOUVEAU_PIED_ENC", GetType(BL02), Guarded(
                       Sub(f)
                           With CType(f, BL02)
                               .chk_Verif_PLA_soudable.Checked = True
-                              .chkEPLA.Checked = True : .cmbEPLA.Text = "20"
+                              .chkEPLA.Checked = True : .cmbEPLA.Text = "40"
                           End With
                           HASP_Module.LastTime_testHASP = DateAndTime.Timer
                           Xcmd(f, "APPLIQUER")
                           min1 = pied.tp_t1min : min2 = pied.tp_t2min
                           BOLERO1.ProgCodes(t1) : BOLERO1.ProgCodes(t2)
+                          HASP_Module.LastTime_testHASP = DateAndTime.Timer
+                          Within(f, "EDITER_EDIT.RTF", DialogForm, Program.Shut)
+                          Using t As New RichTextBox
+                              t.LoadFile(RTFoutputFILE.Replace("\", "/"))
+                              note = t.Text
+                          End Using
                           ' the setting it saved goes back as it was
                           CType(f, BL02).chk_Verif_PLA_soudable.Checked = False
                           CType(f, BL02).chkEPLA.Checked = False
@@ -383,6 +390,8 @@ Public Class ColumnBaseTests
               End Sub)
         Assert.NotEqual(min1, min2)
         Assert.Equal({CStr(min1), CStr(min2)}, {t1, t2})
+        ' the note's weldability check prints the second minimum on its own line
+        Assert.Contains(" < t2min=" & Format_DIM(min2 / 1000!, False, e_ZeroMode.formated) & " ->", note)
     End Sub
 
     ''' <summary>
