@@ -327,6 +327,7 @@ Partial Friend Class BL_UTI2
                             SetCurrentCursor(Cursors.Default)
                         Case 3
                             RTF_module.PrintRTFAsPDF(u)
+                            uRTF = (BL_UTI_ED.chk_RTF.CheckState = 1)
                     End Select
                     RTF_FileName = l
                 Else

@@ -34,7 +34,6 @@ Friend Class BL_UTI_ED
 				Cfg_Ed.ShowDialog()
 				'====> 
 			Case "PDF"
-				Dim oldRTF As Boolean
 				' With no PDF printer set, the user is sent to tab 2 of the settings. The export
 				' is dropped if a printer is still missing afterwards.
 				If PrinterPDF = "" Then
@@ -44,14 +43,13 @@ Friend Class BL_UTI_ED
 					If PrinterPDF = "" Then Exit Sub
 				End If
 				'----- forcer PDF
-				oldRTF = uRTF
-				uRTF = True
 				' xai(50) records the chosen output: 0 cancel, 1 edit, 2 print, 3 PDF, 4 Excel.
 				' For PDF it is set before valide, and for Excel after.
 				xai(50) = 3
 				Me.valide()
-				' The caller's RTF choice is restored after the forced PDF run.
-				uRTF = oldRTF
+				' valide takes the box's choice; the PDF run forces RTF, and the study window puts
+				' the box's choice back after it.
+				uRTF = True
 				'-
 				Me.Close()
 			Case "OPTIONS_EDITION"

@@ -415,4 +415,28 @@ Public Class StudyTablesTests
                     Assert.Equal("-85000", l)
                 End Sub)
     End Sub
+
+    ''' <summary>The study's note exported to PDF with its RTF box unticked is written in RTF for the PDF printer; the study's notes then go back to text.</summary>
+    <Fact>
+    Public Sub StudyNoteToPdfIsWrittenInRtf()
+        InStudy(Sub(dir)
+                    Dim pdf As String = PrinterPDF, rtf As Boolean = RTF_module.uRTF
+                    Try
+                        PrinterPDF = "PDF"
+                        Run("OUVRE.UTI", DialogForm, Typed(Study(dir)),
+                            GetType(BL_UTI2), New Action(Of Form)(Sub(f)
+                                                                     Xcmd(f, "NOTE_OPT")
+                                                                     Xcmd(f, "QUITTER")
+                                                                 End Sub),
+                            GetType(BL_UTI_ED), New Action(Of Form)(Sub(f)
+                                                                       CType(f, BL_UTI_ED).chk_RTF.Checked = False
+                                                                       Xcmd(f, "PDF")
+                                                                   End Sub))
+                        Assert.True(File.Exists(ficlia & ".RTF"), "no RTF note for the PDF printer")
+                        Assert.False(RTF_module.uRTF)
+                    Finally
+                        PrinterPDF = pdf : RTF_module.uRTF = rtf
+                    End Try
+                End Sub)
+    End Sub
 End Class
