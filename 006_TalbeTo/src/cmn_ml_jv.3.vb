@@ -173,6 +173,7 @@ Partial Module cmn_ml_jv
             Case "OUVRE.APPLIC_STD"
                 If macrorun() Then
                     r = MacroSaisieNomFic("")
+                    Call DiaMLA2_gosub(r)
                     Exit Sub
                 End If
                 dir = dSTANDARD
@@ -180,6 +181,7 @@ Partial Module cmn_ml_jv
             Case "OUVRE.APPLIC"
                 If macrorun() Then
                     r = MacroSaisieNomFic("")
+                    Call DiaMLA2_gosub(r)
                     Exit Sub
                 End If
                 Select Case OpenWindowStyle

@@ -439,4 +439,24 @@ Public Class StudyTablesTests
                     End Try
                 End Sub)
     End Sub
+
+    ''' <summary>A macro line naming an applications list, read by the open command that the macro runs: the list opens.</summary>
+    <Fact>
+    Public Sub MacroOpensTheApplicationsListItNames()
+        InStudy(Sub(dir)
+                    File.WriteAllText(disc & "outils.BLA", "NUL" & vbCrLf)
+                    File.WriteAllText(disc & "ouvre.BLM", disc & "outils.BLA" & vbCrLf)
+                    Dim shown As New List(Of Form)
+                    Try
+                        Run(Sub()
+                                Assistants.ouvreExecMac(disc & "ouvre.BLM")
+                                MainWindow().tag2cmd("OUVRE.APPLIC")
+                            End Sub, GetType(G_APPLICATIONS), Noted(shown))
+                    Finally
+                        cmn_ml_jv.stopmacro()
+                    End Try
+                    Assert.Single(shown)
+                    Assert.Equal(disc & "outils.BLA", cmn_ml_jv.NomApplic)
+                End Sub)
+    End Sub
 End Class
