@@ -242,7 +242,7 @@ Partial Module cmn_ml_jv
         Dim res2 As String
         Dim Precision As Double
         Select Case PrecisionType
-            Case 1
+            Case 1 : Precision = 0.001
             Case 2 : Precision = OtherPrecision
             Case Else : Precision = 0.0001
         End Select
