@@ -89,7 +89,7 @@ Partial Module METAL
                         LibelléSection = "I" & CStr(h_mm - tf_mm - tf_inf_mm) & "*" & CStr(tw_mm) & "+" & CStr(b_mm) _
                                         & "*" & CStr(tf_mm) & "+" & CStr(b_inf_mm) & "*" & CStr(tf_inf_mm)
                     Else
-                        LibelléSection = "I" & CStr(Math.Round(h_mm - 2 * tf_mm, Nround - 1)) & "*" & CStr(tw_mm) & "+" _
+                        LibelléSection = "I" & CStr(Math.Round(h_mm - 2 * tf_mm, Math.Max(Nround - 1, 0))) & "*" & CStr(tw_mm) & "+" _
                                        & CStr(b_mm) & "*" & CStr(tf_mm)
                     End If
                 Case e_SectionForm.K
