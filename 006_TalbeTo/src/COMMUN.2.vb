@@ -317,6 +317,7 @@ Partial Module COMMUN
                 display = msgout(-1010, FileName) + vbNewLine + msgout(-1011) + vbNewLine + vbNewLine + msgout(-1012)
                 If MsgBoxResult.Yes = MsgBox(display, MsgBoxStyle.YesNo) Then
                     hashReadOnlyOpenedFiles.Item(FileName) = False
+                    My.Computer.FileSystem.GetFileInfo(FileName).IsReadOnly = False
                 End If
             End If
         Else
