@@ -54,6 +54,15 @@ Public Class ColumnBaseTests
         End Try
     End Sub
 
+    ''' <summary>Writes the form's RTF note, as its EDITER_EDIT.RTF command does, and returns its text.</summary>
+    Private Shared Function NoteText(ByVal f As Form) As String
+        Within(f, "EDITER_EDIT.RTF", DialogForm, Program.Shut)
+        Using t As New RichTextBox
+            t.LoadFile(RTFoutputFILE.Replace("\", "/"))
+            Return t.Text
+        End Using
+    End Function
+
     ''' <summary>Runs body with a new empty study folder as disc, then puts disc back.</summary>
     Private Shared Sub InStudy(ByVal name As String, ByVal body As Action)
         Dim disc0 As String = disc
@@ -341,11 +350,7 @@ Public Class ColumnBaseTests
                                   Xcmd(p, "VALIDER")
                               End Sub))
                           HASP_Module.LastTime_testHASP = DateAndTime.Timer
-                          Within(f, "EDITER_EDIT.RTF", DialogForm, Program.Shut)
-                          Using t As New RichTextBox
-                              t.LoadFile(RTFoutputFILE.Replace("\", "/"))
-                              note = t.Text
-                          End Using
+                          note = NoteText(f)
                       End Sub))
               End Sub, Sub() ED02_PotoArt_PlaTraction = chosen)
         Dim pu As Single = pied.PotoArt_pla_PuReel
@@ -377,11 +382,7 @@ Public Class ColumnBaseTests
                           min1 = pied.tp_t1min : min2 = pied.tp_t2min
                           BOLERO1.ProgCodes(t1) : BOLERO1.ProgCodes(t2)
                           HASP_Module.LastTime_testHASP = DateAndTime.Timer
-                          Within(f, "EDITER_EDIT.RTF", DialogForm, Program.Shut)
-                          Using t As New RichTextBox
-                              t.LoadFile(RTFoutputFILE.Replace("\", "/"))
-                              note = t.Text
-                          End Using
+                          note = NoteText(f)
                           ' the setting it saved goes back as it was
                           CType(f, BL02).chk_Verif_PLA_soudable.Checked = False
                           CType(f, BL02).chkEPLA.Checked = False
