@@ -129,14 +129,12 @@ Public Class TubeJointTests
                         Assert.Equal(13.333!, .MaxFx, 3)
                         Assert.Equal(ratio, .txtrv, 4)
                         ' one bolt per row: two bolts in all, each taking more of the load
-                        Dim t As Timer = Answer(GetType(BL09), New Action(Of Form)(
-                                                Sub(f)
-                                                    CType(f, BL09).txtBrdR_NBBOU.Value = 1
-                                                    Xcmd(f, "APPLIQUER")
-                                                    Xcmd(f, "VALIDER")
-                                                End Sub))
-                        MainWindow().tag2cmd("BL09_PROP")
-                        t.Stop()
+                        Program.Run("BL09_PROP", GetType(BL09), New Action(Of Form)(
+                                    Sub(f)
+                                        CType(f, BL09).txtBrdR_NBBOU.Value = 1
+                                        Xcmd(f, "APPLIQUER")
+                                        Xcmd(f, "VALIDER")
+                                    End Sub))
                         MainWindow()
                         Assert.Equal(2S, .NbBou)
                         Assert.True(.txtrv > ratio, "ratio " & .txtrv & " not above " & ratio)
