@@ -734,13 +734,13 @@ Module FTengineEC3_declaration
                                                                  ByRef pVecAbscissa As Double, _
                                                                  ByRef pVecForces As Double, _
                                                                  ByRef pVecDisplacements As Double, _
-                                                                 ByVal sExposedFaces As EC3_EXPOSED_FACES) As Integer
+                                                                 ByVal sExposedFaces As EC3_EXPOSED_FACES) As <System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.U1)> Boolean
 
     ''' <summary>
     ''' InitializeFTEngineEC3 above passes every input in a single call. This variant starts the
     ''' engine with no inputs, and the Set* declarations below supply the same data piece by piece.
     ''' </summary>
-    Public Declare Function InitializeEmptyFTEngineEC3 Lib "FTEngineEC3" Alias "?InitializeEmptyFTEngineEC3@@YA_NXZ" () As Integer
+    Public Declare Function InitializeEmptyFTEngineEC3 Lib "FTEngineEC3" Alias "?InitializeEmptyFTEngineEC3@@YA_NXZ" () As <System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.U1)> Boolean
 
     ''' <summary>
     ''' Every Alias is the exact decorated export name of the native function, and it encodes that
