@@ -456,9 +456,9 @@ Partial Module BOLERO1
 																		Select Case ATT_typ
 																			Case COMMUN.e_JType.Base_Isection
 																				' Uses whichever of the max-Mz and min-Mz rows has
-																				' the larger magnitude in column 1. A tie goes to
+																				' the larger moment magnitude (column 3). A tie goes to
 																				' the max row (4).
-																				If Math.Abs(effCM(4, 1)) >= Math.Abs(effCM(5, 1)) Then
+																				If Math.Abs(effCM(4, 3)) >= Math.Abs(effCM(5, 3)) Then
 																					b = 4 : NuCmbX = iCmbMaxMz
 																				Else
 																					b = 5 : NuCmbX = iCmbMinMz

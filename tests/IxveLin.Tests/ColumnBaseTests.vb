@@ -396,6 +396,37 @@ Public Class ColumnBaseTests
     End Sub
 
     ''' <summary>
+    ''' BL02's report codes for the largest moment of either sign (POTEAU.MAXABS_MZ) follow the
+    ''' moments: of a case A with the larger vertical reaction and a small positive moment, and a
+    ''' case B with a small reaction and a larger negative moment, they print B's moment and name.
+    ''' </summary>
+    <Fact>
+    Public Sub IsectionBaseReportsTheLargestMomentOfEitherSign()
+        Dim mz As String = "POTEAU.MAXABS_MZ.MZ", cmb As String = "POTEAU.MAXABS_MZ.CMB", expected As String = ""
+        Study(Sub(w)
+                  Program.Run("NOUVEAU_PIED_ENC", GetType(BL02), Guarded(
+                      Sub(f)
+                          Within(f, "EFFORTS", GetType(BL_CHA2), Guarded(
+                              Sub(r)
+                                  For Each c As String() In {({"A", "-50", "2"}), ({"B", "-5", "-8"})}
+                                      Xcmd(r, "AJOUT.POND")
+                                      CallByName(r, "txtNOM", CallType.Get)(CMN_CM.nbcas).Text = c(0)
+                                      CallByName(r, "txtEFF1", CallType.Get)(CMN_CM.nbcas).Text = c(1)
+                                      CallByName(r, "txtEFF3", CallType.Get)(CMN_CM.nbcas).Text = c(2)
+                                  Next
+                                  r.GetType().GetMethod("valide", Flags).Invoke(r, Nothing)
+                              End Sub))
+                          HASP_Module.LastTime_testHASP = DateAndTime.Timer
+                          Xcmd(f, "APPLIQUER")
+                          expected = valMOM(effCM(5, 3))
+                          BOLERO1.ProgCodes(mz) : BOLERO1.ProgCodes(cmb)
+                      End Sub))
+              End Sub)
+        Assert.Equal("-8", expected)
+        Assert.Equal({expected, "cas 2:B"}, {mz, cmb})
+    End Sub
+
+    ''' <summary>
     ''' A fixed base with its 540 x 340 plate imposed, no concrete block size and the concrete the
     ''' program starts with, under a compression whose eccentricity lies just past the plate's
     ''' middle third, short of the rod line: the rods stay idle and the concrete bears on a
