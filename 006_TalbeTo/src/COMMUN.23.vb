@@ -443,11 +443,11 @@ Partial Module COMMUN
     getNormalizedName = strItemName
     idx = InStr(getNormalizedName, "_")
     idxBis = InStrRev(getNormalizedName, "_")
-    ' The suffix may be at most three characters long. A suffix that is empty or not numeric makes
-    ' the conversion below throw.
+    ' The suffix may be at most three characters long. A suffix that is empty or not numeric leaves
+    ' the name unchanged.
     If idx = 1 And idxBis >= getNormalizedName.Length - 3 Then
       strIdx = Right(getNormalizedName, getNormalizedName.Length - idxBis)
-      asInteger = CType(strIdx, Integer)
+      Integer.TryParse(strIdx, asInteger)
 
       ' The round trip rejects suffixes such as "07" or "+7", whose text differs from the
       ' integer's, so those names stay unchanged.
@@ -474,7 +474,7 @@ Partial Module COMMUN
     idxBis = InStrRev(strItemName, "_", , CompareMethod.Binary)
     If idx = 1 And idxBis >= strItemName.Length - 3 Then
       strIdx = Right(strItemName, strItemName.Length - idxBis)
-      asInteger = CType(strIdx, Integer)
+      Integer.TryParse(strIdx, asInteger)
 
       If strIdx = asInteger.ToString() Then
         resultIdx = asInteger

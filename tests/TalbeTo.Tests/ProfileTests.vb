@@ -231,4 +231,12 @@ Public Class ProfileTests
         Assert.Equal("/", COMMUN.ExtractPath("/NOTE.RTF"))
         Assert.Equal("C:\UTIL\", COMMUN.ExtractPath("C:\UTIL\ESSAI.BAS"))
     End Sub
+
+    ' The control names the form text routine reads: "_Name_12" is Name, index 12; a tail after
+    ' the last _ that is not a number, or is empty, leaves the name as it is, index -1.
+    <Fact>
+    Public Sub ControlNames_ATailThatIsNoNumber_LeavesTheNameAsItIs()
+        Assert.Equal({"Name", "_Name_ab", "_Name_"}, {COMMUN.getNormalizedName("_Name_12"), COMMUN.getNormalizedName("_Name_ab"), COMMUN.getNormalizedName("_Name_")})
+        Assert.Equal({12, -1, -1}, {COMMUN.getNormalizedNameIndex("_Name_12"), COMMUN.getNormalizedNameIndex("_Name_ab"), COMMUN.getNormalizedNameIndex("_Name_")})
+    End Sub
 End Class
