@@ -261,6 +261,7 @@ Partial Module BL04_module_AttCORN_Gousset
                         nt = nt + 1
                         Call test_nb_bou_gosub(cw, MTRV, MCRV, F1, MMaxi, nt, di, F1X, F1Y, Ed, header, b, kexc, cis, nb, Ant, ncis, Tauc)
                         bou.nbre = nt
+                        BouRes.NbBou = nt
                     Else
                         Exit Do
                     End If

@@ -110,6 +110,28 @@ Public Class PinnedGussetSpliceTests
     End Sub
 
     ''' <summary>
+    ''' Angles on a gusset whose bolt count is searched (0 given): when block shear fails at the
+    ''' count found, bolts are added, and the result gives the count that was used.
+    ''' </summary>
+    <Fact>
+    Public Sub GussetAnglesSearchingTheirBoltsReportTheBoltsBlockShearAdds()
+        Dim used, reported As Short
+        Study(Sub(w)
+                  Answer(GetType(BL04), Guarded(Sub(f)
+                                                    Dim o As Object = f
+                                                    Xcmd(f, "EFFORTS_DIAG")
+                                                    o._txtNOMBRE_0.Text = "0"
+                                                    Xcmd(f, "APPLIQUER")
+                                                    used = BL04_module_AttCORN_Gousset.Att04.diag(1).bou_cal.nbre
+                                                    reported = BL04_module_AttCORN_Gousset.Att04.diag(1).bou_res.NbBou
+                                                End Sub),
+                         GetType(BL_CHA2), Loads({"30"}))
+                  w.tag2cmd("CREA_NOE_L_CVT")
+              End Sub)
+        Assert.Equal(used, reported)
+    End Sub
+
+    ''' <summary>
     ''' A gusset on a column with two diagonals, each loaded alone in a case of its own: the weld
     ''' takes each diagonal's force about that diagonal's own lever arm, so the two arms differ.
     ''' </summary>
