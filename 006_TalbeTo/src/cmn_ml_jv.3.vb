@@ -42,14 +42,17 @@ Partial Module cmn_ml_jv
         If xi > -1 Then
             Call FileClose(nuHIS)
             Call clearGraphics_Form(MainForm)
-            If xi = 0 Then
-                Call DrawTextEx(MainForm.BackgroundImage, MainForm.Font, MainForm.ForeColor, msgout(-32, Prog, "", ""), True, 0)
-                c = Shell("command.com", AppWinStyle.MinimizedFocus)
-            Else
-                c = Shell(xac(1) & " " & xac(2) & " " & xac(3) & " " & xac(4) & " " & xac(5) & " " & xac(6), AppWinStyle.MinimizedFocus)
-            End If
-            nuHIS = FreeFile()
-            Call FileOpen(nuHIS, dtrv & "HISTORIC." & rac & "T", OpenMode.Append, OpenAccess.Default, OpenShare.Default, -1)
+            Try
+                If xi = 0 Then
+                    Call DrawTextEx(MainForm.BackgroundImage, MainForm.Font, MainForm.ForeColor, msgout(-32, Prog, "", ""), True, 0)
+                    c = Shell("command.com", AppWinStyle.MinimizedFocus)
+                Else
+                    c = Shell(xac(1) & " " & xac(2) & " " & xac(3) & " " & xac(4) & " " & xac(5) & " " & xac(6), AppWinStyle.MinimizedFocus)
+                End If
+            Finally
+                nuHIS = FreeFile()
+                Call FileOpen(nuHIS, dtrv & "HISTORIC." & rac & "T", OpenMode.Append, OpenAccess.Default, OpenShare.Default, -1)
+            End Try
         End If
     End Sub
     Public Sub TestVersion()

@@ -459,4 +459,23 @@ Public Class StudyTablesTests
                     Assert.Equal(disc & "outils.BLA", cmn_ml_jv.NomApplic)
                 End Sub)
     End Sub
+
+    ''' <summary>A macro's MLSHELL naming a program that is not there fails, and the end of the macro still goes into the session history.</summary>
+    <Fact>
+    Public Sub MacroShellOfAMissingProgramKeepsTheHistory()
+        InStudy(Sub(dir)
+                    File.WriteAllText(disc & "shell.BLM", "PROGRAMME_ABSENT" & vbCrLf)
+                    Try
+                        Run(Sub()
+                                Assistants.ouvreExecMac(disc & "shell.BLM")
+                                Assert.ThrowsAny(Of Exception)(Sub() MainWindow().tag2cmd("MLSHELL"))
+                            End Sub)
+                    Finally
+                        cmn_ml_jv.stopmacro()
+                    End Try
+                    Using r As New StreamReader(New FileStream(FicHisPrg, FileMode.Open, FileAccess.Read, FileShare.ReadWrite))
+                        Assert.Contains("' fin exécution niveau: 1", r.ReadToEnd())
+                    End Using
+                End Sub)
+    End Sub
 End Class
